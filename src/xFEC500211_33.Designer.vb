@@ -1,0 +1,124 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class xFEC500211_33
+    Inherits LORVAVEX.MINETRA.WinForms.MinetraGeneralXtraForm
+
+    'Descartar invalidaciones de formularios para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
+
+    Private ImageCollection1 As DevExpress.Utils.ImageCollection
+    Private ImageCollection2 As DevExpress.Utils.ImageCollection
+    Private BarManager1 As DevExpress.XtraBars.BarManager
+    Private BarLargeButtonItem1 As DevExpress.XtraBars.BarLargeButtonItem
+    Private BarLargeButtonItem2 As DevExpress.XtraBars.BarLargeButtonItem
+    Private BarStaticItem2 As DevExpress.XtraBars.BarStaticItem
+    Private BarLargeButtonItem3 As DevExpress.XtraBars.BarLargeButtonItem
+    Private BarEditItem1 As DevExpress.XtraBars.BarEditItem
+    Private RepositoryItemSpinEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemSpinEdit
+    Private BarEditItem2 As DevExpress.XtraBars.BarEditItem
+    Private RepositoryItemComboBox1 As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Private XtraTabControl1 As DevExpress.XtraTab.XtraTabControl
+    Private XtraTabPage1 As DevExpress.XtraTab.XtraTabPage
+    Private GridControl1 As DevExpress.XtraGrid.GridControl
+    Private GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Private GridColumn2 As DevExpress.XtraGrid.Columns.GridColumn
+    Private GridColumn3 As DevExpress.XtraGrid.Columns.GridColumn
+    Private GridColumn4 As DevExpress.XtraGrid.Columns.GridColumn
+    Private GridColumn5 As DevExpress.XtraGrid.Columns.GridColumn
+    Private GridColumn6 As DevExpress.XtraGrid.Columns.GridColumn
+    Private GridColumn7 As DevExpress.XtraGrid.Columns.GridColumn
+    Private BarLargeButtonItem4 As DevExpress.XtraBars.BarLargeButtonItem
+    Private BarLargeButtonItem5 As DevExpress.XtraBars.BarLargeButtonItem
+    Private BarLargeButtonItem6 As DevExpress.XtraBars.BarLargeButtonItem
+    Private GridColumn8 As DevExpress.XtraGrid.Columns.GridColumn
+    Private Panel1 As System.Windows.Forms.Panel
+    Private SimpleButton1 As DevExpress.XtraEditors.SimpleButton
+    Private LayoutControl1 As DevExpress.XtraLayout.LayoutControl
+    Private TextEdit4 As DevExpress.XtraEditors.TextEdit
+    Private TextEdit5 As DevExpress.XtraEditors.TextEdit
+    Private LayoutControlItem5 As DevExpress.XtraLayout.LayoutControlItem
+    Private RepositoryItemComboBox2 As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Private RepositoryItemCheckEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Private RepositoryItemLookUpEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Private GridColumn9 As DevExpress.XtraGrid.Columns.GridColumn
+    Private RepositoryItemCheckEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Private TextEdit6 As DevExpress.XtraEditors.TextEdit
+    Private TextEdit7 As DevExpress.XtraEditors.TextEdit
+    Private LayoutControlItem6 As DevExpress.XtraLayout.LayoutControlItem
+    Private LayoutControlItem7 As DevExpress.XtraLayout.LayoutControlItem
+    Private TextEdit8 As DevExpress.XtraEditors.TextEdit
+    Private LayoutControlItem8 As DevExpress.XtraLayout.LayoutControlItem
+    Private TextEdit9 As DevExpress.XtraEditors.TextEdit
+    Private TextEdit10 As DevExpress.XtraEditors.TextEdit
+    Private TextEdit11 As DevExpress.XtraEditors.TextEdit
+    Private LayoutControlItem9 As DevExpress.XtraLayout.LayoutControlItem
+    Private LayoutControlItem10 As DevExpress.XtraLayout.LayoutControlItem
+    Private LayoutControlItem11 As DevExpress.XtraLayout.LayoutControlItem
+    Private TextEdit12 As DevExpress.XtraEditors.TextEdit
+    Private LayoutControlItem12 As DevExpress.XtraLayout.LayoutControlItem
+    Private TextEdit13 As DevExpress.XtraEditors.TextEdit
+    Private TextEdit14 As DevExpress.XtraEditors.TextEdit
+    Private TextEdit15 As DevExpress.XtraEditors.TextEdit
+    Private LayoutControlItem13 As DevExpress.XtraLayout.LayoutControlItem
+    Private LayoutControlItem14 As DevExpress.XtraLayout.LayoutControlItem
+    Private LayoutControlItem15 As DevExpress.XtraLayout.LayoutControlItem
+    Private LayoutControl2 As DevExpress.XtraLayout.LayoutControl
+    Private TextEdit16 As DevExpress.XtraEditors.TextEdit
+    Private TextEdit17 As DevExpress.XtraEditors.TextEdit
+    Private LayoutControlGroup2 As DevExpress.XtraLayout.LayoutControlGroup
+    Private LayoutControlItem16 As DevExpress.XtraLayout.LayoutControlItem
+    Private TextEdit18 As DevExpress.XtraEditors.TextEdit
+    Private Panel4 As System.Windows.Forms.Panel
+    Private TextEdit19 As DevExpress.XtraEditors.TextEdit
+    Private SimpleButton2 As DevExpress.XtraEditors.SimpleButton
+    Private LayoutControlItem19 As DevExpress.XtraLayout.LayoutControlItem
+    Private TextEdit20 As DevExpress.XtraEditors.TextEdit
+    Private LayoutControlItem20 As DevExpress.XtraLayout.LayoutControlItem
+    Private GridColumn10 As DevExpress.XtraGrid.Columns.GridColumn
+    Private TextEdit21 As DevExpress.XtraEditors.TextEdit
+    Private TextEdit22 As DevExpress.XtraEditors.TextEdit
+    Private TextEdit23 As DevExpress.XtraEditors.TextEdit
+    Private LayoutControlItem21 As DevExpress.XtraLayout.LayoutControlItem
+    Private LayoutControlItem22 As DevExpress.XtraLayout.LayoutControlItem
+    Private DateEdit1 As DevExpress.XtraEditors.DateEdit
+    Private DateEdit2 As DevExpress.XtraEditors.DateEdit
+    Private LayoutControlItem23 As DevExpress.XtraLayout.LayoutControlItem
+    Private LayoutControlItem24 As DevExpress.XtraLayout.LayoutControlItem
+    Private GridColumn11 As DevExpress.XtraGrid.Columns.GridColumn
+    Private SimpleButton3 As DevExpress.XtraEditors.SimpleButton
+    Private SimpleButton4 As DevExpress.XtraEditors.SimpleButton
+    Private BarLargeButtonItem7 As DevExpress.XtraBars.BarLargeButtonItem
+    Private DefaultLookAndFeel1 As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Private TextEdit24 As DevExpress.XtraEditors.TextEdit
+    Private LayoutControlItem25 As DevExpress.XtraLayout.LayoutControlItem
+    Private GridColumn12 As DevExpress.XtraGrid.Columns.GridColumn
+    Private CachedRpt_Fctrk_CFDsListado1 As CachedRpt_Fctrk_CFDsListado
+    Private CachedRpt_Fctrk_CFDsListado2 As CachedRpt_Fctrk_CFDsListado
+    Private BarLargeButtonItem8 As DevExpress.XtraBars.BarLargeButtonItem
+    Private BarStaticItem3 As DevExpress.XtraBars.BarStaticItem
+    Private CachedRpt_Fctrk_CFDsListado3 As CachedRpt_Fctrk_CFDsListado
+    Private CachedRpt_Fctrk_CFDsListado4 As CachedRpt_Fctrk_CFDsListado
+    Private CachedRpt_Fctrk_CFDsListado5 As CachedRpt_Fctrk_CFDsListado
+    Private CachedRpt_Fctrk_CFDsListado6 As CachedRpt_Fctrk_CFDsListado
+    Private TextEdit25 As DevExpress.XtraEditors.TextEdit
+    Private LayoutControlItem26 As DevExpress.XtraLayout.LayoutControlItem
+    Private LayoutControlItem27 As DevExpress.XtraLayout.LayoutControlItem
+    Private CachedRpt_Fctrk_CFDsListado7 As CachedRpt_Fctrk_CFDsListado
+    Private TextEdit26 As DevExpress.XtraEditors.TextEdit
+    Private LayoutControlItem29 As DevExpress.XtraLayout.LayoutControlItem
+    Private CachedRpt_Fctrk_Retencion1 As CachedRpt_Fctrk_Retencion
+    Private CachedRpt_Fctrk_Retencion2 As CachedRpt_Fctrk_Retencion
+    Private CachedRpt_Fctrk_Retencion3 As CachedRpt_Fctrk_Retencion
+    Private LayoutControlItem30 As DevExpress.XtraLayout.LayoutControlItem
+    Private CachedRpt_Fctrk_Retencion4 As CachedRpt_Fctrk_Retencion
+    Private CachedRpt_Fctrk_Retencion5 As CachedRpt_Fctrk_Retencion
+    Private TextEdit27 As DevExpress.XtraEditors.TextEdit
+End Class
