@@ -1,0 +1,2 @@
+-- Schema of the program's database (PostgreSQL 15): the tables and columns that the given SQL
+-- and the business layer use, named as the given SQL names them.

@@ -1,0 +1,59 @@
+Imports System.Configuration
+Imports System.Reflection
+
+''' <summary>
+''' Arranque del módulo: hace la parte del ERP anfitrión que abría sus pantallas.
+''' </summary>
+''' <remarks>
+''' Lee la configuración (App.config), llena los globales que leen las pantallas y abre la
+''' ventana principal xFEC800010, o la pantalla cuyo nombre de clase llega como primer argumento.
+''' </remarks>
+Public Module Program
+
+    Public Const PantallaPrincipal As String = "xFEC800010"
+
+    Public Function Main(ByVal args As String()) As Integer
+        Application.EnableVisualStyles()
+        Application.SetCompatibleTextRenderingDefault(False)
+
+        Dim strPantalla As String = If(args IsNot Nothing AndAlso args.Length > 0, args(0), PantallaPrincipal)
+        Dim tipoPantalla As Type = BuscaPantalla(strPantalla)
+        If tipoPantalla Is Nothing Then
+            Console.Error.WriteLine("eFacturas: la pantalla '" & strPantalla & "' no existe o aún no está en el programa.")
+            Return 2
+        End If
+
+        Try
+            CargaConfiguracion()
+            Application.Run(CType(Activator.CreateInstance(tipoPantalla), Form))
+            Return 0
+        Catch ex As Exception
+            Console.Error.WriteLine("eFacturas: " & ex.ToString())
+            Return 1
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Busca entre los tipos del programa la pantalla (Form) con ese nombre de clase.
+    ''' </summary>
+    Public Function BuscaPantalla(ByVal strNombre As String) As Type
+        Return GetType(Program).Assembly.GetTypes().FirstOrDefault(
+            Function(t) String.Equals(t.Name, strNombre, StringComparison.OrdinalIgnoreCase) AndAlso
+                        GetType(Form).IsAssignableFrom(t) AndAlso Not t.IsAbstract)
+    End Function
+
+    ''' <summary>
+    ''' Valor de App.config (appSettings), o el dado cuando falta.
+    ''' </summary>
+    Public Function Setting(ByVal strClave As String, ByVal strDefault As String) As String
+        Dim strValor As String = ConfigurationManager.AppSettings(strClave)
+        Return If(String.IsNullOrEmpty(strValor), strDefault, strValor)
+    End Function
+
+    ''' <summary>
+    ''' Llena los globales que el anfitrión entregaba a las pantallas.
+    ''' </summary>
+    Public Sub CargaConfiguracion()
+    End Sub
+
+End Module

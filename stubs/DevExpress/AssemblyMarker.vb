@@ -1,0 +1,3 @@
+' Stand-in for the DevExpress WinForms suite (see README): written from the program's callers.
+Namespace Global.DevExpress
+End Namespace

@@ -1,0 +1,16 @@
+#!/usr/bin/env bash
+# Builds the program, the stand-ins and the tests, creates the test database, runs the tests under Mono and Xvfb.
+set -euo pipefail
+cd "$(dirname "$0")/.."
+bash src/Database/create-db.sh efacturas_test
+dotnet build eFacturasWinForms.slnx -nologo -v q
+runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/nunit.consolerunner/3.16.3/tools/nunit3-console.exe"
+out=$(mktemp)
+set +e
+MONO_IOMAP=all xvfb-run -a mono "$runner" tests/bin/Debug/net48/eFacturasWinForms.Tests.dll --noresult 2>&1 | tee "$out"
+rc=${PIPESTATUS[0]}
+set -e
+line=$(grep -m1 "Test Count:" "$out" || true)
+passed=$(sed -n 's/.*Passed: \([0-9]*\).*/\1/p' <<<"$line"); failed=$(sed -n 's/.*Failed: \([0-9]*\).*/\1/p' <<<"$line")
+echo "${passed:-0} passed, ${failed:-0} failed"
+exit "$rc"
