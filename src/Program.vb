@@ -54,6 +54,42 @@ Public Module Program
     ''' Llena los globales que el anfitrión entregaba a las pantallas.
     ''' </summary>
     Public Sub CargaConfiguracion()
+        ' Conexión, proyecto y licencia del sistema, tal como vienen en App.config.
+        Dim config As New LORVAVEX.PROCNASA.BusinessLayer.CLS_Config99("XmlConfig.xml")
+        With config
+            .Server = Setting("DatabaseServer", "127.0.0.1")
+            .Username = Setting("DatabaseUser", "efacturas")
+            .Password = Setting("DatabasePassword", "efacturas")
+            .DbSystem = Setting("DatabaseName", "efacturas")
+            .ProjectCode = CInt(Setting("ProjectCode", "0"))
+            .ProjectName = Setting("ProjectName", String.Empty)
+            .ProgramCode = Setting("ProgramCode", String.Empty)
+            .LicenseCode = Setting("LicenseCode", String.Empty)
+            .LicenseSerial = Setting("LicenseSerial", String.Empty)
+            .SystemConnectionString = LORVAVEX.PROCNASA.DataAccess.SqlHelper.BuildSQLConnectionString(.Server, .Username, .Password, .DbSystem)
+            .EstuderConnectionString = .SystemConnectionString
+            .PassConnectionString = .SystemConnectionString
+            .CONN_STRING_SIST = .EstuderConnectionString
+            .CONN_STRING_PASS = .PassConnectionString
+            .CONN_STRING_BOOK = .SystemConnectionString
+        End With
+        LORVAVEX.PROCNASA.GLOBAL.CONFIG = config
+
+        ' Carpetas y datos del equipo.
+        With MOD_General.gSystemConfig
+            .ApplicationDirectory = Application.StartupPath
+            .TempDirectory = Setting("TempDirectory", IO.Path.Combine(IO.Path.GetTempPath(), "efacturas", "temp") & IO.Path.DirectorySeparatorChar)
+            .InputDirectory = Setting("InputDirectory", IO.Path.Combine(IO.Path.GetTempPath(), "efacturas", "input") & IO.Path.DirectorySeparatorChar)
+            .DocumentName = Setting("DocumentName", "Comprobante")
+            .DefaultMail = Setting("DefaultMail", String.Empty)
+            .AutomaticSendToMailPagos = CBool(Setting("AutomaticSendToMailPagos", "False"))
+            .AutomaticSendToPrinterPagos = CBool(Setting("AutomaticSendToPrinterPagos", "False"))
+            IO.Directory.CreateDirectory(.TempDirectory)
+            IO.Directory.CreateDirectory(.InputDirectory)
+        End With
+
+        ' Configuración general de la facturación, de la base de datos.
+        MOD_General.gGeneralConfig = New LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.CLS_GeneralConfigBAL().LoadGeneralConfiguracion()
     End Sub
 
 End Module

@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class xFEC500212
     Inherits LORVAVEX.MINETRA.WinForms.MinetraBaseXtraForm1
 

@@ -1,0 +1,20 @@
+Namespace Global.LORVAVEX.PROCNASA.[GLOBAL]
+
+    ''' <summary>
+    ''' Valores globales del sistema que llena el arranque y leen las pantallas.
+    ''' </summary>
+    Public Module MOD_Global
+
+        ''' <summary>
+        ''' Configuración del sistema: conexiones, proyecto y licencia.
+        ''' </summary>
+        Public CONFIG As BusinessLayer.CLS_Config99
+
+        ''' <summary>
+        ''' Usuario de la sesión; Nothing mientras nadie ha iniciado sesión.
+        ''' </summary>
+        Public gUsuario As Classes.CLS_UsuarioInfo
+
+    End Module
+
+End Namespace

@@ -1,0 +1,23 @@
+Imports LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak
+
+''' <summary>
+''' Globales del módulo que llena el arranque (Program.CargaConfiguracion) y leen las pantallas.
+''' </summary>
+Public Module MOD_General
+
+    ''' <summary>
+    ''' Configuración general de la facturación, leída de la base de datos.
+    ''' </summary>
+    Public gGeneralConfig As CLS_GeneralConfigInfo
+
+    ''' <summary>
+    ''' Configuración del equipo (carpetas, documento), leída de App.config.
+    ''' </summary>
+    Public gSystemConfig As New CLS_SystemConfigInfo
+
+    ''' <summary>
+    ''' Conexión a la base de datos del sistema contable (SINF); vacía hasta que una pantalla la busca.
+    ''' </summary>
+    Public gSinfConnectionString As String = String.Empty
+
+End Module
