@@ -33,7 +33,7 @@ Partial Public Class xFERV00010
     Private DefaultLookAndFeel1 As DefaultLookAndFeel
     Private XrDesignBarManager1 As XRDesignBarManager
     Private Bar1 As Bar
-    Private DesignBar1 As DesignBar
+    Private DesignBar1 As Bar
     Private BarSubItem1 As BarSubItem
     Private CommandBarItem1 As CommandBarItem
     Private CommandBarItem2 As CommandBarItem

@@ -6,9 +6,6 @@ Partial Public Class xFERV00010
     Inherits DevExpress.XtraEditors.XtraForm
 
 
-    ''' <summary>
-    ''' These two items are the only ones here that raise SaveReportClick.
-    ''' </summary>
     Friend WithEvents cbiSaveNewFile As DevExpress.XtraReports.UserDesigner.CommandBarItem
     Friend WithEvents cbiSaveFileAs As DevExpress.XtraReports.UserDesigner.CommandBarItem
     Friend WithEvents bmliWindowsList As DevExpress.XtraBars.BarMdiChildrenListItem
@@ -48,19 +45,18 @@ Partial Public Class xFERV00010
     Friend WithEvents DesignControlContainerForPropertyGrid As DevExpress.XtraReports.UserDesigner.DesignControlContainer
 
     ''' <summary>
-    ''' There is no Handles clause, so this runs only if the item's ItemClick is attached with
-    ''' AddHandler. The window does not store the template itself; its owner does that when it
-    ''' receives SaveReportClick.
+    ''' The designer's Save item. The window does not store the template itself; its owner does
+    ''' that when it receives SaveReportClick.
     ''' </summary>
-    Private Sub cbiSaveNewFile_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub cbiSaveNewFile_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles fileSaveItem.ItemClick
         RaiseEvent SaveReportClick(sender, New EventArgs())
     End Sub
 
     ''' <summary>
     ''' Save As raises the same event with the same empty EventArgs as Save. A listener can tell
-    ''' them apart only by comparing sender with cbiSaveNewFile or cbiSaveFileAs.
+    ''' them apart only by comparing sender with fileSaveItem or fileSaveAsItem.
     ''' </summary>
-    Private Sub cbiSaveFileAs_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub cbiSaveFileAs_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles fileSaveAsItem.ItemClick
         RaiseEvent SaveReportClick(sender, New EventArgs())
     End Sub
 

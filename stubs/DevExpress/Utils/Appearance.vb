@@ -269,8 +269,4 @@ Namespace Global.DevExpress.Utils
         Inherits AppearanceObject
     End Class
 
-    Public Class AppearanceDefault
-        Inherits AppearanceObject
-    End Class
-
 End Namespace

@@ -87,9 +87,21 @@ Namespace Global.DevExpress.Utils
         End Function
     End Class
 
-    ''' <summary>The stored image stream of an ImageCollection (the designer's resources); a placeholder carries no images.</summary>
-    <Serializable>
+    ''' <summary>The stored image stream of an ImageCollection (the designer's resources); a placeholder carries no images.
+    ''' A .resx entry of this type may hold any text: it reads as an empty stream.</summary>
+    <Serializable, TypeConverter(GetType(ImageCollectionStreamerConverter))>
     Public Class ImageCollectionStreamer
+    End Class
+
+    Public Class ImageCollectionStreamerConverter
+        Inherits TypeConverter
+        Public Overrides Function CanConvertFrom(context As ITypeDescriptorContext, sourceType As Type) As Boolean
+            Return sourceType Is GetType(String) OrElse sourceType Is GetType(Byte()) OrElse MyBase.CanConvertFrom(context, sourceType)
+        End Function
+        Public Overrides Function ConvertFrom(context As ITypeDescriptorContext, culture As Globalization.CultureInfo, value As Object) As Object
+            If TypeOf value Is String OrElse TypeOf value Is Byte() Then Return New ImageCollectionStreamer()
+            Return MyBase.ConvertFrom(context, culture, value)
+        End Function
     End Class
 
     ''' <summary>Images of an ImageCollection, with names.</summary>
@@ -140,6 +152,7 @@ Namespace Global.DevExpress.Utils
     ''' <summary>A list of images that buttons, menus and bar items draw by index.</summary>
     Public Class ImageCollection
         Inherits Component
+        Implements ISupportInitialize
 
         Private ReadOnly fImages As New ImageCollectionImages()
 
@@ -179,6 +192,12 @@ Namespace Global.DevExpress.Utils
             fImages.SetKeyName(index, name)
         End Sub
 
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+
         Friend Function CreateBlank() As Image
             Return New Bitmap(Math.Max(1, ImageSize.Width), Math.Max(1, ImageSize.Height))
         End Function
@@ -216,12 +235,6 @@ Namespace Global.DevExpress.Utils
         Question = 7
         Warning = 8
         WindLogo = 9
-    End Enum
-
-    Public Enum ToolTipType
-        [Default] = 0
-        Standard = 1
-        SuperTip = 2
     End Enum
 
     Public MustInherit Class BaseToolTipItem
@@ -297,41 +310,6 @@ Namespace Global.DevExpress.Utils
             Next
             Return String.Join(Environment.NewLine, lines)
         End Function
-    End Class
-
-    ''' <summary>Shows tool tips for controls (the plain Windows Forms ToolTip underneath).</summary>
-    Public Class ToolTipController
-        Inherits Component
-        Private ReadOnly fTip As New ToolTip()
-        Public Sub New()
-        End Sub
-        Public Sub New(container As IContainer)
-            If container IsNot Nothing Then container.Add(Me)
-        End Sub
-        Public Shared ReadOnly Property DefaultController As New ToolTipController()
-        Public Property ToolTipType As ToolTipType
-        Public Property AllowHtmlText As Boolean
-        Public Property Rounded As Boolean
-        Public Property ShowBeak As Boolean
-        Public ReadOnly Property Appearance As New AppearanceObject()
-        Public Property InitialDelay As Integer
-            Get
-                Return fTip.InitialDelay
-            End Get
-            Set(value As Integer)
-                fTip.InitialDelay = value
-            End Set
-        End Property
-        Public Sub SetToolTip(control As Control, text As String)
-            fTip.SetToolTip(control, text)
-        End Sub
-        Public Sub SetSuperTip(control As Control, tip As SuperToolTip)
-            fTip.SetToolTip(control, If(tip Is Nothing, "", tip.ToString()))
-        End Sub
-        Protected Overrides Sub Dispose(disposing As Boolean)
-            If disposing Then fTip.Dispose()
-            MyBase.Dispose(disposing)
-        End Sub
     End Class
 
 #End Region

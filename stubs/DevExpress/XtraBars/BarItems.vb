@@ -52,19 +52,12 @@ Namespace Global.DevExpress.XtraBars
     Public Class ItemClickEventArgs
         Inherits EventArgs
         Private ReadOnly fItem As BarItem
-        Private ReadOnly fLink As BarItemLink
         Public Sub New(item As BarItem, link As BarItemLink)
             fItem = item
-            fLink = link
         End Sub
         Public ReadOnly Property Item As BarItem
             Get
                 Return fItem
-            End Get
-        End Property
-        Public ReadOnly Property Link As BarItemLink
-            Get
-                Return fLink
             End Get
         End Property
     End Class
@@ -196,9 +189,6 @@ Namespace Global.DevExpress.XtraBars
     <TypeConverter(GetType(ExpandableObjectConverter))>
     Public Class BarItemAppearances
         Public ReadOnly Property Normal As New DevExpress.Utils.AppearanceObject()
-        Public ReadOnly Property Hovered As New DevExpress.Utils.AppearanceObject()
-        Public ReadOnly Property Pressed As New DevExpress.Utils.AppearanceObject()
-        Public ReadOnly Property Disabled As New DevExpress.Utils.AppearanceObject()
     End Class
 
     ''' <summary>Base of all bar and ribbon items.</summary>
@@ -228,7 +218,6 @@ Namespace Global.DevExpress.XtraBars
         Public Property Name As String
         Public Property Tag As Object
         Public Property CategoryGuid As Guid
-        Public Property Category As BarManagerCategory
         Public Property ItemShortcut As BarShortcut
         Public Property Alignment As BarItemLinkAlignment
         Public Property RibbonStyle As DevExpress.XtraBars.Ribbon.RibbonItemStyles
@@ -501,16 +490,7 @@ Namespace Global.DevExpress.XtraBars
 
     Public Class BarButtonItem
         Inherits BarItem
-        Public Sub New()
-        End Sub
-        Public Sub New(manager As BarManager, caption As String)
-            Me.Caption = caption
-            If manager IsNot Nothing Then manager.Items.Add(Me)
-        End Sub
         Public Property ButtonStyle As BarButtonStyle
-        Public Property DropDownControl As Object
-        Public Property ActAsDropDown As Boolean
-        Public Property AllowDrawArrow As DevExpress.Utils.DefaultBoolean
     End Class
 
     Public Class BarLargeButtonItem
@@ -572,19 +552,26 @@ Namespace Global.DevExpress.XtraBars
     ''' <summary>A menu of links on a bar.</summary>
     Public Class BarSubItem
         Inherits BarItem
-        Public ReadOnly Property LinksPersistInfo As New List(Of LinkPersistInfo)
+        Public Sub New()
+            LinksPersistInfo.Added = Sub(info)
+                                         For Each l In Links
+                                             AddSubLink(TryCast(l.ToolItem, ToolStripDropDownButton), info)
+                                         Next
+                                     End Sub
+        End Sub
+        Public ReadOnly Property LinksPersistInfo As New BarCollection(Of LinkPersistInfo)
         Protected Overrides Function CreateToolItem() As ToolStripItem
-            Return New ToolStripDropDownButton()
-        End Function
-        Protected Overrides Sub UpdateLink(link As BarItemLink)
-            MyBase.UpdateLink(link)
-            Dim d = TryCast(link.ToolItem, ToolStripDropDownButton)
-            If d Is Nothing OrElse d.DropDownItems.Count > 0 Then Return
+            Dim d As New ToolStripDropDownButton()
             For Each info In LinksPersistInfo
-                If info.Item Is Nothing OrElse info.Item Is Me Then Continue For
-                If info.BeginGroup AndAlso d.DropDownItems.Count > 0 Then d.DropDownItems.Add(New ToolStripSeparator())
-                d.DropDownItems.Add(info.Item.CreateLink(False, info).ToolItem)
+                AddSubLink(d, info)
             Next
+            Return d
+        End Function
+        Private Sub AddSubLink(d As ToolStripDropDownButton, info As LinkPersistInfo)
+            If d Is Nothing OrElse info Is Nothing OrElse info.Item Is Nothing OrElse info.Item Is Me Then Return
+            If info.Item.Manager Is Nothing Then info.Item.Manager = Manager
+            If info.BeginGroup AndAlso d.DropDownItems.Count > 0 Then d.DropDownItems.Add(New ToolStripSeparator())
+            d.DropDownItems.Add(info.Item.CreateLink(False, info).ToolItem)
         End Sub
     End Class
 
@@ -615,8 +602,6 @@ Namespace Global.DevExpress.XtraBars
         Private fSyncing As Boolean
 
         Public Event EditValueChanged As EventHandler
-        Public Event ShownEditor As ItemClickEventHandler
-        Public Event HiddenEditor As ItemClickEventHandler
 
         Public Property EditWidth As Integer
         Public Property EditHeight As Integer

@@ -64,7 +64,6 @@ Namespace Global.DevExpress.XtraBars
         Public Property DrawDragBorder As Boolean = True
         Public Property MultiLine As Boolean
         Public Property AllowRename As Boolean
-        Public Property DrawSizeGrip As Boolean
     End Class
 
     ''' <summary>A bar (tool bar, main menu or status bar) of a bar manager.</summary>
@@ -76,17 +75,6 @@ Namespace Global.DevExpress.XtraBars
         Private fText As String = ""
         Friend Strip As ToolStrip
 
-        Public Sub New()
-        End Sub
-        Public Sub New(manager As BarManager)
-            Me.Manager = manager
-            If manager IsNot Nothing Then manager.Bars.Add(Me)
-        End Sub
-        Public Sub New(manager As BarManager, name As String)
-            Me.New(manager)
-            BarName = name
-            Text = name
-        End Sub
 
         Public Property Manager As BarManager
         Public Property BarName As String
@@ -95,7 +83,6 @@ Namespace Global.DevExpress.XtraBars
         Public Property DockStyle As BarDockStyle = BarDockStyle.Top
         Public Property CanDockStyle As BarCanDockStyle = BarCanDockStyle.All
         Public Property FloatLocation As Point
-        Public Property StandaloneBarDockControl As StandaloneBarDockControl
         Public ReadOnly Property OptionsBar As New OptionsBar()
         Public ReadOnly Property LinksPersistInfo As New BarCollection(Of LinkPersistInfo)
 
@@ -118,30 +105,6 @@ Namespace Global.DevExpress.XtraBars
                 If Strip IsNot Nothing Then Strip.Visible = value
             End Set
         End Property
-
-        ''' <summary>The links of the bar, in order.</summary>
-        Public ReadOnly Property ItemLinks As List(Of BarItemLink)
-            Get
-                Dim result As New List(Of BarItemLink)
-                If Strip IsNot Nothing Then
-                    For Each info In LinksPersistInfo
-                        If info.Item Is Nothing Then Continue For
-                        For Each l In info.Item.Links
-                            If l.ToolItem.Owner Is Strip Then result.Add(l)
-                        Next
-                    Next
-                End If
-                Return result
-            End Get
-        End Property
-
-        ''' <summary>Adds a link of the item to the end of the bar.</summary>
-        Public Function AddItem(item As BarItem) As BarItemLink
-            Dim info As New LinkPersistInfo(item)
-            LinksPersistInfo.Add(info)
-            If Strip IsNot Nothing Then Return AddLink(info)
-            Return Nothing
-        End Function
 
         ''' <summary>Makes the tool strip of the bar with a tool strip item for each link.</summary>
         Friend Function BuildStrip(isStatusBar As Boolean) As ToolStrip
@@ -203,23 +166,14 @@ Namespace Global.DevExpress.XtraBars
         End Sub
     End Class
 
-    ''' <summary>A dock control the bars docked Standalone are put into, wherever it stands on the form.</summary>
-    Public Class StandaloneBarDockControl
-        Inherits BarDockControl
-        Public Property AutoSizeInLayoutControl As Boolean
-        Public Property IsVertical As Boolean
-    End Class
-
     ''' <summary>Keeps the items and bars of a form and shows the bars as tool strips.</summary>
-    <ProvideProperty("PopupContextMenu", GetType(Control))>
     Public Class BarManager
         Inherits Component
-        Implements ISupportInitialize, IExtenderProvider
+        Implements ISupportInitialize
 
         Private fInitializing As Integer
         Private fBuilt As Boolean
         Private fForm As Control
-        Private ReadOnly fPopupMenus As New Dictionary(Of Control, Object)
 
         Public Event ItemClick As ItemClickEventHandler
 
@@ -245,11 +199,7 @@ Namespace Global.DevExpress.XtraBars
         Public Property MaxItemId As Integer
         Public Property MainMenu As Bar
         Public Property StatusBar As Bar
-        Public Property AllowCustomization As Boolean = True
         Public Property AllowQuickCustomization As Boolean = True
-        Public Property AllowShowToolbarsPopup As Boolean = True
-        Public Property ShowFullMenus As Boolean
-        Public Property Controller As Object
 
         ''' <summary>The form (or control) the bars are shown on; the bars appear once it is set and initialised.</summary>
         Public Property Form As Control
@@ -269,14 +219,6 @@ Namespace Global.DevExpress.XtraBars
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             If fInitializing > 0 Then fInitializing -= 1
             If fInitializing = 0 Then BuildBars()
-        End Sub
-
-        Public Sub BeginUpdate()
-            fInitializing += 1
-        End Sub
-
-        Public Sub EndUpdate()
-            EndInit()
         End Sub
 
         Private Sub BarAdded(b As Bar)
@@ -314,14 +256,9 @@ Namespace Global.DevExpress.XtraBars
                 Case Else : side = DockStyle.Top
             End Select
             Dim host As Control = Nothing
-            If b.DockStyle = BarDockStyle.Standalone AndAlso b.StandaloneBarDockControl IsNot Nothing Then
-                host = b.StandaloneBarDockControl
-            Else
-                For Each d In DockControls
-                    If TypeOf d Is StandaloneBarDockControl Then Continue For
-                    If d.Dock = side Then host = d : Exit For
-                Next
-            End If
+            For Each d In DockControls
+                If d.Dock = side Then host = d : Exit For
+            Next
             If host Is Nothing Then
                 strip.Dock = side
                 fForm.Controls.Add(strip)
@@ -331,75 +268,10 @@ Namespace Global.DevExpress.XtraBars
                 ' The first bar of a side stays outermost.
                 strip.BringToFront()
                 Dim d = TryCast(host, BarDockControl)
-                If d IsNot Nothing AndAlso Not TypeOf d Is StandaloneBarDockControl Then d.FitToBars()
+                If d IsNot Nothing Then d.FitToBars()
             End If
         End Sub
 
-        ''' <summary>The popup menu set for a control.</summary>
-        Public Function GetPopupContextMenu(control As Control) As Object
-            Dim m As Object = Nothing
-            fPopupMenus.TryGetValue(control, m)
-            Return m
-        End Function
-
-        Public Sub SetPopupContextMenu(control As Control, menu As Object)
-            fPopupMenus(control) = menu
-            Dim pm = TryCast(menu, PopupMenu)
-            If pm IsNot Nothing Then control.ContextMenuStrip = pm.GetStrip()
-        End Sub
-
-        Public Function CanExtend(extendee As Object) As Boolean Implements IExtenderProvider.CanExtend
-            Return TypeOf extendee Is Control
-        End Function
-    End Class
-
-    ''' <summary>A context menu of links.</summary>
-    Public Class PopupMenu
-        Inherits Component
-        Private fStrip As ContextMenuStrip
-
-        Public Sub New()
-        End Sub
-        Public Sub New(container As IContainer)
-            If container IsNot Nothing Then container.Add(Me)
-        End Sub
-
-        Public Property Manager As BarManager
-        Public Property Ribbon As DevExpress.XtraBars.Ribbon.RibbonControl
-        Public Property Name As String
-        Public ReadOnly Property LinksPersistInfo As New BarCollection(Of LinkPersistInfo)
-
-        Public Sub AddItem(item As BarItem)
-            LinksPersistInfo.Add(New LinkPersistInfo(item))
-            fStrip = Nothing
-        End Sub
-
-        Public Sub AddItems(items As BarItem())
-            For Each it In items
-                AddItem(it)
-            Next
-        End Sub
-
-        Friend Function GetStrip() As ContextMenuStrip
-            If fStrip Is Nothing Then
-                fStrip = New ContextMenuStrip()
-                For Each info In LinksPersistInfo
-                    If info.Item Is Nothing Then Continue For
-                    If info.Item.Manager Is Nothing Then info.Item.Manager = If(CObj(Manager), Ribbon)
-                    If info.BeginGroup AndAlso fStrip.Items.Count > 0 Then fStrip.Items.Add(New ToolStripSeparator())
-                    fStrip.Items.Add(info.Item.CreateLink(False, info).ToolItem)
-                Next
-            End If
-            Return fStrip
-        End Function
-
-        Public Sub ShowPopup(position As Point)
-            GetStrip().Show(position)
-        End Sub
-
-        Public Sub HidePopup()
-            If fStrip IsNot Nothing Then fStrip.Close()
-        End Sub
     End Class
 
 End Namespace

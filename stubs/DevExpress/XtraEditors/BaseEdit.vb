@@ -45,21 +45,6 @@ Namespace Global.DevExpress.XtraEditors
         Vertical = 3
     End Enum
 
-    ''' <summary>Holds appearance and look settings shared by the editors that name it (StyleController).</summary>
-    Public Class StyleController
-        Inherits Component
-        Public Sub New()
-        End Sub
-        Public Sub New(container As IContainer)
-            If container IsNot Nothing Then container.Add(Me)
-        End Sub
-        Public ReadOnly Property Appearance As New AppearanceObject()
-        Public ReadOnly Property AppearanceFocused As New AppearanceObject()
-        Public ReadOnly Property AppearanceDisabled As New AppearanceObject()
-        Public ReadOnly Property LookAndFeel As New UserLookAndFeel()
-        Public Property BorderStyle As BorderStyles
-    End Class
-
     ''' <summary>The common base of the editors: EditValue, Properties and the inner Windows Forms control.</summary>
     <DefaultEvent("EditValueChanged")>
     Public Class BaseEdit
@@ -180,7 +165,6 @@ Namespace Global.DevExpress.XtraEditors
         Public Property ErrorIcon As Image
         Public Property EnterMoveNextControl As Boolean
         Public Property StyleController As Object
-        Public Property ToolTipController As ToolTipController
         Public Property ToolTipTitle As String = ""
         Public Property ToolTipIconType As ToolTipIconType
         Public Property BorderStyle As BorderStyles

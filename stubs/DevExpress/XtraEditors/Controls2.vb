@@ -92,7 +92,6 @@ Namespace Global.DevExpress.XtraEditors
         Public Property StyleController As Object
         Public Property ToolTip As String
         Public Property SuperTip As SuperToolTip
-        Public Property ToolTipController As ToolTipController
         Public Property HtmlImages As Object
         Public Property ToolTipIconType As ToolTipIconType
         Public Property ToolTipTitle As String
@@ -156,7 +155,6 @@ Namespace Global.DevExpress.XtraEditors
         Public Property StyleController As Object
         Public Property ToolTip As String
         Public Property SuperTip As SuperToolTip
-        Public Property ToolTipController As ToolTipController
         Public Property PaintStyle As Integer
 
         Public Shadows Property ImageList As Object

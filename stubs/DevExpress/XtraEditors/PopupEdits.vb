@@ -261,36 +261,6 @@ Namespace Global.DevExpress.XtraEditors
 
     End Class
 
-    Public Class MRUEdit
-        Inherits ComboBoxEdit
-
-        Protected Overrides Function CreateRepositoryItem() As RepositoryItem
-            Return New RepositoryItemMRUEdit()
-        End Function
-
-        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
-        Public Shadows ReadOnly Property Properties As RepositoryItemMRUEdit
-            Get
-                Return DirectCast(fProperties, RepositoryItemMRUEdit)
-            End Get
-        End Property
-    End Class
-
-    Public Class FontEdit
-        Inherits ComboBoxEdit
-
-        Protected Overrides Function CreateRepositoryItem() As RepositoryItem
-            Return New RepositoryItemFontEdit()
-        End Function
-
-        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
-        Public Shadows ReadOnly Property Properties As RepositoryItemFontEdit
-            Get
-                Return DirectCast(fProperties, RepositoryItemFontEdit)
-            End Get
-        End Property
-    End Class
-
     ''' <summary>The common part of the lookup editors: a DataSource, its DisplayMember and ValueMember.</summary>
     Public Class LookUpEditBase
         Inherits PopupBaseEdit
@@ -607,22 +577,6 @@ Namespace Global.DevExpress.XtraEditors
         Protected Overrides Sub ClosePopupCore()
             If fDropDown IsNot Nothing Then fDropDown.Close()
         End Sub
-    End Class
-
-    ''' <summary>A text editor whose drop-down part is a larger memo.</summary>
-    Public Class MemoExEdit
-        Inherits PopupBaseEdit
-
-        Protected Overrides Function CreateRepositoryItem() As RepositoryItem
-            Return New RepositoryItemMemoExEdit()
-        End Function
-
-        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
-        Public Shadows ReadOnly Property Properties As RepositoryItemMemoExEdit
-            Get
-                Return DirectCast(fProperties, RepositoryItemMemoExEdit)
-            End Get
-        End Property
     End Class
 
     ''' <summary>A drop-down of check boxes; EditValue is the checked values joined by SeparatorChar.</summary>

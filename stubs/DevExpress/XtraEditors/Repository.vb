@@ -350,10 +350,6 @@ Namespace Global.DevExpress.XtraEditors.Repository
         Public Property LinkColor As Color
         Public Property SingleClick As Boolean
         Public Property StartKey As Keys
-        Public Event OpenLink As EventHandler
-        Friend Sub RaiseOpenLink(sender As Object, e As EventArgs)
-            RaiseEvent OpenLink(sender, e)
-        End Sub
         Public Overrides ReadOnly Property EditorTypeName As String
             Get
                 Return "HyperLinkEdit"
@@ -994,19 +990,11 @@ Namespace Global.DevExpress.XtraEditors.Repository
         ''' <summary>Adds a new item for an editor named by its type name ("CheckEdit", "TextEdit", ...).</summary>
         Public Overloads Function Add(editorName As String) As RepositoryItem
             Dim item As RepositoryItem
-            Select Case editorName
-                Case "CheckEdit" : item = New RepositoryItemCheckEdit()
-                Case "ButtonEdit" : item = New RepositoryItemButtonEdit()
-                Case "ComboBoxEdit" : item = New RepositoryItemComboBox()
-                Case "LookUpEdit" : item = New RepositoryItemLookUpEdit()
-                Case "DateEdit" : item = New RepositoryItemDateEdit()
-                Case "SpinEdit" : item = New RepositoryItemSpinEdit()
-                Case "MemoEdit" : item = New RepositoryItemMemoEdit()
-                Case "MemoExEdit" : item = New RepositoryItemMemoExEdit()
-                Case "ProgressBarControl" : item = New RepositoryItemProgressBar()
-                Case "HyperLinkEdit" : item = New RepositoryItemHyperLinkEdit()
-                Case Else : item = New RepositoryItemTextEdit()
-            End Select
+            If editorName = "CheckEdit" Then
+                item = New RepositoryItemCheckEdit()
+            Else
+                item = New RepositoryItemTextEdit()
+            End If
             Add(item)
             Return item
         End Function
@@ -1021,17 +1009,6 @@ Namespace Global.DevExpress.XtraEditors.Repository
                 Return Me.FirstOrDefault(Function(r) r.Name = name)
             End Get
         End Property
-    End Class
-
-    ''' <summary>A component that keeps repository items shared by several controls.</summary>
-    Public Class PersistentRepository
-        Inherits Component
-        Public Sub New()
-        End Sub
-        Public Sub New(container As IContainer)
-            If container IsNot Nothing Then container.Add(Me)
-        End Sub
-        Public ReadOnly Property Items As New RepositoryItemCollection()
     End Class
 
 End Namespace

@@ -1,4 +1,4 @@
-' Stand-in for the DevExpress WinForms suite (TextEdit, ButtonEdit, MemoEdit, SpinEdit, HyperLinkEdit), written from the program's callers.
+' Stand-in for the DevExpress WinForms suite (TextEdit, ButtonEdit, MemoEdit, SpinEdit), written from the program's callers.
 Imports System.ComponentModel
 Imports System.Globalization
 Imports DevExpress.Utils
@@ -299,29 +299,6 @@ Namespace Global.DevExpress.XtraEditors
                 TextRenderer.DrawText(e.Graphics, Caption, Font, ClientRectangle, If(Enabled, ForeColor, SystemColors.GrayText),
                                       TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.SingleLine)
             End If
-        End Sub
-    End Class
-
-    ''' <summary>A link editor: a text editor whose text is opened on a click with Ctrl.</summary>
-    Public Class HyperLinkEdit
-        Inherits ButtonEdit
-
-        Protected Overrides Function CreateRepositoryItem() As RepositoryItem
-            Return New RepositoryItemHyperLinkEdit()
-        End Function
-
-        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
-        Public Shadows ReadOnly Property Properties As RepositoryItemHyperLinkEdit
-            Get
-                Return DirectCast(fProperties, RepositoryItemHyperLinkEdit)
-            End Get
-        End Property
-
-        Public Event OpenLink As EventHandler
-
-        Public Sub ShowBrowser()
-            RaiseEvent OpenLink(Me, EventArgs.Empty)
-            Properties.RaiseOpenLink(Me, EventArgs.Empty)
         End Sub
     End Class
 

@@ -76,6 +76,7 @@ Namespace Global.DevExpress.XtraLayout
     <ToolboxItem(False), DesignTimeVisible(False)>
     Public MustInherit Class BaseLayoutItem
         Inherits Component
+        Implements ISupportInitialize
 
         Private fText As String = ""
         Private fLocation As Point
@@ -95,9 +96,7 @@ Namespace Global.DevExpress.XtraLayout
         Public Property CustomizationFormText As String
         Public Property AllowHotTrack As Boolean = True
         Public Property AllowHide As Boolean = True
-        Public Property ShowInCustomizationForm As Boolean = True
         Public Property Padding As Utils.Padding
-        Public Property Spacing As Utils.Padding
         Public Property MinSize As Size
         Public Property MaxSize As Size
         Public Property SizeConstraintsType As SizeConstraintsType
@@ -220,11 +219,12 @@ Namespace Global.DevExpress.XtraLayout
             End Get
         End Property
 
-        Public ReadOnly Property Bounds As Rectangle
-            Get
-                Return New Rectangle(fLocation, fSize)
-            End Get
-        End Property
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+            Changed()
+        End Sub
 
         ''' <summary>Shows or hides the controls of the item (and of the items inside a group).</summary>
         Friend Overridable Sub OnVisibilityChanged()
@@ -242,17 +242,7 @@ Namespace Global.DevExpress.XtraLayout
 
         Private fControl As Control
         Private fDistance As Integer = -1
-
-        Public Sub New()
-        End Sub
-
-        Public Sub New(layoutControl As LayoutControl, control As Control)
-            Me.Control = control
-            If layoutControl IsNot Nothing Then
-                If control IsNot Nothing AndAlso control.Parent IsNot layoutControl Then layoutControl.Controls.Add(control)
-                layoutControl.Root.Items.Add(Me)
-            End If
-        End Sub
+        Private fContentVisible As Boolean = True
 
         Public Property Control As Control
             Get
@@ -280,10 +270,19 @@ Namespace Global.DevExpress.XtraLayout
             End Set
         End Property
 
-        Public Property ContentVisible As Boolean = True
+        ''' <summary>False hides the item's control but keeps its place.</summary>
+        Public Property ContentVisible As Boolean
+            Get
+                Return fContentVisible
+            End Get
+            Set(value As Boolean)
+                fContentVisible = value
+                OnVisibilityChanged()
+            End Set
+        End Property
 
         Friend Overrides Sub OnVisibilityChanged()
-            If fControl IsNot Nothing Then fControl.Visible = Visible
+            If fControl IsNot Nothing Then fControl.Visible = Visible AndAlso fContentVisible
         End Sub
     End Class
 
@@ -361,8 +360,6 @@ Namespace Global.DevExpress.XtraLayout
         Public Property GroupBordersVisible As Boolean = True
         Public Property EnableIndentsWithoutBorders As DevExpress.Utils.DefaultBoolean
         Public Property AllowDrawBackground As Boolean = True
-        Public Property ExpandButtonVisible As Boolean
-        Public Property Expanded As Boolean = True
         Public ReadOnly Property AppearanceGroup As New DevExpress.Utils.AppearanceObject()
 
         Public ReadOnly Property OptionsItemText As OptionsItemText
@@ -370,17 +367,6 @@ Namespace Global.DevExpress.XtraLayout
                 Return fOptionsItemText
             End Get
         End Property
-
-        Public Function AddItem(item As BaseLayoutItem) As BaseLayoutItem
-            Items.Add(item)
-            Return item
-        End Function
-
-        Public Function AddItem(text As String, control As Control) As LayoutControlItem
-            Dim it As New LayoutControlItem() With {.Control = control, .Text = text}
-            Items.Add(it)
-            Return it
-        End Function
 
         Friend Overrides Sub OnVisibilityChanged()
             For Each it In Items
@@ -402,30 +388,16 @@ Namespace Global.DevExpress.XtraLayout
         End Function
     End Class
 
-    Public Class TabbedControlGroup
-        Inherits LayoutControlGroup
-        Public Property SelectedTabPage As LayoutControlGroup
-        Public Property SelectedTabPageIndex As Integer
-        Public ReadOnly Property TabPages As LayoutGroupItemCollection
-            Get
-                Return Items
-            End Get
-        End Property
-    End Class
-
     ''' <summary>View options of a layout control.</summary>
     <TypeConverter(GetType(ExpandableObjectConverter))>
     Public Class OptionsView
         Public Property UseDefaultDragAndDropRendering As Boolean
-        Public Property ShareLookAndFeelWithChildren As Boolean = True
-        Public Property EnableIndentsInGroupsWithoutBorders As Boolean
     End Class
 
     ''' <summary>Customization form options of a layout control.</summary>
     <TypeConverter(GetType(ExpandableObjectConverter))>
     Public Class OptionsCustomizationForm
         Public Property DesignTimeCustomizationFormPositionAndSize As Rectangle?
-        Public Property ShowPropertyGrid As Boolean
     End Class
 
     ''' <summary>The panel that shows the items of its root group.</summary>
@@ -447,7 +419,6 @@ Namespace Global.DevExpress.XtraLayout
 
         Public ReadOnly Property OptionsView As New OptionsView()
         Public ReadOnly Property OptionsCustomizationForm As New OptionsCustomizationForm()
-        Public Property AllowCustomizationMenu As Boolean = True
         Public Property MenuManager As Object
 
         Public Property Root As LayoutControlGroup
@@ -480,33 +451,12 @@ Namespace Global.DevExpress.XtraLayout
             Next
         End Sub
 
-        ''' <summary>The layout item that holds the control.</summary>
-        Public Function GetItemByControl(control As Control) As LayoutControlItem
-            For Each it In Items
-                Dim lci = TryCast(it, LayoutControlItem)
-                If lci IsNot Nothing AndAlso lci.Control Is control Then Return lci
-            Next
-            Return Nothing
-        End Function
-
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
             fUpdating += 1
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             If fUpdating > 0 Then fUpdating -= 1
-            RequestLayout()
-        End Sub
-
-        Public Sub BeginUpdate()
-            fUpdating += 1
-        End Sub
-
-        Public Sub EndUpdate()
-            EndInit()
-        End Sub
-
-        Public Sub BestFit()
             RequestLayout()
         End Sub
 
@@ -546,8 +496,8 @@ Namespace Global.DevExpress.XtraLayout
                     PlaceGroup(grp, abs.Location)
                     Continue For
                 End If
-                If Not it.Visible Then
-                    Dim hidden = TryCast(it, LayoutControlItem)
+                Dim hidden = TryCast(it, LayoutControlItem)
+                If Not it.Visible OrElse (hidden IsNot Nothing AndAlso Not hidden.ContentVisible) Then
                     If hidden IsNot Nothing AndAlso hidden.Control IsNot Nothing Then hidden.Control.Visible = False
                     Continue For
                 End If

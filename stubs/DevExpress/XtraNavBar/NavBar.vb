@@ -37,9 +37,6 @@ Namespace Global.DevExpress.XtraNavBar
     <TypeConverter(GetType(ExpandableObjectConverter))>
     Public Class OptionsNavPane
         Public Property ExpandedWidth As Integer
-        Public Property ShowOverflowPanel As Boolean = True
-        Public Property ShowExpandButton As Boolean = True
-        Public Property ShowSplitter As Boolean = True
     End Class
 
     ''' <summary>An item (command) of a nav bar; groups show it through links.</summary>
@@ -48,29 +45,19 @@ Namespace Global.DevExpress.XtraNavBar
         Inherits Component
 
         Public Event LinkClicked As NavBarLinkEventHandler
-        Public Event LinkPressed As NavBarLinkEventHandler
 
-        Public Sub New()
-        End Sub
-        Public Sub New(caption As String)
-            Me.Caption = caption
-        End Sub
 
         Public Property Name As String
         Public Property Caption As String = ""
         Public Property Hint As String
         Public Property Tag As Object
         Public Property LargeImageIndex As Integer = -1
-        Public Property SmallImageIndex As Integer = -1
-        Public Property LargeImage As Image
-        Public Property SmallImage As Image
         Public Property SuperTip As DevExpress.Utils.SuperToolTip
         Public Property Enabled As Boolean = True
         Public Property Visible As Boolean = True
 
         Friend Sub RaiseLinkClicked(link As NavBarItemLink)
             If Not Enabled Then Return
-            RaiseEvent LinkPressed(Me, New NavBarLinkEventArgs(link))
             RaiseEvent LinkClicked(Me, New NavBarLinkEventArgs(link))
         End Sub
     End Class
@@ -128,10 +115,6 @@ Namespace Global.DevExpress.XtraNavBar
         Public Sub New()
             ItemLinks.Owner = Me
         End Sub
-        Public Sub New(caption As String)
-            Me.New()
-            Me.Caption = caption
-        End Sub
 
         Public Property Name As String
         Public Property Tag As Object
@@ -140,8 +123,6 @@ Namespace Global.DevExpress.XtraNavBar
         Public Property GroupClientHeight As Integer
         Public Property NavigationPaneVisible As Boolean = True
         Public Property Visible As Boolean = True
-        Public Property LargeImageIndex As Integer = -1
-        Public Property SmallImageIndex As Integer = -1
         Public ReadOnly Property ItemLinks As New NavLinkCollection()
 
         Public Property Caption As String
@@ -203,7 +184,6 @@ Namespace Global.DevExpress.XtraNavBar
         Private ReadOnly fMine As New List(Of Control)
 
         Public Event LinkClicked As NavBarLinkEventHandler
-        Public Event ActiveGroupChanged As EventHandler
 
         Public Sub New()
             Groups.Owner = Me
@@ -216,13 +196,9 @@ Namespace Global.DevExpress.XtraNavBar
         Public ReadOnly Property OptionsNavPane As New OptionsNavPane()
         Public Property ActiveGroup As NavBarGroup
         Public Property LargeImages As Object
-        Public Property SmallImages As Object
         Public Property PaintStyleKind As NavBarViewKind
-        Public Property PaintStyleName As String
         Public Property StoreDefaultPaintStyleName As Boolean
         Public Property ContentButtonHint As String
-        Public Property AllowSelectedLink As Boolean
-        Public Property LinkSelectionMode As Integer
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
             fInit += 1
@@ -231,14 +207,6 @@ Namespace Global.DevExpress.XtraNavBar
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             If fInit > 0 Then fInit -= 1
             RequestBuild()
-        End Sub
-
-        Public Sub BeginUpdate()
-            fInit += 1
-        End Sub
-
-        Public Sub EndUpdate()
-            EndInit()
         End Sub
 
         Friend Sub RequestBuild()
@@ -263,7 +231,6 @@ Namespace Global.DevExpress.XtraNavBar
                     AddHandler header.Click, Sub(s, e)
                                                  group.Expanded = Not group.Expanded
                                                  ActiveGroup = group
-                                                 RaiseEvent ActiveGroupChanged(Me, EventArgs.Empty)
                                              End Sub
                     g.Header = header
                     ordered.Add(header)
@@ -299,8 +266,7 @@ Namespace Global.DevExpress.XtraNavBar
                 Dim link As NavBarItemLink = l
                 Dim b As New Button With {.Text = l.Item.Caption, .Dock = DockStyle.Top, .FlatStyle = FlatStyle.Flat, .Enabled = l.Item.Enabled, .Cursor = Cursors.Hand}
                 b.FlatAppearance.BorderSize = 0
-                Dim img As Image = If(large, l.Item.LargeImage, l.Item.SmallImage)
-                If img Is Nothing Then img = DevExpress.XtraBars.BarItem.ImageFrom(If(large, LargeImages, SmallImages), If(large, l.Item.LargeImageIndex, l.Item.SmallImageIndex))
+                Dim img As Image = If(large, DevExpress.XtraBars.BarItem.ImageFrom(LargeImages, l.Item.LargeImageIndex), Nothing)
                 If img IsNot Nothing Then
                     b.Image = img
                     b.TextImageRelation = If(large, TextImageRelation.ImageAboveText, TextImageRelation.ImageBeforeText)

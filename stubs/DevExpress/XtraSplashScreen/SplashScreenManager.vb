@@ -11,11 +11,6 @@ Namespace Global.DevExpress.XtraSplashScreen
         UserControl = 1
     End Enum
 
-    Public Enum SplashFormStartPosition
-        [Default] = 0
-        Manual = 1
-    End Enum
-
     Public Class SplashScreenManager
         Inherits Component
 
@@ -52,8 +47,6 @@ Namespace Global.DevExpress.XtraSplashScreen
         End Property
 
         Public Property ClosingDelay As Integer
-        Public Property SplashFormStartPosition As SplashFormStartPosition
-        Public Property SplashFormLocation As Point
 
         Public ReadOnly Property IsSplashFormVisible As Boolean
             Get
@@ -104,11 +97,6 @@ Namespace Global.DevExpress.XtraSplashScreen
             If Not RunOnOwnerThread(AddressOf PushTexts) Then PushTexts()
         End Sub
 
-        Public Sub SendCommand(cmd As [Enum], arg As Object)
-            Dim wf = TryCast(fForm, DevExpress.XtraWaitForm.WaitForm)
-            If wf IsNot Nothing AndAlso Not wf.IsDisposed AndAlso Not wf.InvokeRequired Then wf.ProcessCommand(cmd, arg)
-        End Sub
-
         ''' <summary>Passes the work to the thread of the window (or of the parent) without waiting; False when on it already.</summary>
         Private Function RunOnOwnerThread(work As Action) As Boolean
             Dim owner As Control = If(fForm IsNot Nothing AndAlso Not fForm.IsDisposed AndAlso fForm.IsHandleCreated, fForm, fParent)
@@ -128,6 +116,7 @@ Namespace Global.DevExpress.XtraSplashScreen
             Try
                 If fForm Is Nothing OrElse fForm.IsDisposed Then fForm = MakeForm()
                 Dim owner As Form = If(fParent Is Nothing, Nothing, fParent.FindForm())
+                If owner IsNot Nothing AndAlso owner.MdiParent IsNot Nothing Then owner = owner.MdiParent
                 If owner IsNot Nothing AndAlso owner.Visible Then
                     fForm.StartPosition = FormStartPosition.Manual
                     fForm.Location = New Point(owner.Left + (owner.Width - fForm.Width) \ 2, owner.Top + (owner.Height - fForm.Height) \ 2)

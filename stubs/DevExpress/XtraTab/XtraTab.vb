@@ -30,10 +30,6 @@ Namespace Global.DevExpress.XtraTab
     <TypeConverter(GetType(ExpandableObjectConverter))>
     Public Class PageAppearance
         Public ReadOnly Property Header As New DevExpress.Utils.AppearanceObject()
-        Public ReadOnly Property HeaderActive As New DevExpress.Utils.AppearanceObject()
-        Public ReadOnly Property HeaderDisabled As New DevExpress.Utils.AppearanceObject()
-        Public ReadOnly Property HeaderHotTracked As New DevExpress.Utils.AppearanceObject()
-        Public ReadOnly Property PageClient As New DevExpress.Utils.AppearanceObject()
     End Class
 
     ''' <summary>A page of a tab control.</summary>
@@ -95,25 +91,36 @@ Namespace Global.DevExpress.XtraTab
     ''' <summary>A tab control whose pages are XtraTabPages.</summary>
     Public Class XtraTabControl
         Inherits TabControl
+        Implements ISupportInitialize
 
         Private fPrev As XtraTabPage
         Private fChanging As Boolean
+        Private fPending As XtraTabPage
 
         Public Event SelectedPageChanged As TabPageChangedEventHandler
         Public Event SelectedPageChanging As TabPageChangingEventHandler
 
         Public Property ShowTabHeader As DevExpress.Utils.DefaultBoolean
-        Public Property HeaderLocation As Integer
-        Public ReadOnly Property AppearancePage As New PageAppearance()
 
         Public Property SelectedTabPage As XtraTabPage
             Get
                 Return TryCast(SelectedTab, XtraTabPage)
             End Get
             Set(value As XtraTabPage)
-                SelectedTab = value
+                ' The Designer names the selected page before it adds the pages.
+                If value IsNot Nothing AndAlso Not TabPages.Contains(value) Then
+                    fPending = value
+                Else
+                    SelectedTab = value
+                End If
             End Set
         End Property
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
 
         Public Property SelectedTabPageIndex As Integer
             Get
@@ -143,6 +150,10 @@ Namespace Global.DevExpress.XtraTab
 
         Protected Overrides Sub OnControlAdded(e As ControlEventArgs)
             MyBase.OnControlAdded(e)
+            If fPending IsNot Nothing AndAlso e.Control Is fPending Then
+                fPending = Nothing
+                SelectedTab = CType(e.Control, TabPage)
+            End If
             If fPrev Is Nothing Then fPrev = SelectedTabPage
         End Sub
     End Class

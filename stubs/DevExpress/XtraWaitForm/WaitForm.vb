@@ -29,9 +29,6 @@ Namespace Global.DevExpress.XtraWaitForm
         Public ReadOnly Property Appearance As New DevExpress.Utils.AppearanceObject()
         Public ReadOnly Property AppearanceCaption As New DevExpress.Utils.AppearanceObject()
         Public ReadOnly Property AppearanceDescription As New DevExpress.Utils.AppearanceObject()
-        Public Property AnimationToTextDistance As Integer
-        Public Property ImageHorzOffset As Integer
-        Public Property WaitAnimationType As Integer
 
         Public Property Caption As String
             Get
@@ -60,14 +57,6 @@ Namespace Global.DevExpress.XtraWaitForm
             End Set
         End Property
 
-        Public Property ShowDescription As Boolean
-            Get
-                Return fDescription.Visible
-            End Get
-            Set(value As Boolean)
-                fDescription.Visible = value
-            End Set
-        End Property
     End Class
 
     ''' <summary>The form a splash screen manager shows while the program works.</summary>
@@ -91,9 +80,6 @@ Namespace Global.DevExpress.XtraWaitForm
             For Each p In Controls.OfType(Of ProgressPanel)()
                 p.Description = description
             Next
-        End Sub
-
-        Public Overridable Sub ProcessCommand(cmd As [Enum], arg As Object)
         End Sub
     End Class
 

@@ -12,11 +12,6 @@ Namespace Global.DevExpress.XtraWizard
         Backward = 1
     End Enum
 
-    Public Enum WizardStyle
-        Wizard97 = 0
-        WizardAero = 1
-    End Enum
-
     Public Class WizardPageValidatingEventArgs
         Inherits EventArgs
         Public Sub New(direction As Direction)
@@ -25,7 +20,6 @@ Namespace Global.DevExpress.XtraWizard
         Public ReadOnly Property Direction As Direction
         Public Property Valid As Boolean = True
         Public Property ErrorText As String = ""
-        Public Property ErrorIconType As MessageBoxIcon = MessageBoxIcon.Error
     End Class
 
     Public Delegate Sub WizardPageValidatingEventHandler(sender As Object, e As WizardPageValidatingEventArgs)
@@ -54,33 +48,18 @@ Namespace Global.DevExpress.XtraWizard
 
     Public Delegate Sub WizardPageChangingEventHandler(sender As Object, e As WizardPageChangingEventArgs)
 
-    Public Class WizardCommandButtonClickEventArgs
-        Inherits EventArgs
-        Public Sub New(page As BaseWizardPage)
-            Me.Page = page
-        End Sub
-        Public ReadOnly Property Page As BaseWizardPage
-        Public Property Handled As Boolean
-    End Class
-
-    Public Delegate Sub WizardCommandButtonClickEventHandler(sender As Object, e As WizardCommandButtonClickEventArgs)
-
     ''' <summary>Base of the wizard's pages: a panel with the page's controls.</summary>
     <ToolboxItem(False)>
     Public Class BaseWizardPage
         Inherits Panel
 
         Private fAllowBack As Boolean = True
-        Private fAllowNext As Boolean = True
         Private fAllowCancel As Boolean = True
-        Private fAllowFinish As Boolean = True
         Private fPageText As String = ""
         Friend Wizard As WizardControl
 
         Public Event PageValidating As WizardPageValidatingEventHandler
         Public Event PageCommit As EventHandler
-        Public Event PageInit As EventHandler
-        Public Event PageRollback As EventHandler
 
         Public Overrides Property Text As String
             Get
@@ -101,30 +80,12 @@ Namespace Global.DevExpress.XtraWizard
             End Set
         End Property
 
-        Public Property AllowNext As Boolean
-            Get
-                Return fAllowNext
-            End Get
-            Set(value As Boolean)
-                fAllowNext = value : Refresh2()
-            End Set
-        End Property
-
         Public Property AllowCancel As Boolean
             Get
                 Return fAllowCancel
             End Get
             Set(value As Boolean)
                 fAllowCancel = value : Refresh2()
-            End Set
-        End Property
-
-        Public Property AllowFinish As Boolean
-            Get
-                Return fAllowFinish
-            End Get
-            Set(value As Boolean)
-                fAllowFinish = value : Refresh2()
             End Set
         End Property
 
@@ -140,14 +101,6 @@ Namespace Global.DevExpress.XtraWizard
 
         Friend Sub RaiseCommit()
             RaiseEvent PageCommit(Me, EventArgs.Empty)
-        End Sub
-
-        Friend Sub RaiseInit()
-            RaiseEvent PageInit(Me, EventArgs.Empty)
-        End Sub
-
-        Friend Sub RaiseRollback()
-            RaiseEvent PageRollback(Me, EventArgs.Empty)
         End Sub
 
         ''' <summary>The text shown under the page title.</summary>
@@ -283,6 +236,7 @@ Namespace Global.DevExpress.XtraWizard
     ''' <summary>The wizard: one page at a time with Back / Next / Finish / Cancel.</summary>
     Public Class WizardControl
         Inherits Panel
+        Implements ISupportInitialize
 
         Private ReadOnly fHeader As New Panel()
         Private ReadOnly fTitle As New Label()
@@ -292,22 +246,15 @@ Namespace Global.DevExpress.XtraWizard
         Private ReadOnly fBack As New Button()
         Private ReadOnly fNext As New Button()
         Private ReadOnly fCancel As New Button()
-        Private ReadOnly fHelp As New Button()
         Private ReadOnly fBody As New Panel()
         Private fSelected As BaseWizardPage
         Private fNextText As String = "&Next >"
         Private fPreviousText As String = "< &Back"
         Private fFinishText As String = "&Finish"
         Private fCancelText As String = "Cancel"
-        Private fHelpText As String = "&Help"
 
         Public Event SelectedPageChanging As WizardPageChangingEventHandler
         Public Event SelectedPageChanged As WizardPageChangedEventHandler
-        Public Event NextClick As WizardCommandButtonClickEventHandler
-        Public Event PrevClick As WizardCommandButtonClickEventHandler
-        Public Event FinishClick As CancelEventHandler
-        Public Event CancelClick As CancelEventHandler
-        Public Event HelpClick As WizardCommandButtonClickEventHandler
 
         Public Sub New()
             Pages.Owner = Me
@@ -324,7 +271,7 @@ Namespace Global.DevExpress.XtraWizard
             fHeader.Controls.Add(fTitle)
             fFooter.Dock = DockStyle.Bottom
             fFooter.Height = 44
-            For Each b In New Button() {fHelp, fBack, fNext, fCancel}
+            For Each b In New Button() {fBack, fNext, fCancel}
                 b.Size = New Size(88, 26)
                 b.Anchor = AnchorStyles.Top Or AnchorStyles.Right
                 fFooter.Controls.Add(b)
@@ -338,7 +285,6 @@ Namespace Global.DevExpress.XtraWizard
             AddHandler fBack.Click, Sub(s, e) GoBack()
             AddHandler fNext.Click, Sub(s, e) GoNext()
             AddHandler fCancel.Click, Sub(s, e) DoCancel()
-            AddHandler fHelp.Click, Sub(s, e) RaiseEvent HelpClick(Me, New WizardCommandButtonClickEventArgs(fSelected))
             MyBase.Controls.Add(fBody)
             MyBase.Controls.Add(fFooter)
             MyBase.Controls.Add(fHeader)
@@ -346,12 +292,16 @@ Namespace Global.DevExpress.XtraWizard
         End Sub
 
         Public ReadOnly Property Pages As New WizardPageCollection()
-        Public Property WizardStyle As WizardStyle
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+            UpdateChrome()
+        End Sub
         Public Property Image As Image
         Public Property HeaderImage As Image
         Public Property ImageLayout As ImageLayout
-        Public Property UseCancelButton As Boolean = True
-        Public Property UseHelpButton As Boolean
 
         Public Property NextText As String
             Get
@@ -390,13 +340,6 @@ Namespace Global.DevExpress.XtraWizard
         End Property
 
         Public Property HelpText As String
-            Get
-                Return fHelpText
-            End Get
-            Set(value As String)
-                fHelpText = value : UpdateChrome()
-            End Set
-        End Property
 
         Public Property SelectedPage As BaseWizardPage
             Get
@@ -404,15 +347,6 @@ Namespace Global.DevExpress.XtraWizard
             End Get
             Set(value As BaseWizardPage)
                 ShowPage(value)
-            End Set
-        End Property
-
-        Public Property SelectedPageIndex As Integer
-            Get
-                Return Pages.IndexOf(fSelected)
-            End Get
-            Set(value As Integer)
-                If value >= 0 AndAlso value < Pages.Count Then ShowPage(Pages(value))
             End Set
         End Property
 
@@ -457,18 +391,16 @@ Namespace Global.DevExpress.XtraWizard
             fBack.Text = fPreviousText
             fNext.Text = If(isLast, fFinishText, fNextText)
             fCancel.Text = fCancelText
-            fHelp.Text = fHelpText
             fBack.Enabled = index > 0 AndAlso (page Is Nothing OrElse page.AllowBack)
-            fNext.Enabled = page IsNot Nothing AndAlso If(isLast, page.AllowFinish, page.AllowNext)
+            fNext.Enabled = page IsNot Nothing
             fCancel.Enabled = page Is Nothing OrElse page.AllowCancel
-            fCancel.Visible = UseCancelButton AndAlso Not String.IsNullOrEmpty(fCancelText)
-            fHelp.Visible = UseHelpButton
+            fCancel.Visible = Not String.IsNullOrEmpty(fCancelText)
             ArrangeButtons()
         End Sub
 
         Private Sub ArrangeButtons()
             Dim x = fFooter.ClientSize.Width - 8
-            For Each b In New Button() {fCancel, fNext, fBack, fHelp}
+            For Each b In New Button() {fCancel, fNext, fBack}
                 If Not b.Visible Then Continue For
                 x -= b.Width
                 b.Location = New Point(x, 9)
@@ -494,7 +426,7 @@ Namespace Global.DevExpress.XtraWizard
             Dim v = fSelected.RaiseValidating(direction)
             If Not v.Valid Then
                 If Not String.IsNullOrEmpty(v.ErrorText) Then
-                    MessageBox.Show(FindForm(), v.ErrorText, If(FindForm()?.Text, Text), MessageBoxButtons.OK, v.ErrorIconType)
+                    MessageBox.Show(FindForm(), v.ErrorText, If(FindForm()?.Text, Text), MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
                 Return False
             End If
@@ -508,7 +440,6 @@ Namespace Global.DevExpress.XtraWizard
             If changing.Cancel OrElse changing.Page Is Nothing Then Return
             If changing.Page Is prev Then Return
             ShowPage(changing.Page)
-            If direction = Direction.Forward Then changing.Page.RaiseInit()
             RaiseEvent SelectedPageChanged(Me, New WizardPageChangedEventArgs(prev, changing.Page, direction))
         End Sub
 
@@ -518,9 +449,6 @@ Namespace Global.DevExpress.XtraWizard
                 DoFinish()
                 Return
             End If
-            Dim click As New WizardCommandButtonClickEventArgs(fSelected)
-            RaiseEvent NextClick(Me, click)
-            If click.Handled Then Return
             If Not Validated(Direction.Forward) Then Return
             If fSelected IsNot Nothing Then fSelected.RaiseCommit()
             MoveTo(target, Direction.Forward)
@@ -529,21 +457,14 @@ Namespace Global.DevExpress.XtraWizard
         Private Sub GoBack()
             Dim target = Neighbour(Direction.Backward)
             If target Is Nothing Then Return
-            Dim click As New WizardCommandButtonClickEventArgs(fSelected)
-            RaiseEvent PrevClick(Me, click)
-            If click.Handled Then Return
             If Not Validated(Direction.Backward) Then Return
-            If fSelected IsNot Nothing Then fSelected.RaiseRollback()
             MoveTo(target, Direction.Backward)
         End Sub
 
-        ''' <summary>Finish: validates and commits the last page, then closes the form unless FinishClick cancels.</summary>
+        ''' <summary>Finish: validates and commits the last page, then closes the form.</summary>
         Private Sub DoFinish()
             If Not Validated(Direction.Forward) Then Return
             If fSelected IsNot Nothing Then fSelected.RaiseCommit()
-            Dim e As New CancelEventArgs()
-            RaiseEvent FinishClick(Me, e)
-            If e.Cancel Then Return
             Dim f = FindForm()
             If f IsNot Nothing Then
                 If f.Modal Then f.DialogResult = DialogResult.OK Else f.Close()
@@ -551,9 +472,6 @@ Namespace Global.DevExpress.XtraWizard
         End Sub
 
         Private Sub DoCancel()
-            Dim e As New CancelEventArgs()
-            RaiseEvent CancelClick(Me, e)
-            If e.Cancel Then Return
             Dim f = FindForm()
             If f IsNot Nothing Then
                 If f.Modal Then f.DialogResult = DialogResult.Cancel Else f.Close()

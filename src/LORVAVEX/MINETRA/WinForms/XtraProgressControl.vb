@@ -15,7 +15,6 @@ Namespace Global.LORVAVEX.MINETRA.WinForms
             MyBase.New()
             PercentLabel.Dock = DockStyle.Fill
             PercentLabel.TextAlign = ContentAlignment.MiddleCenter
-            PercentLabel.Visible = False
             ProgressBar.Dock = DockStyle.Bottom
             ProgressBar.Minimum = 0
             ProgressBar.Maximum = 100
@@ -63,14 +62,25 @@ Namespace Global.LORVAVEX.MINETRA.WinForms
             End Set
         End Property
 
-        ''' <summary>Muestra el porcentaje de avance.</summary>
+        ''' <summary>Muestra el porcentaje de avance en lugar del mensaje.</summary>
         Public Property ShowPorcentage As Boolean
             Get
                 Return _ShowPorcentage
             End Get
             Set(ByVal value As Boolean)
                 _ShowPorcentage = value
-                PercentLabel.Visible = value
+                ShowValue()
+            End Set
+        End Property
+
+        ''' <summary>Mensaje que acompaña al avance (se puede enlazar a datos).</summary>
+        <System.ComponentModel.Browsable(True), System.ComponentModel.Bindable(True)>
+        Public Overrides Property Text As String
+            Get
+                Return MyBase.Text
+            End Get
+            Set(ByVal value As String)
+                MyBase.Text = value
                 ShowValue()
             End Set
         End Property
@@ -104,7 +114,7 @@ Namespace Global.LORVAVEX.MINETRA.WinForms
         Private Sub ShowValue()
             Dim range As Integer = ProgressBar.Maximum - ProgressBar.Minimum
             Dim percent As Integer = If(range <= 0, 0, CInt((ProgressBar.Value - ProgressBar.Minimum) * 100L \ range))
-            PercentLabel.Text = String.Format("{0}%", percent)
+            PercentLabel.Text = If(_ShowPorcentage, String.Format("{0}%", percent), MyBase.Text)
         End Sub
 #End Region
 

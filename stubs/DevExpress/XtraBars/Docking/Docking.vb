@@ -30,9 +30,6 @@ Namespace Global.DevExpress.XtraBars.Docking
         Public Property ActiveChild As DockPanel
         Public Property ImageIndex As Integer = -1
         Public Property FloatLocation As Point
-        Public Property FloatSize As Size
-        Public Property SavedDock As DockingStyle
-        Public Property SavedIndex As Integer
         Public Property Index As Integer
 
         Public Shadows Property Dock As DockingStyle

@@ -131,14 +131,9 @@ Namespace Global.DevExpress.XtraBars.Ribbon
             ItemLinks.Changed = AddressOf LinksChanged
         End Sub
 
-        Public Sub New(text As String)
-            Me.New()
-            Me.Text = text
-        End Sub
 
         Public Property Name As String
         Public Property ShowCaptionButton As Boolean = True
-        Public Property AllowTextClipping As Boolean = True
         Public Property Page As RibbonPage
         Public ReadOnly Property ItemLinks As New RibbonLinkCollection()
 
@@ -196,10 +191,6 @@ Namespace Global.DevExpress.XtraBars.Ribbon
             Groups.Owner = Me
         End Sub
 
-        Public Sub New(text As String)
-            Me.New()
-            Me.Text = text
-        End Sub
 
         Public Property Name As String
         Public Property Tag As Object
@@ -334,11 +325,7 @@ Namespace Global.DevExpress.XtraBars.Ribbon
         Public Property MaxItemId As Integer
         Public Property RibbonStyle As RibbonControlStyle
         Public Property ShowApplicationButton As DevExpress.Utils.DefaultBoolean
-        Public Property ApplicationButtonText As String
-        Public Property ShowPageHeadersMode As Integer
-        Public Property ShowToolbarCustomizeItem As Boolean
         Public Property Minimized As Boolean
-        Public Property AutoSizeItems As Boolean
 
         Public Property StatusBar As RibbonStatusBar
             Get
@@ -472,8 +459,6 @@ Namespace Global.DevExpress.XtraBars.Ribbon
 
         Public Property Ribbon As RibbonControl
         Public Property StatusBar As RibbonStatusBar
-        Public Property AllowFormGlass As DevExpress.Utils.DefaultBoolean
-        Public Property RibbonVisibility As Integer
     End Class
 
 End Namespace

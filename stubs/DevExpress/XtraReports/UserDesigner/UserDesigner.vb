@@ -1,7 +1,8 @@
 ' Stand-in for the DevExpress WinForms suite (see README): written from the program's callers.
 ' The report designer has no designing surface: XRDesignPanel shows the opened report as text,
 ' keeps it for saving (Report.SaveLayout), and the designer's bars, commands and dock panels
-' are the bar and dock stand-ins carrying the settings the designer form gives them.
+' are the bar and dock stand-ins carrying the settings the designer form gives them; the
+' command items are enabled once a report is open, and a click raises only their ItemClick.
 Imports System.ComponentModel
 Imports DevExpress.XtraBars
 Imports DevExpress.XtraBars.Docking
@@ -83,9 +84,17 @@ Namespace Global.DevExpress.XtraReports.UserDesigner
 
         Public ReadOnly Property Report As XtraReport
 
+        ''' <summary>The bar managers given this panel: their command items work once a report is open.</summary>
+        Friend ReadOnly BarManagers As New List(Of XRDesignBarManager)
+
         Public Sub OpenReport(ByVal report As XtraReport)
             _Report = report
             _text.Text = String.Join(Environment.NewLine, report.ToLines())
+            For Each manager In BarManagers
+                For Each item In manager.Items
+                    If TypeOf item Is CommandBarItem OrElse TypeOf item Is CommandBarCheckItem Then item.Enabled = True
+                Next
+            Next
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -162,7 +171,19 @@ Namespace Global.DevExpress.XtraReports.UserDesigner
         Public ReadOnly Property BarInfos As New List(Of BarInfo)
         Public ReadOnly Property Updates As New List(Of String)
         Public Property DockManager As XRDesignDockManager
+
+        Private _panel As XRDesignPanel
         Public Property XRDesignPanel As XRDesignPanel
+            Get
+                Return _panel
+            End Get
+            Set(value As XRDesignPanel)
+                If _panel IsNot Nothing Then _panel.BarManagers.Remove(Me)
+                _panel = value
+                If _panel IsNot Nothing Then _panel.BarManagers.Add(Me)
+            End Set
+        End Property
+
         Public Property ImageStream As DevExpress.Utils.ImageCollectionStreamer
         Public Property FontNameBox As RepositoryItemComboBox
         Public Property FontNameEdit As BarEditItem

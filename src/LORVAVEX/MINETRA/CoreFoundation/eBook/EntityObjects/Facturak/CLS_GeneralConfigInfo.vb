@@ -98,6 +98,13 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak
             Predeterminado = 0
         End Enum
 
+        ''' <summary>
+        ''' Base de datos del sistema contable (SINF) que se busca para el proyecto.
+        ''' </summary>
+        Public Enum eBaseDatosSINF
+            eBaseMoneroElectronico = 0
+        End Enum
+
 #End Region
 
 #Region "Propiedades"
