@@ -372,10 +372,6 @@ Namespace Global.DevExpress.XtraBars
         Protected Friend Overridable Sub OnClick(link As BarItemLink)
             If Not fEnabled Then Return
             RaiseEvent ItemClick(Me, New ItemClickEventArgs(Me, link))
-            Dim bm = TryCast(Manager, BarManager)
-            If bm IsNot Nothing Then bm.RaiseItemClick(New ItemClickEventArgs(Me, link))
-            Dim rc = TryCast(Manager, DevExpress.XtraBars.Ribbon.RibbonControl)
-            If rc IsNot Nothing Then rc.RaiseItemClick(New ItemClickEventArgs(Me, link))
         End Sub
 
         ''' <summary>The tool strip item that shows this kind of item.</summary>

@@ -175,8 +175,6 @@ Namespace Global.DevExpress.XtraBars
         Private fBuilt As Boolean
         Private fForm As Control
 
-        Public Event ItemClick As ItemClickEventHandler
-
         Public Sub New()
             Bars.Added = AddressOf BarAdded
             Items.Added = AddressOf ItemAdded
@@ -229,10 +227,6 @@ Namespace Global.DevExpress.XtraBars
         Private Sub ItemAdded(item As BarItem)
             item.Manager = Me
             item.UpdateLinks()
-        End Sub
-
-        Friend Sub RaiseItemClick(e As ItemClickEventArgs)
-            RaiseEvent ItemClick(Me, e)
         End Sub
 
         ''' <summary>Puts each bar's tool strip into the dock control of its side.</summary>

@@ -110,6 +110,7 @@ Namespace Global.DevExpress.XtraBars.Ribbon
         Friend ReadOnly Box As New Panel()
         Private ReadOnly fStrip As New ToolStrip()
         Private ReadOnly fCaption As New Label()
+        Private fFitting As Boolean
 
         Public Sub New()
             fStrip.GripStyle = ToolStripGripStyle.Hidden
@@ -130,7 +131,6 @@ Namespace Global.DevExpress.XtraBars.Ribbon
             ItemLinks.Ribbon = Function() If(Page Is Nothing, Nothing, Page.Ribbon)
             ItemLinks.Changed = AddressOf LinksChanged
         End Sub
-
 
         Public Property Name As String
         Public Property ShowCaptionButton As Boolean = True
@@ -166,10 +166,16 @@ Namespace Global.DevExpress.XtraBars.Ribbon
         End Sub
 
         Private Sub FitBox()
-            Dim s = fStrip.PreferredSize
-            Dim w = Math.Max(s.Width, TextRenderer.MeasureText(fText, fCaption.Font).Width + 8)
-            fStrip.Size = New Size(w, s.Height)
-            Box.Size = New Size(w, Math.Max(s.Height, 24) + fCaption.Height)
+            If fFitting Then Return
+            fFitting = True
+            Try
+                Dim s = fStrip.PreferredSize
+                Dim w = Math.Max(s.Width, TextRenderer.MeasureText(fText, fCaption.Font).Width + 8)
+                fStrip.Size = New Size(w, s.Height)
+                Box.Size = New Size(w, Math.Max(s.Height, 24) + fCaption.Height)
+            Finally
+                fFitting = False
+            End Try
         End Sub
     End Class
 
@@ -191,12 +197,9 @@ Namespace Global.DevExpress.XtraBars.Ribbon
             Groups.Owner = Me
         End Sub
 
-
         Public Property Name As String
-        Public Property Tag As Object
         Public Property Ribbon As RibbonControl
         Public Property Category As RibbonPageCategory
-        Public Property ImageIndex As Integer = -1
         Public ReadOnly Property Groups As New RibbonPageGroupCollection()
 
         Public Property Text As String
@@ -237,7 +240,6 @@ Namespace Global.DevExpress.XtraBars.Ribbon
         Public Property Name As String
         Public Property Text As String
         Public Property Color As Color
-        Public Property Visible As Boolean = True
         Public Property Ribbon As RibbonControl
         Public ReadOnly Property Pages As New RibbonPageCollection()
     End Class
@@ -263,7 +265,6 @@ Namespace Global.DevExpress.XtraBars.Ribbon
     <TypeConverter(GetType(ExpandableObjectConverter))>
     Public Class RibbonQuickToolbar
         Public Property ShowCustomizeItem As Boolean = True
-        Public ReadOnly Property ItemLinks As New RibbonLinkCollection()
     End Class
 
     ''' <summary>Image options of the application button.</summary>
@@ -287,8 +288,6 @@ Namespace Global.DevExpress.XtraBars.Ribbon
         Private fSelected As RibbonPage
         Private fStatusBar As RibbonStatusBar
 
-        Public Event ItemClick As ItemClickEventHandler
-        Public Event SelectedPageChanged As EventHandler
 
         Public Sub New()
             Dock = DockStyle.Top
@@ -325,7 +324,6 @@ Namespace Global.DevExpress.XtraBars.Ribbon
         Public Property MaxItemId As Integer
         Public Property RibbonStyle As RibbonControlStyle
         Public Property ShowApplicationButton As DevExpress.Utils.DefaultBoolean
-        Public Property Minimized As Boolean
 
         Public Property StatusBar As RibbonStatusBar
             Get
@@ -355,7 +353,6 @@ Namespace Global.DevExpress.XtraBars.Ribbon
                 Next
                 If value IsNot Nothing Then fBodyHost.Controls.Add(value.Body)
                 FitHeight()
-                RaiseEvent SelectedPageChanged(Me, EventArgs.Empty)
             End Set
         End Property
 
@@ -400,10 +397,6 @@ Namespace Global.DevExpress.XtraBars.Ribbon
                 h += body + fSelected.Body.Padding.Vertical + 2
             End If
             Height = h
-        End Sub
-
-        Friend Sub RaiseItemClick(e As ItemClickEventArgs)
-            RaiseEvent ItemClick(Me, e)
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit

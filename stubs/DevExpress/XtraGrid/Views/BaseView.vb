@@ -144,7 +144,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Event RowCountChanged As EventHandler
         Public Event ShowingEditor As CancelEventHandler
         Public Event ValidatingEditor As BaseContainerValidateEditorEventHandler
-        Public Event SelectionChanged As EventHandler
+        Public Event SelectionChanged As SelectionChangedEventHandler
 
         Public Sub New()
             Columns = New GridColumnCollection(Me)
@@ -915,7 +915,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Sub
 
         Private Sub OnGridSelectionChanged(sender As Object, e As EventArgs)
-            RaiseEvent SelectionChanged(Me, EventArgs.Empty)
+            RaiseEvent SelectionChanged(Me, New SelectionChangedEventArgs())
         End Sub
 
         Private Sub OnGridDataError(sender As Object, e As DataGridViewDataErrorEventArgs)
