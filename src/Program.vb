@@ -17,6 +17,13 @@ Public Module Program
         Application.SetCompatibleTextRenderingDefault(False)
 
         Dim strPantalla As String = If(args IsNot Nothing AndAlso args.Length > 0, args(0), PantallaPrincipal)
+        ' El programa se relanza a sí mismo con "USR=usuario,PWD=clave,MDL=módulo" (xFEC540011_aux):
+        ' esa sesión abre la ventana principal.
+        Dim strSesion As String = String.Empty
+        If strPantalla.StartsWith("USR=", StringComparison.OrdinalIgnoreCase) Then
+            strSesion = strPantalla
+            strPantalla = PantallaPrincipal
+        End If
         Dim tipoPantalla As Type = BuscaPantalla(strPantalla)
         If tipoPantalla Is Nothing Then
             Console.Error.WriteLine("eFacturas: la pantalla '" & strPantalla & "' no existe o aún no está en el programa.")
@@ -25,6 +32,7 @@ Public Module Program
 
         Try
             CargaConfiguracion()
+            IniciaSesion(strSesion)
             Application.Run(CType(Activator.CreateInstance(tipoPantalla), Form))
             Return 0
         Catch ex As Exception
@@ -49,6 +57,24 @@ Public Module Program
         Dim strValor As String = ConfigurationManager.AppSettings(strClave)
         Return If(String.IsNullOrEmpty(strValor), strDefault, strValor)
     End Function
+
+    ''' <summary>
+    ''' Sesión del usuario, que el anfitrión iniciaba: el de "USR=" cuando el programa se relanzó,
+    ''' si no el de App.config (UserLogin, UserName) o el del equipo. Sin permisos especiales.
+    ''' </summary>
+    Public Sub IniciaSesion(ByVal strSesion As String)
+        Dim datos As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+        For Each strParte As String In strSesion.Split(","c)
+            Dim partes() As String = strParte.Split({"="c}, 2)
+            If partes.Length = 2 Then datos(partes(0).Trim) = partes(1)
+        Next
+        Dim strLogin As String = If(datos.ContainsKey("USR"), datos("USR"), Setting("UserLogin", Environment.UserName))
+        LORVAVEX.PROCNASA.GLOBAL.gUsuario = New LORVAVEX.PROCNASA.Classes.CLS_UsuarioInfo With {
+            .Login = strLogin,
+            .Password = If(datos.ContainsKey("PWD"), datos("PWD"), String.Empty),
+            .Nombre = Setting("UserName", strLogin),
+            .Permisos = New Boolean(31) {}}
+    End Sub
 
     ''' <summary>
     ''' Llena los globales que el anfitrión entregaba a las pantallas.

@@ -16,4 +16,13 @@ Public Class StartTests
         StringAssert.Contains("xNoSuchScreen", err.ToString())
     End Sub
 
+    <Test>
+    Public Sub RelaunchedSessionSignsInTheGivenUserWithoutRights()
+        Program.IniciaSesion("USR=ana,PWD=s3cr=t,MDL=0")
+        Dim usuario = LORVAVEX.PROCNASA.GLOBAL.gUsuario
+        Assert.AreEqual("ana", usuario.Login)
+        Assert.AreEqual("s3cr=t", usuario.Password)
+        Assert.IsFalse(usuario.Permisos.Any(Function(p) p))
+    End Sub
+
 End Class

@@ -66,3 +66,208 @@ CREATE TABLE SINF_GENERALCONFIG (
     CveCtaMayorClientes         text    NOT NULL DEFAULT '',
     CveCtaMayorProdcts          text    NOT NULL DEFAULT ''
 );
+
+-- Catálogos de facturación (Facturak.BusinessLayer: CLS_TipoComprobanteBAL, CLS_SerieBAL,
+-- CLS_CertificadoBAL, CLS_SucursalBAL, CLS_ClienteBAL, Business.CLS_CFDIMonedaBAL): cada columna se
+-- llama como la propiedad de su clase Info.
+-- Tipos de comprobante: TipoCfd 1 ingreso, 2 egreso, 3 traslado; TipoOperacion 0 ninguna (no se
+-- emite), 1 ingreso, 2 notas de crédito, 3 prefactura.
+CREATE TABLE FACTURAK_TIPOSCOMPROBANTE (
+    Id            serial  PRIMARY KEY,
+    Descripcion   text    NOT NULL DEFAULT '',
+    TipoCfd       integer NOT NULL DEFAULT 1,
+    TipoOperacion integer NOT NULL DEFAULT 1,
+    IsRetencion   boolean NOT NULL DEFAULT false
+);
+INSERT INTO FACTURAK_TIPOSCOMPROBANTE (Descripcion, TipoCfd, TipoOperacion) VALUES
+    ('Factura', 1, 1), ('Nota de crédito', 2, 2), ('Prefactura', 1, 3);
+
+-- Series: OperationType es el Id del tipo de comprobante; NextFolio el folio que toma el siguiente
+-- comprobante.
+CREATE TABLE FACTURAK_SERIES (
+    Id             serial  PRIMARY KEY,
+    Serie          text    NOT NULL UNIQUE,
+    BookId         integer NOT NULL DEFAULT 0,
+    OperationType  integer NOT NULL DEFAULT 1,
+    Active         boolean NOT NULL DEFAULT true,
+    Rfc            text    NOT NULL DEFAULT '',
+    ApprovalNumber integer NOT NULL DEFAULT 0,
+    ApprovalYear   integer NOT NULL DEFAULT 0,
+    FirstFolio     bigint  NOT NULL DEFAULT 1,
+    LastFolio      bigint  NOT NULL DEFAULT 0,
+    NextFolio      bigint  NOT NULL DEFAULT 1,
+    SerialKey      text    NOT NULL DEFAULT '',
+    XmlFolios      text    NOT NULL DEFAULT '',
+    IsRetencion    boolean NOT NULL DEFAULT false,
+    TimbraFactura  text    NOT NULL DEFAULT 'NO',
+    OmitirFactura  boolean NOT NULL DEFAULT false
+);
+
+-- Autorizaciones de folios de cada serie.
+CREATE TABLE FACTURAK_FOLIOS (
+    Id             serial  PRIMARY KEY,
+    SerieId        integer NOT NULL REFERENCES FACTURAK_SERIES (Id) ON DELETE CASCADE,
+    ApprovalNumber integer NOT NULL DEFAULT 0,
+    ApprovalYear   integer NOT NULL DEFAULT 0,
+    FirstFolio     bigint  NOT NULL DEFAULT 0,
+    LastFolio      bigint  NOT NULL DEFAULT 0,
+    SerialKey      text    NOT NULL DEFAULT '',
+    XmlFolios      text    NOT NULL DEFAULT ''
+);
+
+-- Certificados de sello digital: el .cer y la llave privada (.key cifrada o .pfx) con su contraseña.
+CREATE TABLE FACTURAK_CERTIFICADOS (
+    Id           serial    PRIMARY KEY,
+    SerialNumber text      NOT NULL DEFAULT '',
+    Rfc          text      NOT NULL DEFAULT '',
+    ValidFrom    timestamp NOT NULL,
+    ValidTo      timestamp NOT NULL,
+    Active       boolean   NOT NULL DEFAULT true,
+    CreatedBy    text      NOT NULL DEFAULT '',
+    Certificate  bytea,
+    PrivateKey   bytea,
+    Password     text      NOT NULL DEFAULT ''
+);
+
+-- Sucursales (lugares de expedición).
+CREATE TABLE FACTURAK_SUCURSALES (
+    Id           serial PRIMARY KEY,
+    Nombre       text   NOT NULL DEFAULT '',
+    Rfc          text   NOT NULL DEFAULT '',
+    Calle        text   NOT NULL DEFAULT '',
+    NoExterior   text   NOT NULL DEFAULT '',
+    NoInterior   text   NOT NULL DEFAULT '',
+    Colonia      text   NOT NULL DEFAULT '',
+    Localidad    text   NOT NULL DEFAULT '',
+    Referencia   text   NOT NULL DEFAULT '',
+    Municipio    text   NOT NULL DEFAULT '',
+    Estado       text   NOT NULL DEFAULT '',
+    Pais         text   NOT NULL DEFAULT '',
+    CodigoPostal text   NOT NULL DEFAULT ''
+);
+
+-- Clientes (receptores); Calle a CodigoPostal son su domicilio fiscal (DomicilioFical).
+CREATE TABLE FACTURAK_CLIENTES (
+    Id              serial PRIMARY KEY,
+    ClaveCliente    text   NOT NULL DEFAULT '',
+    Rfc             text   NOT NULL DEFAULT '',
+    RazonSocial     text   NOT NULL DEFAULT '',
+    NombreComercial text   NOT NULL DEFAULT '',
+    Email           text   NOT NULL DEFAULT '',
+    Calle           text   NOT NULL DEFAULT '',
+    NoExterior      text   NOT NULL DEFAULT '',
+    NoInterior      text   NOT NULL DEFAULT '',
+    Colonia         text   NOT NULL DEFAULT '',
+    Localidad       text   NOT NULL DEFAULT '',
+    Referencia      text   NOT NULL DEFAULT '',
+    Municipio       text   NOT NULL DEFAULT '',
+    Estado          text   NOT NULL DEFAULT '',
+    Pais            text   NOT NULL DEFAULT '',
+    CodigoPostal    text   NOT NULL DEFAULT ''
+);
+
+-- Monedas del catálogo c_Moneda del CFDI con sus decimales.
+CREATE TABLE FACTURAK_CFDI_MONEDAS (
+    Clave       text    PRIMARY KEY,
+    Descripcion text    NOT NULL DEFAULT '',
+    Decimales   integer NOT NULL DEFAULT 2
+);
+INSERT INTO FACTURAK_CFDI_MONEDAS (Clave, Descripcion, Decimales) VALUES
+    ('MXN', 'Peso Mexicano', 2), ('USD', 'Dolar americano', 2), ('EUR', 'Euro', 2), ('XXX', 'Sin moneda', 0);
+
+-- Comprobantes fiscales emitidos y recibidos (CLS_ComprobanteBAL): una columna por propiedad de
+-- CLS_ComprobanteInfo. Direction y EstatusCancelacion guardan el valor de su enumeración.
+CREATE TABLE FACTURAK_COMPROBANTES (
+    Id                      serial PRIMARY KEY,
+    ComprobanteBookId       integer NOT NULL DEFAULT 0,
+    OperationId             integer NOT NULL DEFAULT 0,
+    OperationBookId         integer NOT NULL DEFAULT 0,
+    OperationType           integer NOT NULL DEFAULT 0,
+    SerieId                 integer NOT NULL DEFAULT 0,
+    FolioSeries             text,
+    FolioNumber             integer NOT NULL DEFAULT 0,
+    IDCliente               integer NOT NULL DEFAULT 0,
+    Direction               integer NOT NULL DEFAULT 0,
+    Version                 text,
+    CFDXML                  text,
+    UUID                    text,
+    InvoiceDate             timestamp,
+    FechaTimbrado           timestamp,
+    EmisorRFC               text,
+    ReceptorRfc             text,
+    ReceptorName            text,
+    Email                   text,
+    SubTotal                numeric(18,6) NOT NULL DEFAULT 0,
+    Iva                     numeric(18,6) NOT NULL DEFAULT 0,
+    Total                   numeric(18,6) NOT NULL DEFAULT 0,
+    Moneda                  text,
+    Paridad                 numeric(18,6) NOT NULL DEFAULT 0,
+    CertificateSerialNumber text,
+    CertificadoSAT          text,
+    DigitalSeal             text,
+    OriginalString          text,
+    IsSent                  boolean NOT NULL DEFAULT false,
+    ReceptorResponse        text,
+    IsCancelled             boolean NOT NULL DEFAULT false,
+    CancelledOn             timestamp,
+    isCancelledSAT          boolean NOT NULL DEFAULT false,
+    CancelledOnSAT          timestamp,
+    IsCancelledInGuardata   boolean NOT NULL DEFAULT false,
+    AcuseCancelado          text,
+    EstatusSAT              text,
+    EstatusCancelacion      integer NOT NULL DEFAULT 0
+);
+CREATE INDEX FACTURAK_COMPROBANTES_UUID ON FACTURAK_COMPROBANTES (UPPER(UUID));
+
+-- Pagos del complemento de recepción de pagos (CLS_RecepcionPagosBAL): una columna por propiedad
+-- de CLS_Pago; los valores del complemento se guardan como el texto de sus atributos.
+CREATE TABLE FACTURAK_PAGOS (
+    Id                serial PRIMARY KEY,
+    FechaPago         text,
+    FormaDePagoP      text,
+    MonedaP           text,
+    TipoCambioP       text,
+    Monto             text,
+    NumOperacion      text,
+    RfcEmisorCtaOrd   text,
+    NomBancoOrdExt    text,
+    CtaOrdenante      text,
+    RfcEmisorCtaBen   text,
+    CtaBeneficiario   text,
+    TipoCadPago       text,
+    CertPago          text,
+    CadPago           text,
+    SelloPago         text,
+    RFC               text,
+    CuentaPago        text,
+    GranTotalPago     text,
+    TotalPropina      text,
+    Impuestos         text,
+    ComprobanteId     integer NOT NULL DEFAULT 0,
+    ComprobanteBookId integer NOT NULL DEFAULT 0,
+    OperacionId       integer NOT NULL DEFAULT 0,
+    IsGenerated       boolean NOT NULL DEFAULT false
+);
+
+-- Documentos relacionados de cada pago (CLS_DoctoRelacionado); OperacionId es el pago.
+CREATE TABLE FACTURAK_PAGOS_DOCTOS (
+    Id                serial PRIMARY KEY,
+    OperacionId       integer NOT NULL DEFAULT 0,
+    IdDocumento       text,
+    UUID              text,
+    Serie             text,
+    Folio             text,
+    MonedaDR          text,
+    TipoCambioDR      text,
+    MetodoDePagoDR    text,
+    NumParcialidad    text,
+    ImpSaldoAnt       text,
+    ImpPagado         text,
+    ImpSaldoInsoluto  text,
+    TipoCambioFactura text,
+    TotalImporte      text,
+    GranTotal         text,
+    PropinaAnt        text,
+    PropinaPagada     text,
+    PropinaInsoluto   text
+);

@@ -1,0 +1,23 @@
+Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
+
+    ''' <summary>
+    ''' Efecto fiscal de un tipo de comprobante (CLS_TipoComprobanteInfo.TipoCfd).
+    ''' </summary>
+    ''' <remarks>
+    ''' 1 es la factura (ingreso) y 2 la nota de crédito (egreso); los demás nombres de cada valor
+    ''' son los que usan las pantallas.
+    ''' </remarks>
+    Public Enum TypeCFD As Integer
+        Ingreso = 1
+        Factura = 1
+        Facturas = 1
+        FacturaDeVenta = 1
+        CFDI = 1
+        Egreso = 2
+        NotaDeCredito = 2
+        nc = 2
+        CNCR = 2
+        Traslado = 3
+    End Enum
+
+End Namespace
