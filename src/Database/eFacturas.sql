@@ -70,14 +70,18 @@ CREATE TABLE SINF_GENERALCONFIG (
 -- Catálogos de facturación (Facturak.BusinessLayer: CLS_TipoComprobanteBAL, CLS_SerieBAL,
 -- CLS_CertificadoBAL, CLS_SucursalBAL, CLS_ClienteBAL, Business.CLS_CFDIMonedaBAL): cada columna se
 -- llama como la propiedad de su clase Info.
--- Tipos de comprobante: TipoCfd 1 ingreso, 2 egreso, 3 traslado; TipoOperacion 0 ninguna (no se
--- emite), 1 ingreso, 2 notas de crédito, 3 prefactura.
+-- Tipos de comprobante: TipoCfd 1 ingreso, 2 egreso, 3 traslado, 4 pago; TipoOperacion el valor de la
+-- enumeración EntityObjects.TipoOperacion (0 ninguna: no se emite, 1 ingreso, 2 notas de crédito,
+-- 3 prefactura, ...); Report es el formato con que se imprime.
 CREATE TABLE FACTURAK_TIPOSCOMPROBANTE (
     Id            serial  PRIMARY KEY,
     Descripcion   text    NOT NULL DEFAULT '',
     TipoCfd       integer NOT NULL DEFAULT 1,
     TipoOperacion integer NOT NULL DEFAULT 1,
-    IsRetencion   boolean NOT NULL DEFAULT false
+    IsRetencion   boolean NOT NULL DEFAULT false,
+    Report        text    NOT NULL DEFAULT '',
+    ReportName    text    NOT NULL DEFAULT '',
+    ReportType    text    NOT NULL DEFAULT ''
 );
 INSERT INTO FACTURAK_TIPOSCOMPROBANTE (Descripcion, TipoCfd, TipoOperacion) VALUES
     ('Factura', 1, 1), ('Nota de crédito', 2, 2), ('Prefactura', 1, 3);
@@ -270,4 +274,130 @@ CREATE TABLE FACTURAK_PAGOS_DOCTOS (
     PropinaAnt        text,
     PropinaPagada     text,
     PropinaInsoluto   text
+);
+
+-- Operaciones de facturación (CLS_OperacionBAL): una columna por propiedad de CLS_OperacionInfo; del
+-- receptor, la sucursal, el lugar de expedición y el tipo de comprobante, sus Id.
+CREATE TABLE FACTURAK_OPERACIONES (
+    Id                          serial PRIMARY KEY,
+    BookId                      integer NOT NULL DEFAULT 0,
+    BookName                    text,
+    CfdId                       integer NOT NULL DEFAULT 0,
+    CfdBookId                   integer NOT NULL DEFAULT 0,
+    IdDocumento                 text,
+    Version                     text,
+    FolioSerie                  text,
+    FolioNumber                 integer NOT NULL DEFAULT 0,
+    LastFolio                   integer NOT NULL DEFAULT 0,
+    NextFolio                   integer NOT NULL DEFAULT 0,
+    NumeroOrden                 text,
+    NumeroControl               text,
+    NumeroRemision              text,
+    UUID                        text,
+    IDCliente                   integer NOT NULL DEFAULT 0,
+    RFC                         text,
+    ResidenciaFiscal            text,
+    NumRegIdTrib                text,
+    UsoCFDI                     text,
+    InvoiceDate                 timestamp,
+    FechaFactura                timestamp,
+    FormaPago                   text,
+    MetodoPago                  text,
+    CondicionesPago             text,
+    MotivoDescuento             text,
+    NumCtaPago                  text,
+    Moneda                      text,
+    Paridad                     numeric(18,6) NOT NULL DEFAULT 0,
+    TipoRelacionCFDIRelacionado text,
+    UUIDCFDIRelacionado         text,
+    Subtotal                    numeric(18,6) NOT NULL DEFAULT 0,
+    DescuentoImporte            numeric(18,6) NOT NULL DEFAULT 0,
+    TasaIva                     numeric(18,6) NOT NULL DEFAULT 0,
+    TotalIva                    numeric(18,6) NOT NULL DEFAULT 0,
+    IepsImporte                 numeric(18,6) NOT NULL DEFAULT 0,
+    IvaRetenido                 numeric(18,6) NOT NULL DEFAULT 0,
+    IsrRetenido                 numeric(18,6) NOT NULL DEFAULT 0,
+    ISHPorciento                numeric(18,6) NOT NULL DEFAULT 0,
+    ISHImporte                  numeric(18,6) NOT NULL DEFAULT 0,
+    ImpLocTrasladoTasa          numeric(18,6) NOT NULL DEFAULT 0,
+    ImpLocTrasladoImporte       numeric(18,6) NOT NULL DEFAULT 0,
+    ImpLocRetenidoTasa          numeric(18,6) NOT NULL DEFAULT 0,
+    ImpLocRetenidoImporte       numeric(18,6) NOT NULL DEFAULT 0,
+    Propina                     numeric(18,6) NOT NULL DEFAULT 0,
+    TotalImporte                numeric(18,6) NOT NULL DEFAULT 0,
+    GranTotal                   numeric(18,6) NOT NULL DEFAULT 0,
+    ImpPagado                   numeric(18,6) NOT NULL DEFAULT 0,
+    ImpLocTrasladoDescripcion   text,
+    ImpLocRetenidoDescripcion   text,
+    IsGenerated                 boolean NOT NULL DEFAULT false,
+    IsPaid                      boolean NOT NULL DEFAULT false,
+    IsCancelled                 boolean NOT NULL DEFAULT false,
+    IsCancelledonSAT            boolean NOT NULL DEFAULT false,
+    GenPago                     boolean NOT NULL DEFAULT false,
+    GenNotaAnticipo             boolean NOT NULL DEFAULT false,
+    CveCtaContablePago          text,
+    cxcFolioPoliza              text,
+    cxcFolioPolizaCanc          text,
+    ExtraNumerico1              numeric(18,6) NOT NULL DEFAULT 0,
+    ExtraNumerico2              numeric(18,6) NOT NULL DEFAULT 0,
+    ExtraNumerico3              numeric(18,6) NOT NULL DEFAULT 0,
+    ExtraNumerico5              numeric(18,6) NOT NULL DEFAULT 0,
+    ExtraNumerico8              numeric(18,6) NOT NULL DEFAULT 0,
+    ExtraNumerico9              numeric(18,6) NOT NULL DEFAULT 0,
+    Observaciones1              text,
+    Observaciones2              text,
+    Observaciones3              text,
+    Observaciones4              text,
+    Observaciones5              text,
+    Observaciones9              text,
+    Observaciones10             text,
+    Observaciones25             text,
+    ReceptorId                  integer NOT NULL DEFAULT 0,
+    ReceptorRfc                 text,
+    ReceptorRazonSocial         text,
+    SucursalId                  integer NOT NULL DEFAULT 0,
+    ExpedidoEnId                integer NOT NULL DEFAULT 0,
+    TipoComprobanteId           integer NOT NULL DEFAULT 0
+);
+CREATE INDEX FACTURAK_OPERACIONES_BOOK ON FACTURAK_OPERACIONES (BookId, Id);
+
+-- Conceptos de cada operación (CLS_OperacionDetalleInfo); OperacionId es la operación.
+CREATE TABLE FACTURAK_OPERACIONES_DETALLE (
+    Id               serial PRIMARY KEY,
+    OperacionId      integer NOT NULL DEFAULT 0,
+    Codigo           text,
+    Identificacion   text,
+    ClaveProdServ    text,
+    ClaveUnidad      text,
+    Unidades         text,
+    Descripcion      text,
+    Cantidad         numeric(18,6) NOT NULL DEFAULT 0,
+    ValorUnitario    numeric(18,6) NOT NULL DEFAULT 0,
+    Importe          numeric(18,6) NOT NULL DEFAULT 0,
+    DescuentoImporte numeric(18,6) NOT NULL DEFAULT 0,
+    IvaPorciento     numeric(18,6) NOT NULL DEFAULT 0,
+    IvaImporte       numeric(18,6) NOT NULL DEFAULT 0,
+    IepsImporte      numeric(18,6) NOT NULL DEFAULT 0,
+    IVARetImporte    numeric(18,6) NOT NULL DEFAULT 0,
+    ISRRetImporte    numeric(18,6) NOT NULL DEFAULT 0,
+    ExtraNumerico2   numeric(18,6) NOT NULL DEFAULT 0,
+    ExtraNumerico3   numeric(18,6) NOT NULL DEFAULT 0,
+    ExtraNumerico4   numeric(18,6) NOT NULL DEFAULT 0,
+    ExtraNumerico10  numeric(18,6) NOT NULL DEFAULT 0,
+    Observaciones8   text,
+    Observaciones9   text,
+    Observaciones10  text
+);
+
+-- Series y sucursales (por nombre) en que puede facturar cada usuario (CLS_UserSerieBAL,
+-- CLS_UserSucursalBAL).
+CREATE TABLE FACTURAK_USUARIO_SERIE (
+    Id      serial PRIMARY KEY,
+    Usuario text   NOT NULL,
+    Serie   text   NOT NULL
+);
+CREATE TABLE FACTURAK_USUARIO_SUCURSAL (
+    Id       serial PRIMARY KEY,
+    Usuario  text   NOT NULL,
+    Sucursal text   NOT NULL
 );

@@ -564,7 +564,7 @@ Namespace Global.DevExpress.XtraLayout
                 Dim ap = c.Item1.AppearanceItemCaption
                 Dim f = If(ap.Options.UseFont, ap.Font, Font)
                 Dim color = If(ap.Options.UseForeColor, ap.ForeColor, ForeColor)
-                Dim flags = TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis
+                Dim flags = TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis Or TextFormatFlags.SingleLine
                 If ap.Options.UseTextOptions Then
                     If ap.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Center Then flags = flags Or TextFormatFlags.HorizontalCenter
                     If ap.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far Then flags = flags Or TextFormatFlags.Right

@@ -610,7 +610,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                     dc.Name = If(c.Name <> "", c.Name, c.FieldName)
                     dc.HeaderText = c.GetCaption()
                     dc.Width = Math.Max(c.Width, 20)
-                    dc.FillWeight = Math.Max(c.Width, 20)
+                    dc.FillWeight = Math.Max(c.Width, 20) / 10.0F
                     If pd IsNot Nothing Then dc.DataPropertyName = pd.Name
                     dc.SortMode = If(pd IsNot Nothing AndAlso Binding.SupportsSorting, DataGridViewColumnSortMode.Automatic, DataGridViewColumnSortMode.NotSortable)
                     dc.Tag = c

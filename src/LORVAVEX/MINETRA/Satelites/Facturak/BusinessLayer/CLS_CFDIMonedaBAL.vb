@@ -1,5 +1,5 @@
+Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.CLS_CatalogData
 Imports LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
-Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 
 Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.Business
 

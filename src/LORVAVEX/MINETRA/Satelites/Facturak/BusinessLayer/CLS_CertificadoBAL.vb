@@ -1,6 +1,7 @@
 Imports System.IO
 Imports System.Security.Cryptography
 Imports System.Security.Cryptography.X509Certificates
+Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.CLS_CatalogData
 Imports LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
 Imports Org.BouncyCastle.Crypto
 Imports Org.BouncyCastle.Crypto.Parameters
@@ -122,31 +123,26 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         End Function
 
         ''' <summary>
-        ''' Módulo de la llave RSA: de un .pfx, o de una llave PKCS#8 cifrada (.key del SAT).
+        ''' Módulo de la llave RSA: de una llave PKCS#8 cifrada (.key del SAT) o de un .pfx (PKCS#12).
         ''' </summary>
         Private Shared Function PrivateKeyModulus(ByVal KeyBytes As Byte(), ByVal Password As String) As Org.BouncyCastle.Math.BigInteger
-            Dim key As AsymmetricKeyParameter
+            Dim key As AsymmetricKeyParameter = Nothing
             Try
                 key = PrivateKeyFactory.DecryptKey(Password.ToCharArray(), KeyBytes)
-            Catch ex As Exception When IsPfx(KeyBytes)
-                Using pfx As New X509Certificate2(KeyBytes, Password, X509KeyStorageFlags.Exportable)
-                    If Not pfx.HasPrivateKey Then Throw New CryptographicException("El archivo .pfx no contiene la llave privada.")
-                    Return CType(DotNetUtilities.FromX509Certificate(pfx).GetPublicKey(), RsaKeyParameters).Modulus
-                End Using
-            Catch ex As Exception
-                Throw New CryptographicException("La contraseña de la llave privada no es correcta o el archivo no es una llave privada.", ex)
+            Catch
+                Try
+                    Using stream As New MemoryStream(KeyBytes)
+                        Dim pfx As New Org.BouncyCastle.Pkcs.Pkcs12Store(stream, Password.ToCharArray())
+                        Dim aliasName As String = pfx.Aliases.Cast(Of String)().FirstOrDefault(Function(a) pfx.IsKeyEntry(a))
+                        If aliasName IsNot Nothing Then key = pfx.GetKey(aliasName).Key
+                    End Using
+                Catch ex As Exception
+                    Throw New CryptographicException("La contraseña de la llave privada no es correcta o el archivo no es una llave privada.", ex)
+                End Try
             End Try
             Dim rsa As RsaKeyParameters = TryCast(key, RsaKeyParameters)
-            If rsa Is Nothing Then Throw New CryptographicException("La llave privada no es una llave RSA.")
+            If rsa Is Nothing Then Throw New CryptographicException("El archivo no contiene una llave privada RSA.")
             Return rsa.Modulus
-        End Function
-
-        Private Shared Function IsPfx(ByVal Bytes As Byte()) As Boolean
-            Try
-                Return X509Certificate2.GetCertContentType(Bytes) = X509ContentType.Pfx
-            Catch
-                Return False
-            End Try
         End Function
 
         ''' <summary>
@@ -176,6 +172,39 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 #End Region
 
 #Region "SAT"
+
+        ''' <summary>
+        ''' La lista de certificados del SAT (Numero, Rfc, FechaInicio, FechaFin, Estado y SerialNumber,
+        ''' el mismo Numero); vacía mientras no se ha descargado.
+        ''' </summary>
+        Public Function GetCertificadosSATTable() As DataTable
+            If Not SatCertificateTableExists() Then
+                Dim empty As New DataTable()
+                For Each name As String In {"Numero", "Rfc", "FechaInicio", "FechaFin", "Estado", "SerialNumber"}
+                    empty.Columns.Add(name)
+                Next
+                Return empty
+            End If
+            Return Query("SELECT Numero, Rfc, FechaInicio, FechaFin, Estado, Numero AS SerialNumber FROM " & SatCertificateTable & " ORDER BY Numero")
+        End Function
+
+        ''' <summary>
+        ''' Revisa el certificado contra la lista del SAT: vacío cuando está en ella, es del RFC dado y
+        ''' está vigente en la fecha; si no, el motivo. Lanza una excepción sin la lista del SAT.
+        ''' </summary>
+        Public Function CertificateIsValidForSAT(ByVal Rfc As String, ByVal SerialNumber As String, ByVal Fecha As Date) As String
+            If Not SatCertificateTableExists() Then Throw New InvalidOperationException("No se ha descargado la lista de certificados del SAT.")
+            Dim dt As DataTable = Query("SELECT Rfc, FechaInicio, FechaFin FROM " & SatCertificateTable & " WHERE Numero = @Numero", "Numero", If(SerialNumber, String.Empty))
+            If dt.Rows.Count = 0 Then Return String.Format("El certificado {0} no se encuentra en la lista de certificados del SAT.", SerialNumber)
+            Dim row As DataRow = dt.Rows(0)
+            If Not String.Equals(CStr(row("Rfc")).Trim(), If(Rfc, String.Empty).Trim(), StringComparison.OrdinalIgnoreCase) Then
+                Return String.Format("El certificado {0} no corresponde al RFC {1}.", SerialNumber, Rfc)
+            End If
+            If Fecha < CDate(row("FechaInicio")) OrElse Fecha > CDate(row("FechaFin")) Then
+                Return String.Format("El certificado {0} no está vigente.", SerialNumber)
+            End If
+            Return String.Empty
+        End Function
 
         ''' <summary>
         ''' Descarga la lista de certificados que publica el SAT.

@@ -1,3 +1,4 @@
+Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.CLS_CatalogData
 Imports LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
 
 Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
@@ -23,6 +24,14 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         Public Function GetClienteByRfc(ByVal Rfc As String) As CLS_ClienteInfo
             If String.IsNullOrWhiteSpace(Rfc) Then Return Nothing
             Return FindBy(New CLS_ClienteInfo With {.Rfc = Rfc}).FirstOrDefault()
+        End Function
+
+        ''' <summary>
+        ''' El catálogo de clientes para elegir uno: Id, TAXID (RFC), Nombre (razón social), CUSTNMBR
+        ''' (clave del cliente), NombreComercial y Email.
+        ''' </summary>
+        Public Function GetCatalogoDeClientes() As DataTable
+            Return Query("SELECT Id, Rfc AS TAXID, RazonSocial AS Nombre, ClaveCliente AS CUSTNMBR, NombreComercial, Email FROM FACTURAK_CLIENTES ORDER BY RazonSocial")
         End Function
 
         ''' <summary>

@@ -1,6 +1,8 @@
 Imports System.Globalization
+Imports System.IO
 Imports System.Reflection
 Imports System.Xml
+Imports LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
 Imports Npgsql
 
 Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
@@ -39,9 +41,9 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         ''' actualiza su renglón. Antes completa desde su XML los datos fiscales que le faltan.
         ''' </summary>
         ''' <param name="FechaComprobante">Fecha que se registra como la del comprobante;
-        ''' DateTime.MinValue (o Nothing) conserva la que tiene.</param>
+        ''' DateTime.MinValue (Nothing, o sin darla) conserva la que tiene.</param>
         ''' <returns>El Id del comprobante.</returns>
-        Public Function Save(ByVal ComprobanteInfo As CLS_ComprobanteInfo, ByVal FechaComprobante As DateTime) As Integer
+        Public Function Save(ByVal ComprobanteInfo As CLS_ComprobanteInfo, Optional ByVal FechaComprobante As DateTime = Nothing) As Integer
             If ComprobanteInfo Is Nothing Then Throw New ArgumentNullException(NameOf(ComprobanteInfo))
             If FechaComprobante > DateTime.MinValue Then ComprobanteInfo.InvoiceDate = FechaComprobante
             CompletarValoresDesdeXML(ComprobanteInfo)
@@ -166,6 +168,45 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         ''' </summary>
         Private Shared Function StoredProperties() As List(Of PropertyInfo)
             Return GetType(CLS_ComprobanteInfo).GetProperties().Where(Function(p) p.CanWrite AndAlso p.Name <> "Id").ToList()
+        End Function
+
+#End Region
+
+#Region "Reporte"
+
+        ''' <summary>
+        ''' Datos con que se imprime el comprobante: la tabla CFD con su registro, la tabla Serie con
+        ''' la serie que lo emite y las tablas que se leen de su XML (Comprobante, Emisor, Receptor,
+        ''' Concepto, TimbreFiscalDigital...). Un comprobante sin XML da solo las dos primeras.
+        ''' </summary>
+        Public Function GetReportDataSource(ByVal ComprobanteInfo As CLS_ComprobanteInfo, ByVal SerieInfo As CLS_SerieInfo) As DataSet
+            Dim ds As New DataSet("CFDI")
+            ds.Tables.Add(ToTable("CFD", ComprobanteInfo))
+            ds.Tables.Add(ToTable("Serie", SerieInfo))
+            If ComprobanteInfo IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(ComprobanteInfo.CFDXML) Then
+                Using reader As New StringReader(ComprobanteInfo.CFDXML.Trim())
+                    ds.ReadXml(reader, XmlReadMode.InferSchema)
+                End Using
+            End If
+            Return ds
+        End Function
+
+        ''' <summary>
+        ''' Tabla con una columna por propiedad de texto, número, fecha o lógica del objeto y, si el
+        ''' objeto no es Nothing, un renglón con sus valores.
+        ''' </summary>
+        Private Shared Function ToTable(Of T)(ByVal TableName As String, ByVal Entity As T) As DataTable
+            Dim dt As New DataTable(TableName)
+            Dim props = GetType(T).GetProperties().Where(Function(p) p.PropertyType.IsPrimitive OrElse p.PropertyType.IsEnum OrElse
+                                                                     p.PropertyType Is GetType(String) OrElse p.PropertyType Is GetType(Decimal) OrElse
+                                                                     p.PropertyType Is GetType(DateTime)).ToList()
+            For Each prop As PropertyInfo In props
+                dt.Columns.Add(prop.Name, If(prop.PropertyType.IsEnum, GetType(Integer), prop.PropertyType))
+            Next
+            If Entity IsNot Nothing Then
+                dt.Rows.Add(props.Select(Function(p) If(p.GetValue(Entity), DBNull.Value)).ToArray())
+            End If
+            Return dt
         End Function
 
 #End Region

@@ -56,7 +56,6 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         Public Property FolioSeries As String = String.Empty
         Public Property FolioNumber As Integer
         Public Property IDCliente As Integer
-        Public Property Direction As eCFDDirection = eCFDDirection.Emitido
 
 #End Region
 

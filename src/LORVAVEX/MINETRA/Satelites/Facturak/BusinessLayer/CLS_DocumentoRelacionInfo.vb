@@ -6,6 +6,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
     ''' </summary>
     Public Class CLS_DocumentoRelacionInfo
 
+        Public Property Id As Integer
         Public Property ComprobanteId As Integer
         Public Property ComprobanteBookId As Integer
         Public Property OperationId As Integer

@@ -5,6 +5,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
     ''' </summary>
     Public Class CLS_OperacionDetalleInfo
 
+        Public Property Id As Integer
         Public Property Codigo As String = String.Empty
         Public Property Identificacion As String = String.Empty
         Public Property ClaveProdServ As String = String.Empty
@@ -20,23 +21,10 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         Public Property IepsImporte As Decimal
         Public Property IVARetImporte As Decimal
         Public Property ISRRetImporte As Decimal
-        Public Property ExtraNumerico1 As Decimal
         Public Property ExtraNumerico2 As Decimal
         Public Property ExtraNumerico3 As Decimal
         Public Property ExtraNumerico4 As Decimal
-        Public Property ExtraNumerico5 As Decimal
-        Public Property ExtraNumerico6 As Decimal
-        Public Property ExtraNumerico7 As Decimal
-        Public Property ExtraNumerico8 As Decimal
-        Public Property ExtraNumerico9 As Decimal
         Public Property ExtraNumerico10 As Decimal
-        Public Property Observaciones1 As String = String.Empty
-        Public Property Observaciones2 As String = String.Empty
-        Public Property Observaciones3 As String = String.Empty
-        Public Property Observaciones4 As String = String.Empty
-        Public Property Observaciones5 As String = String.Empty
-        Public Property Observaciones6 As String = String.Empty
-        Public Property Observaciones7 As String = String.Empty
         Public Property Observaciones8 As String = String.Empty
         Public Property Observaciones9 As String = String.Empty
         Public Property Observaciones10 As String = String.Empty

@@ -28,6 +28,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         Public Property NextFolio As Integer
         Public Property NumeroOrden As String = String.Empty
         Public Property NumeroControl As String = String.Empty
+        Public Property NumeroRemision As String = String.Empty
         Public Property UUID As String = String.Empty
         Public Property Serie As CLS_SerieInfo
         Public Property Sucursal As CLS_SurcursalInfo
@@ -52,6 +53,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         Public Property FormaPago As String = String.Empty
         Public Property MetodoPago As String = String.Empty
         Public Property CondicionesPago As String = String.Empty
+        Public Property MotivoDescuento As String = String.Empty
         Public Property NumCtaPago As String = String.Empty
         Public Property Moneda As String = String.Empty
         Public Property Paridad As Decimal
@@ -109,37 +111,16 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         Public Property ExtraNumerico1 As Decimal
         Public Property ExtraNumerico2 As Decimal
         Public Property ExtraNumerico3 As Decimal
-        Public Property ExtraNumerico4 As Decimal
         Public Property ExtraNumerico5 As Decimal
-        Public Property ExtraNumerico6 As Decimal
-        Public Property ExtraNumerico7 As Decimal
         Public Property ExtraNumerico8 As Decimal
         Public Property ExtraNumerico9 As Decimal
-        Public Property ExtraNumerico10 As Decimal
         Public Property Observaciones1 As String = String.Empty
         Public Property Observaciones2 As String = String.Empty
         Public Property Observaciones3 As String = String.Empty
         Public Property Observaciones4 As String = String.Empty
         Public Property Observaciones5 As String = String.Empty
-        Public Property Observaciones6 As String = String.Empty
-        Public Property Observaciones7 As String = String.Empty
-        Public Property Observaciones8 As String = String.Empty
         Public Property Observaciones9 As String = String.Empty
         Public Property Observaciones10 As String = String.Empty
-        Public Property Observaciones11 As String = String.Empty
-        Public Property Observaciones12 As String = String.Empty
-        Public Property Observaciones13 As String = String.Empty
-        Public Property Observaciones14 As String = String.Empty
-        Public Property Observaciones15 As String = String.Empty
-        Public Property Observaciones16 As String = String.Empty
-        Public Property Observaciones17 As String = String.Empty
-        Public Property Observaciones18 As String = String.Empty
-        Public Property Observaciones19 As String = String.Empty
-        Public Property Observaciones20 As String = String.Empty
-        Public Property Observaciones21 As String = String.Empty
-        Public Property Observaciones22 As String = String.Empty
-        Public Property Observaciones23 As String = String.Empty
-        Public Property Observaciones24 As String = String.Empty
         Public Property Observaciones25 As String = String.Empty
 
 #End Region

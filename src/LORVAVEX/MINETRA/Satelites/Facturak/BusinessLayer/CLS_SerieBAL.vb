@@ -1,3 +1,4 @@
+Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.CLS_CatalogData
 Imports LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
 
 Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
@@ -44,12 +45,15 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         ''' (el nombre de la serie) la liga con GetSeriesDetailsTable.
         ''' </summary>
         Public Function GetSeriesTable() As DataTable
-            Return Query("SELECT s.Serie AS xml, s.Id, s.Serie AS Series, COALESCE(t.Descripcion, '') AS TipoComprobante, " &
-                         "s.OperationType AS TipoComprobanteId, s.NextFolio AS CurrentFolio, " &
-                         "GREATEST(s.LastFolio - s.NextFolio + 1, 0) AS RemainingFolios, " &
-                         "GREATEST(s.NextFolio - s.FirstFolio, 0) AS GeneratedQuantity " &
-                         "FROM FACTURAK_SERIES s LEFT JOIN FACTURAK_TIPOSCOMPROBANTE t ON t.Id = s.OperationType ORDER BY s.Serie")
+            Return Query(SeriesTableSelect & " ORDER BY s.Serie")
         End Function
+
+        Friend Const SeriesTableSelect As String =
+            "SELECT s.Serie AS xml, s.Id, s.Serie, s.Serie AS Series, COALESCE(t.Descripcion, '') AS TipoComprobante, " &
+            "s.OperationType AS TipoComprobanteId, s.NextFolio AS CurrentFolio, " &
+            "GREATEST(s.LastFolio - s.NextFolio + 1, 0) AS RemainingFolios, " &
+            "GREATEST(s.NextFolio - s.FirstFolio, 0) AS GeneratedQuantity " &
+            "FROM FACTURAK_SERIES s LEFT JOIN FACTURAK_TIPOSCOMPROBANTE t ON t.Id = s.OperationType"
 
         ''' <summary>
         ''' Una fila por autorización de folios de cada serie, ligada a su serie por la columna xml.
@@ -58,6 +62,29 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             Return Query("SELECT s.Serie AS xml, f.ApprovalNumber, f.ApprovalYear, s.Serie AS SerieName, " &
                          "f.LastFolio - f.FirstFolio + 1 AS FoliosCount " &
                          "FROM FACTURAK_FOLIOS f JOIN FACTURAK_SERIES s ON s.Id = f.SerieId ORDER BY s.Serie, f.Id")
+        End Function
+
+        ''' <summary>
+        ''' Las series de recepción de pagos (su tipo de comprobante es de pago), con su columna Serie.
+        ''' </summary>
+        Public Function GetSeriesPAG() As DataTable
+            Return Query("SELECT s.Id, s.Serie, s.OperationType FROM FACTURAK_SERIES s JOIN FACTURAK_TIPOSCOMPROBANTE t ON t.Id = s.OperationType " &
+                         "WHERE t.TipoCfd = @Pago ORDER BY s.Serie", "Pago", TypeCFD.Pago)
+        End Function
+
+        ''' <summary>
+        ''' Porcentaje (0 a 100) consumido de cada autorización de folios, por su número de aprobación:
+        ''' los folios de su rango anteriores al siguiente folio de la serie.
+        ''' </summary>
+        Public Function GetPorcentajeFoliosConsumidos() As Hashtable
+            Dim result As New Hashtable()
+            Dim dt As DataTable = Query("SELECT f.ApprovalNumber, f.FirstFolio, f.LastFolio, s.NextFolio FROM FACTURAK_FOLIOS f JOIN FACTURAK_SERIES s ON s.Id = f.SerieId ORDER BY f.Id")
+            For Each row As DataRow In dt.Rows
+                Dim first As Long = CLng(row("FirstFolio")), last As Long = CLng(row("LastFolio"))
+                Dim used As Long = Math.Max(0L, Math.Min(CLng(row("NextFolio")) - 1, last) - first + 1)
+                result(CInt(row("ApprovalNumber"))) = If(last >= first, CInt(used * 100 \ (last - first + 1)), 0)
+            Next
+            Return result
         End Function
 
         Private Shared Function LoadSeries(ByVal dt As DataTable) As List(Of CLS_SerieInfo)

@@ -1,9 +1,10 @@
+Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.CLS_CatalogData
 Imports LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
 
 Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 
     ''' <summary>
-    ''' Sucursales de la empresa (tabla FACTURAK_SUCURSALES).
+    ''' Sucursales de la empresa, en la base del sistema (CLS_SucursalDAO).
     ''' </summary>
     Public Class CLS_SucursalBAL
 
@@ -11,14 +12,14 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         ''' La sucursal con el Id dado, o Nothing.
         ''' </summary>
         Public Function GetSucursal(ByVal Id As Integer) As CLS_SurcursalInfo
-            Return FirstOrNothing(Of CLS_SurcursalInfo)(Query("SELECT * FROM FACTURAK_SUCURSALES WHERE Id = @Id", "Id", Id))
+            Return New CLS_SucursalDAO().GetSucursal(Id)
         End Function
 
         ''' <summary>
         ''' Todas las sucursales, por Id.
         ''' </summary>
         Public Function GetSucursales() As List(Of CLS_SurcursalInfo)
-            Return ToList(Of CLS_SurcursalInfo)(Query("SELECT * FROM FACTURAK_SUCURSALES ORDER BY Id"))
+            Return ToList(Of CLS_SurcursalInfo)(New CLS_SucursalDAO().GetSucursalesTable())
         End Function
 
     End Class

@@ -1,3 +1,4 @@
+Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.CLS_CatalogData
 Imports LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
 
 Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
@@ -30,10 +31,22 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         End Function
 
         ''' <summary>
-        ''' Tabla de tipos con sus columnas TipoComprobanteId y Nombre.
+        ''' Tabla de tipos: su Id (también como TipoComprobanteId) y su descripción (como
+        ''' TipoComprobante y como Nombre).
         ''' </summary>
         Public Function GetTiposComprobanteTable() As DataTable
-            Return Query("SELECT Id AS TipoComprobanteId, Descripcion AS Nombre, TipoCfd, TipoOperacion FROM FACTURAK_TIPOSCOMPROBANTE ORDER BY Id")
+            Return Query("SELECT Id, Id AS TipoComprobanteId, Descripcion AS TipoComprobante, Descripcion AS Nombre, TipoCfd, TipoOperacion FROM FACTURAK_TIPOSCOMPROBANTE ORDER BY Id")
+        End Function
+
+        ''' <summary>
+        ''' Guarda el reporte del tipo con su ReportName y ReportType; devuelve los renglones cambiados.
+        ''' </summary>
+        Public Function SaveReportLayout(ByVal TipoComprobante As CLS_TipoComprobanteInfo, ByVal Report As String) As Integer
+            If TipoComprobante Is Nothing Then Throw New ArgumentNullException(NameOf(TipoComprobante))
+            TipoComprobante.Report = If(Report, String.Empty)
+            Return Execute("UPDATE FACTURAK_TIPOSCOMPROBANTE SET Report = @Report, ReportName = @ReportName, ReportType = @ReportType WHERE Id = @Id",
+                           "Report", TipoComprobante.Report, "ReportName", If(TipoComprobante.ReportName, String.Empty),
+                           "ReportType", If(TipoComprobante.ReportType, String.Empty), "Id", TipoComprobante.Id)
         End Function
 
     End Class

@@ -6,6 +6,14 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
     Public Class CLS_CFDIMonedaInfo
 
         Public Property Clave As String = String.Empty
+        ''' <summary>
+        ''' La clave con que se muestra en las listas.
+        ''' </summary>
+        Public ReadOnly Property CodigoCFD As String
+            Get
+                Return Clave
+            End Get
+        End Property
         Public Property Descripcion As String = String.Empty
         Public Property Decimales As Integer
 

@@ -12,6 +12,19 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
         Public Property Id As Integer
         Public Property Serie As String = String.Empty
         ''' <summary>
+        ''' Nombre con que se muestra la serie en las listas (Nombre o Name): el de la serie.
+        ''' </summary>
+        Public ReadOnly Property Nombre As String
+            Get
+                Return Serie
+            End Get
+        End Property
+        Public ReadOnly Property Name As String
+            Get
+                Return Serie
+            End Get
+        End Property
+        ''' <summary>
         ''' Libro de operaciones de la serie.
         ''' </summary>
         Public Property BookId As Integer

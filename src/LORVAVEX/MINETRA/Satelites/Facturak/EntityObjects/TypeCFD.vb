@@ -4,7 +4,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
     ''' Efecto fiscal de un tipo de comprobante (CLS_TipoComprobanteInfo.TipoCfd).
     ''' </summary>
     ''' <remarks>
-    ''' 1 es la factura (ingreso) y 2 la nota de crédito (egreso); los demás nombres de cada valor
+    ''' 1 es la factura (ingreso), 2 la nota de crédito (egreso), 3 el traslado y 4 el pago; los demás nombres de cada valor
     ''' son los que usan las pantallas.
     ''' </remarks>
     Public Enum TypeCFD As Integer
@@ -18,6 +18,10 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
         nc = 2
         CNCR = 2
         Traslado = 3
+        ''' <summary>
+        ''' Recepción de pagos.
+        ''' </summary>
+        Pago = 4
     End Enum
 
 End Namespace

@@ -9,14 +9,18 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
     ''' </summary>
     ''' <remarks>
     ''' Los parámetros se pasan como pares nombre, valor: Query(sql, "Id", 5) usa @Id = 5.
+    ''' Las clases de negocio importan sus miembros (Imports ...BusinessLayer.CLS_CatalogData).
     ''' Las columnas de cada tabla se llaman como la propiedad de su clase Info.
     ''' </remarks>
-    Friend Module MOD_CatalogData
+    Friend NotInheritable Class CLS_CatalogData
+
+        Private Sub New()
+        End Sub
 
         ''' <summary>
         ''' Conexión del sistema (CONFIG.SystemConnectionString).
         ''' </summary>
-        Friend ReadOnly Property SystemConnection As String
+        Friend Shared ReadOnly Property SystemConnection As String
             Get
                 If PROCNASA.GLOBAL.CONFIG Is Nothing OrElse String.IsNullOrEmpty(PROCNASA.GLOBAL.CONFIG.SystemConnectionString) Then
                     Throw New InvalidOperationException("No se ha configurado la conexión a la base de datos del sistema.")
@@ -25,7 +29,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             End Get
         End Property
 
-        Private Function NewCommand(ByVal cn As NpgsqlConnection, ByVal SQL As String, ByVal Parameters() As Object) As NpgsqlCommand
+        Private Shared Function NewCommand(ByVal cn As NpgsqlConnection, ByVal SQL As String, ByVal Parameters() As Object) As NpgsqlCommand
             Dim cmd As New NpgsqlCommand(SQL, cn)
             For i As Integer = 0 To Parameters.Length - 2 Step 2
                 Dim value As Object = Parameters(i + 1)
@@ -35,8 +39,15 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             Return cmd
         End Function
 
-        Friend Function Query(ByVal SQL As String, ByVal ParamArray Parameters() As Object) As DataTable
-            Using cn As New NpgsqlConnection(SystemConnection)
+        Friend Shared Function Query(ByVal SQL As String, ByVal ParamArray Parameters() As Object) As DataTable
+            Return QueryOn(SystemConnection, SQL, Parameters)
+        End Function
+
+        ''' <summary>
+        ''' Query sobre la conexión dada (vacía: la del sistema).
+        ''' </summary>
+        Friend Shared Function QueryOn(ByVal ConnectionString As String, ByVal SQL As String, ByVal ParamArray Parameters() As Object) As DataTable
+            Using cn As New NpgsqlConnection(If(String.IsNullOrEmpty(ConnectionString), SystemConnection, ConnectionString))
                 cn.Open()
                 Using cmd As NpgsqlCommand = NewCommand(cn, SQL, Parameters)
                     Dim dt As New DataTable()
@@ -48,7 +59,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             End Using
         End Function
 
-        Friend Function Scalar(ByVal SQL As String, ByVal ParamArray Parameters() As Object) As Object
+        Friend Shared Function Scalar(ByVal SQL As String, ByVal ParamArray Parameters() As Object) As Object
             Using cn As New NpgsqlConnection(SystemConnection)
                 cn.Open()
                 Using cmd As NpgsqlCommand = NewCommand(cn, SQL, Parameters)
@@ -57,7 +68,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             End Using
         End Function
 
-        Friend Function Execute(ByVal SQL As String, ByVal ParamArray Parameters() As Object) As Integer
+        Friend Shared Function Execute(ByVal SQL As String, ByVal ParamArray Parameters() As Object) As Integer
             Using cn As New NpgsqlConnection(SystemConnection)
                 cn.Open()
                 Using cmd As NpgsqlCommand = NewCommand(cn, SQL, Parameters)
@@ -69,7 +80,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         ''' <summary>
         ''' Cada renglón como objeto T: cada columna llena la propiedad de su mismo nombre.
         ''' </summary>
-        Friend Function ToList(Of T As New)(ByVal dt As DataTable) As List(Of T)
+        Friend Shared Function ToList(Of T As New)(ByVal dt As DataTable) As List(Of T)
             Dim list As New List(Of T)
             Dim props() As PropertyInfo = GetType(T).GetProperties()
             For Each row As DataRow In dt.Rows
@@ -93,10 +104,10 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         ''' <summary>
         ''' Primer renglón como objeto T, o Nothing sin renglones.
         ''' </summary>
-        Friend Function FirstOrNothing(Of T As {Class, New})(ByVal dt As DataTable) As T
+        Friend Shared Function FirstOrNothing(Of T As {Class, New})(ByVal dt As DataTable) As T
             Return ToList(Of T)(dt).FirstOrDefault()
         End Function
 
-    End Module
+    End Class
 
 End Namespace

@@ -1,0 +1,179 @@
+Imports LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects
+Imports Npgsql
+
+Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
+
+    ''' <summary>
+    ''' Un documento de un libro: su encabezado (dtEnc, un renglón de la tabla de encabezados) y
+    ''' sus renglones de detalle (dtDet), unidos por la columna HDRId.
+    ''' </summary>
+    ''' <remarks>
+    ''' Recién creado el documento no tiene renglones (dtEnc y dtDet vacíos con las columnas de sus
+    ''' tablas); SetNumDocto carga el documento con ese número (HDRId). Save inserta o actualiza y
+    ''' Delete borra el documento con su detalle.
+    ''' </remarks>
+    Public Class CLS_Book_Document
+
+        Public Const KeyColumn As String = "HDRId"
+
+        Private ReadOnly _book As CLS_BookInfo
+        Private ReadOnly _connectionString As String
+
+        Public Property dtEnc As DataTable
+        Public Property dtDet As DataTable
+
+        Public Sub New(ByVal Book As CLS_BookInfo)
+            Me.New(Book, Nothing)
+        End Sub
+
+        Public Sub New(ByVal Book As CLS_BookInfo, ByVal ConnectionString As String)
+            If Book Is Nothing Then Throw New ArgumentNullException(NameOf(Book), "No existe el libro del documento.")
+            _book = Book
+            Dim bal As New CLS_Book()
+            If Not String.IsNullOrEmpty(ConnectionString) Then bal.ConnectionString = ConnectionString
+            _connectionString = bal.ConnectionString
+            Load(-1)
+        End Sub
+
+        Public ReadOnly Property Book As CLS_BookInfo
+            Get
+                Return _book
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' Número (HDRId) del documento; 0 mientras no tiene encabezado guardado.
+        ''' </summary>
+        Public ReadOnly Property HDRId As Integer
+            Get
+                If dtEnc Is Nothing OrElse dtEnc.Rows.Count = 0 OrElse IsDBNull(dtEnc.Rows(0)(KeyColumn)) Then Return 0
+                Return CInt(dtEnc.Rows(0)(KeyColumn))
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' Carga el documento con ese número; sin él, dtEnc queda sin renglones.
+        ''' </summary>
+        Public Sub SetNumDocto(ByVal NumDocto As Integer)
+            Load(NumDocto)
+        End Sub
+
+        Private ReadOnly Property HasDetail As Boolean
+            Get
+                Return Not String.IsNullOrEmpty(_book.DetailTableName)
+            End Get
+        End Property
+
+        Private Sub Load(ByVal NumDocto As Integer)
+            dtEnc = Fill(_book.HeaderTableName, NumDocto)
+            If HasDetail Then
+                dtDet = Fill(_book.DetailTableName, NumDocto)
+            Else
+                dtDet = New DataTable()
+            End If
+        End Sub
+
+        Private Function Fill(ByVal Table As String, ByVal NumDocto As Integer) As DataTable
+            Dim dt As New DataTable(Table)
+            Using cn As New NpgsqlConnection(_connectionString)
+                Using da As New NpgsqlDataAdapter(String.Format("SELECT * FROM {0} WHERE {1} = @HDRId", Table, KeyColumn), cn)
+                    da.SelectCommand.Parameters.AddWithValue("HDRId", NumDocto)
+                    da.MissingSchemaAction = MissingSchemaAction.AddWithKey
+                    da.Fill(dt)
+                End Using
+            End Using
+            Return dt
+        End Function
+
+        ''' <summary>
+        ''' Guarda el encabezado y el detalle. Un encabezado nuevo recibe su HDRId, que se copia a
+        ''' los renglones de detalle.
+        ''' </summary>
+        Public Sub Save()
+            Using cn As New NpgsqlConnection(_connectionString)
+                cn.Open()
+                Using tr As NpgsqlTransaction = cn.BeginTransaction()
+                    Write(_book.HeaderTableName, dtEnc, cn, tr)
+                    If HasDetail AndAlso dtDet IsNot Nothing Then
+                        Dim id As Integer = HDRId
+                        For Each row As DataRow In dtDet.Select(String.Empty, Nothing, DataViewRowState.Added Or DataViewRowState.ModifiedCurrent)
+                            row(KeyColumn) = id
+                        Next
+                        Write(_book.DetailTableName, dtDet, cn, tr)
+                    End If
+                    tr.Commit()
+                End Using
+            End Using
+        End Sub
+
+        Private Shared Sub Write(ByVal Table As String, ByVal Data As DataTable, ByVal cn As NpgsqlConnection, ByVal tr As NpgsqlTransaction)
+            Using da As New NpgsqlDataAdapter(String.Format("SELECT * FROM {0}", Table), cn)
+                da.SelectCommand.Transaction = tr
+                Using cb As New NpgsqlCommandBuilder(da)
+                    da.InsertCommand = cb.GetInsertCommand(True)
+                    da.InsertCommand.CommandText &= " RETURNING *"
+                    da.InsertCommand.UpdatedRowSource = UpdateRowSource.FirstReturnedRecord
+                    da.UpdateCommand = cb.GetUpdateCommand(True)
+                    da.DeleteCommand = cb.GetDeleteCommand(True)
+                    da.InsertCommand.Transaction = tr
+                    da.UpdateCommand.Transaction = tr
+                    da.DeleteCommand.Transaction = tr
+                    da.Update(Data)
+                End Using
+            End Using
+        End Sub
+
+        ''' <summary>
+        ''' Borra el documento cargado, con su detalle.
+        ''' </summary>
+        Public Sub Delete()
+            Dim id As Integer = HDRId
+            Using cn As New NpgsqlConnection(_connectionString)
+                cn.Open()
+                Using tr As NpgsqlTransaction = cn.BeginTransaction()
+                    If HasDetail Then DeleteRows(_book.DetailTableName, id, cn, tr)
+                    DeleteRows(_book.HeaderTableName, id, cn, tr)
+                    tr.Commit()
+                End Using
+            End Using
+            Load(-1)
+        End Sub
+
+        Private Shared Sub DeleteRows(ByVal Table As String, ByVal Id As Integer, ByVal cn As NpgsqlConnection, ByVal tr As NpgsqlTransaction)
+            Using cmd As New NpgsqlCommand(String.Format("DELETE FROM {0} WHERE {1} = @HDRId", Table, KeyColumn), cn, tr)
+                cmd.Parameters.AddWithValue("HDRId", Id)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Sub
+
+        ''' <summary>
+        ''' Copia el documento cargado (encabezado y detalle, con los valores que tiene ahora) como
+        ''' documento nuevo del libro dado, que usa la misma plantilla.
+        ''' </summary>
+        Public Sub CopyDocumentTo(ByVal BookId As Integer)
+            Dim target As CLS_BookInfo = New CLS_Book() With {.ConnectionString = _connectionString}.GetBook(BookId)
+            If target Is Nothing Then Throw New ArgumentException(String.Format("No existe el libro {0}.", BookId))
+            Dim copy As New CLS_Book_Document(target, _connectionString)
+            For Each row As DataRow In dtEnc.Rows
+                copy.dtEnc.Rows.Add(CopyRow(row, copy.dtEnc))
+            Next
+            If HasDetail AndAlso copy.HasDetail Then
+                For Each row As DataRow In dtDet.Rows
+                    copy.dtDet.Rows.Add(CopyRow(row, copy.dtDet))
+                Next
+            End If
+            copy.Save()
+        End Sub
+
+        Private Shared Function CopyRow(ByVal Source As DataRow, ByVal Target As DataTable) As DataRow
+            Dim row As DataRow = Target.NewRow()
+            For Each col As DataColumn In Target.Columns
+                If col.AutoIncrement OrElse col.ColumnName.Equals(KeyColumn, StringComparison.OrdinalIgnoreCase) AndAlso Target.PrimaryKey.Contains(col) Then Continue For
+                If Source.Table.Columns.Contains(col.ColumnName) Then row(col.ColumnName) = Source(col.ColumnName)
+            Next
+            Return row
+        End Function
+
+    End Class
+
+End Namespace
