@@ -38,6 +38,37 @@ Public Class CatalogTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The certificate screen (xFEC230110): its Guardar button processes the .cer/.key and, once the
+    ''' SAT-list warning is accepted, stores the certificate the main window then finds.
+    ''' </summary>
+    <Test>
+    Public Sub CertificateScreenStoresTheCertificate()
+        Dim captions As New List(Of String)
+        Using frm As New xFEC230110(), answer As New Timer With {.Interval = 100}
+            AddHandler answer.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot frm AndAlso f.Modal).ToList()
+                                            captions.Add(box.Text)
+                                            box.DialogResult = DialogResult.Yes
+                                        Next
+                                    End Sub
+            frm.Controls.Find("KeyFileButtonEdit", True).Single().Text = Path.Combine(DataDir, "csd.key")
+            frm.Controls.Find("CerFileButtonEdit", True).Single().Text = Path.Combine(DataDir, "csd.cer")
+            frm.Controls.Find("PasswordTextEdit", True).Single().Text = "12345678a"
+            frm.Show()
+            answer.Start()
+            CType(frm.Controls.Find("ProcessButtonSimple", True).Single(), Button).PerformClick()
+        End Using
+        Dim bal As New CLS_CertificadoBAL()
+        Dim saved = bal.GetCertificadoActivo(Now)
+        Try
+            CollectionAssert.AreEqual({"Validacion de certificado", "Importar Certificado de seguridad"}, captions)
+            Assert.AreEqual("30001000000500003416", saved.SerialNumber)
+        Finally
+            bal.Delete(saved)
+        End Try
+    End Sub
+
     <Test>
     Public Sub WrongKeyPasswordIsRefused()
         Assert.Throws(Of CryptographicException)(Sub() Call New CLS_CertificadoBAL().ProcessCertificatePrivateFile(TestCertificate("otra")))

@@ -180,7 +180,7 @@ INSERT INTO FACTURAK_CFDI_MONEDAS (Clave, Descripcion, Decimales) VALUES
     ('MXN', 'Peso Mexicano', 2), ('USD', 'Dolar americano', 2), ('EUR', 'Euro', 2), ('XXX', 'Sin moneda', 0);
 
 -- Comprobantes fiscales emitidos y recibidos (CLS_ComprobanteBAL): una columna por propiedad de
--- CLS_ComprobanteInfo. Direction y EstatusCancelacion guardan el valor de su enumeración.
+-- CLS_ComprobanteInfo. EstatusCancelacion guarda el valor de su enumeración.
 CREATE TABLE FACTURAK_COMPROBANTES (
     Id                      serial PRIMARY KEY,
     ComprobanteBookId       integer NOT NULL DEFAULT 0,
@@ -191,7 +191,6 @@ CREATE TABLE FACTURAK_COMPROBANTES (
     FolioSeries             text,
     FolioNumber             integer NOT NULL DEFAULT 0,
     IDCliente               integer NOT NULL DEFAULT 0,
-    Direction               integer NOT NULL DEFAULT 0,
     Version                 text,
     CFDXML                  text,
     UUID                    text,
@@ -400,4 +399,80 @@ CREATE TABLE FACTURAK_USUARIO_SUCURSAL (
     Id       serial PRIMARY KEY,
     Usuario  text   NOT NULL,
     Sucursal text   NOT NULL
+);
+
+-- Libros (CLS_Book): cada libro guarda sus documentos en su tabla de encabezados (y, si tiene,
+-- en su tabla de detalle); los documentos se numeran con la columna HDRId de esas tablas.
+CREATE TABLE EBOOK_BOOKS (
+    Id              serial PRIMARY KEY,
+    Name            text    NOT NULL UNIQUE,
+    Description     text,
+    HeaderTableName text    NOT NULL,
+    DetailTableName text,
+    TemplateId      integer NOT NULL DEFAULT 0
+);
+-- Campos de las plantillas de captura de los libros (CLS_Template_Field_Collection), en el orden
+-- de Position; BaseField distinto de 0 marca los campos que muestran las ayudas.
+CREATE TABLE EBOOK_TEMPLATE_FIELDS (
+    Id          serial  PRIMARY KEY,
+    TemplateId  integer NOT NULL,
+    FieldName   text    NOT NULL,
+    Description text,
+    BaseField   integer NOT NULL DEFAULT 0,
+    Position    integer NOT NULL DEFAULT 0
+);
+-- Conexiones a otras bases de datos por programa y sección (CLS_DatabaseConnection);
+-- DatabaseType guarda el valor de CLS_DatabaseConnectionInfo.eDatabaseType.
+CREATE TABLE EBOOK_DATABASECONNECTIONS (
+    Id                 serial  PRIMARY KEY,
+    ProgramName        text    NOT NULL,
+    ProgramSectionName text    NOT NULL,
+    Server             text,
+    DatabaseName       text,
+    UserName           text,
+    Password           text,
+    DatabaseType       integer NOT NULL DEFAULT 0
+);
+-- Notas de los documentos de los libros (xEBN180021), por tabla de encabezados y número.
+CREATE TABLE EBOOK_NOTES (
+    Id              serial    PRIMARY KEY,
+    HeaderTableName text      NOT NULL,
+    NumDoc          integer   NOT NULL,
+    Fecha           timestamp NOT NULL,
+    Usuario         text,
+    Nota            text      NOT NULL
+);
+-- Formatos de reporte (CLS_ReportBAL): nombre y archivo .rpt de cada uno.
+CREATE TABLE EBOOK_REPORTS (
+    Id       serial PRIMARY KEY,
+    Name     text   NOT NULL UNIQUE,
+    FileName text   NOT NULL
+);
+-- Archivos adjuntos a los campos de los documentos de los libros (CLS_FileFieldAttachmentBAL).
+CREATE TABLE EBOOK_FILEATTACHMENTS (
+    Id         serial    PRIMARY KEY,
+    BookId     integer   NOT NULL,
+    Folder     text      NOT NULL,
+    DocumentId integer   NOT NULL,
+    FieldName  text      NOT NULL,
+    FileName   text      NOT NULL,
+    FileData   bytea,
+    Usuario    text,
+    Fecha      timestamp NOT NULL
+);
+-- La empresa que opera el sistema (CLS_CompaniaBAL): un renglón.
+CREATE TABLE EBOOK_COMPANIA (
+    Id              serial PRIMARY KEY,
+    Rfc             text   NOT NULL,
+    RazonSocial     text,
+    NombreComercial text,
+    Email           text
+);
+-- Ayudas de búsqueda (CLS_HELP): la tabla en que busca cada una y las columnas que muestra.
+CREATE TABLE EBOOK_HELPS (
+    Id          serial PRIMARY KEY,
+    Description text   NOT NULL,
+    TableName   text   NOT NULL,
+    Field1 text, Field2 text, Field3 text, Field4 text, Field5 text, Field6 text,
+    Header1 text, Header2 text, Header3 text, Header4 text, Header5 text, Header6 text
 );

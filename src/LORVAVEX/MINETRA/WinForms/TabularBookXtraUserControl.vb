@@ -9,9 +9,9 @@ Namespace Global.LORVAVEX.MINETRA.WinForms
     ''' cumplen PredefinedFilter, donde se agregan, cambian y borran renglones. Update los guarda.
     ''' </summary>
     ''' <remarks>
-    ''' Asignar BookId (mayor que 0) carga el libro y sus renglones, por eso PredefinedFilter se
-    ''' asigna antes. Al empezar un renglón nuevo se lanza Lorvavex_AddNewRow y, al terminarlo,
-    ''' Lorvavex_NewRowCommited.
+    ''' Asignar BookId (mayor que 0) carga el libro y sus renglones; cambiar después
+    ''' PredefinedFilter los vuelve a cargar con la nueva condición. Al empezar un renglón nuevo se
+    ''' lanza Lorvavex_AddNewRow y, al terminarlo, Lorvavex_NewRowCommited.
     ''' </remarks>
     Public Class TabularBookXtraUserControl
         Inherits XtraUserControl
@@ -34,7 +34,6 @@ Namespace Global.LORVAVEX.MINETRA.WinForms
                 .Dock = DockStyle.Fill,
                 .AllowUserToAddRows = True,
                 .AllowUserToDeleteRows = True,
-                .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.DisplayedCells,
                 .BackgroundColor = SystemColors.Window}
             HeaderViewPanelControl.Controls.Add(HeaderGrid)
             Controls.Add(HeaderViewPanelControl)
@@ -58,10 +57,21 @@ Namespace Global.LORVAVEX.MINETRA.WinForms
         <System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Hidden)>
         Public Property HeaderFields As CLS_Template_Field_Collection
 
+        Private _predefinedFilter As String
+
         ''' <summary>
-        ''' Condición sobre la tabla del libro que eligen los renglones ("OperacionId = 5").
+        ''' Condición sobre la tabla del libro que eligen los renglones ("OperacionId = 5"); con el
+        ''' libro ya cargado, asignarla vuelve a cargar los renglones.
         ''' </summary>
         Public Property PredefinedFilter As String
+            Get
+                Return _predefinedFilter
+            End Get
+            Set(ByVal value As String)
+                _predefinedFilter = value
+                If _bookId > 0 Then LoadBook()
+            End Set
+        End Property
 
         Public Property TemplateId As Integer
 

@@ -39,6 +39,7 @@ Namespace Global.LORVAVEX.MINETRA.WinForms.eBook
 
         Public Sub New()
             MyBase.New()
+            Name = "xEBC110014"
             SaveBarButtonItem = New BarButtonItem With {.Caption = "Guardar", .Name = "SaveBarButtonItem"}
             CloseBarButtonItem = New BarButtonItem With {.Caption = "Cerrar", .Name = "CloseBarButtonItem"}
             RibbonControl.Items.AddRange(New BarItem() {SaveBarButtonItem, CloseBarButtonItem})

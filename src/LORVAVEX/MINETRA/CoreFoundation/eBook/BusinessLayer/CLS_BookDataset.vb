@@ -94,10 +94,10 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
         ''' </summary>
         Public Sub Update()
             Using cn As New NpgsqlConnection(_connectionString)
-                Using da As New NpgsqlDataAdapter(String.Format("SELECT * FROM {0}", Book.HeaderTableName), cn)
-                    Using cb As New NpgsqlCommandBuilder(da)
-                        da.Update(HeaderTable)
-                    End Using
+                cn.Open()
+                Using tr As NpgsqlTransaction = cn.BeginTransaction()
+                    CLS_Book_Document.Write(Book.HeaderTableName, HeaderTable, cn, tr)
+                    tr.Commit()
                 End Using
             End Using
         End Sub

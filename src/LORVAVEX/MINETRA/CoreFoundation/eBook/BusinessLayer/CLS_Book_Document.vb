@@ -106,20 +106,25 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
             End Using
         End Sub
 
-        Private Shared Sub Write(ByVal Table As String, ByVal Data As DataTable, ByVal cn As NpgsqlConnection, ByVal tr As NpgsqlTransaction)
+        ''' <summary>
+        ''' Escribe en la tabla los renglones agregados, cambiados y borrados de Data; los
+        ''' agregados reciben los valores que les da la base (su HDRId).
+        ''' </summary>
+        Friend Shared Sub Write(ByVal Table As String, ByVal Data As DataTable, ByVal cn As NpgsqlConnection, ByVal tr As NpgsqlTransaction)
             Using da As New NpgsqlDataAdapter(String.Format("SELECT * FROM {0}", Table), cn)
                 da.SelectCommand.Transaction = tr
                 Using cb As New NpgsqlCommandBuilder(da)
-                    da.InsertCommand = cb.GetInsertCommand(True)
-                    da.InsertCommand.CommandText &= " RETURNING *"
-                    da.InsertCommand.UpdatedRowSource = UpdateRowSource.FirstReturnedRecord
-                    da.UpdateCommand = cb.GetUpdateCommand(True)
-                    da.DeleteCommand = cb.GetDeleteCommand(True)
-                    da.InsertCommand.Transaction = tr
-                    da.UpdateCommand.Transaction = tr
-                    da.DeleteCommand.Transaction = tr
-                    da.Update(Data)
+                    ' Copias de los comandos generados, para que el generador no los rehaga al guardar.
+                    da.InsertCommand = CType(cb.GetInsertCommand(True).Clone(), NpgsqlCommand)
+                    da.UpdateCommand = CType(cb.GetUpdateCommand(True).Clone(), NpgsqlCommand)
+                    da.DeleteCommand = CType(cb.GetDeleteCommand(True).Clone(), NpgsqlCommand)
                 End Using
+                da.InsertCommand.CommandText &= " RETURNING *"
+                da.InsertCommand.UpdatedRowSource = UpdateRowSource.FirstReturnedRecord
+                da.InsertCommand.Transaction = tr
+                da.UpdateCommand.Transaction = tr
+                da.DeleteCommand.Transaction = tr
+                da.Update(Data)
             End Using
         End Sub
 

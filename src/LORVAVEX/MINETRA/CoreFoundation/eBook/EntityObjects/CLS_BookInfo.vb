@@ -6,6 +6,15 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects
     ''' </summary>
     Public Class CLS_BookInfo
 
+        ''' <summary>
+        ''' Estado de un comprobante ante el SAT cuando existe y no está cancelado.
+        ''' </summary>
+        Public Const ESTATUS_VIGENTE As String = "Vigente"
+        ''' <summary>
+        ''' Estado de un comprobante ante el SAT cuando fue cancelado.
+        ''' </summary>
+        Public Const ESTATUS_CANCELADO As String = "Cancelado"
+
         Public Property Id As Integer
         Public Property Name As String = String.Empty
         Public Property Description As String = String.Empty

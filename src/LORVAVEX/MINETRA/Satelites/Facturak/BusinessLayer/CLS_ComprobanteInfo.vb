@@ -13,22 +13,23 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 #Region "Enumeraciones"
 
         ''' <summary>
-        ''' Sentido del comprobante respecto a la empresa. Los valores van de 0 sin huecos: las
-        ''' pantallas convierten el índice de sus listas a esta enumeración. Los nombres del mismo
-        ''' valor son sinónimos que usan las pantallas.
+        ''' Sentido del comprobante respecto a la empresa: Emitido o Recibido; los demás nombres son
+        ''' los que muestran las pantallas de importación. Cada nombre tiene su propio valor, de 0 sin
+        ''' huecos y en el orden en que se declaran: las pantallas listan los nombres y convierten el
+        ''' índice elegido a esta enumeración.
         ''' </summary>
         Public Enum eCFDDirection
             Emitido = 0
             Recibido = 1
-            NominaEmpleado = 2
-            Ignorados = 3
-            Emitidos = Emitido
-            Cliente = Emitido
-            Recibidos = Recibido
-            Proveedor = Recibido
-            Recepciones = Recibido
-            Received = Recibido
-            Recived = Recibido
+            Cliente = 2
+            Proveedor = 3
+            NominaEmpleado = 4
+            Emitidos = 5
+            Recibidos = 6
+            Recepciones = 7
+            Ignorados = 8
+            Received = 9
+            Recived = 10
         End Enum
 
         ''' <summary>
