@@ -476,3 +476,12 @@ CREATE TABLE EBOOK_HELPS (
     Field1 text, Field2 text, Field3 text, Field4 text, Field5 text, Field6 text,
     Header1 text, Header2 text, Header3 text, Header4 text, Header5 text, Header6 text
 );
+-- Libro de clientes de la contabilidad (DefaultBooks.Client): RFC y cuenta contable de cada uno.
+CREATE TABLE EBOOK_CLIENTES (
+    Id              serial PRIMARY KEY,
+    RFC             text   NOT NULL,
+    NombreComercial text,
+    CveCtaContable  text,
+    NumCtaPago      text,
+    Email           text
+);

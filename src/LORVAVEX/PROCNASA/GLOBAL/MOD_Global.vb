@@ -15,6 +15,11 @@ Namespace Global.LORVAVEX.PROCNASA.[GLOBAL]
         ''' </summary>
         Public gUsuario As Classes.CLS_UsuarioInfo
 
+        ''' <summary>
+        ''' Nombre del programa para los títulos de sus mensajes.
+        ''' </summary>
+        Public gProgramNameWinForms As String = Application.ProductName
+
     End Module
 
 End Namespace

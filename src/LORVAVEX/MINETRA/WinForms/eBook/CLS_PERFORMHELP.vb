@@ -29,21 +29,12 @@ Namespace Global.LORVAVEX.MINETRA.WinForms.eBook
             Me.Nivel = Nivel
         End Sub
 
-        Private Shared Function IsColumnName(ByVal Text As String) As Boolean
-            Return Text.Length > 0 AndAlso Text.All(Function(c) Char.IsLetterOrDigit(c) OrElse c = "_"c)
-        End Function
-
         ''' <summary>
         ''' Muestra la ayuda con la condición dada y devuelve el renglón elegido; Nothing cuando se
         ''' cancela.
         ''' </summary>
         Public Function SelectFromHelp(ByVal Info As CLS_TabEstInfo, ByVal Criterio As String) As DataRowView
-            If Info Is Nothing OrElse String.IsNullOrEmpty(Info.TableName) Then Throw New ArgumentException("No se ha definido la ayuda de búsqueda.")
-            Dim condition As String = If(Criterio, String.Empty).Trim()
-            If IsColumnName(condition) Then condition = String.Empty
-            If condition.StartsWith("AND ", StringComparison.OrdinalIgnoreCase) Then condition = condition.Substring(4).Trim()
-            Dim sql As String = String.Format("SELECT * FROM {0} Title{1}", Info.TableName, If(condition.Length = 0, String.Empty, " WHERE " & condition))
-            Dim table As DataTable = PROCNASA.DataAccess.SqlHelper.ExecuteDatatable(sql, New CLS_Book().ConnectionString)
+            Dim table As DataTable = New CLS_HELP().GetHelpTable(Info, Criterio)
             Dim row As DataRow = PROCNASA.Funciones.ayudaF4x_(table, String.Empty, Info.Description,
                                                               Info.Field1, Info.Field2, Info.Field3, Info.Field4, Info.Field5, Info.Field6, String.Empty, String.Empty)
             If row Is Nothing Then Return Nothing
@@ -56,7 +47,7 @@ Namespace Global.LORVAVEX.MINETRA.WinForms.eBook
         Public Sub PerformHelp()
             Dim chosen As DataRowView = SelectFromHelp(_info, _criterio)
             If chosen Is Nothing Then Return
-            Dim column As String = If(IsColumnName(_criterio) AndAlso chosen.Row.Table.Columns.Contains(_criterio), _criterio, _info.Field1)
+            Dim column As String = If(CLS_HELP.IsColumnName(_criterio) AndAlso chosen.Row.Table.Columns.Contains(_criterio), _criterio, _info.Field1)
             If String.IsNullOrEmpty(column) OrElse Not chosen.Row.Table.Columns.Contains(column) Then column = chosen.Row.Table.Columns(0).ColumnName
             Dim value As Object = chosen(column)
             If TypeOf _control Is DevExpress.XtraEditors.BaseEdit Then

@@ -55,6 +55,15 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
             Return info.Id
         End Function
 
+        ''' <summary>
+        ''' Nombre del libro con ese Id; vacío cuando no existe.
+        ''' </summary>
+        Public Function GetBookName(ByVal BookId As Integer) As String
+            Dim info As CLS_BookInfo = GetBook(BookId)
+            If info Is Nothing Then Return String.Empty
+            Return info.Name
+        End Function
+
         Public Function GetBookId(ByVal BookName As String) As Integer
             Return GetId(BookName)
         End Function

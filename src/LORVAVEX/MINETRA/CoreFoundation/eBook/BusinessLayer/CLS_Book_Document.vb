@@ -170,6 +170,13 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
             copy.Save()
         End Sub
 
+        ''' <summary>
+        ''' Guarda los cambios del documento (lo mismo que Save).
+        ''' </summary>
+        Public Sub Update()
+            Save()
+        End Sub
+
         Private Shared Function CopyRow(ByVal Source As DataRow, ByVal Target As DataTable) As DataRow
             Dim row As DataRow = Target.NewRow()
             For Each col As DataColumn In Target.Columns

@@ -50,6 +50,26 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
         End Function
 
         ''' <summary>
+        ''' Los renglones de la tabla de la ayuda (con el alias Title). Criterio es una condición
+        ''' sobre ella, que puede empezar con AND; un nombre de columna solo no filtra.
+        ''' </summary>
+        Public Function GetHelpTable(ByVal Info As CLS_TabEstInfo, ByVal Criterio As String) As DataTable
+            If Info Is Nothing OrElse String.IsNullOrEmpty(Info.TableName) Then Throw New ArgumentException("No se ha definido la ayuda de búsqueda.")
+            Dim condition As String = If(Criterio, String.Empty).Trim()
+            If IsColumnName(condition) Then condition = String.Empty
+            If condition.StartsWith("AND ", StringComparison.OrdinalIgnoreCase) Then condition = condition.Substring(4).Trim()
+            Dim sql As String = String.Format("SELECT * FROM {0} Title{1}", Info.TableName, If(condition.Length = 0, String.Empty, " WHERE " & condition))
+            Return PROCNASA.DataAccess.SqlHelper.ExecuteDatatable(sql, ConnectionString)
+        End Function
+
+        ''' <summary>
+        ''' Verdadero cuando el texto es sólo un nombre de columna.
+        ''' </summary>
+        Public Shared Function IsColumnName(ByVal Text As String) As Boolean
+            Return Not String.IsNullOrEmpty(Text) AndAlso Text.All(Function(c) Char.IsLetterOrDigit(c) OrElse c = "_"c)
+        End Function
+
+        ''' <summary>
         ''' La ayuda con esa descripción, o Nothing cuando no existe.
         ''' </summary>
         Public Function GetHelp(ByVal Description As String) As CLS_TabEstInfo

@@ -24,6 +24,17 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
             Return ReadReport("Id = @Key", Id)
         End Function
 
+        ''' <summary>
+        ''' Ruta del archivo del formato con ese Id: su FileName, tomado dentro de Folder cuando no
+        ''' es una ruta completa; vacía cuando el formato no existe.
+        ''' </summary>
+        Public Function GetRPTFilePath(ByVal Folder As String, ByVal ReportId As Integer) As String
+            Dim info As CLS_ReportInfo = GetReport(ReportId)
+            If info Is Nothing OrElse String.IsNullOrEmpty(info.FileName) Then Return String.Empty
+            If IO.Path.IsPathRooted(info.FileName) Then Return info.FileName
+            Return IO.Path.Combine(If(Folder, String.Empty), info.FileName)
+        End Function
+
         Private Shared Function ReadReport(ByVal Where As String, ByVal Key As Object) As CLS_ReportInfo
             Using cn As New NpgsqlConnection(New CLS_Book().ConnectionString)
                 cn.Open()
