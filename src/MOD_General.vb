@@ -20,4 +20,9 @@ Public Module MOD_General
     ''' </summary>
     Public gSinfConnectionString As String = String.Empty
 
+    ''' <summary>
+    ''' Configuración del importador de CFDI; la carga quien la usa (CLS_InterfaseBetaConfigBAL).
+    ''' </summary>
+    Public gInterfaseBetaConfig As Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects.Interfaces.CLS_InterfaseBetaConfigInfo
+
 End Module

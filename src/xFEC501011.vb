@@ -129,7 +129,7 @@ Partial Public Class xFEC501011
 
       ' The template header row supplies the IVA rate and the data for the single detail line.
       ' Without a row, objDetalle stays Nothing and a new document cannot be saved.
-      Dim DocTable As DataTable = New CoreFoundation.eBook.BusinessLayer.CLS_BookDataset("BIT_CBTE_TMP_HEADER", "TMP_").HeaderTable
+      Dim DocTable As DataTable = New CoreFoundation.eBook.BusinessLayer.CLS_BookDataset("BIT_CBTE_TMP_HEADER").HeaderTable
       If Not DocTable Is Nothing Then
         If DocTable.Rows.Count > 0 Then
           ' A stored "0" rate is replaced by 0.16, and the text is converted to Double by implicit
@@ -497,7 +497,7 @@ Partial Public Class xFEC501011
       ' The lookup fields are read-only, so Delete and Backspace are the only way to clear them
       ' from the keyboard.
       If e.KeyCode = Keys.Delete OrElse e.KeyCode = Keys.Back Then
-        sender.Ejecutar = String.Empty
+        sender.EditValue = String.Empty
       End If
     Catch ex As Exception
       MessageBox.Show(String.Format("Un error ha ocurrido al procesar la tecla : {0}", ex.Message), "Aviso", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -623,7 +623,7 @@ Partial Public Class xFEC501011
 
           ' Events are switched on just for the tab move so handlers that check bEnableEvents run
           ' for the new value. Finally switches them on again in any case.
-          If sender.Ejecutar.Text <> String.Empty Then
+          If sender.Text <> String.Empty Then
             bEnableEvents = True
             ProcessTabKey(True)
             bEnableEvents = False
@@ -650,7 +650,7 @@ Partial Public Class xFEC501011
           Case "SUCURSAL_RFC"
 
             ' Any non-empty value selects the first branch returned by GetSucursales.
-            If Not String.IsNullOrEmpty(CStr(sender.Ejecutar.EditValue)) Then
+            If Not String.IsNullOrEmpty(CStr(sender.EditValue)) Then
               Dim objListaSucursales = objSurcursalBAL.GetSucursales
               If objListaSucursales IsNot Nothing Then
                 objSurcursalInfo = objListaSucursales(0)
@@ -662,12 +662,12 @@ Partial Public Class xFEC501011
 
           Case "CLIENTE_CLAVE"
 
-            If Not String.IsNullOrEmpty(CStr(sender.Ejecutar.EditValue)) Then
+            If Not String.IsNullOrEmpty(CStr(sender.EditValue)) Then
               If blnBuscarModoId Then
                 Dim objListaClientes As New List(Of CLS_ClienteInfo)
                 objClienteInfo = New CLS_ClienteInfo
                 ' The key text must be a number; other text throws and is rethrown below.
-                objClienteInfo.Id = CInt(sender.Ejecutar.Text)
+                objClienteInfo.Id = CInt(sender.Text)
                 objListaClientes = objCliente.FindBy(objClienteInfo)
                 If objListaClientes.Count > 0 Then
                   TxtRfcCliente.Text = objListaClientes(0).Rfc.ToString.Trim

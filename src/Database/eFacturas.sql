@@ -485,3 +485,101 @@ CREATE TABLE EBOOK_CLIENTES (
     NumCtaPago      text,
     Email           text
 );
+-- Uso del CFDI que se propone para cada cliente (CLS_ClienteInfo.UsoCFDI).
+ALTER TABLE FACTURAK_CLIENTES ADD COLUMN UsoCFDI text NOT NULL DEFAULT '';
+-- Métodos de pago del catálogo c_MetodoPago del CFDI (Business.CLS_CFDIMetodoPagoBAL).
+CREATE TABLE FACTURAK_CFDI_METODOSPAGO (
+    Clave       text PRIMARY KEY,
+    Descripcion text NOT NULL DEFAULT ''
+);
+INSERT INTO FACTURAK_CFDI_METODOSPAGO (Clave, Descripcion) VALUES
+    ('PUE', 'Pago en una sola exhibición'), ('PPD', 'Pago en parcialidades o diferido');
+-- Configuración de la interfaz de prefacturas de hotel (Interfaces.CLS_HamptonOnQBAL): ISH es la
+-- tasa del impuesto sobre hospedaje en porciento.
+CREATE TABLE FACTURAK_HAMPTONONQ_CONFIG (
+    Id  serial PRIMARY KEY,
+    ISH numeric NOT NULL DEFAULT 0
+);
+
+-- Configuración del importador de CFDI (CLS_InterfaseBetaConfigBAL): un renglón, una columna por
+-- propiedad de CLS_InterfaseBetaConfigInfo. OrdenarProcesadosPor guarda el valor de su
+-- enumeración (0 Nombre, 1 Fecha). Sin renglón el importador pide configurarse.
+CREATE TABLE FACTURAK_INTERFASEBETACONFIG (
+    Id                              serial PRIMARY KEY,
+    ImportPath                      varchar(260) NOT NULL DEFAULT '',
+    ProcessedPath                   varchar(260) NOT NULL DEFAULT '',
+    OrdenarProcesadosPor            integer NOT NULL DEFAULT 0,
+    AutoStart                       boolean NOT NULL DEFAULT false,
+    CloseWhenFinish                 boolean NOT NULL DEFAULT false,
+    SendResultEmail                 boolean NOT NULL DEFAULT false,
+    EmailForResults                 varchar(500) NOT NULL DEFAULT '',
+    SendResultsToSuppliers          boolean NOT NULL DEFAULT false,
+    AttachResultFile                boolean NOT NULL DEFAULT false,
+    DeleteProcessedFilesFromSource  boolean NOT NULL DEFAULT false,
+    DeleteProcessedFilesFromTarget  boolean NOT NULL DEFAULT false,
+    ProccessorName                  varchar(100) NOT NULL DEFAULT '',
+    RecibeSATControlNotifications   boolean NOT NULL DEFAULT false,
+    ImportSendAlertEmail            boolean NOT NULL DEFAULT false,
+    PublicoGeneral                  boolean NOT NULL DEFAULT false,
+    RazonSocial                     varchar(300) NOT NULL DEFAULT '',
+    RFC                             boolean NOT NULL DEFAULT false,
+    RegimenSAT                      boolean NOT NULL DEFAULT false,
+    Principal                       boolean NOT NULL DEFAULT false,
+    CertificatePrivatePath          varchar(260) NOT NULL DEFAULT '',
+    CertificatePassword             varchar(100) NOT NULL DEFAULT '',
+    DirectReadMode                  boolean NOT NULL DEFAULT false,
+    ExternalPdfHandler              boolean NOT NULL DEFAULT false,
+    ExternalTxtHandler              boolean NOT NULL DEFAULT false,
+    SecondPac                       boolean NOT NULL DEFAULT false,
+    Timeout                         integer NOT NULL DEFAULT 0
+);
+-- Variables de proyecto (CLS_ProjectVariableBAL): valor numérico por proyecto, sección y nombre.
+CREATE TABLE EBOOK_PROJECTVARIABLES (
+    Id           serial  PRIMARY KEY,
+    ProjectName  text    NOT NULL,
+    SectionName  text    NOT NULL,
+    VariableName text    NOT NULL,
+    NumeroValue  numeric NOT NULL DEFAULT 0
+);
+-- Procedimientos de la base por grupo (CLS_ProceduresDbBAL), en el orden de Id.
+CREATE TABLE EBOOK_PROCEDURES (
+    Id        serial PRIMARY KEY,
+    GroupName text   NOT NULL,
+    Name      text   NOT NULL
+);
+-- Plantilla de los comprobantes de hotel (xFEC501011): su primer renglón da la tasa de IVA y los
+-- datos del único concepto del documento.
+CREATE TABLE BIT_CBTE_TMP_HEADER (
+    Id             serial PRIMARY KEY,
+    PORCENTAJE_IVA text NOT NULL DEFAULT '0',
+    CVE_PRODSERV   text NOT NULL DEFAULT '',
+    DESCRIPCION    text NOT NULL DEFAULT '',
+    ClaveProdServ  text NOT NULL DEFAULT '',
+    ClaveUnidad    text NOT NULL DEFAULT ''
+);
+-- Catálogo de cuentas contables (CLS_CuentaContableBAL); CveCta es la clave de la cuenta.
+CREATE TABLE EBOOK_CUENTASCONTABLES (
+    Id                 serial  PRIMARY KEY,
+    CveCta             text    NOT NULL UNIQUE,
+    Descripcion        text,
+    CveCtaEquivalencia text,
+    CategoriaCuenta    text,
+    TipoCuenta         integer NOT NULL DEFAULT 0,
+    NivelSum           integer NOT NULL DEFAULT 0,
+    CtaBeneficiario    text
+);
+
+-- Plantillas de correo de las notificaciones a proveedores (InterfaseBeta.CLS_EmailTemplate).
+CREATE TABLE INTERFASEBETA_EMAILTEMPLATES (
+    Id      serial PRIMARY KEY,
+    Name    varchar(100) NOT NULL UNIQUE,
+    Subject text NOT NULL DEFAULT '',
+    Body    text NOT NULL DEFAULT ''
+);
+
+-- Usuarios de los proveedores, por su clave (InterfaseBeta.EndUserSupplier).
+CREATE TABLE INTERFASEBETA_ENDUSERSUPPLIERS (
+    ClaveSupplier integer PRIMARY KEY,
+    UserName      varchar(100) NOT NULL DEFAULT '',
+    Password      varchar(100) NOT NULL DEFAULT ''
+);

@@ -41,7 +41,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         End Function
 
         ''' <summary>
-        ''' Una fila por serie con su tipo de comprobante y su avance de folios; la columna xml
+        ''' Una fila por serie con su libro (BookId), su tipo de comprobante y su avance de folios; la columna xml
         ''' (el nombre de la serie) la liga con GetSeriesDetailsTable.
         ''' </summary>
         Public Function GetSeriesTable() As DataTable
@@ -49,7 +49,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         End Function
 
         Friend Const SeriesTableSelect As String =
-            "SELECT s.Serie AS xml, s.Id, s.Serie, s.Serie AS Series, COALESCE(t.Descripcion, '') AS TipoComprobante, " &
+            "SELECT s.Serie AS xml, s.Id, s.BookId, s.Serie, s.Serie AS Series, COALESCE(t.Descripcion, '') AS TipoComprobante, " &
             "s.OperationType AS TipoComprobanteId, s.NextFolio AS CurrentFolio, " &
             "GREATEST(s.LastFolio - s.NextFolio + 1, 0) AS RemainingFolios, " &
             "GREATEST(s.NextFolio - s.FirstFolio, 0) AS GeneratedQuantity " &

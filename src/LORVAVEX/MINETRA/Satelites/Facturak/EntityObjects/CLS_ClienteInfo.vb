@@ -11,6 +11,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
         Public Property RazonSocial As String = String.Empty
         Public Property NombreComercial As String = String.Empty
         Public Property Email As String = String.Empty
+        Public Property UsoCFDI As String = String.Empty
         Public Property DomicilioFical As New CLS_DomicilioInfo
 
     End Class
