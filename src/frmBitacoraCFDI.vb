@@ -98,7 +98,7 @@ Public Class frmBitacoraCFDI
                     saveFileDialog1.FileName = String.Format("Control de Comprobantes desde {0} hasta {1}.xls", Me._DATE_INI_Local.ToShortDateString().Replace("/", String.Empty), Me._DATE_FINAL_Local.ToShortDateString().Replace("/", String.Empty))
                 End If
 
-                If saveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                If saveFileDialog1.ShowDialog() = DialogResult.OK Then
                     ' Text mode writes cells as displayed, so Si/No and formatted totals go out as
                     ' text.
                     Dim XlsOptions As New XlsExportOptions With {.TextExportMode = TextExportMode.Text}

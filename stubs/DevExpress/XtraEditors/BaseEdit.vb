@@ -354,7 +354,6 @@ Namespace Global.DevExpress.XtraEditors
         ''' <summary>Puts the settings of Properties onto the inner control.</summary>
         Protected Overridable Sub ApplyProperties()
             If fInner Is Nothing Then Return
-            Dim app As AppearanceObject = If(Enabled, fProperties.Appearance, fProperties.AppearanceDisabled)
             fProperties.Appearance.ApplyTo(fInner)
             If Not Enabled Then fProperties.AppearanceDisabled.ApplyTo(fInner)
         End Sub

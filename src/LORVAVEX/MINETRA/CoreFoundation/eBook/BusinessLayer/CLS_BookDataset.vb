@@ -68,7 +68,12 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
             Book = bal.GetBook(BookName)
             If Book Is Nothing Then
                 Dim table As String = If(String.IsNullOrEmpty(TableName), BookName, TableName)
-                If String.IsNullOrEmpty(table) Then Throw New ArgumentException(String.Format("No existe el libro {0}.", BookName))
+                If String.IsNullOrEmpty(table) Then
+                    ' Sin nombre de libro (las pantallas que sólo declaran su conjunto): sin documentos.
+                    Book = New CLS_BookInfo With {.Name = BookName}
+                    HeaderTable = New DataTable()
+                    Return
+                End If
                 Book = New CLS_BookInfo With {.Name = BookName, .HeaderTableName = table}
             End If
 
