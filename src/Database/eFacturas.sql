@@ -583,3 +583,14 @@ CREATE TABLE INTERFASEBETA_ENDUSERSUPPLIERS (
     UserName      varchar(100) NOT NULL DEFAULT '',
     Password      varchar(100) NOT NULL DEFAULT ''
 );
+
+-- Configuración del cliente (Estuder.CLS_ClientConfiguration): servidor de correo de las
+-- notificaciones; sin renglón no hay servidor.
+CREATE TABLE ESTUDER_CONFIGURATION (
+    Id         serial PRIMARY KEY,
+    SmtpServer varchar(200) NOT NULL DEFAULT '',
+    SmtpPort   integer NOT NULL DEFAULT 25,
+    SmtpLogin  varchar(200) NOT NULL DEFAULT '',
+    SmtpPass   varchar(200) NOT NULL DEFAULT '',
+    SmtpSSL    boolean NOT NULL DEFAULT false
+);

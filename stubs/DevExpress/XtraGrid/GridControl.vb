@@ -166,6 +166,36 @@ Namespace DevExpress.XtraGrid
         End Sub
     End Class
 
+    ''' <summary>The print preview window: the rows as aligned text in a read-only text box (no printer needed).</summary>
+    Friend Module GridPrintPreview
+
+        Public Function ToText(rows As List(Of String())) As String
+            If rows.Count = 0 Then Return ""
+            Dim n = rows.Max(Function(r) r.Length)
+            Dim widths(n - 1) As Integer
+            For Each r In rows
+                For i = 0 To r.Length - 1
+                    widths(i) = Math.Min(40, Math.Max(widths(i), If(r(i), "").Length))
+                Next
+            Next
+            Dim sb As New System.Text.StringBuilder()
+            For Each r In rows
+                Dim cells = r.Select(Function(s, i) Left(If(s, "").Replace(vbCr, " ").Replace(vbLf, " "), widths(i)).PadRight(widths(i)))
+                sb.AppendLine(String.Join("  ", cells).TrimEnd())
+            Next
+            Return sb.ToString()
+        End Function
+
+        Public Sub Show(title As String, rows As List(Of String()))
+            Using f As New Form With {.Text = title, .Size = New Size(900, 600), .StartPosition = FormStartPosition.CenterParent}
+                f.Controls.Add(New TextBox With {.Multiline = True, .ReadOnly = True, .ScrollBars = ScrollBars.Both, .WordWrap = False,
+                                                 .Dock = DockStyle.Fill, .Font = New Font(FontFamily.GenericMonospace, 9),
+                                                 .Text = ToText(rows)})
+                f.ShowDialog()
+            End Using
+        End Sub
+    End Module
+
     Public Class ViewRepositoryCollection
         Inherits System.Collections.ObjectModel.Collection(Of BaseView)
 

@@ -72,22 +72,7 @@ Namespace DevExpress.XtraVerticalGrid
         End Sub
 
         Public Sub ShowPrintPreview()
-            Dim lines = GetLines()
-            Dim doc As New System.Drawing.Printing.PrintDocument()
-            AddHandler doc.PrintPage,
-                Sub(s, e)
-                    Using f As New Font("Arial", 9)
-                        Dim y = e.MarginBounds.Top
-                        For Each l In lines
-                            e.Graphics.DrawString(l(0) & ": " & l(1), f, Brushes.Black, e.MarginBounds.Left, y)
-                            y += f.Height + 2
-                        Next
-                    End Using
-                End Sub
-            Using dlg As New PrintPreviewDialog()
-                dlg.Document = doc
-                dlg.ShowDialog()
-            End Using
+            Global.DevExpress.XtraGrid.GridPrintPreview.Show(Name, GetLines())
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit

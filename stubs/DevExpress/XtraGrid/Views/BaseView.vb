@@ -992,10 +992,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Function
 
         Public Overrides Sub ShowPrintPreview()
-            Using dlg As New PrintPreviewDialog()
-                dlg.Document = MakePrintDocument()
-                dlg.ShowDialog()
-            End Using
+            GridPrintPreview.Show(If(ViewCaption <> "", ViewCaption, Name), GetTextRows())
         End Sub
 
         Public Overrides Sub Print()
