@@ -122,7 +122,7 @@ Public Class xCertificados
 
     Public Sub ListadoSAT()
         Try
-            Dim FEC230210 As New Temporales.xFEC230210
+            Dim FEC230210 As New xFEC230210
             FEC230210.ShowDialog(Me)
             ' Reloads the grid after the dialog closes and may offer the SAT refresh.
             InitData()
