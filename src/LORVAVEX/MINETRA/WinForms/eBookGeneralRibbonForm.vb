@@ -46,8 +46,8 @@ Namespace Global.LORVAVEX.MINETRA.WinForms
             Try
                 FormNameBarStaticItem.Caption = Me.Name
                 VersionBarStaticItem.Caption = Application.ProductVersion
-                If LORVAVEX.PROCNASA.GLOBAL.CONFIG IsNot Nothing Then
-                    UserNameBarStaticItem.Caption = LORVAVEX.PROCNASA.GLOBAL.CONFIG.Username
+                If LORVAVEX.PROCNASA.GLOBAL.gUsuario IsNot Nothing Then
+                    UserNameBarStaticItem.Caption = LORVAVEX.PROCNASA.GLOBAL.gUsuario.Nombre
                 End If
             Catch ex As Exception
                 ' La barra de estado es sólo informativa: un dato faltante no impide abrir la forma.
