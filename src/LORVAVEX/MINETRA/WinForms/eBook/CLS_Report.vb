@@ -28,6 +28,14 @@ Namespace Global.LORVAVEX.MINETRA.WinForms.eBook
             Return report
         End Function
 
+        ''' <summary>
+        ''' Reporte que lee sus tablas de la base de ConnectionString. El motor de reportes del programa
+        ''' (stubs/CrystalDecisions) no ejecuta las consultas del archivo, así que la conexión no se usa.
+        ''' </summary>
+        Public Shared Function LoadRPT(ByVal RPTFile As String, ByVal Parameters As Hashtable, ByVal ConnectionString As String) As ReportDocument
+            Return LoadRPT(RPTFile, Parameters)
+        End Function
+
         Private Shared Function LoadRPT(ByVal Info As CLS_ReportInfo, ByVal Parameters As ArrayList) As ReportDocument
             Dim report As New ReportDocument()
             report.Load(Info.FileName)
