@@ -186,15 +186,6 @@ Namespace Global.DevExpress.XtraReports.UI
             Return report
         End Function
 
-        Public Sub ExportToPdf(ByVal path As String)
-            File.WriteAllLines(path, ToLines(), Encoding.UTF8)
-        End Sub
-
-        Public Sub ExportToPdf(ByVal stream As Stream)
-            Dim bytes = Encoding.UTF8.GetBytes(String.Join(Environment.NewLine, ToLines()))
-            stream.Write(bytes, 0, bytes.Length)
-        End Sub
-
         Private Shared Function LayoutElement(ByVal c As XRControl) As XElement
             Dim e As New XElement("Control", New XAttribute("Type", c.GetType().Name), New XAttribute("Name", If(c.Name, String.Empty)),
                                   New XAttribute("Text", If(c.Text, String.Empty)), New XAttribute("Visible", c.Visible))
