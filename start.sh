@@ -3,6 +3,8 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build src/LORVAVEXMINETRASatelitesFacturak.vbproj -nologo -v q >/dev/null
+bash smtp.sh
 export MONO_IOMAP=all
 if [ -n "${DISPLAY:-}" ]; then exec mono src/bin/Debug/net48/eFacturasWinForms.exe "$@"; fi
-exec xvfb-run -a mono src/bin/Debug/net48/eFacturasWinForms.exe "$@"
+# Its own Xvfb gets a small window manager, so that forms are activated as on a desktop.
+exec xvfb-run -a bash -c 'openbox >/dev/null 2>&1 & exec mono src/bin/Debug/net48/eFacturasWinForms.exe "$@"' start "$@"

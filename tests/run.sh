@@ -2,12 +2,16 @@
 # Builds the program, the stand-ins and the tests, creates the test database, runs the tests under Mono and Xvfb.
 set -euo pipefail
 cd "$(dirname "$0")/.."
-bash src/Database/create-db.sh efacturas_test
+db="${EFACTURAS_TEST_DB:-efacturas_test}"
+bash src/Database/create-db.sh "$db"
+bash smtp.sh
+export PGDATABASE="$db"
 dotnet build eFacturasWinForms.slnx -nologo -v q
+sed -i -E "s/efacturas_test[A-Za-z0-9_]*/$db/" tests/bin/Debug/net48/eFacturasWinForms.Tests.dll.config
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/nunit.consolerunner/3.16.3/tools/nunit3-console.exe"
 out=$(mktemp)
 set +e
-MONO_IOMAP=all xvfb-run -a mono "$runner" tests/bin/Debug/net48/eFacturasWinForms.Tests.dll --noresult 2>&1 | tee "$out"
+MONO_IOMAP=all xvfb-run -a bash -c 'openbox >/dev/null 2>&1 & exec mono "$0" tests/bin/Debug/net48/eFacturasWinForms.Tests.dll --noresult' "$runner" 2>&1 | tee "$out"
 rc=${PIPESTATUS[0]}
 set -e
 line=$(grep -m1 "Test Count:" "$out" || true)

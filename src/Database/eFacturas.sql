@@ -594,3 +594,5 @@ CREATE TABLE ESTUDER_CONFIGURATION (
     SmtpPass   varchar(200) NOT NULL DEFAULT '',
     SmtpSSL    boolean NOT NULL DEFAULT false
 );
+-- The program's mail goes through the local SMTP server that smtp.sh starts.
+INSERT INTO ESTUDER_CONFIGURATION (SmtpServer, SmtpPort, SmtpLogin) VALUES ('127.0.0.1', 2525, 'efacturas@localhost');
