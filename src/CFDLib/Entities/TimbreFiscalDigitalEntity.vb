@@ -1,0 +1,13 @@
+Namespace Global.CFDLib.Entities
+
+    ''' <summary>
+    ''' Timbre fiscal digital (complemento tfd:TimbreFiscalDigital) de un CFDI.
+    ''' </summary>
+    Public Class TimbreFiscalDigitalEntity
+
+        Public Property UUID As String = String.Empty
+        Public Property FechaTimbrado As DateTime
+
+    End Class
+
+End Namespace
