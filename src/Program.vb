@@ -60,7 +60,7 @@ Public Module Program
 
     ''' <summary>
     ''' Sesión del usuario, que el anfitrión iniciaba: el de "USR=" cuando el programa se relanzó,
-    ''' si no el de App.config (UserLogin, UserName) o el del equipo. Sin permisos especiales.
+    ''' si no el de App.config (UserLogin, UserName) o el del equipo, con los permisos por número de UserPermissions.
     ''' </summary>
     Public Sub IniciaSesion(ByVal strSesion As String)
         Dim datos As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
@@ -69,11 +69,12 @@ Public Module Program
             If partes.Length = 2 Then datos(partes(0).Trim) = partes(1)
         Next
         Dim strLogin As String = If(datos.ContainsKey("USR"), datos("USR"), Setting("UserLogin", Environment.UserName))
+        Dim strPermisos() As String = Setting("UserPermissions", String.Empty).Split(","c).Select(Function(p) p.Trim).ToArray
         LORVAVEX.PROCNASA.GLOBAL.gUsuario = New LORVAVEX.PROCNASA.Classes.CLS_UsuarioInfo With {
             .Login = strLogin,
             .Password = If(datos.ContainsKey("PWD"), datos("PWD"), String.Empty),
             .Nombre = Setting("UserName", strLogin),
-            .Permisos = New Boolean(31) {}}
+            .Permisos = Enumerable.Range(0, 32).Select(Function(n) strPermisos.Contains(n.ToString)).ToArray}
     End Sub
 
     ''' <summary>

@@ -1,0 +1,22 @@
+Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
+
+    ''' <summary>
+    ''' Permisos del usuario de la sesión (GLOBAL.gUsuario) sobre Facturak.
+    ''' </summary>
+    Public Class CLS_PermissionBAL
+
+        ''' <summary>
+        ''' Un permiso por número, True cuando el usuario lo tiene; sin sesión, ninguno.
+        ''' </summary>
+        Public Function GetUserPermissionsOverFacturak() As PROCNASA.Classes.CLS_PERMISOS
+            Dim permisos As New PROCNASA.Classes.CLS_PERMISOS
+            If PROCNASA.GLOBAL.gUsuario IsNot Nothing AndAlso PROCNASA.GLOBAL.gUsuario.Permisos IsNot Nothing Then permisos.AddRange(PROCNASA.GLOBAL.gUsuario.Permisos)
+            Do While permisos.Count < 32
+                permisos.Add(False)
+            Loop
+            Return permisos
+        End Function
+
+    End Class
+
+End Namespace
