@@ -596,3 +596,32 @@ CREATE TABLE ESTUDER_CONFIGURATION (
 );
 -- The program's mail goes through the local SMTP server that smtp.sh starts.
 INSERT INTO ESTUDER_CONFIGURATION (SmtpServer, SmtpPort, SmtpLogin) VALUES ('127.0.0.1', 2525, 'efacturas@localhost');
+
+-- Complementos de vehículos (Complementos.CLS_VehiculosUsadosBAL, CLS_VentaVehiculosBAL): un
+-- documento de su libro por operación (BookId y OperacionId de la operación), capturado con la
+-- pantalla de documento de libro.
+CREATE TABLE FACTURAK_VEHICULOUSADO (
+    HDRId            serial  PRIMARY KEY,
+    BookId           integer NOT NULL DEFAULT 0,
+    OperacionId      integer NOT NULL DEFAULT 0,
+    MontoAdquisicion numeric(18,6),
+    MontoEnajenacion numeric(18,6),
+    ClaveVehicular   text,
+    Marca            text,
+    Tipo             text,
+    Modelo           text,
+    NumeroMotor      text,
+    NumeroSerie      text,
+    NIV              text,
+    Valor            numeric(18,6)
+);
+CREATE TABLE FACTURAK_VENTAVEHICULOS (
+    HDRId          serial  PRIMARY KEY,
+    BookId         integer NOT NULL DEFAULT 0,
+    OperacionId    integer NOT NULL DEFAULT 0,
+    ClaveVehicular text,
+    Niv            text
+);
+INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES
+    ('VEHICULOUSADO', 'Complemento de vehículo usado', 'FACTURAK_VEHICULOUSADO'),
+    ('VENTAVEHICULOS', 'Complemento de venta de vehículos', 'FACTURAK_VENTAVEHICULOS');
