@@ -192,7 +192,7 @@ Partial Public Class xFEC500210
     ''' Objeto de configuración general CLS_GalbedexOnQInfo
     ''' </summary>
     ''' <remarks></remarks>
-    Private fqu As LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects.Interfaces.CLS_GalbedexOnQInfo
+    Private fqu As LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects.CLS_HamptonOnQInfo
 
     ''' <summary>
     ''' Campo para definir el contexto de usuario por configuración General

@@ -30,7 +30,7 @@ Partial Public Class xFEC500210
 
     Private mSystempConfig As LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak.CLS_GeneralConfigInfo
 
-    Private mGalbedexConfig As CLS_GalbedexOnQInfo
+    Private mGalbedexConfig As CLS_HamptonOnQInfo
     Private fromEmaiWeborder As Boolean
     Private sucursalFilter As String
 

@@ -94,7 +94,7 @@ Partial Public Class xFEC500210
     ''' </summary>
     Private oGeneralConfig As CLS_GeneralConfigBAL = New CLS_GeneralConfigBAL()
     Private oInfo As LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak.CLS_GeneralConfigInfo
-    Private oGalbedexOnQInfo As CLS_GalbedexOnQInfo
+    Private oGalbedexOnQInfo As CLS_HamptonOnQInfo
     Private HelpCom As Boolean = True
 #End Region
 

@@ -19,7 +19,7 @@ Partial Public Class xFEC500211
 #Region "Declaraciones"
     Dim olgc_Book_Document As CoreFoundation.eBook.BusinessLayer.CLS_Book_Document
     Dim dt_Series As DataTable
-    Dim olhtoqi As EntityObjects.Interfaces.CLS_HamptonOnQInfo
+    Dim olhtoqi As EntityObjects.CLS_HamptonOnQInfo
     ''' <summary>
     ''' Percentage rate; the recalculations divide it by 100, so 16 means 16 percent VAT per line.
     ''' </summary>

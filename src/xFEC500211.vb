@@ -164,14 +164,14 @@ Partial Public Class xFEC500211
     ''' case.
     ''' </summary>
     Private dtCFD As System.Data.DataTable
-    Private HstricBillingIndex As LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects.Interfaces.CLS_HamptonOnQInfo
+    Private HstricBillingIndex As LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects.CLS_HamptonOnQInfo
     ''' <summary>
     ''' Both folio bounds start at 0 until a range is loaded. As Double they hold whole folio
     ''' numbers exactly only up to 2^53 (9,007,199,254,740,992).
     ''' </summary>
     Private FinalFolio As Double = 0
     Private InitialFolio As Double = 0
-    Private hmtnQInfo As LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects.Interfaces.CLS_HamptonOnQInfo
+    Private hmtnQInfo As LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects.CLS_HamptonOnQInfo
     ''' <summary>
     ''' Created eagerly with the form, unlike TenantGeneralConfig below, which is Nothing until
     ''' assigned.

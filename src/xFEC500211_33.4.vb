@@ -23,14 +23,14 @@ Partial Public Class xFEC500211_33
     Private _BookDocument As CoreFoundation.eBook.BusinessLayer.CLS_Book_Document
     Private _ClienteBAL As CLS_ClienteBAL
     Private dtClientes As DataTable
-    Private _ConfiHamptonOnQ As EntityObjects.Interfaces.CLS_HamptonOnQInfo
+    Private _ConfiHamptonOnQ As EntityObjects.CLS_HamptonOnQInfo
     ''' <summary>
     ''' Tax rates are kept as percentages, as shown in the "Calcular IVA (n%)" caption. They
     ''' stay 0 unless import mode 2 or 3 loaded them.
     ''' </summary>
     Private _Porciva As Double
     Private _PorcIsh As Double
-    Private _ConfiImportacion As EntityObjects.Interfaces.CLS_HamptonOnQInfo
+    Private _ConfiImportacion As EntityObjects.CLS_HamptonOnQInfo
     Private _cls As BusinessLayer.CLS_GeneralConfigBAL
     Private _Configuracion As CoreFoundation.eBook.EntityObjects.Facturak.CLS_GeneralConfigInfo
     ''' <summary>

@@ -25,7 +25,7 @@ Imports FuncionesGlobales
 Partial Public Class xFEC500211_33
     Inherits MinetraGeneralXtraForm
     Private _dtDocuments As CLS_Book_Document
-    Private _BllCliente As CoreFoundation.MinetraBLL.CLS_ClienteBAL
+    Private _BllCliente As CLS_ClienteBAL
     Private dtCliente As DataTable
     Private _BllHamptonQ As CLS_HamptonOnQInfo
     ''' <summary>

@@ -9,10 +9,10 @@ Partial Public Class xFEC500211_33
     Dim clienteBAL As New CLS_ClienteBAL
     Dim dtDatos As DataTable
 
-    Dim hamptonInfo As LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects.Interfaces.CLS_HamptonOnQInfo
+    Dim hamptonInfo As LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects.CLS_HamptonOnQInfo
     Dim valorA As Double = 0
     Dim valorB As Double = 0
-    Dim hamptonInfoActual As LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects.Interfaces.CLS_HamptonOnQInfo
+    Dim hamptonInfoActual As LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects.CLS_HamptonOnQInfo
 
     Dim generalConfigBAL As New LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.CLS_GeneralConfigBAL
     Dim generalConfigInfo As LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak.CLS_GeneralConfigInfo

@@ -6,7 +6,7 @@ Imports LORVAVEX.PROCNASA.GLOBAL
 Imports LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects
 
 Public Class xFEC500214
-    Public RenvovikOnQConfigInfo As New CLS_GalbedexOnQInfo()
+    Public RenvovikOnQConfigInfo As New CLS_HamptonOnQInfo()
     Sub New()
 
         ' This call is required by the designer.

@@ -173,6 +173,7 @@ Public Class xFEC500215
             b.ConnectionString = LORVAVEX.PROCNASA.[GLOBAL].CONFIG.SystemConnectionString
             _sur = b.GetSucursal(1)
             ob.Sucursal = _sur
+            ob.Id = 0
             bl.Save(ob.Serie, ob)
         Next
         ' The original is deleted only after every part has been saved. If a save throws, this

@@ -596,3 +596,44 @@ CREATE TABLE ESTUDER_CONFIGURATION (
 );
 -- The program's mail goes through the local SMTP server that smtp.sh starts.
 INSERT INTO ESTUDER_CONFIGURATION (SmtpServer, SmtpPort, SmtpLogin) VALUES ('127.0.0.1', 2525, 'efacturas@localhost');
+
+-- Facturación de clientes (xFEC500210 y sus editores, xFEC500214, xFEC500214_33, xFEC500215,
+-- xFEC500610, xFEC810010, xFEC660010): catálogo de productos, nómina por facturar, la función
+-- ISNULL del dialecto de SQL Server y los nombres con que el SQL dado lee las operaciones.
+CREATE OR REPLACE FUNCTION ISNULL(anycompatible, anycompatible) RETURNS anycompatible
+    LANGUAGE sql IMMUTABLE AS 'SELECT COALESCE($1, $2)';
+-- Catálogo de productos (DefaultBooks.CLS_ProductoBAL) con sus claves del SAT.
+CREATE TABLE EBOOK_PRODUCTOS (
+    Id            serial PRIMARY KEY,
+    Code          text NOT NULL DEFAULT '',
+    Description   text NOT NULL DEFAULT '',
+    ClaveProdServ text NOT NULL DEFAULT '',
+    ClaveUnidad   text NOT NULL DEFAULT ''
+);
+-- Importes por facturar de cada cliente y sucursal (facturación masiva, xFEC500610); TipoNomina
+-- guarda el periodo en que se facturó.
+CREATE TABLE TB_EBOOK_NOMINA (
+    Id              serial PRIMARY KEY,
+    ClienteId       integer NOT NULL,
+    EmisorId        integer NOT NULL DEFAULT 0,
+    SucursalId      text    NOT NULL DEFAULT '',
+    RFC             text    NOT NULL DEFAULT '',
+    RazonSocialA    text    NOT NULL DEFAULT '',
+    RazonSocialData text    NOT NULL DEFAULT '',
+    IMSS            text    NOT NULL DEFAULT '',
+    Neto            numeric(18,6) NOT NULL DEFAULT 0,
+    Tasa            numeric(18,6),
+    FechaD          timestamp NOT NULL DEFAULT now(),
+    TipoNomina      text    NOT NULL DEFAULT ''
+);
+-- Renglones por facturar de la sucursal en el mes del periodo (procedimiento xFEC500610_Detalle);
+-- CP_DB es el cliente.
+CREATE OR REPLACE FUNCTION xFEC500610_Detalle("EntityDate" timestamp, "SucursalId" text)
+    RETURNS TABLE (ClienteId integer, CP_DB text, RFC text, ImporteTotal numeric, FechaD timestamp)
+    LANGUAGE sql STABLE AS $$
+    SELECT n.ClienteId, n.ClienteId::text, n.RFC, n.Neto, n.FechaD FROM TB_EBOOK_NOMINA n
+    WHERE n.SucursalId = $2 AND date_trunc('month', n.FechaD) = date_trunc('month', $1) ORDER BY n.Id
+$$;
+-- Un libro cuyas tablas son las de las operaciones las lee con OperacionId y FolioFactura.
+ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN OperacionId integer GENERATED ALWAYS AS (Id) STORED;
+ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN FolioFactura integer GENERATED ALWAYS AS (FolioNumber) STORED;

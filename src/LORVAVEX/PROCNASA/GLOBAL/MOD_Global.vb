@@ -11,6 +11,15 @@ Namespace Global.LORVAVEX.PROCNASA.[GLOBAL]
         Public CONFIG As BusinessLayer.CLS_Config99
 
         ''' <summary>
+        ''' Conexión a la base del sistema (la de CONFIG); vacía mientras no hay configuración.
+        ''' </summary>
+        Public ReadOnly Property SystemConnectionString As String
+            Get
+                Return If(CONFIG Is Nothing, String.Empty, CONFIG.SystemConnectionString)
+            End Get
+        End Property
+
+        ''' <summary>
         ''' Usuario de la sesión; Nothing mientras nadie ha iniciado sesión.
         ''' </summary>
         Public gUsuario As Classes.CLS_UsuarioInfo
