@@ -39,7 +39,6 @@ Partial Public Class xFEC540112
 
     Public Property IsReciboNet As Boolean
     Public Property ViewSeries As String
-    Public Property FieldOperation As String
 
 #Region "Form"
 

@@ -169,6 +169,11 @@ Namespace Global.DevExpress.XtraReports.UI
             Return lines
         End Function
 
+        ''' <summary>Writes the report's lines (as the preview shows them) to the file.</summary>
+        Public Sub ExportToPdf(ByVal path As String)
+            File.WriteAllLines(path, ToLines(), Encoding.UTF8)
+        End Sub
+
         Public Sub SaveLayout(ByVal stream As Stream)
             Dim doc As New XDocument(LayoutElement(Me))
             Dim settings As New Xml.XmlWriterSettings With {.Encoding = New UTF8Encoding(False), .Indent = True, .CloseOutput = False}
@@ -246,6 +251,11 @@ Namespace Global.DevExpress.XtraReports.UI
         Public Sub ShowPreview(ByVal report As XtraReport)
             Dim f As New ReportPreviewForm(report)
             f.Show()
+        End Sub
+
+        ''' <summary>Printing does nothing here.</summary>
+        <System.Runtime.CompilerServices.Extension()>
+        Public Sub Print(ByVal report As XtraReport)
         End Sub
 
         <System.Runtime.CompilerServices.Extension()>
