@@ -134,7 +134,8 @@ Public Class xFEC800010
         ' AndAlso means the series check and its message run only when the certificate check
         ' passes.
         If ValidaEmpresaCerficado(Now) AndAlso ValidaSeries() Then
-            Dim frm As New xFEC500110
+            Dim frm As Object = NuevaPantalla("xFEC500110")
+            If frm Is Nothing Then Exit Sub
             frm.MdiParent = Me
             frm.WindowState = FormWindowState.Maximized
             frm.Show()
@@ -147,7 +148,8 @@ Public Class xFEC800010
         DesactivaVentanas()
 
         If ValidaSeries() Then
-            Dim frm As New xFEC510010
+            Dim frm As Object = NuevaPantalla("xFEC510010")
+            If frm Is Nothing Then Exit Sub
             frm.MdiParent = Me
             frm.WindowState = FormWindowState.Maximized
             frm.Show()
@@ -160,7 +162,8 @@ Public Class xFEC800010
         DesactivaVentanas()
 
         If ValidaSeries() Then
-            Dim frm As New xFEC540011
+            Dim frm As Object = NuevaPantalla("xFEC540011")
+            If frm Is Nothing Then Exit Sub
             frm.MdiParent = Me
             frm.WindowState = FormWindowState.Maximized
             frm.Show()
@@ -173,7 +176,8 @@ Public Class xFEC800010
         DesactivaVentanas()
 
         If ValidaSeries() Then
-            Dim frm As New xFEC550010
+            Dim frm As Object = NuevaPantalla("xFEC550010")
+            If frm Is Nothing Then Exit Sub
             frm.MdiParent = Me
             frm.WindowState = FormWindowState.Maximized
             frm.Show()
@@ -181,6 +185,19 @@ Public Class xFEC800010
         End If
 
     End Sub
+
+    ''' <summary>
+    ''' Crea la pantalla hija por su nombre de clase; si aún no está en el programa lo avisa y
+    ''' devuelve Nothing.
+    ''' </summary>
+    Private Function NuevaPantalla(ByVal strNombre As String) As Form
+        Dim tipo As Type = Program.BuscaPantalla(strNombre)
+        If tipo Is Nothing Then
+            MessageBox.Show(String.Format("La pantalla {0} aún no está disponible en este programa.", strNombre), "eFacturak Enterprise", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Return Nothing
+        End If
+        Return CType(Activator.CreateInstance(tipo), Form)
+    End Function
 
     Private Function DesactivaVentanas() As Boolean
         If Not Me.MdiChildren Is Nothing AndAlso Me.MdiChildren.Count > 0 Then

@@ -596,3 +596,8 @@ CREATE TABLE ESTUDER_CONFIGURATION (
 );
 -- The program's mail goes through the local SMTP server that smtp.sh starts.
 INSERT INTO ESTUDER_CONFIGURATION (SmtpServer, SmtpPort, SmtpLogin) VALUES ('127.0.0.1', 2525, 'efacturas@localhost');
+
+-- Ventana principal y facturación (FC210010): tipo de cada serie (nulo: serie de ingreso) y el
+-- libro de los comprobantes emitidos, cuya existencia hace que cada usuario facture sólo en sus series.
+ALTER TABLE FACTURAK_SERIES ADD COLUMN TipoSerie text;
+INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES ('ComprobantesEmitidos', 'Comprobantes emitidos', 'FACTURAK_COMPROBANTES');

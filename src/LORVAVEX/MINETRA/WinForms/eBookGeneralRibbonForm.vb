@@ -39,6 +39,16 @@ Namespace Global.LORVAVEX.MINETRA.WinForms
 
         ''' <summary>Dirección de la ayuda de la forma.</summary>
         Public Property UrlDocumentation As String = String.Empty
+
+        ''' <summary>
+        ''' Página de procesos que la forma ofrece a la ventana principal (xFEC800010), que la
+        ''' selecciona al abrirla: la primera página de su cinta, o Nothing si no tiene.
+        ''' </summary>
+        Public ReadOnly Property RibbonProcessRangos As DevExpress.XtraBars.Ribbon.RibbonPage
+            Get
+                Return RibbonControl.Pages.FirstOrDefault()
+            End Get
+        End Property
 #End Region
 
 #Region "Eventos de la forma"

@@ -50,7 +50,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 
         Friend Const SeriesTableSelect As String =
             "SELECT s.Serie AS xml, s.Id, s.BookId, s.Serie, s.Serie AS Series, COALESCE(t.Descripcion, '') AS TipoComprobante, " &
-            "s.OperationType AS TipoComprobanteId, s.NextFolio AS CurrentFolio, " &
+            "s.OperationType AS TipoComprobanteId, s.OperationType AS idTipoDocumento, s.TipoSerie, s.TipoSerie AS T_DescripcionTipoSerie, s.NextFolio AS CurrentFolio, " &
             "GREATEST(s.LastFolio - s.NextFolio + 1, 0) AS RemainingFolios, " &
             "GREATEST(s.NextFolio - s.FirstFolio, 0) AS GeneratedQuantity " &
             "FROM FACTURAK_SERIES s LEFT JOIN FACTURAK_TIPOSCOMPROBANTE t ON t.Id = s.OperationType"

@@ -1,0 +1,102 @@
+Imports System.Reflection
+Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
+Imports LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
+Imports LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms
+Imports Npgsql
+
+''' <summary>
+''' The main window (xFEC800010) and the invoicing screens it opens, through the program's own classes.
+''' </summary>
+<TestFixture>
+Public Class MainWindowTests
+
+    <OneTimeSetUp>
+    Public Sub Connect()
+        Program.CargaConfiguracion()
+        Program.IniciaSesion(String.Empty)
+    End Sub
+
+    ''' <summary>
+    ''' The start opens the main window; on load it checks the certificate first, and without one
+    ''' it says so and opens no child screen.
+    ''' </summary>
+    <Test>
+    Public Sub MainWindowOpensAndReportsMissingCertificate()
+        Execute("DELETE FROM FACTURAK_CERTIFICADOS")
+        Dim tipo = Program.BuscaPantalla(Program.PantallaPrincipal)
+        Assert.IsNotNull(tipo)
+        Dim texts As New List(Of String)
+        Using frm As Form = CType(Activator.CreateInstance(tipo), Form), boxes = Answer(texts, DialogResult.OK)
+            frm.WindowState = FormWindowState.Normal
+            frm.Show()
+            Application.DoEvents()
+            Assert.AreEqual("eFacturak Enterprise", frm.Text)
+            Assert.IsTrue(frm.IsMdiContainer)
+            Assert.AreEqual(0, frm.MdiChildren.Length)
+        End Using
+        Assert.IsTrue(texts.Any(Function(t) t.Contains("No se cuenta con un certificado")), String.Join("|", texts))
+    End Sub
+
+    ''' <summary>
+    ''' FC210010 offers the types for issuing and, for the chosen type, only the series of the
+    ''' signed-in user once user series exist; accepting returns the type's operation book.
+    ''' </summary>
+    <Test>
+    Public Sub TypeAndSeriesDialogOffersTheUsersSeriesAndReturnsTheBook()
+        Dim mine = NewSerie(2), other = NewSerie(2)
+        Execute("INSERT INTO FACTURAK_USUARIO_SERIE (Usuario, Serie) VALUES (@u, @s)", "u", LORVAVEX.PROCNASA.GLOBAL.gUsuario.Login, "s", mine)
+        Try
+            Using frm As New FC210010(), boxes = Answer(New List(Of String), DialogResult.OK)
+                frm.Show()
+                Application.DoEvents()
+                Dim cboOperacion = CType(Control(frm, "cboOperacion"), ComboBox)
+                cboOperacion.SelectedValue = 2
+                Dim series = CType(CType(Control(frm, "cboSerie"), ComboBox).DataSource, DataTable).DefaultView
+                CollectionAssert.AreEqual({mine}, series.Cast(Of DataRowView).Select(Function(r) r("Serie")).ToArray())
+                CType(Control(frm, "btnAceptar"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                Assert.AreEqual(DialogResult.OK, frm.DialogResult)
+                Assert.AreEqual(2, frm.OperationBook)
+            End Using
+        Finally
+            Execute("DELETE FROM FACTURAK_USUARIO_SERIE")
+        End Try
+    End Sub
+
+#Region "Ayudas"
+
+    Private Shared Function NewSerie(ByVal Tipo As Integer) As String
+        Dim serie As New CLS_SerieInfo With {.Serie = "M" & Guid.NewGuid().ToString("N").Substring(0, 8), .OperationType = Tipo, .BookId = Tipo, .FirstFolio = 1, .LastFolio = 1000, .NextFolio = 1}
+        Call New CLS_SerieBAL().Save(serie, True)
+        Return serie.Serie
+    End Function
+
+    ''' <summary>Answers every modal box (message) with the given result and keeps its text.</summary>
+    Private Shared Function Answer(ByVal Texts As List(Of String), ByVal Result As DialogResult) As Timer
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                   Texts.Add(box.Text & ": " & String.Join(" ", box.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) f.GetValue(box))))
+                                   box.DialogResult = Result
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    Private Shared Function Execute(ByVal SQL As String, ByVal ParamArray Parameters() As Object) As Object
+        Using cn As New NpgsqlConnection(LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString), cmd As New NpgsqlCommand(SQL, cn)
+            For i = 0 To Parameters.Length - 2 Step 2
+                cmd.Parameters.AddWithValue(CStr(Parameters(i)), Parameters(i + 1))
+            Next
+            cn.Open()
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    Private Shared Function Control(ByVal form As Form, ByVal name As String) As Object
+        Return form.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(form)
+    End Function
+
+#End Region
+
+End Class
