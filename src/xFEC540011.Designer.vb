@@ -68,4 +68,38 @@ Partial Class xFEC540011
     Private BarButtonItem24 As DevExpress.XtraBars.BarButtonItem
     Private BarButtonItem25 As DevExpress.XtraBars.BarButtonItem
     Private BarButtonItem26 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents GridControl4 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView3 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LargeImageCollection As DevExpress.Utils.ImageCollection
+    Friend WithEvents ProgressControl1 As LORVAVEX.MINETRA.WinForms.XtraProgressControl
+    Friend WithEvents txtIDEmpresaBuscar As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl14 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents tbrNumCertificado As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents LabelControl13 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnBuscarPorFiltro As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnNuevo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnEditar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnImprimir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnEditorCuentas As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnConfirmar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDesconfirmar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnProcesar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnGruposUsuario As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnEliminar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnEnterprise As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnCambiarAño As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnExportarDatosGrid As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSincronizar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSalir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnCancelarConfirmar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnEnviarEmail As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnInfoAutor As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnCambiarSucursal As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnCambiarCertificado As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnNuevoCliente As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnCambiarFechaTrabajo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnClonarDoc As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnGenerarDD As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnTimbrar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMensajero As DevExpress.XtraBars.BarButtonItem
 End Class

@@ -5,7 +5,7 @@ Partial Class xFEC540110
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponent() Handles MyBase.Load, Me.FormClosing
+    Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim GridLevelNode1 As DevExpress.XtraGrid.GridLevelNode = New DevExpress.XtraGrid.GridLevelNode()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(xFEC540110))
@@ -1186,4 +1186,99 @@ Partial Class xFEC540110
 
     End Sub
 
+    Friend WithEvents Nombre As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents DatosRFC As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents DSerieConsulta As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents DFolioConsulta As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents EsDeMinetra As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents FolioFiscal As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents EmisorRFC As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ReceptorRFC As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents CFDGUID As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents NumeroCertificado As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents EstadoCFD As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents StatusSAT As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colFechaEstadoSAT As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridControl1 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridColumnNombreHoja As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColDescripcionConsulta As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents cTotalOP As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColFechaDOConsulta As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colReceptorNombre As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColFechaConsulta As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents DFechaCreacion As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents DFormaPago As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents DMetodoPago As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColTotalConsulta As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents DConsultaSubtotal As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents DConsultaDescuento As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents DConsultaRegistrosHeader As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColDConsultaTieneCFD As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents LookUpEdit4RepositoryItem As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents colCFDGUID As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colNumeroCertificado As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents DRegimenFiscal As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents DMoneda As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents DConsultaOS As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColHoraCreacionConsulta As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents TipoCambio As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents FolioInternoTimbradoRF As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColDConsultaTieneCFD2 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents FechaFin As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colEnviandoCorreo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents MostrarDecimales As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents CFDRevocacion As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemPopupContainerEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents LugarExpedicion As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Condiciones As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemCheckEdit3 As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents ImageCollection6 As DevExpress.Utils.ImageCollection
+    Friend WithEvents WaitingControl As LORVAVEX.MINETRA.WinForms.XtraProgressControl
+    Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents ButtonEdit2 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents ButtonEdit1 As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents LabelControl8 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents SimpleButton1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents BarButtonItem2Imprimir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPage2 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroupMisConsultas As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BarButtonItem3PDF As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem4Visualizar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem5Exportar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemOtrasOpcionesConsulta As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem19ReadonlyCFDI As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ListarFacturasBarButtonItem As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem25 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem9Retencion As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemFCopias As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemFiltrar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents AcuseExcelBarButtonItem As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem32ModalFCopias As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroupOtrasConsultas As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroupConfiguracionConsulta As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BarButtonItem20AsignarFormatoCBB As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroupGlobalReporte As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BarButtonItemQuitarUsuario As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem8Enviocorreo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItemUsuarios As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroupReporteIntegrado As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BarButtonItem33ModalFCBB As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem17CancelarFacturas As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem18ReadonlyCFD As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem10XML As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem15AcusePasivoConsulta As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem16AccionTomada As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents DefaultLookAndFeel1 As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents gncFctrkCFDsLista As CachedRpt_Fctrk_CFDsListado
+    Friend WithEvents SplashScreenManager1 As DevExpress.XtraSplashScreen.SplashScreenManager
+    Friend WithEvents gncDatosRFC As CachedRpt_Fctrk_CFDsListado
+    Friend WithEvents gncFctrkCFDsListadoTotales As CachedRpt_Fctrk_CFDsListado
+    Friend WithEvents gncFctrkCFDsListadoDetalle As CachedRpt_Fctrk_CFDsListado
+    Friend WithEvents gncrrptCfdsFactura As CachedRpt_Fctrk_CFDsListado
+    Friend WithEvents gncrptCFDs As CachedRpt_Fctrk_CFDsListado
+    Friend WithEvents gncrptCFDsListado As CachedRpt_Fctrk_CFDsListado
+    Friend WithEvents gncrptFctrk_ReporteRetenciones As CachedRpt_Fctrk_Retencion
+    Friend WithEvents gncrptFctrk_ReporteRetencionesGlobal As CachedRpt_Fctrk_Retencion
 End Class

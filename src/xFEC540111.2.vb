@@ -146,7 +146,7 @@ Partial Public Class xFEC540111
     Friend WithEvents DefaultLookAndFeel1 As DevExpress.LookAndFeel.DefaultLookAndFeel
 
     <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponent() Handles MyBase.Load, Me.FormClosing
+    Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim GridLevelNode1 As DevExpress.XtraGrid.GridLevelNode = New DevExpress.XtraGrid.GridLevelNode()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(xFEC540111))
@@ -1199,5 +1199,6 @@ Partial Public Class xFEC540111
         Me.ResumeLayout(False)
         Me.PerformLayout()
     End Sub
+
 
 End Class

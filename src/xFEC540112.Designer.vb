@@ -5,7 +5,7 @@ Partial Class xFEC540112
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponent() Handles MyBase.Load, Me.FormClosing
+    Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim GridLevelNode1 As DevExpress.XtraGrid.GridLevelNode = New DevExpress.XtraGrid.GridLevelNode()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(xFEC540112))
@@ -1076,4 +1076,73 @@ Partial Class xFEC540112
 
     End Sub
 
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents Col5 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col15 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col16 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col17 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col18 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colNumeroComprobanteSAT As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colRFCCliente As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col6 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col21 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colSerieFolio As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridControl2 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView2 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents colEstadoTimbre As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colCBBCancelacion As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colCBBFechaHoraCancelacion As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colCBBFechaHoraCertificacionSAT As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn10 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col4 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col7 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Col2 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colTimbrarSW As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn11 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn13 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn14 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn15 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn16 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn17 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn18 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn19 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn20 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn21 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents col13 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn22 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn23 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn24 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn28 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn29 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn30 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn31 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemCheckEdit5 As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents ImageCollection1 As DevExpress.Utils.ImageCollection
+    Friend WithEvents xtraProgressControl As LORVAVEX.MINETRA.WinForms.XtraProgressControl
+    Friend WithEvents PanelControl2 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents ComboBoxEdit1 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents spnEjercicio As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents SimpleButton3 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents RibbonPage1 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup1 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents ReporteDinamico As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnAplicacionPagosParciales As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnNotasAutomaticas As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnEdoCtaFactoraje As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnModificarCFDI As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnPolizas As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnConsultarSaldo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup5 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnCancelarFacturaCFDI33 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnCancelarFactura As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnValidacionCFDI As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup6 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnAplicacionPagos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnCancelacionCBB As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnConvalidacionPagos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnReportes As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents DefaultLookAndFeel1 As DevExpress.LookAndFeel.DefaultLookAndFeel
 End Class

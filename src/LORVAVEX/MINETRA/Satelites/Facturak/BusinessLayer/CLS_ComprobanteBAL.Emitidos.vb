@@ -103,6 +103,145 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 
 #End Region
 
+#Region "Búsquedas"
+
+        ''' <summary>
+        ''' El comprobante con el UUID dado (sin distinguir mayúsculas), o Nothing.
+        ''' </summary>
+        Public Function GetComprobante(ByVal UUID As String) As CLS_ComprobanteInfo
+            Return GetComprobanteByUUID(UUID)
+        End Function
+
+        ''' <summary>
+        ''' El comprobante con el UUID dado en el libro BookId, o Nothing.
+        ''' </summary>
+        Public Function GetComprobante2(ByVal UUID As String, ByVal BookId As Integer) As CLS_ComprobanteInfo
+            If String.IsNullOrWhiteSpace(UUID) Then Return Nothing
+            Return FindFirst("UPPER(UUID) = UPPER(@UUID) AND ComprobanteBookId = @BookId", New NpgsqlParameter("UUID", UUID.Trim()), New NpgsqlParameter("BookId", BookId))
+        End Function
+
+        ''' <summary>
+        ''' El comprobante recibido con el Id dado, o Nothing.
+        ''' </summary>
+        Public Function GetComprobanteRecibido(ByVal Id As Integer) As CLS_ComprobanteInfo
+            Return FindFirst("Id = @Id", New NpgsqlParameter("Id", Id))
+        End Function
+
+        ''' <summary>
+        ''' El comprobante con el UUID dado emitido en la fecha dada (sin la hora), o Nothing.
+        ''' </summary>
+        Public Function GetComprobanteByUuidFecha(ByVal UUID As String, ByVal Fecha As Date) As CLS_ComprobanteInfo
+            If String.IsNullOrWhiteSpace(UUID) Then Return Nothing
+            Return FindFirst("UPPER(UUID) = UPPER(@UUID) AND CAST(InvoiceDate AS date) = @Fecha", New NpgsqlParameter("UUID", UUID.Trim()), New NpgsqlParameter("Fecha", Fecha.Date))
+        End Function
+
+        ''' <summary>
+        ''' El comprobante Num_Doc (su Id) emitido en la fecha dada (sin la hora), o Nothing.
+        ''' </summary>
+        Public Function GetComprobanteByNum_DocFecha(ByVal Num_Doc As Integer, ByVal Fecha As Date) As CLS_ComprobanteInfo
+            Return FindFirst("Id = @Id AND CAST(InvoiceDate AS date) = @Fecha", New NpgsqlParameter("Id", Num_Doc), New NpgsqlParameter("Fecha", Fecha.Date))
+        End Function
+
+#End Region
+
+#Region "Estado respecto al archivo (Guardata)"
+
+        ''' <summary>
+        ''' Guarda si el comprobante quedó cancelado en el archivo (IsCancelledInGuardata).
+        ''' </summary>
+        ''' <returns>Renglones actualizados.</returns>
+        Public Function SetEstatusDeComprobanteRespectoAGuardata(ByVal ComprobanteInfo As CLS_ComprobanteInfo) As Integer
+            Using cn As New NpgsqlConnection(ConnectionString)
+                cn.Open()
+                Using cmd As New NpgsqlCommand("UPDATE FACTURAK_COMPROBANTES SET IsCancelledInGuardata = @Cancelado WHERE Id = @Id", cn)
+                    cmd.Parameters.AddWithValue("Cancelado", ComprobanteInfo.IsCancelledInGuardata)
+                    cmd.Parameters.AddWithValue("Id", ComprobanteInfo.Id)
+                    Return cmd.ExecuteNonQuery()
+                End Using
+            End Using
+        End Function
+
+#End Region
+
+#Region "Copia de operaciones"
+
+        ''' <summary>
+        ''' Crea una operación nueva, sin generar, copia de la operación de la que nace el
+        ''' comprobante Id del libro BookId, en el libro de la serie dada.
+        ''' </summary>
+        ''' <returns>El Id de la operación nueva.</returns>
+        Public Function CopyAndCreateOperationFromComprobante(ByVal Id As Integer, ByVal BookId As Integer, ByVal Serie As String) As Integer
+            Return CopyOperacion(Id, BookId, Serie, Nothing)
+        End Function
+
+        ''' <summary>
+        ''' Como CopyAndCreateOperationFromComprobante, para refacturar: la operación nueva se
+        ''' relaciona (TipoRelacion) con el comprobante UUIDRelacionado y lleva la fecha de la
+        ''' factura original.
+        ''' </summary>
+        Public Function CopyAndCreateOperationFromComprobanteRefacturacion(ByVal Id As Integer, ByVal BookId As Integer, ByVal Serie As String, ByVal TipoRelacion As String, ByVal UUIDRelacionado As String, ByVal FechaFacturaOriginal As DateTime) As Integer
+            Return CopyOperacion(Id, BookId, Serie, Sub(Operacion)
+                                                         Operacion.TipoRelacionCFDIRelacionado = If(TipoRelacion, String.Empty)
+                                                         Operacion.UUIDCFDIRelacionado = If(UUIDRelacionado, String.Empty)
+                                                         Operacion.FechaFactura = FechaFacturaOriginal
+                                                     End Sub)
+        End Function
+
+        ''' <summary>
+        ''' Manda a facturas fijas (el acumulador) una copia de la operación del comprobante Id,
+        ''' para generarse en la fecha dada.
+        ''' </summary>
+        Public Function SendOperationToFacturasFijas(ByVal Id As Integer, ByVal BookId As Integer, ByVal Serie As String, ByVal Fecha As Date) As Integer
+            Return CopyOperacion(Id, BookId, Serie, Sub(Operacion) Operacion.InvoiceDate = Fecha)
+        End Function
+
+        ''' <summary>
+        ''' Como SendOperationToFacturasFijas, desde la prefactura (la operación PrefacturaId del libro
+        ''' BookId) en lugar de un comprobante.
+        ''' </summary>
+        Public Function SendOperationToFacturasFijas2(ByVal PrefacturaId As Integer, ByVal BookId As Integer, ByVal Serie As String, ByVal Fecha As Date) As Integer
+            Dim SerieInfo As CLS_SerieInfo = SerieDeCopia(Serie)
+            Dim Operacion As CLS_OperacionInfo = New CLS_OperacionBAL().GetOperacionByComprobante(SerieInfo, BookId, PrefacturaId)
+            If Operacion Is Nothing Then Throw New Exception(String.Format("No existe la prefactura {0} del libro {1}.", PrefacturaId, BookId))
+            Return GuardarCopia(SerieInfo, Operacion, Sub(Copia) Copia.InvoiceDate = Fecha)
+        End Function
+
+        Private Function CopyOperacion(ByVal Id As Integer, ByVal BookId As Integer, ByVal Serie As String, ByVal Ajuste As Action(Of CLS_OperacionInfo)) As Integer
+            Dim Comprobante As CLS_ComprobanteInfo = GetComprobanteByBookIdNum_Doc(Id, BookId)
+            If Comprobante Is Nothing Then Throw New Exception(String.Format("No existe el comprobante {0} del libro {1}.", Id, BookId))
+            Dim SerieInfo As CLS_SerieInfo = SerieDeCopia(Serie)
+            Dim Operacion As CLS_OperacionInfo = New CLS_OperacionBAL().GetOperacionByComprobante(SerieInfo, Comprobante.OperationBookId, Comprobante.OperationId)
+            If Operacion Is Nothing Then Throw New Exception(String.Format("El comprobante {0} {1} no tiene operación.", Comprobante.FolioSeries, Comprobante.FolioNumber))
+            Return GuardarCopia(SerieInfo, Operacion, Ajuste)
+        End Function
+
+        Private Shared Function SerieDeCopia(ByVal Serie As String) As CLS_SerieInfo
+            Dim SerieInfo As CLS_SerieInfo = New CLS_SerieBAL().GetSeriesBySerie(If(Serie, String.Empty).Trim())
+            If SerieInfo Is Nothing Then Throw New Exception(String.Format("No existe la serie {0}.", Serie))
+            Return SerieInfo
+        End Function
+
+        ''' <summary>
+        ''' Guarda la operación como una nueva, sin folio, comprobante ni estado de generada.
+        ''' </summary>
+        Private Shared Function GuardarCopia(ByVal SerieInfo As CLS_SerieInfo, ByVal Operacion As CLS_OperacionInfo, ByVal Ajuste As Action(Of CLS_OperacionInfo)) As Integer
+            With Operacion
+                .Id = 0
+                .CfdId = 0
+                .CfdBookId = 0
+                .UUID = String.Empty
+                .FolioNumber = 0
+                .IsGenerated = False
+                .IsPaid = False
+                .IsCancelled = False
+                .IsCancelledonSAT = False
+            End With
+            If Ajuste IsNot Nothing Then Ajuste(Operacion)
+            Return New CLS_OperacionBAL().Save(SerieInfo, Operacion)
+        End Function
+
+#End Region
+
 #Region "Envío por correo"
 
         ''' <summary>
@@ -112,6 +251,23 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         ''' </summary>
         Public Function GetComprobantePrintRule(ByVal ComprobanteInfo As CLS_ComprobanteInfo) As CLS_PrintTemplateInfo
             Return Nothing
+        End Function
+
+        ''' <summary>
+        ''' Como GetComprobantePrintRule(ComprobanteInfo), con la serie y los datos del reporte.
+        ''' </summary>
+        Public Function GetComprobantePrintRule(ByVal ComprobanteInfo As CLS_ComprobanteInfo, ByVal SerieInfo As CLS_SerieInfo, ByVal ReportData As DataSet) As CLS_PrintTemplateInfo
+            Return GetComprobantePrintRule(ComprobanteInfo)
+        End Function
+
+        ''' <summary>
+        ''' Publica en la carpeta temporal del sistema el reporte del tipo de comprobante y devuelve
+        ''' su nombre de archivo, precedido del separador de carpetas.
+        ''' </summary>
+        Public Function LookForRPTPublished(ByVal ComprobanteInfo As CLS_ComprobanteInfo) As String
+            Dim Tipo As CLS_TipoComprobanteInfo = New CLS_TipoComprobanteBAL().GetTipoComprobante(ComprobanteInfo.OperationType)
+            If Tipo Is Nothing Then Return CLS_PrintTemplateBAL.PublishReport(String.Format("FEC_{0}.rpt", ComprobanteInfo.OperationType), String.Empty)
+            Return CLS_PrintTemplateBAL.PublishReport(If(String.IsNullOrWhiteSpace(Tipo.ReportName), String.Format("FEC_{0}.rpt", Tipo.Id), Tipo.ReportName), Tipo.Report)
         End Function
 
         ''' <summary>
@@ -198,9 +354,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         ''' Archivo de salida del comprobante en la carpeta temporal del sistema.
         ''' </summary>
         Private Function OutputPath(ByVal ComprobanteInfo As CLS_ComprobanteInfo, ByVal Extension As String) As String
-            Dim folder As String = If(String.IsNullOrWhiteSpace(eFacturasWinForms.MOD_General.gSystemConfig.TempDirectory), Path.GetTempPath(), eFacturasWinForms.MOD_General.gSystemConfig.TempDirectory)
-            Directory.CreateDirectory(folder)
-            Return Path.Combine(folder, GetComprobanteOutputFileName(ComprobanteInfo) & Extension)
+            Return Path.Combine(CLS_PrintTemplateBAL.TempFolder(), GetComprobanteOutputFileName(ComprobanteInfo) & Extension)
         End Function
 
         ''' <summary>
