@@ -666,3 +666,8 @@ $$;
 -- Un libro cuyas tablas son las de las operaciones las lee con OperacionId y FolioFactura.
 ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN OperacionId integer GENERATED ALWAYS AS (Id) STORED;
 ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN FolioFactura integer GENERATED ALWAYS AS (FolioNumber) STORED;
+
+-- Ventana principal y facturación (FC210010): tipo de cada serie (nulo: serie de ingreso) y el
+-- libro de los comprobantes emitidos, cuya existencia hace que cada usuario facture sólo en sus series.
+ALTER TABLE FACTURAK_SERIES ADD COLUMN TipoSerie text;
+INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES ('ComprobantesEmitidos', 'Comprobantes emitidos', 'FACTURAK_COMPROBANTES');
