@@ -671,3 +671,64 @@ ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN FolioFactura integer GENERATED ALWAY
 -- libro de los comprobantes emitidos, cuya existencia hace que cada usuario facture sólo en sus series.
 ALTER TABLE FACTURAK_SERIES ADD COLUMN TipoSerie text;
 INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES ('ComprobantesEmitidos', 'Comprobantes emitidos', 'FACTURAK_COMPROBANTES');
+-- Tipos de relación entre comprobantes (CLS_TipoRelacionBAL; xFEC590010, xFEC590111): Index e Id son
+-- su clave (la del SAT, c_TipoRelacion, o la interna), y Factura, Cobranza, NotaCredito y NotaDebito
+-- (1) los tipos de documento que la ofrecen.
+CREATE TABLE CLS_TipoRelacion (
+    Index            text    PRIMARY KEY,
+    Id               integer,
+    TipoRelacion     text    NOT NULL,
+    DescripcionCorta text    NOT NULL,
+    Descripcion      text    NOT NULL,
+    Factura          integer NOT NULL DEFAULT 0,
+    Cobranza         integer NOT NULL DEFAULT 0,
+    NotaCredito      integer NOT NULL DEFAULT 0,
+    NotaDebito       integer NOT NULL DEFAULT 0
+);
+INSERT INTO CLS_TipoRelacion (Index, Id, TipoRelacion, DescripcionCorta, Descripcion, Factura, Cobranza, NotaCredito, NotaDebito) VALUES
+    ('01', 1, '01 - Nota de crédito', 'Nota de crédito', 'Nota de crédito de los documentos relacionados', 1, 0, 1, 0),
+    ('02', 2, '02 - Nota de débito', 'Nota de débito', 'Nota de débito de los documentos relacionados', 1, 0, 0, 1),
+    ('03', 3, '03 - Devolución', 'Devolución', 'Devolución de mercancía sobre facturas o traslados previos', 1, 0, 1, 0),
+    ('04', 4, '04 - Sustitución', 'Sustitución', 'Sustitución de los CFDI previos', 1, 0, 1, 1),
+    ('05', 5, '05 - Traslados facturados', 'Traslados facturados', 'Traslados de mercancías facturados previamente', 1, 0, 0, 0),
+    ('06', 6, '06 - Factura de traslados', 'Factura de traslados', 'Factura generada por los traslados previos', 1, 0, 0, 0),
+    ('07', 7, '07 - Aplicación de anticipo', 'Aplicación de anticipo', 'CFDI por aplicación de anticipo', 1, 0, 1, 0),
+    ('CANC', NULL, 'CANC - Cobranza', 'Cobranza', 'Cobranza de los documentos relacionados', 0, 1, 0, 0),
+    ('PUE', NULL, 'PUE - Pago en una exhibición', 'Pago en una exhibición', 'Pago en una sola exhibición de los documentos relacionados', 0, 0, 0, 1),
+    ('PPD', NULL, 'PPD - Pago en parcialidades', 'Pago en parcialidades', 'Pago en parcialidades o diferido de los documentos relacionados', 0, 0, 0, 1);
+-- Documentos relacionados de las operaciones (CLS_DocumentoRelacionBAL): una columna por propiedad
+-- de CLS_DocumentoRelacionInfo; EstatusRelacion 1 mientras la relación está vigente.
+CREATE TABLE FACTURAK_DOCUMENTOSRELACIONADOS (
+    Id                serial PRIMARY KEY,
+    ComprobanteId     integer NOT NULL DEFAULT 0,
+    ComprobanteBookId integer NOT NULL DEFAULT 0,
+    OperationId       integer NOT NULL DEFAULT 0,
+    OperationBookId   integer NOT NULL DEFAULT 0,
+    TipoRelacion      text,
+    UUID              text,
+    FolioSeries       text,
+    FolioNumber       integer NOT NULL DEFAULT 0,
+    InvoiceDate       timestamp,
+    FechaTimbrado     timestamp,
+    ReceptorRFC       text,
+    ReceptorName      text,
+    Moneda            text,
+    Paridad           numeric(18,6) NOT NULL DEFAULT 0,
+    SubTotal          numeric(18,6) NOT NULL DEFAULT 0,
+    IVA               numeric(18,6) NOT NULL DEFAULT 0,
+    Total             numeric(18,6) NOT NULL DEFAULT 0,
+    Monto             numeric(18,6) NOT NULL DEFAULT 0,
+    EstatusRelacion   integer NOT NULL DEFAULT 1
+);
+-- Recibos de prepago sin timbrar que lee su vista previa (CLS_OperacionBAL.UpdatePrepagoTEMP).
+CREATE TABLE FACTURAK_PREPAGOS_TEMP (
+    SerieId                 integer NOT NULL,
+    ComprobanteId           integer NOT NULL,
+    CFDXML                  text,
+    CertificateSerialNumber text,
+    CertificadoSAT          text,
+    DigitalSeal             text,
+    OriginalString          text,
+    Total                   numeric(18,6) NOT NULL DEFAULT 0,
+    PRIMARY KEY (SerieId, ComprobanteId)
+);
