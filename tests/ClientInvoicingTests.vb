@@ -35,6 +35,7 @@ Public Class ClientInvoicingTests
         Execute("DELETE FROM FACTURAK_SERIES WHERE Serie = @p0 OR Id = @p1", Serie, Id)
         If Id > 0 Then
             Execute("INSERT INTO FACTURAK_SERIES (Id, Serie, BookId) VALUES (@p0, @p1, @p2)", Id, Serie, bookId)
+            Execute("SELECT setval(pg_get_serial_sequence('facturak_series', 'id'), (SELECT MAX(Id) FROM FACTURAK_SERIES))")
         Else
             Execute("INSERT INTO FACTURAK_SERIES (Serie, BookId) VALUES (@p0, @p1)", Serie, bookId)
         End If
@@ -124,6 +125,38 @@ Public Class ClientInvoicingTests
         For i As Integer = 0 To 1
             Assert.AreEqual(If(i = 0, 1160D, 2320D), CDec(Execute("SELECT TotalImporte FROM FACTURAK_OPERACIONES WHERE BookId = @p0 AND ReceptorId = @p1", serie.BookId, ids(i))))
         Next
+    End Sub
+
+    ''' <summary>
+    ''' xFEC500510: an operation of the generic SQL interface is found by its control number, shows
+    ''' its receiver, and keeps the payment data and e-mail entered for it.
+    ''' </summary>
+    <Test>
+    Public Sub InterfaceInvoiceKeepsThePaymentDataEntered()
+        Execute("DELETE FROM EBOOK_DATABASECONNECTIONS WHERE ProgramName = 'InterfaseAlpha'")
+        Dim csb As New NpgsqlConnectionStringBuilder(LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString)
+        Execute("INSERT INTO EBOOK_DATABASECONNECTIONS (ProgramName, ProgramSectionName, Server, DatabaseName, UserName, Password) VALUES ('If Kascuentas', 'If Kascuentas', @p0, @p1, @p2, @p3)", csb.Host, csb.Database, csb.Username, csb.Password)
+        Dim clienteId As Integer = CInt(Execute("INSERT INTO FACTURAK_CLIENTES (Rfc, RazonSocial, Calle) VALUES ('CIA010101AAA', 'Cliente Interfaz', 'Reforma') RETURNING Id"))
+        Dim serie = NewSerie("CIA", "ci_ops_enc", Nothing)
+        Dim op As New CLS_OperacionInfo With {.NumeroControl = "CIA-510", .Receptor = New CLS_ClienteInfo With {.Id = clienteId, .Rfc = "CIA010101AAA"}, .FechaFactura = Now}
+        Dim id As Integer = New CLS_OperacionBAL().Save(serie, op)
+        Using frm As New xFEC500510()
+            frm.Show()
+            Application.DoEvents()
+            CType(Member(frm, "txtBuscaRFC"), Control).Text = "CIA-510"
+            CType(Member(frm, "btnEditarMaster"), Button).PerformClick()
+            Assert.AreEqual("CIA010101AAA", CType(Member(frm, "txtNumeroIntMTO"), Control).Text)
+            Assert.AreEqual("Reforma", CType(Member(frm, "txtCambiaCalleKey"), Control).Text)
+            CType(Member(frm, "cboTerminoOperacion"), Control).Text = "03 - Transferencia electrónica de fondos"
+            CType(Member(frm, "cboTiempoEntrega"), Control).Text = "PPD - Pago en parcialidades o diferido"
+            CType(Member(frm, "txtImporteMTO"), Control).Text = "Contado"
+            CType(Member(frm, "txtImporteOPC"), Control).Text = "1234"
+            CType(Member(frm, "txtMargenFactOPC"), Control).Text = "pagos@cliente.mx"
+            CType(Member(frm, "tblbtnProcessText"), DevExpress.XtraBars.BarItem).PerformClick()
+        End Using
+        Assert.AreEqual("03 - Transferencia electrónica de fondos|Contado|PPD - Pago en parcialidades o diferido|1234",
+                        Execute("SELECT FormaPago || '|' || CondicionesPago || '|' || MetodoPago || '|' || NumCtaPago FROM FACTURAK_OPERACIONES WHERE Id = @p0", id))
+        Assert.AreEqual("pagos@cliente.mx", Execute("SELECT Email FROM FACTURAK_CLIENTES WHERE Id = @p0", clienteId))
     End Sub
 
 End Class

@@ -666,3 +666,17 @@ $$;
 -- Un libro cuyas tablas son las de las operaciones las lee con OperacionId y FolioFactura.
 ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN OperacionId integer GENERATED ALWAYS AS (Id) STORED;
 ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN FolioFactura integer GENERATED ALWAYS AS (FolioNumber) STORED;
+-- Formas de pago del SAT (CLS_CatalogosBAL).
+CREATE TABLE FACTURAK_CFDI_FORMASPAGO (
+    Clave       text PRIMARY KEY,
+    Descripcion text NOT NULL
+);
+INSERT INTO FACTURAK_CFDI_FORMASPAGO (Clave, Descripcion) VALUES
+    ('01', 'Efectivo'), ('02', 'Cheque nominativo'), ('03', 'Transferencia electrónica de fondos'),
+    ('04', 'Tarjeta de crédito'), ('28', 'Tarjeta de débito'), ('99', 'Por definir');
+-- Razón social y domicilio fiscal de los clientes del libro (DefaultBooks.Client), tipo de cambio
+-- de las monedas (DefaultBooks.CLS_Currency).
+ALTER TABLE EBOOK_CLIENTES ADD COLUMN RazonSocial text, ADD COLUMN Calle text, ADD COLUMN NoExterior text,
+    ADD COLUMN NoInterior text, ADD COLUMN Referencia text, ADD COLUMN Colonia text, ADD COLUMN Localidad text,
+    ADD COLUMN Municipio text, ADD COLUMN Estado text, ADD COLUMN Pais text, ADD COLUMN CodigoPostal text;
+ALTER TABLE FACTURAK_CFDI_MONEDAS ADD COLUMN TipoCambio numeric(18,6) NOT NULL DEFAULT 1;

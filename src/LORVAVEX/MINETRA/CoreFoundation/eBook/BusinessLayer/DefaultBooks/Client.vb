@@ -41,7 +41,7 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.DefaultBook
         Private Function ReadClient(ByVal Where As String, ByVal RFC As String, ByVal Id As Integer) As CLS_ClientInfo
             Using cn As New NpgsqlConnection(ConnectionString)
                 cn.Open()
-                Using cmd As New NpgsqlCommand("SELECT Id, RFC, NombreComercial, CveCtaContable, NumCtaPago, Email FROM EBOOK_CLIENTES WHERE " & Where & " ORDER BY Id LIMIT 1", cn)
+                Using cmd As New NpgsqlCommand("SELECT Id, RFC, NombreComercial, CveCtaContable, NumCtaPago, Email, RazonSocial, Calle, NoExterior, NoInterior, Referencia, Colonia, Localidad, Municipio, Estado, Pais, CodigoPostal FROM EBOOK_CLIENTES WHERE " & Where & " ORDER BY Id LIMIT 1", cn)
                     cmd.Parameters.AddWithValue("RFC", RFC)
                     cmd.Parameters.AddWithValue("Id", Id)
                     Using rd As NpgsqlDataReader = cmd.ExecuteReader()
@@ -49,7 +49,9 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.DefaultBook
                         Dim text As Func(Of Integer, String) = Function(i) If(rd.IsDBNull(i), String.Empty, rd.GetString(i))
                         Return New CLS_ClientInfo With {
                             .Id = rd.GetInt32(0), .RFC = text(1), .NombreComercial = text(2),
-                            .CveCtaContable = text(3), .NumCtaPago = text(4), .Email = text(5)}
+                            .CveCtaContable = text(3), .NumCtaPago = text(4), .Email = text(5),
+                            .RazonSocial = text(6), .Calle = text(7), .NoExterior = text(8), .NoInterior = text(9), .Referencia = text(10),
+                            .Colonia = text(11), .Localidad = text(12), .Municipio = text(13), .Estado = text(14), .Pais = text(15), .CodigoPostal = text(16)}
                     End Using
                 End Using
             End Using
