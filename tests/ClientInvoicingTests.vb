@@ -80,7 +80,7 @@ Public Class ClientInvoicingTests
         End Using
         Dim parts = New CLS_OperacionBAL().ConnectionString
         Dim rows As New List(Of String)
-        Using cn As New NpgsqlConnection(parts), cmd As New NpgsqlCommand("SELECT Id, NumeroControl, Subtotal, TotalIva FROM FACTURAK_OPERACIONES WHERE BookId = @b ORDER BY NumeroControl", cn)
+        Using cn As New NpgsqlConnection(parts), cmd As New NpgsqlCommand("SELECT Id, NumeroControl, Subtotal, TotalIva FROM FACTURAK_OPERACIONES WHERE BookId = @b AND FolioSerie = 'CIT' ORDER BY NumeroControl", cn)
             cmd.Parameters.AddWithValue("b", serie.BookId)
             cn.Open()
             Using rd = cmd.ExecuteReader()
