@@ -42,12 +42,14 @@ Public Module Program
     End Function
 
     ''' <summary>
-    ''' Busca entre los tipos del programa la pantalla (Form) con ese nombre de clase.
+    ''' Busca entre los tipos del programa la pantalla (Form) con ese nombre de clase: primero por su
+    ''' nombre dentro del espacio de nombres del programa (xFEC840010, Forms.xFEC840010), luego por
+    ''' su nombre solo.
     ''' </summary>
     Public Function BuscaPantalla(ByVal strNombre As String) As Type
-        Return GetType(Program).Assembly.GetTypes().FirstOrDefault(
-            Function(t) String.Equals(t.Name, strNombre, StringComparison.OrdinalIgnoreCase) AndAlso
-                        GetType(Form).IsAssignableFrom(t) AndAlso Not t.IsAbstract)
+        Dim pantallas = GetType(Program).Assembly.GetTypes().Where(Function(t) GetType(Form).IsAssignableFrom(t) AndAlso Not t.IsAbstract).ToList()
+        Return If(pantallas.FirstOrDefault(Function(t) String.Equals(t.FullName, GetType(Program).Namespace & "." & strNombre, StringComparison.OrdinalIgnoreCase)),
+                  pantallas.FirstOrDefault(Function(t) String.Equals(t.Name, strNombre, StringComparison.OrdinalIgnoreCase)))
     End Function
 
     ''' <summary>

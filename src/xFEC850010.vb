@@ -81,10 +81,8 @@ Public Class xFEC850010
                         .RulerFieldName = New List(Of CLS_EmailRulersInfo.RulerFieldNames)
 
                         Dim dt As List(Of CLS_MailTemplateInfo) = GrdTemplates.Properties.DataSource
-                        ' The template list is indexed by EditValue minus 1, so this relies on the
-                        ' template with ID n sitting at position n-1 of the loaded list; for
-                        ' example, ID 3 reads item 2.
-                        .OperationType = dt.Item(GrdTemplates.EditValue - 1).OperationType
+                        ' The rule takes the receipt type of the chosen template.
+                        .OperationType = dt.First(Function(t) t.Id = CInt(GrdTemplates.EditValue)).OperationType
 
                         For Each dr As DataRow In TryCast(GrdControl.DataSource, DataTable).Rows
                             FiltersFields = New CLS_EmailRulersInfo.RulerFieldNames

@@ -596,3 +596,38 @@ CREATE TABLE ESTUDER_CONFIGURATION (
 );
 -- The program's mail goes through the local SMTP server that smtp.sh starts.
 INSERT INTO ESTUDER_CONFIGURATION (SmtpServer, SmtpPort, SmtpLogin) VALUES ('127.0.0.1', 2525, 'efacturas@localhost');
+
+-- E-mail templates and the sending rules that pick them (xFEC220012, xFEC250111, xFEC250011, xFEC840010, xFEC850010).
+CREATE TABLE FACTURAK_MAILTEMPLATES (
+    Id                   serial PRIMARY KEY,
+    OperationType        integer NOT NULL DEFAULT 0,
+    TemplateName         varchar(200) NOT NULL DEFAULT '',
+    Subject              varchar(500) NOT NULL DEFAULT '',
+    Body                 text NOT NULL DEFAULT '',
+    FromAddress          varchar(200) NOT NULL DEFAULT '',
+    ToAddress            varchar(500) NOT NULL DEFAULT '',
+    Reference            varchar(200) NOT NULL DEFAULT '',
+    SecurityKey          varchar(200) NOT NULL DEFAULT '',
+    IsAnnulled           boolean NOT NULL DEFAULT false,
+    Enabled              boolean NOT NULL DEFAULT false,
+    Corrected            boolean NOT NULL DEFAULT false,
+    Directed             boolean NOT NULL DEFAULT false,
+    RequiredAdvanceMoney boolean NOT NULL DEFAULT false,
+    AdvanceMoneyOn       boolean NOT NULL DEFAULT false,
+    SavedCardPayment     boolean NOT NULL DEFAULT false,
+    PermitOnlyPrepayment boolean NOT NULL DEFAULT false,
+    Usuario              varchar(100) NOT NULL DEFAULT ''
+);
+CREATE TABLE FACTURAK_EMAILRULERS (
+    ID_Ruler        serial PRIMARY KEY,
+    Name            varchar(200) NOT NULL DEFAULT '',
+    Description     varchar(500) NOT NULL DEFAULT '',
+    IdEmailTemplate integer NOT NULL DEFAULT 0,
+    OperationType   integer NOT NULL DEFAULT 0
+);
+CREATE TABLE FACTURAK_EMAILRULERS_FIELDS (
+    Id         serial PRIMARY KEY,
+    ID_Ruler   integer NOT NULL REFERENCES FACTURAK_EMAILRULERS (ID_Ruler),
+    FieldName  varchar(200) NOT NULL DEFAULT '',
+    FieldValue varchar(500) NOT NULL DEFAULT ''
+);

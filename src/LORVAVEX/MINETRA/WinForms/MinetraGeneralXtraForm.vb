@@ -43,6 +43,13 @@ Namespace Global.LORVAVEX.MINETRA.WinForms
         Public Sub SetProgramMessage(Optional ByVal Message As String = "")
             StatusMinetraXtraStatusBar.ProgramMessage = Message
         End Sub
+
+        ''' <summary>
+        ''' Texto con que se presenta la forma: su título.
+        ''' </summary>
+        Public Function sCGet_TextoAyuda() As String
+            Return Me.Text
+        End Function
 #End Region
 
 #Region "Diseño"

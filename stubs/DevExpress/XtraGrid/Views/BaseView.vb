@@ -741,7 +741,8 @@ Namespace DevExpress.XtraGrid.Views.Base
 #Region "Display text and styles"
         ''' <summary>A value as the column shows it (DisplayFormat, then CustomColumnDisplayText).</summary>
         Private Function DisplayTextOf(c As GridColumn, value As Object, rowHandle As Integer) As String
-            Dim text = FormatValue(c.DisplayFormat, value)
+            ' A lookup column shows the display member of its value.
+            Dim text = If(TypeOf c.ColumnEdit Is DevExpress.XtraEditors.Repository.RepositoryItemLookUpEditBase, c.ColumnEdit.GetDisplayText(value), FormatValue(c.DisplayFormat, value))
             Dim args As New CustomColumnDisplayTextEventArgs(c, value, text, GetDataSourceRowIndex(rowHandle))
             RaiseEvent CustomColumnDisplayText(Me, args)
             Return If(args.DisplayText, "")

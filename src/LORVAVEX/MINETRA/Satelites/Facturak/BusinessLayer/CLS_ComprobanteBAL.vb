@@ -176,13 +176,14 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 
         ''' <summary>
         ''' Datos con que se imprime el comprobante: la tabla CFD con su registro, la tabla Serie con
-        ''' la serie que lo emite y las tablas que se leen de su XML (Comprobante, Emisor, Receptor,
-        ''' Concepto, TimbreFiscalDigital...). Un comprobante sin XML da solo las dos primeras.
+        ''' la serie que lo emite, la tabla Cliente con su receptor (por su RFC) y las tablas que se leen de su XML (Comprobante, Emisor, Receptor,
+        ''' Concepto, TimbreFiscalDigital...). Un comprobante sin XML da solo las tres primeras.
         ''' </summary>
         Public Function GetReportDataSource(ByVal ComprobanteInfo As CLS_ComprobanteInfo, ByVal SerieInfo As CLS_SerieInfo) As DataSet
             Dim ds As New DataSet("CFDI")
             ds.Tables.Add(ToTable("CFD", ComprobanteInfo))
             ds.Tables.Add(ToTable("Serie", SerieInfo))
+            ds.Tables.Add(ToTable("Cliente", If(ComprobanteInfo Is Nothing, Nothing, New CLS_ClienteBAL().GetClienteByRfc(ComprobanteInfo.ReceptorRfc))))
             If ComprobanteInfo IsNot Nothing AndAlso Not String.IsNullOrWhiteSpace(ComprobanteInfo.CFDXML) Then
                 Using reader As New StringReader(ComprobanteInfo.CFDXML.Trim())
                     ds.ReadXml(reader, XmlReadMode.InferSchema)

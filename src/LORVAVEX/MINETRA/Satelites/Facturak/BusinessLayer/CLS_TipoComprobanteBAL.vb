@@ -31,11 +31,11 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         End Function
 
         ''' <summary>
-        ''' Tabla de tipos: su Id (también como TipoComprobanteId) y su descripción (como
-        ''' TipoComprobante y como Nombre).
+        ''' Tabla de tipos: su Id (también como TipoComprobanteId, dtoIdTipoComprobante y PKID) y su
+        ''' descripción (como TipoComprobante, Nombre, description y txtDescripcion).
         ''' </summary>
         Public Function GetTiposComprobanteTable() As DataTable
-            Return Query("SELECT Id, Id AS TipoComprobanteId, Descripcion AS TipoComprobante, Descripcion AS Nombre, TipoCfd, TipoOperacion FROM FACTURAK_TIPOSCOMPROBANTE ORDER BY Id")
+            Return Query("SELECT Id, Id AS TipoComprobanteId, Descripcion AS TipoComprobante, Descripcion AS Nombre, Descripcion AS description, Descripcion AS txtDescripcion, Id AS dtoIdTipoComprobante, Id AS PKID, TipoCfd, TipoOperacion FROM FACTURAK_TIPOSCOMPROBANTE ORDER BY Id")
         End Function
 
         ''' <summary>
