@@ -374,8 +374,16 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             Dim subject As String = String.Format("Comprobante fiscal {0}{1} {2}", ComprobanteInfo.FolioSeries, ComprobanteInfo.FolioNumber, ComprobanteInfo.UUID).Trim()
             Dim body As String = String.Format("Se adjunta el comprobante fiscal {0}{1} emitido por {2} a {3}, por un total de {4:N2} {5}.",
                                                ComprobanteInfo.FolioSeries, ComprobanteInfo.FolioNumber, ComprobanteInfo.EmisorRFC, ComprobanteInfo.ReceptorName, ComprobanteInfo.Total, ComprobanteInfo.Moneda)
+            ' Una regla de envío que aplica al comprobante da el asunto (el suyo o el de su plantilla)
+            ' y el texto HTML de su plantilla.
+            Dim ruler As CLS_EmailRulersInfo = New CLS_EmailRulerBAL().GetRulerFor(ComprobanteInfo, GetReportDataSource(ComprobanteInfo, New CLS_SerieBAL().GetSeriesBySerie(ComprobanteInfo.FolioSeries)))
+            Dim template As CLS_MailTemplateInfo = If(ruler Is Nothing, Nothing, New CLS_MailTemplateBAL().GetMailTemplate(ruler.IdEmailTemplate))
+            If template IsNot Nothing Then
+                subject = If(String.IsNullOrWhiteSpace(ruler.Description), template.Subject, ruler.Description)
+                body = template.Body
+            End If
             CLS_Email.SendEmailMessage(ClientConfig.SmtpServer, ClientConfig.SmtpPort, ClientConfig.SmtpLogin, ClientConfig.SmtpPass,
-                                       ClientConfig.SmtpLogin, ComprobanteInfo.EmisorRFC, recipients, subject, body, False, False,
+                                       ClientConfig.SmtpLogin, ComprobanteInfo.EmisorRFC, recipients, subject, body, False, template IsNot Nothing,
                                        New List(Of String) From {PdfFile, xml}, ClientConfig.SmtpSSL)
             ComprobanteInfo.IsSent = True
             SetStatusEnvio(ComprobanteInfo)

@@ -42,6 +42,24 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         End Function
 
         ''' <summary>
+        ''' La primera regla (por ID_Ruler) del tipo del comprobante cuyos filtros coinciden todos con
+        ''' sus datos: cada campo ⦅Tabla.Columna⦆ se lee del primer renglón de esa tabla de Datos (el
+        ''' origen de datos de su reporte). Nothing cuando ninguna aplica.
+        ''' </summary>
+        Public Function GetRulerFor(ByVal ComprobanteInfo As CLS_ComprobanteInfo, ByVal Datos As DataSet) As CLS_EmailRulersInfo
+            Return GetEntityObject().FirstOrDefault(Function(r) r.OperationType = ComprobanteInfo.OperationType AndAlso
+                r.RulerFieldName.All(Function(f) String.Equals(ValorDeCampo(Datos, f.FieldName), If(f.FieldValue, String.Empty).Trim(), StringComparison.OrdinalIgnoreCase)))
+        End Function
+
+        Private Shared Function ValorDeCampo(ByVal Datos As DataSet, ByVal Campo As String) As String
+            Dim partes() As String = If(Campo, String.Empty).Trim("⦅"c, "⦆"c).Split({"."c}, 2)
+            If partes.Length < 2 OrElse Not Datos.Tables.Contains(partes(0)) Then Return Nothing
+            Dim tabla As DataTable = Datos.Tables(partes(0))
+            If tabla.Rows.Count = 0 OrElse Not tabla.Columns.Contains(partes(1)) Then Return Nothing
+            Return Convert.ToString(tabla.Rows(0)(partes(1))).Trim()
+        End Function
+
+        ''' <summary>
         ''' Borra la regla y sus filtros; devuelve las reglas borradas.
         ''' </summary>
         Public Function Delete(ByVal ID_Ruler As Integer) As Integer
