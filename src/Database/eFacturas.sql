@@ -597,6 +597,41 @@ CREATE TABLE ESTUDER_CONFIGURATION (
 -- The program's mail goes through the local SMTP server that smtp.sh starts.
 INSERT INTO ESTUDER_CONFIGURATION (SmtpServer, SmtpPort, SmtpLogin) VALUES ('127.0.0.1', 2525, 'efacturas@localhost');
 
+-- E-mail templates and the sending rules that pick them (xFEC220012, xFEC250111, xFEC250011, xFEC840010, xFEC850010).
+CREATE TABLE FACTURAK_MAILTEMPLATES (
+    Id                   serial PRIMARY KEY,
+    OperationType        integer NOT NULL DEFAULT 0,
+    TemplateName         varchar(200) NOT NULL DEFAULT '',
+    Subject              varchar(500) NOT NULL DEFAULT '',
+    Body                 text NOT NULL DEFAULT '',
+    FromAddress          varchar(200) NOT NULL DEFAULT '',
+    ToAddress            varchar(500) NOT NULL DEFAULT '',
+    Reference            varchar(200) NOT NULL DEFAULT '',
+    SecurityKey          varchar(200) NOT NULL DEFAULT '',
+    IsAnnulled           boolean NOT NULL DEFAULT false,
+    Enabled              boolean NOT NULL DEFAULT false,
+    Corrected            boolean NOT NULL DEFAULT false,
+    Directed             boolean NOT NULL DEFAULT false,
+    RequiredAdvanceMoney boolean NOT NULL DEFAULT false,
+    AdvanceMoneyOn       boolean NOT NULL DEFAULT false,
+    SavedCardPayment     boolean NOT NULL DEFAULT false,
+    PermitOnlyPrepayment boolean NOT NULL DEFAULT false,
+    Usuario              varchar(100) NOT NULL DEFAULT ''
+);
+CREATE TABLE FACTURAK_EMAILRULERS (
+    ID_Ruler        serial PRIMARY KEY,
+    Name            varchar(200) NOT NULL DEFAULT '',
+    Description     varchar(500) NOT NULL DEFAULT '',
+    IdEmailTemplate integer NOT NULL DEFAULT 0,
+    OperationType   integer NOT NULL DEFAULT 0
+);
+CREATE TABLE FACTURAK_EMAILRULERS_FIELDS (
+    Id         serial PRIMARY KEY,
+    ID_Ruler   integer NOT NULL REFERENCES FACTURAK_EMAILRULERS (ID_Ruler),
+    FieldName  varchar(200) NOT NULL DEFAULT '',
+    FieldValue varchar(500) NOT NULL DEFAULT ''
+);
+
 -- Complementos de vehículos (Complementos.CLS_VehiculosUsadosBAL, CLS_VentaVehiculosBAL): un
 -- documento de su libro por operación (BookId y OperacionId de la operación), capturado con la
 -- pantalla de documento de libro.
@@ -671,6 +706,21 @@ ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN FolioFactura integer GENERATED ALWAY
 -- libro de los comprobantes emitidos, cuya existencia hace que cada usuario facture sólo en sus series.
 ALTER TABLE FACTURAK_SERIES ADD COLUMN TipoSerie text;
 INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES ('ComprobantesEmitidos', 'Comprobantes emitidos', 'FACTURAK_COMPROBANTES');
+-- Formas de pago del SAT (CLS_CatalogosBAL).
+CREATE TABLE FACTURAK_CFDI_FORMASPAGO (
+    Clave       text PRIMARY KEY,
+    Descripcion text NOT NULL
+);
+INSERT INTO FACTURAK_CFDI_FORMASPAGO (Clave, Descripcion) VALUES
+    ('01', 'Efectivo'), ('02', 'Cheque nominativo'), ('03', 'Transferencia electrónica de fondos'),
+    ('04', 'Tarjeta de crédito'), ('28', 'Tarjeta de débito'), ('99', 'Por definir');
+-- Razón social y domicilio fiscal de los clientes del libro (DefaultBooks.Client), tipo de cambio
+-- de las monedas (DefaultBooks.CLS_Currency).
+ALTER TABLE EBOOK_CLIENTES ADD COLUMN RazonSocial text, ADD COLUMN Calle text, ADD COLUMN NoExterior text,
+    ADD COLUMN NoInterior text, ADD COLUMN Referencia text, ADD COLUMN Colonia text, ADD COLUMN Localidad text,
+    ADD COLUMN Municipio text, ADD COLUMN Estado text, ADD COLUMN Pais text, ADD COLUMN CodigoPostal text;
+ALTER TABLE FACTURAK_CFDI_MONEDAS ADD COLUMN TipoCambio numeric(18,6) NOT NULL DEFAULT 1;
+
 -- Tipos de relación entre comprobantes (CLS_TipoRelacionBAL; xFEC590010, xFEC590111): Index e Id son
 -- su clave (la del SAT, c_TipoRelacion, o la interna), y Factura, Cobranza, NotaCredito y NotaDebito
 -- (1) los tipos de documento que la ofrecen.
