@@ -62,10 +62,55 @@ Public Class MainWindowTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The related-documents screen (xFEC590010) of a credit-note series: the issued document is
+    ''' added by series and folio, and Registrar saves a new operation, copy of the document's
+    ''' operation, related to its UUID; a document whose type the relation does not accept is refused.
+    ''' </summary>
+    <Test>
+    Public Sub CreditNoteIsCreatedRelatedToTheIssuedDocument()
+        Dim nota = New CLS_SerieBAL().GetSeriesBySerie(NewSerie(2))
+        Dim egreso = Issue(NewSerie(2), "E-" & Guid.NewGuid().ToString("N"))
+        Dim factura = Issue(NewSerie(1), "F-" & Guid.NewGuid().ToString("N"))
+        Dim texts As New List(Of String)
+        Using frm As New xFEC590010 With {.SerieInfo = nota}, boxes = Answer(texts, DialogResult.OK)
+            frm.Show()
+            Application.DoEvents()
+            Assert.AreEqual("01", CType(Control(frm, "LookUpEdit1"), DevExpress.XtraEditors.LookUpEdit).EditValue)
+            For Each doc In {factura, egreso}
+                CType(Control(frm, "MemoEdit1"), DevExpress.XtraEditors.TextEdit).Text = doc.FolioSeries
+                CType(Control(frm, "MemoEdit3"), DevExpress.XtraEditors.TextEdit).Text = doc.FolioNumber.ToString()
+                CType(Control(frm, "btnAgregar"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+            Next
+            Assert.IsTrue(texts.Any(Function(t) t.Contains("no corresponde a las condiciones de esta relacion")), String.Join("|", texts))
+            CType(Control(frm, "BarButtonItem1"), DevExpress.XtraBars.BarButtonItem).PerformClick()
+            Dim id = CInt(frm.IdPrefactura)
+            Assert.Greater(id, 0, String.Join("|", texts))
+            Dim op = New CLS_OperacionBAL().GetOperacionByComprobante(nota, egreso.OperationBookId, id)
+            Assert.AreEqual(egreso.UUID, op.UUIDCFDIRelacionado)
+            Assert.AreEqual("01", op.TipoRelacionCFDIRelacionado)
+            Assert.AreEqual({egreso.UUID}, New CLS_DocumentoRelacionBAL().GetDocumentoRelacionTable(nota.BookId, id).Select(Function(d) d.UUID).ToArray())
+        End Using
+    End Sub
+
 #Region "Ayudas"
 
+    ''' <summary>An operation of the series and its issued comprobante (folio 7, the given UUID).</summary>
+    Private Shared Function Issue(ByVal Serie As String, ByVal UUID As String) As CLS_ComprobanteInfo
+        Dim serieInfo = New CLS_SerieBAL().GetSeriesBySerie(Serie)
+        Dim op As New CLS_OperacionInfo With {.FolioNumber = 7, .UUID = UUID, .Moneda = "MXN", .Paridad = 1, .Subtotal = 100, .TotalIva = 16, .TotalImporte = 116, .IsGenerated = True,
+                                              .Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "Cliente"}}
+        op.Detalle.Add(New CLS_OperacionDetalleInfo With {.Descripcion = "Servicio", .Cantidad = 1, .ValorUnitario = 100, .Importe = 100, .IvaImporte = 16})
+        Call New CLS_OperacionBAL().Save(serieInfo, op)
+        Dim cfd As New CLS_ComprobanteInfo With {.ComprobanteBookId = serieInfo.BookId, .OperationId = op.Id, .OperationBookId = serieInfo.BookId, .OperationType = serieInfo.OperationType,
+                                                 .FolioSeries = Serie, .FolioNumber = 7, .UUID = UUID, .ReceptorRfc = "XAXX010101000", .ReceptorName = "Cliente",
+                                                 .SubTotal = 100, .Iva = 16, .Total = 116, .Moneda = "MXN", .Paridad = 1, .InvoiceDate = Now, .FechaTimbrado = Now}
+        Call New CLS_ComprobanteBAL().Save(cfd)
+        Return cfd
+    End Function
+
     Private Shared Function NewSerie(ByVal Tipo As Integer) As String
-        Dim serie As New CLS_SerieInfo With {.Serie = "M" & Guid.NewGuid().ToString("N").Substring(0, 8), .OperationType = Tipo, .BookId = Tipo, .FirstFolio = 1, .LastFolio = 1000, .NextFolio = 1}
+        Dim serie As New CLS_SerieInfo With {.Serie = "M" & Guid.NewGuid().ToString("N").Substring(0, 8), .OperationType = Tipo, .BookId = 100 + Tipo, .FirstFolio = 1, .LastFolio = 1000, .NextFolio = 1}
         Call New CLS_SerieBAL().Save(serie, True)
         Return serie.Serie
     End Function

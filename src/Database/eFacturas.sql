@@ -782,3 +782,5 @@ CREATE TABLE FACTURAK_PREPAGOS_TEMP (
     Total                   numeric(18,6) NOT NULL DEFAULT 0,
     PRIMARY KEY (SerieId, ComprobanteId)
 );
+-- Archivo PDF exportado de cada comprobante (CLS_ComprobanteInfo.PDFFile, CLS_FacturaPreview).
+ALTER TABLE FACTURAK_COMPROBANTES ADD COLUMN PDFFile text;

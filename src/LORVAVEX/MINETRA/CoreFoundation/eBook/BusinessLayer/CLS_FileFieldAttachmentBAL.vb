@@ -13,10 +13,17 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
 
         Private Const KeyWhere As String = "BookId = @BookId AND Folder = @Folder AND DocumentId = @DocumentId AND FieldName = @FieldName"
 
-        Private Shared ReadOnly Property ConnectionString As String
+        Private _connectionString As String
+
+        ''' <summary>Conexión de los adjuntos; sin asignar, la de los libros.</summary>
+        Public Property ConnectionString As String
             Get
-                Return New CLS_Book().ConnectionString
+                If String.IsNullOrEmpty(_connectionString) Then Return New CLS_Book().ConnectionString
+                Return _connectionString
             End Get
+            Set(ByVal value As String)
+                _connectionString = value
+            End Set
         End Property
 
         Private Shared Sub AddKey(ByVal cmd As NpgsqlCommand, ByVal BookId As Integer, ByVal Folder As Object, ByVal DocumentId As Integer, ByVal FieldName As String)
@@ -26,7 +33,7 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
             cmd.Parameters.AddWithValue("FieldName", If(FieldName, String.Empty))
         End Sub
 
-        Private Shared Function ReadValue(ByVal Column As String, ByVal BookId As Integer, ByVal Folder As Object, ByVal DocumentId As Integer, ByVal FieldName As String) As Object
+        Private Function ReadValue(ByVal Column As String, ByVal BookId As Integer, ByVal Folder As Object, ByVal DocumentId As Integer, ByVal FieldName As String) As Object
             Using cn As New NpgsqlConnection(ConnectionString)
                 cn.Open()
                 Using cmd As New NpgsqlCommand(String.Format("SELECT {0} FROM EBOOK_FILEATTACHMENTS WHERE {1}", Column, KeyWhere), cn)
