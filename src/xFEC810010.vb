@@ -119,7 +119,7 @@ Public Class xFEC810010
             FacturasExcel = ai.ez(-1451237701)
             Dim filePath As String = String.Format(ai.ez(-1451435491), Application.StartupPath, FacturasExcel)
 
-            PROCNASA.BusinessLayer.CLS_Excel.Save2ExcelFile(myGridTable, Application.StartupPath, FacturasExcel)
+            WinForms.Common.Classes.CLS_Excel.Save2ExcelFile(myGridTable, Application.StartupPath, FacturasExcel)
 
             ' The same suffix is appended in CargaExcelGrid and GuardaFacturas, so all three name
             ' one file.
@@ -312,7 +312,7 @@ Public Class xFEC810010
             Dim itemG As DataRow
 
 
-            Dim excel As DataSet = PROCNASA.BusinessLayer.CLS_Excel.GetExcelData(excelFileName & ai.ez(-1451237746))
+            Dim excel As DataSet = WinForms.Common.Classes.CLS_Excel.GetExcelData(excelFileName & ai.ez(-1451237746))
             If excel IsNot Nothing AndAlso excel.Tables.Count > 0 Then
                 Dim myExcelTable As DataTable = excel.Tables(0)
 
@@ -354,7 +354,7 @@ Public Class xFEC810010
     Private Function GuardaFacturas(excelFileName As String) As Integer
         Try
             Dim objC As CLS_OperacionInfo
-            Dim excel As DataSet = PROCNASA.BusinessLayer.CLS_Excel.GetExcelData(excelFileName & ai.ez(-1451237746))
+            Dim excel As DataSet = WinForms.Common.Classes.CLS_Excel.GetExcelData(excelFileName & ai.ez(-1451237746))
             If excel IsNot Nothing AndAlso excel.Tables.Count > 0 Then
                 Dim myExcelTable As DataTable = excel.Tables(0)
                 For Each itx As DataRow In myExcelTable.Rows

@@ -2,18 +2,12 @@ Imports System.IO
 Imports System.Text
 Imports System.Xml
 
-Namespace Global.LORVAVEX.PROCNASA.BusinessLayer
+Namespace Global.LORVAVEX.MINETRA.WinForms.Common.Classes
 
-    ''' <summary>
-    ''' Intercambio de tablas con libros de Excel en formato XML de hoja de cálculo (SpreadsheetML),
-    ''' que abren Excel y LibreOffice: la primera fila lleva los nombres de las columnas.
-    ''' </summary>
-    Public NotInheritable Class CLS_Excel
+    Partial Public Class CLS_Excel
 
+        ''' <summary>Espacio de nombres de SpreadsheetML; la primera fila de cada hoja lleva los nombres de las columnas.</summary>
         Private Const ss As String = "urn:schemas-microsoft-com:office:spreadsheet"
-
-        Private Sub New()
-        End Sub
 
         ''' <summary>
         ''' Escribe la tabla en el libro Name.xls de la carpeta Folder (lo reemplaza si existe).
