@@ -20,7 +20,7 @@ Public Class xFEC1000010
                     SetProgramMessage("Cargando Archivo , espere por favor...")
                     ' Only rows of the current operation are loaded, so OperationID must be set
                     ' before the form is shown. If it is never set, the filter uses 0.
-                    Dataset = New eBook.BusinessLayer.CLS_BookDataset(CLS_ContabilidadBAL.BookName, $"CAT_FECG001_VW ID = {OperationID}")
+                    Dataset = New eBook.BusinessLayer.CLS_BookDataset(CLS_ContabilidadBAL.BookName, $"ID_DMR = {OperationID}")
                     GridControl1.DataSource = Dataset.HeaderTable
                 Catch ex1 As Exception
                     MessageBox.Show(ex1.Message)

@@ -79,7 +79,7 @@ Public Class xFEC900010
                 NewRecord("Concepto_ID") = Winforms.eBookConsts.ContextComercioExterior
                 NewRecord("Flujo") = "Ventas"
                 NewRecord("TableName") = CLS_ComercioExteriorBAL.TableName
-                NewRecord("BookID") = Me.OperationID
+                NewRecord("OperationID") = Me.OperationID
                 NewRecord("OperationBookID") = Me.OperationBookID
                 '
                 Using frm As New xFEC910010

@@ -85,7 +85,7 @@ Partial Public Class xFEC910010
          MessageBox.Show(ex.Message, SISTR_ApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Information)
       End Try
    End Sub
-   Private Sub AcceptButtonBarItem_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+   Private Sub AcceptButtonBarItem_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles AcceptButtonBarItem.ItemClick
       Try
          ' Columns are written one at a time straight into EditingRow, so if one assignment
          ' throws, the columns before it already hold the new values while the dialog stays open.
@@ -276,19 +276,19 @@ Partial Public Class xFEC910010
       If (retval Is Nothing) Then Exit Sub
       Me.teDETALLE_CATEGORIA.Text = retval("AYUDA_COD_UBIGEO")
    End Sub
-   Private Sub teDETALLE_CATEGORIA_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+   Private Sub teDETALLE_CATEGORIA_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles teDETALLE_CATEGORIA.GotFocus
       ' Shows the F4 hint while the box has focus; LostFocus clears it again.
       SetProgramMessage(KS_ASISTENCIA_DISPONIBLE_F4)
    End Sub
-   Private Sub teDETALLE_CATEGORIA_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+   Private Sub teDETALLE_CATEGORIA_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles teDETALLE_CATEGORIA.LostFocus
       SetProgramMessage(String.Empty)
    End Sub
-   Private Sub teDETALLE_CATEGORIA_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+   Private Sub teDETALLE_CATEGORIA_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles teDETALLE_CATEGORIA.KeyDown
       ' KeyData includes modifier keys, so only F4 pressed alone opens the picker; Shift+F4 or
       ' Ctrl+F4 does nothing here.
       If e.KeyData = Keys.F4 Then F4_Detalle_Categoria_Help()
    End Sub
-   Private Sub teDETALLE_CATEGORIA_MouseDoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+   Private Sub teDETALLE_CATEGORIA_MouseDoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles teDETALLE_CATEGORIA.DoubleClick
       F4_Detalle_Categoria_Help()
    End Sub
    Private Sub F4_Num_Doc_Referencia_Op_Help()
@@ -302,17 +302,17 @@ Partial Public Class xFEC910010
       If (retval Is Nothing) Then Exit Sub
       Me.teNUM_DOC_REFERENCIA_OP.Text = retval("CODIGO_PAIS")
    End Sub
-   Private Sub teNUM_DOC_REFERENCIA_OP_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+   Private Sub teNUM_DOC_REFERENCIA_OP_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles teNUM_DOC_REFERENCIA_OP.GotFocus
       SetProgramMessage(KS_ASISTENCIA_DISPONIBLE_F4)
    End Sub
-   Private Sub teNUM_DOC_REFERENCIA_OP_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+   Private Sub teNUM_DOC_REFERENCIA_OP_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles teNUM_DOC_REFERENCIA_OP.LostFocus
       SetProgramMessage(String.Empty)
    End Sub
-   Private Sub teNUM_DOC_REFERENCIA_OP_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+   Private Sub teNUM_DOC_REFERENCIA_OP_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles teNUM_DOC_REFERENCIA_OP.KeyDown
       ' Only F4 without modifiers opens the picker.
       If e.KeyData = Keys.F4 Then F4_Num_Doc_Referencia_Op_Help()
    End Sub
-   Private Sub teNUM_DOC_REFERENCIA_OP_MouseDoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+   Private Sub teNUM_DOC_REFERENCIA_OP_MouseDoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles teNUM_DOC_REFERENCIA_OP.DoubleClick
       F4_Num_Doc_Referencia_Op_Help()
    End Sub
    Private Sub btAYUDA_COD_MONEDA_ButtonClick(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs)
@@ -321,7 +321,7 @@ Partial Public Class xFEC910010
    Private Sub btAYUDA_COD_TIPO_CAMBIO_ButtonClick(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs)
 
    End Sub
-   Private Sub teFECHA_DOC_RELACIONADO_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+   Private Sub teFECHA_DOC_RELACIONADO_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles teFECHA_DOC_RELACIONADO.DoubleClick
       ' Same country lookup as F4_Num_Doc_Referencia_Op_Help, but the chosen CODIGO_PAIS lands in
       ' teFECHA_DOC_RELACIONADO.
       Dim retval As Object = _
@@ -334,7 +334,7 @@ Partial Public Class xFEC910010
       Me.teFECHA_DOC_RELACIONADO.Text = retval("CODIGO_PAIS")
 
    End Sub
-   Private Sub teFECHA_DOC_RELACIONADO_ButtonClick(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs)
+   Private Sub teFECHA_DOC_RELACIONADO_ButtonClick(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles teFECHA_DOC_RELACIONADO.ButtonClick
 
    End Sub
 
@@ -351,11 +351,11 @@ Partial Public Class xFEC910010
       ' The chosen country code goes into teTEXTO_LEYENDA_FACTURA, not into btAYUDA_INPA_COD.
       Me.teTEXTO_LEYENDA_FACTURA.Text = retval("CODIGO_PAIS")
    End Sub
-   Private Sub teTEXTO_LEYENDA_FACTURA_ButtonClick(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs)
+   Private Sub teTEXTO_LEYENDA_FACTURA_ButtonClick(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles teTEXTO_LEYENDA_FACTURA.ButtonClick
 
    End Sub
 
-   Private Sub teCOD_TRIBUTO_IMP_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+   Private Sub teCOD_TRIBUTO_IMP_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles teCOD_TRIBUTO_IMP.DoubleClick
       ' Same country lookup again; the chosen CODIGO_PAIS lands in teCOD_TRIBUTO_IMP.
       Dim retval As Object = _
          LORVAVEX.PROCNASA.Funciones.ayudaF4x_(New CLS_BookDataset(New DefaultBooks.BookDeAyudas.ccePais().m_BookName).HeaderTable _
@@ -366,7 +366,7 @@ Partial Public Class xFEC910010
       If (retval Is Nothing) Then Exit Sub
       Me.teCOD_TRIBUTO_IMP.Text = retval("CODIGO_PAIS")
    End Sub
-   Private Sub teCOD_TRIBUTO_IMP_ButtonClick(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs)
+   Private Sub teCOD_TRIBUTO_IMP_ButtonClick(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles teCOD_TRIBUTO_IMP.ButtonClick
 
    End Sub
 End Class

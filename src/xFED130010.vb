@@ -37,7 +37,7 @@ Public Class xFED130010
 
             ' The filter is the column-name constant followed directly by the id, e.g. id 42 gives
             ' that constant plus "42".
-            Me.TabularBookUC1.PredefinedFilter = eFACTURAK_NAME.COL_NUMPARTE_NAME & Me.IdParte
+            Me.TabularBookUC1.PredefinedFilter = eFACTURAK_NAME.COL_NUMPARTE_NAME & " = " & Me.IdParte
             Me.TabularBookUC1.BookId = book.GetBook(LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Complementos.CLS_AduanaTercerosBAL.BookName).Id
 
             Application.DoEvents()
@@ -62,7 +62,7 @@ Public Class xFED130010
             'Inicializamos los componentes del formulario
             Dim book As New LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.CLS_Book
             Me.TabularBookUC1.BookId = book.GetBook(LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Complementos.CLS_ImpuestosTercerosBAL.BookName).Id
-            Me.TabularBookUC1.PredefinedFilter = eFACTURAK_NAME.COL_NUMPARTE_NAME & _idParte
+            Me.TabularBookUC1.PredefinedFilter = eFACTURAK_NAME.COL_NUMPARTE_NAME & " = " & _idParte
             Application.DoEvents()
 
         Catch ex As Exception

@@ -625,3 +625,300 @@ CREATE TABLE FACTURAK_VENTAVEHICULOS (
 INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES
     ('VEHICULOUSADO', 'Complemento de vehículo usado', 'FACTURAK_VEHICULOUSADO'),
     ('VENTAVEHICULOS', 'Complemento de venta de vehículos', 'FACTURAK_VENTAVEHICULOS');
+
+-- Complementos y addendas (issue 17). Cada complemento es un libro (EBOOK_BOOKS) cuya tabla de
+-- encabezados guarda sus renglones; las pantallas los eligen por la operación y los guardan con
+-- CLS_BookDataset. Comercio exterior (CLS_ComercioExteriorBAL, xFEC900010/xFEC910010): IsCommentary
+-- vale 0 en un renglón que se guarda sin él.
+CREATE TABLE FACTURAK_COMERCIOEXTERIOR (
+    ID              serial PRIMARY KEY,
+    Concepto        text,
+    Concepto_ID     integer,
+    Flujo           text,
+    TableName       text,
+    OperationBookID integer,
+    OperationID     integer,
+    IsCommentary    integer,
+    ID_CLIENTE text,
+    SERIE_FACTURA text,
+    NUMERO_FACTURA text,
+    SERIE_REGISTRO text,
+    NUMERO_REGISTRO text,
+    FECHA_FACTURA text,
+    HORA_FACTURA text,
+    DETALLE_CATEGORIA text,
+    COD_TIPO_CAMBIO text,
+    COD_MONEDA text,
+    FECHA_TIPO_CAMBIO text,
+    MARCA_TIPO_CAMBIO text,
+    MONTO_TIPO_CAMBIO text,
+    MONTO_ORIGINAL text,
+    EMITIDA_POR text,
+    NUMERO_CONTROL text,
+    NUMERO_PEDIDO_CLIENTE text,
+    CODIGO_CONTRATO_CLIENTE text,
+    REFERENCIA text,
+    NUMERO_ORDEN_COMPRA text,
+    DOC_A_RELACIONAR text,
+    FECHA_DOC_RELACIONADO text,
+    COD_CAT_FACTURA text,
+    COD_LEYENDA_FACTURA text,
+    TEXTO_LEYENDA_FACTURA text,
+    CHASIS_MOT_PART_ID text,
+    CODIGO_MARCA text,
+    MODELO text,
+    CODIGO_COLOR text,
+    CILINDRAJE text,
+    TRACCION text,
+    ANIO text,
+    COD_AFEC_IGV text,
+    COD_TRIBUTO_OPE_GRAV text,
+    OTR_IMP text,
+    COD_TRIBUTO_IMP text,
+    TOT_IGV text,
+    MNT_TOTAL_OPE_GRAV text,
+    MNT_TOTAL_OPE_EXO text,
+    MNT_TOTAL_OPE_GRAT text,
+    MNT_TOTAL_OPE_INAFEC text,
+    MNT_TOTAL_OPE_EXP text,
+    COD_TIPO_DOC_COMPLETO text,
+    NUMERO_DOC_COMPLETO text,
+    DIRECCION_PARTIDA text,
+    DIRECCION_LLEGADA text,
+    NUM_ORDEN_ENTREGA text,
+    NUM_GUIA_REMISION_REMIT text,
+    TIPO_DOC_REFERENCIA_OP text,
+    NUM_DOC_REFERENCIA_OP text
+);
+CREATE FUNCTION facturak_comercioexterior_iscommentary() RETURNS trigger AS $$
+BEGIN
+    NEW.IsCommentary := COALESCE(NEW.IsCommentary, 0);
+    RETURN NEW;
+END $$ LANGUAGE plpgsql;
+CREATE TRIGGER facturak_comercioexterior_iscommentary BEFORE INSERT OR UPDATE ON FACTURAK_COMERCIOEXTERIOR
+    FOR EACH ROW EXECUTE FUNCTION facturak_comercioexterior_iscommentary();
+-- Mercancías de cada renglón de comercio exterior (IdComprobante) y sus descripciones
+-- específicas (IdMercancia).
+CREATE TABLE FACTURAK_MERCANCIAS (
+    IdMercancia            serial PRIMARY KEY,
+    IdComprobante          integer,
+    ID_FLUJO               text,
+    PROCESO_DE_ENTRADA     text,
+    ID_CLIENTE_GENERADO    text,
+    PROCESO_DE_EGRESO      text,
+    ID_CLIENTE_RELACIONADO text,
+    NOMBRE                 text
+);
+CREATE TABLE FACTURAK_DESCRIPCIONESESPECIFICAS (
+    Id          serial PRIMARY KEY,
+    IdMercancia integer,
+    PreProFiP   text,
+    PreProFaP   text,
+    PreProPDes  text,
+    Porcentaje1 text
+);
+-- Complemento de notarios públicos (xFEC860010): inmuebles, enajenantes, adquirientes, datos de
+-- la operación y del notario; eFC03 es la operación. Catálogo de entidades federativas
+-- (EntidadesFederativas, CLS_Estado_BAL).
+CREATE TABLE FACTURAK_NOTARIOS_INMUEBLES (
+    Id           serial PRIMARY KEY,
+    eFC03        integer,
+    TipoInmueble text,
+    Calle        text,
+    NoExterior   text,
+    NoInterior   text,
+    Colonia      text,
+    Localidad    text,
+    Municipio    text,
+    Estado       text,
+    Pais         text,
+    CodigoPostal text
+);
+CREATE TABLE FACTURAK_NOTARIOS_ENAJENANTES (
+    Id              serial PRIMARY KEY,
+    eFC03           integer,
+    Nombre          text,
+    ApellidoPaterno text,
+    ApellidoMaterno text,
+    RFC             text,
+    CURP            text,
+    Porcentaje      numeric(18,6)
+);
+CREATE TABLE FACTURAK_NOTARIOS_ADQUIRIENTES (LIKE FACTURAK_NOTARIOS_ENAJENANTES INCLUDING ALL);
+CREATE TABLE FACTURAK_NOTARIOS_OPERACION (
+    Id                      serial PRIMARY KEY,
+    eFC03                   integer,
+    OperationNumber         text,
+    OperationTypeAA         timestamp,
+    OperationTaxTypeCode    numeric(18,6),
+    OperationCityCode       numeric(18,6),
+    OperationCityEntityCode numeric(18,6)
+);
+CREATE TABLE FACTURAK_NOTARIOS_NOTARIO (
+    Id                serial PRIMARY KEY,
+    eFC03             integer,
+    Notary            text,
+    NotaryTitleNumber text,
+    NotaryNoteBook    text,
+    EclipsePayinDate  text
+);
+CREATE TABLE FACTURAK_ENTIDADESFEDERATIVAS (
+    CatalogCode        text PRIMARY KEY,
+    CatalogDescription text NOT NULL
+);
+INSERT INTO FACTURAK_ENTIDADESFEDERATIVAS VALUES
+    ('AGU', 'Aguascalientes'), ('BCN', 'Baja California'), ('BCS', 'Baja California Sur'), ('CAM', 'Campeche'),
+    ('CHP', 'Chiapas'), ('CHH', 'Chihuahua'), ('COA', 'Coahuila'), ('COL', 'Colima'), ('DIF', 'Ciudad de México'),
+    ('DUR', 'Durango'), ('GUA', 'Guanajuato'), ('GRO', 'Guerrero'), ('HID', 'Hidalgo'), ('JAL', 'Jalisco'),
+    ('MEX', 'Estado de México'), ('MIC', 'Michoacán'), ('MOR', 'Morelos'), ('NAY', 'Nayarit'), ('NLE', 'Nuevo León'),
+    ('OAX', 'Oaxaca'), ('PUE', 'Puebla'), ('QUE', 'Querétaro'), ('ROO', 'Quintana Roo'), ('SLP', 'San Luis Potosí'),
+    ('SIN', 'Sinaloa'), ('SON', 'Sonora'), ('TAB', 'Tabasco'), ('TAM', 'Tamaulipas'), ('TLA', 'Tlaxcala'),
+    ('VER', 'Veracruz'), ('YUC', 'Yucatán'), ('ZAC', 'Zacatecas');
+-- Servicios parciales de construcción (xFEC890010/xFEC880010): domicilios de cada operación; la
+-- pantalla los lee de la vista vFEC890010.
+CREATE TABLE FACTURAK_SERVICIOSPARCIALES (
+    Id                            serial PRIMARY KEY,
+    OperationID                   integer,
+    "Plano Vectorial"             text,
+    Prefijo                       text,
+    "Prefijo de numero de cuenta" text,
+    Calle                         text,
+    NumInterior                   text,
+    NumCuenta                     text,
+    RazonSocial                   text,
+    NumTelefono                   text,
+    "Acreditación"                text,
+    NumMunicipio                  text,
+    Municipio                     text,
+    CodigoPostal                  text
+);
+CREATE VIEW vFEC890010 AS SELECT * FROM FACTURAK_SERVICIOSPARCIALES;
+-- Complemento INE (xFEC960010): renglones de cada operación (EFA_OperationID), sus entidades
+-- (AgrupadorID, la operación) y la contabilidad de éstas (ID_DMR).
+CREATE TABLE FACTURAK_INE (
+    ID                    serial PRIMARY KEY,
+    EFA_OperationID       integer,
+    EFA_ComprobanteFiscal text,
+    Registro              text,
+    Agrupador             text,
+    ctlg_ctgcomando       text,
+    Descripcion           text
+);
+CREATE TABLE FACTURAK_INE_ENTIDADES (
+    ID          serial PRIMARY KEY,
+    AgrupadorID integer,
+    iEFCPWD     text,
+    cEFCPWD     text
+);
+CREATE TABLE FACTURAK_INE_CONTABILIDAD (
+    ID     serial PRIMARY KEY,
+    ID_DMR integer,
+    Valor  text
+);
+-- Complemento por cuenta de terceros (xFED100010): un renglón por concepto (StatusId) de la
+-- operación, sus impuestos (Id_PagosOtros_Terceros), sus partes (IdPagoTercero) y la información
+-- aduanera e impuestos de cada parte (NumParte).
+CREATE TABLE FACTURAK_TERCEROS (
+    ResourceId                 serial PRIMARY KEY,
+    ResourceName               text,
+    OperacionId                integer,
+    FacturasId                 integer,
+    StatusId                   integer,
+    Id_Pago_Tercero            integer,
+    RFC                        text,
+    Beneficiario               text,
+    "Cuenta Origen"            text,
+    Razon_Social_Beneficiario  text,
+    Numero_Cuenta_Beneficiario text,
+    "Número de Términos"       text,
+    "RFC Beneficiario"         text,
+    "Fecha de Pago"            text,
+    "Domicilio Fiscal"         text,
+    "Clave SAT Banco"          text,
+    Estado                     text,
+    Pais                       text,
+    Cuenta                     text,
+    Banco                      text,
+    Cliente                    text,
+    Fecha                      text
+);
+CREATE TABLE FACTURAK_TERCEROS_IMPUESTOS (
+    Id                     serial PRIMARY KEY,
+    Id_PagosOtros_Terceros integer,
+    NumParte               integer,
+    Tipo_Complemento       text,
+    Forma_Pago             text,
+    Monto_Documento_Pago   numeric(18,6)
+);
+CREATE TABLE FACTURAK_TERCEROS_PARTES (
+    IdPagoTercero                integer PRIMARY KEY,
+    "Código de Impuesto Tercero" text,
+    "Tipo de Impuesto Tercero"   text,
+    "Tasa Retención Local"       text,
+    "Código de Impuesto Local"   text,
+    "Moneda Extranjera"          numeric(18,6),
+    "Tipo de Cambio Extranjero"  numeric(18,6)
+);
+CREATE TABLE FACTURAK_TERCEROS_ADUANA (
+    Id              serial PRIMARY KEY,
+    NumParte        integer,
+    NumeroPedimento text,
+    Fecha           text,
+    Aduana          text
+);
+-- Catálogos de las ayudas de comercio exterior (cceIncoterm, ccePais, cceCodigosPostales) y de
+-- carátulas (PROCNASA.Tabla.Nombre.CARATULAS).
+CREATE TABLE FACTURAK_CCE_INCOTERMS (
+    AYUDA_COD_UBIGEO text PRIMARY KEY,
+    DESCRIPCION      text
+);
+CREATE TABLE FACTURAK_CCE_PAISES (
+    CODIGO_PAIS text PRIMARY KEY,
+    DESCRIPCION text
+);
+CREATE TABLE FACTURAK_CCE_CODIGOSPOSTALES (
+    CODIGO_POSTAL text PRIMARY KEY,
+    ESTADO        text
+);
+CREATE TABLE CARATULAS (
+    CODIGO      text PRIMARY KEY,
+    DESCRIPCION text
+);
+-- Plantillas de addenda (CLS_AddendaBAL, xFEC700010/xFEC700011): receptor (TAXID, CUSTNMBR), tipo
+-- de comprobante (txt_xml), archivo XML (fec700_nombre_local), addenda (fec700_addendas), libro y
+-- vista de captura (fec700_tiposCFD, fec700_conTraslado) y si es general de la empresa
+-- (fec700_borraCFD).
+CREATE TABLE FACTURAK_ADDENDAS (
+    HDRId                             serial PRIMARY KEY,
+    TAXID                             text,
+    CUSTNMBR                          text,
+    txt_xml                           text,
+    fec700_nombre_local               text,
+    fec700_addendas                   integer,
+    fec700_tiposCFD                   integer,
+    fec700_conTraslado                integer,
+    fec700_autoCompletarOrdenesCompra boolean,
+    fec700_borraCFD                   boolean
+);
+INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES
+    ('COMERCIOEXTERIOR', 'Complemento de comercio exterior', 'FACTURAK_COMERCIOEXTERIOR'),
+    ('MERCANCIAS', 'Mercancías de comercio exterior', 'FACTURAK_MERCANCIAS'),
+    ('DESCRIPCIONESESPECIFICAS', 'Descripciones específicas de las mercancías', 'FACTURAK_DESCRIPCIONESESPECIFICAS'),
+    ('DESCINMUEBLES', 'Inmuebles del complemento de notarios', 'FACTURAK_NOTARIOS_INMUEBLES'),
+    ('DATOSENAJENANTES', 'Enajenantes del complemento de notarios', 'FACTURAK_NOTARIOS_ENAJENANTES'),
+    ('DATOSADQUIRIENTES', 'Adquirientes del complemento de notarios', 'FACTURAK_NOTARIOS_ADQUIRIENTES'),
+    ('DATOSOPERACION', 'Datos de la operación del complemento de notarios', 'FACTURAK_NOTARIOS_OPERACION'),
+    ('DATOSNOTARIO', 'Datos del notario', 'FACTURAK_NOTARIOS_NOTARIO'),
+    ('ENTIDADESFEDERATIVAS', 'Entidades federativas', 'FACTURAK_ENTIDADESFEDERATIVAS'),
+    ('SERVICIOSPARCIALES', 'Servicios parciales de construcción', 'FACTURAK_SERVICIOSPARCIALES'),
+    ('INE', 'Complemento INE', 'FACTURAK_INE'),
+    ('INEENTIDADES', 'Entidades del complemento INE', 'FACTURAK_INE_ENTIDADES'),
+    ('INECONTABILIDAD', 'Contabilidad de las entidades del complemento INE', 'FACTURAK_INE_CONTABILIDAD'),
+    ('PORCUENTADETERCEROS', 'Complemento por cuenta de terceros', 'FACTURAK_TERCEROS'),
+    ('IMPUESTOSTERCEROS', 'Impuestos por cuenta de terceros', 'FACTURAK_TERCEROS_IMPUESTOS'),
+    ('PARTESTERCEROS', 'Partes por cuenta de terceros', 'FACTURAK_TERCEROS_PARTES'),
+    ('ADUANATERCEROS', 'Información aduanera por cuenta de terceros', 'FACTURAK_TERCEROS_ADUANA'),
+    ('CCEINCOTERM', 'INCOTERMS', 'FACTURAK_CCE_INCOTERMS'),
+    ('CCEPAIS', 'Países', 'FACTURAK_CCE_PAISES'),
+    ('CCECODIGOSPOSTALES', 'Códigos postales', 'FACTURAK_CCE_CODIGOSPOSTALES'),
+    ('FEC700011', 'Plantillas de addenda', 'FACTURAK_ADDENDAS');

@@ -1841,7 +1841,7 @@ Namespace My.Resources
 
         Friend ReadOnly Property [SqlPlantCuenContaXagrupador]() As String
             Get
-                Return ""
+                Return "SELECT * FROM FACTURAK_INE_ENTIDADES WHERE AgrupadorID = {0}"
             End Get
         End Property
 
