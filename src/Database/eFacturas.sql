@@ -597,6 +597,41 @@ CREATE TABLE ESTUDER_CONFIGURATION (
 -- The program's mail goes through the local SMTP server that smtp.sh starts.
 INSERT INTO ESTUDER_CONFIGURATION (SmtpServer, SmtpPort, SmtpLogin) VALUES ('127.0.0.1', 2525, 'efacturas@localhost');
 
+-- E-mail templates and the sending rules that pick them (xFEC220012, xFEC250111, xFEC250011, xFEC840010, xFEC850010).
+CREATE TABLE FACTURAK_MAILTEMPLATES (
+    Id                   serial PRIMARY KEY,
+    OperationType        integer NOT NULL DEFAULT 0,
+    TemplateName         varchar(200) NOT NULL DEFAULT '',
+    Subject              varchar(500) NOT NULL DEFAULT '',
+    Body                 text NOT NULL DEFAULT '',
+    FromAddress          varchar(200) NOT NULL DEFAULT '',
+    ToAddress            varchar(500) NOT NULL DEFAULT '',
+    Reference            varchar(200) NOT NULL DEFAULT '',
+    SecurityKey          varchar(200) NOT NULL DEFAULT '',
+    IsAnnulled           boolean NOT NULL DEFAULT false,
+    Enabled              boolean NOT NULL DEFAULT false,
+    Corrected            boolean NOT NULL DEFAULT false,
+    Directed             boolean NOT NULL DEFAULT false,
+    RequiredAdvanceMoney boolean NOT NULL DEFAULT false,
+    AdvanceMoneyOn       boolean NOT NULL DEFAULT false,
+    SavedCardPayment     boolean NOT NULL DEFAULT false,
+    PermitOnlyPrepayment boolean NOT NULL DEFAULT false,
+    Usuario              varchar(100) NOT NULL DEFAULT ''
+);
+CREATE TABLE FACTURAK_EMAILRULERS (
+    ID_Ruler        serial PRIMARY KEY,
+    Name            varchar(200) NOT NULL DEFAULT '',
+    Description     varchar(500) NOT NULL DEFAULT '',
+    IdEmailTemplate integer NOT NULL DEFAULT 0,
+    OperationType   integer NOT NULL DEFAULT 0
+);
+CREATE TABLE FACTURAK_EMAILRULERS_FIELDS (
+    Id         serial PRIMARY KEY,
+    ID_Ruler   integer NOT NULL REFERENCES FACTURAK_EMAILRULERS (ID_Ruler),
+    FieldName  varchar(200) NOT NULL DEFAULT '',
+    FieldValue varchar(500) NOT NULL DEFAULT ''
+);
+
 -- Complementos de vehículos (Complementos.CLS_VehiculosUsadosBAL, CLS_VentaVehiculosBAL): un
 -- documento de su libro por operación (BookId y OperacionId de la operación), capturado con la
 -- pantalla de documento de libro.
@@ -625,6 +660,66 @@ CREATE TABLE FACTURAK_VENTAVEHICULOS (
 INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES
     ('VEHICULOUSADO', 'Complemento de vehículo usado', 'FACTURAK_VEHICULOUSADO'),
     ('VENTAVEHICULOS', 'Complemento de venta de vehículos', 'FACTURAK_VENTAVEHICULOS');
+
+-- Facturación de clientes (xFEC500210 y sus editores, xFEC500214, xFEC500214_33, xFEC500215,
+-- xFEC500610, xFEC810010, xFEC660010): catálogo de productos, nómina por facturar, la función
+-- ISNULL del dialecto de SQL Server y los nombres con que el SQL dado lee las operaciones.
+CREATE OR REPLACE FUNCTION ISNULL(anycompatible, anycompatible) RETURNS anycompatible
+    LANGUAGE sql IMMUTABLE AS 'SELECT COALESCE($1, $2)';
+-- Catálogo de productos (DefaultBooks.CLS_ProductoBAL) con sus claves del SAT.
+CREATE TABLE EBOOK_PRODUCTOS (
+    Id            serial PRIMARY KEY,
+    Code          text NOT NULL DEFAULT '',
+    Description   text NOT NULL DEFAULT '',
+    ClaveProdServ text NOT NULL DEFAULT '',
+    ClaveUnidad   text NOT NULL DEFAULT ''
+);
+-- Importes por facturar de cada cliente y sucursal (facturación masiva, xFEC500610); TipoNomina
+-- guarda el periodo en que se facturó.
+CREATE TABLE TB_EBOOK_NOMINA (
+    Id              serial PRIMARY KEY,
+    ClienteId       integer NOT NULL,
+    EmisorId        integer NOT NULL DEFAULT 0,
+    SucursalId      text    NOT NULL DEFAULT '',
+    RFC             text    NOT NULL DEFAULT '',
+    RazonSocialA    text    NOT NULL DEFAULT '',
+    RazonSocialData text    NOT NULL DEFAULT '',
+    IMSS            text    NOT NULL DEFAULT '',
+    Neto            numeric(18,6) NOT NULL DEFAULT 0,
+    Tasa            numeric(18,6),
+    FechaD          timestamp NOT NULL DEFAULT now(),
+    TipoNomina      text    NOT NULL DEFAULT ''
+);
+-- Renglones por facturar de la sucursal en el mes del periodo (procedimiento xFEC500610_Detalle);
+-- CP_DB es el cliente.
+CREATE OR REPLACE FUNCTION xFEC500610_Detalle("EntityDate" timestamp, "SucursalId" text)
+    RETURNS TABLE (ClienteId integer, CP_DB text, RFC text, ImporteTotal numeric, FechaD timestamp)
+    LANGUAGE sql STABLE AS $$
+    SELECT n.ClienteId, n.ClienteId::text, n.RFC, n.Neto, n.FechaD FROM TB_EBOOK_NOMINA n
+    WHERE n.SucursalId = $2 AND date_trunc('month', n.FechaD) = date_trunc('month', $1) ORDER BY n.Id
+$$;
+-- Un libro cuyas tablas son las de las operaciones las lee con OperacionId y FolioFactura.
+ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN OperacionId integer GENERATED ALWAYS AS (Id) STORED;
+ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN FolioFactura integer GENERATED ALWAYS AS (FolioNumber) STORED;
+
+-- Ventana principal y facturación (FC210010): tipo de cada serie (nulo: serie de ingreso) y el
+-- libro de los comprobantes emitidos, cuya existencia hace que cada usuario facture sólo en sus series.
+ALTER TABLE FACTURAK_SERIES ADD COLUMN TipoSerie text;
+INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES ('ComprobantesEmitidos', 'Comprobantes emitidos', 'FACTURAK_COMPROBANTES');
+-- Formas de pago del SAT (CLS_CatalogosBAL).
+CREATE TABLE FACTURAK_CFDI_FORMASPAGO (
+    Clave       text PRIMARY KEY,
+    Descripcion text NOT NULL
+);
+INSERT INTO FACTURAK_CFDI_FORMASPAGO (Clave, Descripcion) VALUES
+    ('01', 'Efectivo'), ('02', 'Cheque nominativo'), ('03', 'Transferencia electrónica de fondos'),
+    ('04', 'Tarjeta de crédito'), ('28', 'Tarjeta de débito'), ('99', 'Por definir');
+-- Razón social y domicilio fiscal de los clientes del libro (DefaultBooks.Client), tipo de cambio
+-- de las monedas (DefaultBooks.CLS_Currency).
+ALTER TABLE EBOOK_CLIENTES ADD COLUMN RazonSocial text, ADD COLUMN Calle text, ADD COLUMN NoExterior text,
+    ADD COLUMN NoInterior text, ADD COLUMN Referencia text, ADD COLUMN Colonia text, ADD COLUMN Localidad text,
+    ADD COLUMN Municipio text, ADD COLUMN Estado text, ADD COLUMN Pais text, ADD COLUMN CodigoPostal text;
+ALTER TABLE FACTURAK_CFDI_MONEDAS ADD COLUMN TipoCambio numeric(18,6) NOT NULL DEFAULT 1;
 
 -- Complementos y addendas (issue 17). Cada complemento es un libro (EBOOK_BOOKS) cuya tabla de
 -- encabezados guarda sus renglones; las pantallas los eligen por la operación y los guardan con
