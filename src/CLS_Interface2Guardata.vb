@@ -46,7 +46,7 @@ Public Class CLS_Interface2Guardata
             Dim gMaestraBLL As New Business.CLS_gMaestraBAL
             Dim Bitadora As New Business.CLS_BitacoraBAL
             Dim BitacoraInfo As New Entity.CLS_BitacoraInfo
-            Dim comprobante_BLL As New Business.CLS_ComprobanteBAL
+            Dim comprobante_BLL As New BusinessLayer.CLS_ComprobanteBAL
             Dim gComprobanteInfo As New Entity.CLS_gComprobanteInfo
             Dim gTrasladosBAL As New Business.CLS_gTrasladosBAL
             Dim gRetencionesBAL As New Business.CLS_gRetencionesBAL
@@ -368,7 +368,7 @@ Public Class CLS_Interface2Guardata
 
             ' Si el papá es la version 3.3....
             If ComprobanteInfo.Version = "3.3" Then
-                Dim factbal As Object = New Business.CLS_ComprobanteBAL
+                Dim factbal As Object = New BusinessLayer.CLS_ComprobanteBAL
                 Dim gComprobanteInfo As Object = New Entity.CLS_gComprobanteInfo
                 Reciboparametersbal = New CLS_ReciboBAL
                 ' The Version check above has already used the parameter. From here on
@@ -382,7 +382,7 @@ Public Class CLS_Interface2Guardata
                 Dim uuid_papa As String
                 Dim gMaestraInfo As Entity.CLS_gMaestraInfo
                 Dim gMaestraBLL As New Business.CLS_gMaestraBAL
-                pagos = recepcion.GetDocuByUUID(UUID)
+                pagos = recepcion.GetDocumentsByUUID(UUID)
                 If pagos.Count > 0 Then
 
                     ' Each payment gets its own transaction and log entry, so one payment's
@@ -499,7 +499,7 @@ Public Class CLS_Interface2Guardata
         Dim gMaestraBLL As Business.CLS_gMaestraBAL
         Dim recepcion As CLS_RecepcionPagosBAL
         Try
-            factbal = New Business.CLS_ComprobanteBAL
+            factbal = New BusinessLayer.CLS_ComprobanteBAL
             gComprobanteInfo = New Entity.CLS_gComprobanteInfo
             Reciboparametersbal = New CLS_ReciboBAL
             ComprobanteInfo = New CLS_ComprobanteInfo
@@ -598,7 +598,7 @@ Public Class CLS_Interface2Guardata
             Dim gMaestraBLL As New Business.CLS_gMaestraBAL
             Dim Bitadora As New Business.CLS_BitacoraBAL
             Dim BitacoraInfo As New Entity.CLS_BitacoraInfo
-            Dim comprobante_BLL As New Business.CLS_ComprobanteBAL
+            Dim comprobante_BLL As New BusinessLayer.CLS_ComprobanteBAL
             Dim gComprobanteInfo As New Entity.CLS_gComprobanteInfo
 
             For Each uuid As String In ListUUIDSplitted
@@ -748,7 +748,7 @@ Public Class CLS_Interface2Guardata
                     ComprobanteId)
                 ' Runs against the system connection, not the archive connection used by the
                 ' import methods.
-                SqlHelper.ExecuteNonQuery(sqlUpdateTimbre, GLOBAL.CONFIG.SystemConnectionString)
+                SqlHelper.ExecuteNonQuery(sqlUpdateTimbre, [GLOBAL].CONFIG.SystemConnectionString)
 
                 Return timbreFiscal.UUID
             End If

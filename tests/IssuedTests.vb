@@ -20,6 +20,7 @@ Public Class IssuedTests
         Dim xml = "<?xml version=""1.0"" encoding=""utf-8""?>" &
             "<cfdi:Comprobante xmlns:cfdi=""http://www.sat.gob.mx/cfd/4"" xmlns:tfd=""http://www.sat.gob.mx/TimbreFiscalDigital"" Version=""4.0"" Serie=""E"" Folio=""41"" Fecha=""2024-03-05T10:00:00"" SubTotal=""100.00"" Total=""116.00"" Moneda=""MXN"">" &
             "<cfdi:Emisor Rfc=""EKU9003173C9"" Nombre=""EMISOR""/><cfdi:Receptor Rfc=""XAXX010101000"" Nombre=""PUBLICO""/>" &
+            "<cfdi:Impuestos TotalImpuestosTrasladados=""16.00""><cfdi:Traslados><cfdi:Traslado Impuesto=""002"" TasaOCuota=""0.160000"" Importe=""16.00""/></cfdi:Traslados></cfdi:Impuestos>" &
             "<cfdi:Complemento><tfd:TimbreFiscalDigital UUID=""" & uuid & """ FechaTimbrado=""2024-03-05T10:01:00"" NoCertificadoSAT=""30001000000500003456""/></cfdi:Complemento>" &
             "</cfdi:Comprobante>"
         Dim info As New CLS_ComprobanteInfo With {.ComprobanteBookId = 7, .CFDXML = xml, .Email = Email}
@@ -51,6 +52,34 @@ Public Class IssuedTests
         StringAssert.Contains(name & ".pdf", mails(0))
         StringAssert.Contains(name & ".xml", mails(0))
         Assert.IsTrue(bal.GetComprobanteByUUID(info.UUID).IsSent)
+    End Sub
+
+    ''' <summary>
+    ''' The archive (Guardata) takes a stamped invoice with its taxes, then its cancellation, and reads
+    ''' both back by UUID; the invoice records that it is cancelled in the archive.
+    ''' </summary>
+    <Test>
+    Public Sub ArchiveTakesStampedThenCancelledInvoice()
+        Dim info = StampedInvoice("archivo@example.test")
+        Dim archive = LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString
+        Dim guardata As New CLS_Interface2Guardata
+        Dim counter As Integer
+        Using splash As New DevExpress.XtraSplashScreen.SplashScreenManager()
+            Assert.AreEqual(0, guardata.StartImportation(info.UUID, archive, splash, "Emitido", counter).Count)
+            Dim stored = New LORVAVEX.MINETRA.Satelites.Facturak.Business.CLS_gMaestraBAL().GetEntityObjectsByUUID(info.UUID, archive)
+            Assert.AreEqual(1, counter)
+            Assert.AreEqual(116.0, stored.Total)
+            Assert.IsFalse(stored.Cancelado)
+
+            Assert.AreEqual(0, guardata.StartCancelacion(info.UUID, archive, splash, "Emitido", counter).Count)
+            Dim cancelled = New LORVAVEX.MINETRA.Satelites.Facturak.Business.CLS_gMaestraBAL().GetEntityObjectsByUUID(info.UUID, archive)
+            Assert.AreEqual(stored.ID, cancelled.ID)
+            Assert.IsTrue(cancelled.Cancelado)
+            Assert.IsTrue(New CLS_ComprobanteBAL().GetComprobanteByUUID(info.UUID).IsCancelledInGuardata)
+
+            Dim missing = guardata.StartImportation(Guid.NewGuid().ToString(), archive, splash, "Emitido", counter)
+            Assert.AreEqual(1, missing.Count)
+        End Using
     End Sub
 
     ''' <summary>An invoice with no receptor address is not sent and stays unsent.</summary>

@@ -671,3 +671,43 @@ ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN FolioFactura integer GENERATED ALWAY
 -- libro de los comprobantes emitidos, cuya existencia hace que cada usuario facture sólo en sus series.
 ALTER TABLE FACTURAK_SERIES ADD COLUMN TipoSerie text;
 INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES ('ComprobantesEmitidos', 'Comprobantes emitidos', 'FACTURAK_COMPROBANTES');
+
+-- Archivo de comprobantes (Guardata; Business.CLS_gMaestraBAL, CLS_BitacoraBAL, CLS_IoXMLBAL,
+-- CLS_Interface2Guardata): un renglón por UUID en GMAESTRA, con sus datos del CFDI, impuestos, PDF,
+-- bitácora y la liga de los recibos de pago con la factura que pagan; GCONFIG dice qué catálogos se
+-- llenan solos al importar. Cada columna se llama como la propiedad de su clase Info.
+CREATE TABLE GMAESTRA (
+    ID               serial PRIMARY KEY,
+    UUID             text, Version text, Serie text, Folio text, Origen text,
+    RfcEmisor        text, RfcReceptor text, NombreReceptor text, Moneda text,
+    Subtotal         double precision NOT NULL DEFAULT 0,
+    Iva              double precision NOT NULL DEFAULT 0,
+    Total            double precision NOT NULL DEFAULT 0,
+    FormaDePago      text, MetodoDePago text,
+    FechaFacturacion timestamp, FechaTimbrado timestamp,
+    XML              text,
+    IdPDF            integer NOT NULL DEFAULT 0,
+    Cancelado        boolean NOT NULL DEFAULT false,
+    Informacion      text
+);
+CREATE INDEX GMAESTRA_UUID ON GMAESTRA (UPPER(UUID));
+CREATE TABLE GCOMPROBANTE (
+    ID serial PRIMARY KEY, IdgMaestra integer NOT NULL DEFAULT 0, Version text, Serie text, Folio text, Fecha text,
+    TipoDeComprobante text, LugarExpedicion text, Moneda text, SubTotal text, Total text, RfcEmisor text, NombreEmisor text,
+    RfcReceptor text, NombreReceptor text, UUID text, Addenda text
+);
+CREATE TABLE GTRASLADOS (ID serial PRIMARY KEY, IdgMaestra integer NOT NULL DEFAULT 0, Impuesto text, Tasa text, Importe text);
+CREATE TABLE GRETENCIONES (ID serial PRIMARY KEY, IdgMaestra integer NOT NULL DEFAULT 0, Impuesto text, Importe text);
+CREATE TABLE GPDF (ID serial PRIMARY KEY, UUID text, PDF bytea);
+CREATE TABLE GPAGOS (ID serial PRIMARY KEY, UUID_Padre text, IdgMaestra integer NOT NULL DEFAULT 0, Cancelado boolean NOT NULL DEFAULT false);
+CREATE TABLE GBITACORA (
+    ID serial PRIMARY KEY, Evento text, FechaDeEvento timestamp, FechaImportacion timestamp, FileName text,
+    IdgMaestra integer NOT NULL DEFAULT 0, Origen text, Usuario text, XML text, Message text, eType integer NOT NULL DEFAULT 0
+);
+CREATE TABLE GCONFIG (
+    Id serial PRIMARY KEY,
+    AutoImportClient boolean NOT NULL DEFAULT false, AutoImportSupplier boolean NOT NULL DEFAULT false,
+    AutoImportTrabajador boolean NOT NULL DEFAULT false, AutoImportProducts boolean NOT NULL DEFAULT false,
+    AutoImportSupplierProducts boolean NOT NULL DEFAULT false, AutoImportTrabajadorProducts boolean NOT NULL DEFAULT false
+);
+INSERT INTO GCONFIG DEFAULT VALUES;
