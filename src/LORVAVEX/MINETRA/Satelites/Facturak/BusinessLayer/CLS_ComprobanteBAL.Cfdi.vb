@@ -319,7 +319,8 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         ''' <summary>
         ''' Genera la nota de crédito de la operación facturada por el importe de su ExtraNumerico8:
         ''' un comprobante de egreso de la misma serie y receptor, relacionado (tipo 01) con el CFDI de
-        ''' la operación. Devuelve la nota timbrada, o Nothing cuando no hay importe.
+        ''' la operación; la imprime (con PrintNotSend) y la envía como la factura. Devuelve la nota
+        ''' timbrada, o Nothing cuando no hay importe.
         ''' </summary>
         Public Function GeneraNotaCredito(ByVal Operacion As CLS_OperacionInfo, ByVal PrintNotSend As Boolean, ByVal Configuracion As Object) As CLS_ComprobanteInfo
             If Operacion Is Nothing OrElse Operacion.ExtraNumerico8 = 0 Then Return Nothing
@@ -336,7 +337,9 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
                 .ClaveProdServ = "84111506", .ClaveUnidad = "ACT", .Descripcion = "Nota de crédito", .Cantidad = 1,
                 .ValorUnitario = Importe, .Importe = Importe, .IvaPorciento = Tasa * 100D, .IvaImporte = Math.Round(Importe * Tasa, 2)})
             Dim OperacionBAL As New CLS_OperacionBAL With {.ConnectionString = ConnectionString}
-            Return OperacionBAL.GenerarComprobante(Nota, Nothing, Nothing, Nothing, True, False)
+            Dim NotaCredito As CLS_ComprobanteInfo = OperacionBAL.GenerarComprobante(Nota, Nothing, Nothing, Nothing, True, False)
+            PrintAndSendByMail(NotaCredito, PrintNotSend, True)
+            Return NotaCredito
         End Function
 
 #End Region

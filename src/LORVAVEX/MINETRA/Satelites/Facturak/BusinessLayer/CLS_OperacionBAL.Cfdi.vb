@@ -1,4 +1,5 @@
 Imports System.Globalization
+Imports System.Xml
 Imports LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.DefaultBooks
 Imports LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak
 Imports LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
@@ -310,12 +311,19 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 #Region "Addenda y estado"
 
         ''' <summary>
-        ''' Agrega al XML del comprobante (después del timbre, fuera del sello) el nodo cfdi:Addenda
-        ''' con la addenda del receptor: un elemento Addenda con su Id, RFC, tipo de comprobante y el
-        ''' documento de la operación en su libro.
+        ''' Agrega al XML del comprobante (fuera del sello, después del timbre) la addenda capturada
+        ''' para la operación en el libro de la addenda: en cfdi:Addenda, un elemento con el nombre del
+        ''' libro por cada documento de la operación (BookId y OperacionId de la operación), con sus
+        ''' campos llenos como atributos.
         ''' </summary>
         Public Sub GetAddendaToCfd(ByVal ComprobanteInfo As CLS_ComprobanteInfo, ByVal Operacion As CLS_OperacionInfo, ByVal AddendaInfo As CLS_AddendaInfo)
             If ComprobanteInfo Is Nothing OrElse AddendaInfo Is Nothing OrElse String.IsNullOrWhiteSpace(ComprobanteInfo.CFDXML) Then Return
+            Dim Libro = New CoreFoundation.eBook.BusinessLayer.CLS_Book().GetBook(AddendaInfo.AddendaBookId)
+            If Libro Is Nothing OrElse String.IsNullOrEmpty(Libro.HeaderTableName) Then Return
+            Dim Documentos As DataTable = Query(String.Format("SELECT * FROM {0} WHERE BookId = @BookId AND OperacionId = @OperacionId", Libro.HeaderTableName),
+                                                New NpgsqlParameter("BookId", If(Operacion Is Nothing, ComprobanteInfo.OperationBookId, Operacion.BookId)),
+                                                New NpgsqlParameter("OperacionId", If(Operacion Is Nothing, ComprobanteInfo.OperationId, Operacion.Id)))
+            If Documentos.Rows.Count = 0 Then Return
             Dim Documento As XDocument = XDocument.Parse(ComprobanteInfo.CFDXML.Trim())
             Dim cfdi As XNamespace = Documento.Root.Name.Namespace
             Dim Nodo As XElement = Documento.Root.Element(cfdi + "Addenda")
@@ -323,13 +331,12 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
                 Nodo = New XElement(cfdi + "Addenda")
                 Documento.Root.Add(Nodo)
             End If
-            Nodo.Add(New XElement("Addenda",
-                                  New XAttribute("Id", AddendaInfo.Id),
-                                  New XAttribute("Rfc", AddendaInfo.Rfc),
-                                  New XAttribute("TipoComprobante", AddendaInfo.TipoComprobante),
-                                  New XAttribute("AddendaBookId", AddendaInfo.AddendaBookId),
-                                  New XAttribute("OperacionId", If(Operacion Is Nothing, ComprobanteInfo.OperationId, Operacion.Id)),
-                                  New XAttribute("OperacionBookId", If(Operacion Is Nothing, ComprobanteInfo.OperationBookId, Operacion.BookId))))
+            For Each Row As DataRow In Documentos.Rows
+                Nodo.Add(New XElement(XmlConvert.EncodeLocalName(Libro.Name),
+                                      Documentos.Columns.Cast(Of DataColumn)().
+                                          Where(Function(c) Not IsDBNull(Row(c)) AndAlso Array.IndexOf({"hdrid", "bookid", "operacionid"}, c.ColumnName.ToLowerInvariant()) < 0).
+                                          Select(Function(c) New XAttribute(XmlConvert.EncodeLocalName(c.ColumnName), Convert.ToString(Row(c), CultureInfo.InvariantCulture)))))
+            Next
             ComprobanteInfo.CFDXML = CLS_ComprobanteBAL.ToXml(Documento)
         End Sub
 
