@@ -1,7 +1,7 @@
 Imports System.Globalization
 Imports System.Xml
 
-Namespace Global.CFDLib.Bussines
+Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.CFDLib.Bussines
 
     ''' <summary>
     ''' Lectura de los datos de un CFDI desde su XML: atributos del comprobante y su timbre fiscal.

@@ -1,4 +1,4 @@
-Namespace Global.CFDLib.Entities
+Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.CFDLib.Entities
 
     ''' <summary>
     ''' Timbre fiscal digital (complemento tfd:TimbreFiscalDigital) de un CFDI.

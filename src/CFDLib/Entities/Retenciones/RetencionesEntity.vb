@@ -1,4 +1,4 @@
-Namespace Global.CFDLib.Entities.Retenciones
+Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.CFDLib.Entities.Retenciones
 
     ''' <summary>
     ''' CFDI de retenciones e información de pagos: el encabezado de su registro (serie, folio y
