@@ -166,16 +166,12 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 
         ''' <summary>
         ''' Cancela el comprobante: lo marca cancelado y pide su cancelación al SAT por medio del PAC
-        ''' (CancelaCFDIRetry). Con Pregunta, antes pide confirmación y muestra el motivo de un
+        ''' (CancelaCFDIRetry); con Pregunta (quien llama ya pidió confirmación) muestra el motivo de un
         ''' rechazo. Devuelve más de 0 cuando quedó cancelado ante el SAT (o cuando, sin timbre, solo se
         ''' cancela en el sistema).
         ''' </summary>
         Public Function CancelaComprobante(ByVal ComprobanteInfo As CLS_ComprobanteInfo, ByVal Pregunta As Boolean) As Integer
             If ComprobanteInfo Is Nothing OrElse ComprobanteInfo.Id <= 0 Then Return 0
-            If Pregunta AndAlso MessageBox.Show(String.Format("¿Desea cancelar el comprobante {0} {1}?", ComprobanteInfo.FolioSeries, ComprobanteInfo.FolioNumber),
-                                                "Cancelar", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then
-                Return 0
-            End If
             If Not ComprobanteInfo.IsCancelled Then
                 ComprobanteInfo.IsCancelled = True
                 ComprobanteInfo.CancelledOn = DateTime.Now
@@ -200,7 +196,6 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             Try
                 Acuse = PAC().Cancelar(ComprobanteInfo.EmisorRFC, ComprobanteInfo.UUID, "02", String.Empty)
             Catch ex As Global.PAC.PACException
-                ComprobanteInfo.EstatusCancelacion = CLS_ComprobanteInfo.eEstatusCancelacion.Ninguno
                 If Pregunta Then MessageBox.Show(ex.Message, "Cancelar", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Return 0
             End Try

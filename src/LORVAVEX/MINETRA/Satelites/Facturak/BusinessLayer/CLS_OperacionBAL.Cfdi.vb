@@ -109,7 +109,6 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             End If
 
             CLS_ComprobanteBAL.SellarYTimbrar(Documento, Comprobante)
-            If Addenda IsNot Nothing Then GetAddendaToCfd(Comprobante, Operacion, Addenda)
             Dim ComprobanteBAL As New CLS_ComprobanteBAL With {.ConnectionString = ConnectionString}
             ComprobanteBAL.Save(Comprobante)
 
@@ -120,6 +119,11 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             Operacion.Version = Version
             Operacion.IsGenerated = True
             If Operacion.Id > 0 Then UpdateStatusGenerado(Operacion)
+            ' La addenda va fuera del sello; se agrega ya guardado el comprobante timbrado.
+            If Addenda IsNot Nothing Then
+                GetAddendaToCfd(Comprobante, Operacion, Addenda)
+                ComprobanteBAL.Save(Comprobante)
+            End If
             Return Comprobante
         End Function
 
