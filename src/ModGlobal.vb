@@ -52,6 +52,11 @@ Public Module ModGlobal
         Return False
     End Function
 
+    ''' <summary>Título de las ventanas del programa.</summary>
+    Public Function ShowFormName() As String
+        Return LORVAVEX.PROCNASA.GLOBAL.gProgramNameWinForms
+    End Function
+
     ''' <summary>Archivo del diseño de la forma en la carpeta temporal del programa.</summary>
     Private Function ArchivoDiseño(ByVal ParentForm As Form) As String
         Directory.CreateDirectory(MOD_General.gSystemConfig.TempDirectory)

@@ -93,6 +93,41 @@ Public Class MainWindowTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A captured operation that is not yet generated is listed by the pending-operations screen
+    ''' (xFEC500010); once generated it is not.
+    ''' </summary>
+    <Test>
+    Public Sub PendingOperationsScreenListsTheOperationUntilItIsGenerated()
+        Dim serie = New CLS_SerieBAL().GetSeriesBySerie(NewSerie(1))
+        Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "Pendiente"}, .TotalImporte = 58}
+        Call New CLS_OperacionBAL().Save(serie, op)
+        Dim generada As New CLS_OperacionInfo With {.IsGenerated = True}
+        Call New CLS_OperacionBAL().Save(serie, generada)
+        Using frm As New xFEC500010(), boxes = Answer(New List(Of String), DialogResult.OK)
+            frm.Show()
+            Application.DoEvents()
+            Dim rows = CType(CType(Control(frm, "ClientesGrid"), DevExpress.XtraGrid.GridControl).DataSource, DataView).Cast(Of DataRowView)()
+            Dim mine = rows.Where(Function(r) CStr(r("Serie")) = serie.Serie).ToList()
+            CollectionAssert.AreEqual({op.Id}, mine.Select(Function(r) CInt(r("iOperationID"))).ToArray())
+            Assert.AreEqual(58D, mine(0)("Total"))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Previewing an issued comprobante (CLS_FacturaPreview) opens the report preview with no error.
+    ''' </summary>
+    <Test>
+    Public Sub IssuedComprobantePreviewOpensTheReport()
+        Dim cfd = Issue(NewSerie(1), "P-" & Guid.NewGuid().ToString("N"))
+        Dim texts As New List(Of String)
+        Using boxes = Answer(texts, DialogResult.OK)
+            CLS_FacturaPreview.ShowPreviewSelector(cfd)
+        End Using
+        Assert.IsTrue(texts.Any(Function(t) t.StartsWith("XtraReportFactura")), String.Join("|", texts))
+        Assert.IsFalse(texts.Any(Function(t) t.Contains("No se")), String.Join("|", texts))
+    End Sub
+
 #Region "Ayudas"
 
     ''' <summary>An operation of the series and its issued comprobante (folio 7, the given UUID).</summary>

@@ -1121,3 +1121,5 @@ CREATE TABLE FACTURAK_PREPAGOS_TEMP (
 );
 -- Archivo PDF exportado de cada comprobante (CLS_ComprobanteInfo.PDFFile, CLS_FacturaPreview).
 ALTER TABLE FACTURAK_COMPROBANTES ADD COLUMN PDFFile text;
+-- Nombre del remitente de los correos (CLS_EstuderConfigurationInfo.ClientName, xFER120010).
+ALTER TABLE ESTUDER_CONFIGURATION ADD COLUMN ClientName varchar(200) NOT NULL DEFAULT '';

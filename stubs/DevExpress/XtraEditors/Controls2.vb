@@ -84,6 +84,27 @@ Namespace Global.DevExpress.XtraEditors
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel()
         Public ReadOnly Property ImageOptions As New ImageOptions()
         Public Property ShowLineShadow As Boolean
+
+        Private fBorderStyle As DevExpress.XtraEditors.Controls.BorderStyles
+
+        ''' <summary>The editor border style; drawn as the label's own border (none, 3D or a single line).</summary>
+        Public Shadows Property BorderStyle As DevExpress.XtraEditors.Controls.BorderStyles
+            Get
+                Return fBorderStyle
+            End Get
+            Set(value As DevExpress.XtraEditors.Controls.BorderStyles)
+                fBorderStyle = value
+                Select Case value
+                    Case DevExpress.XtraEditors.Controls.BorderStyles.Default, DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
+                        MyBase.BorderStyle = System.Windows.Forms.BorderStyle.None
+                    Case DevExpress.XtraEditors.Controls.BorderStyles.Style3D
+                        MyBase.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+                    Case Else
+                        MyBase.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+                End Select
+            End Set
+        End Property
+
         Public Property LineVisible As Boolean
         Public Property LineLocation As Integer
         Public Property LineOrientation As Integer
