@@ -21,7 +21,7 @@ Partial Public Class xFEC500211_33
     Inherits MinetraGeneralXtraForm
 
     Private _BookDocument As CoreFoundation.eBook.BusinessLayer.CLS_Book_Document
-    Private _ClienteBAL As CLS_ClienteBAL
+    Private _ClienteBAL As New CLS_ClienteBAL
     Private dtClientes As DataTable
     Private _ConfiHamptonOnQ As EntityObjects.CLS_HamptonOnQInfo
     ''' <summary>
@@ -31,7 +31,7 @@ Partial Public Class xFEC500211_33
     Private _Porciva As Double
     Private _PorcIsh As Double
     Private _ConfiImportacion As EntityObjects.CLS_HamptonOnQInfo
-    Private _cls As BusinessLayer.CLS_GeneralConfigBAL
+    Private _cls As New BusinessLayer.CLS_GeneralConfigBAL
     Private _Configuracion As CoreFoundation.eBook.EntityObjects.Facturak.CLS_GeneralConfigInfo
     ''' <summary>
     ''' This is loaded from the header's Iva column when the form opens.
@@ -141,7 +141,7 @@ Partial Public Class xFEC500211_33
                     ' Total column.
                     _TotalAnterior = CDbl(Me._BookDocument.dtEnc.Rows(0)("Iva"))
 
-                    ToolStripMTotal.Caption = String.Format("Total anterior: {0:$,##0.00}", Me._BookDocument.dtEnc(0)("Total"))
+                    ToolStripMTotal.Caption = String.Format("Total anterior: {0:$,##0.00}", Me._BookDocument.dtEnc.Rows(0)("Total"))
                     ' A null Serie_Folio is kept as an empty string.
                     _FolioDesdeOrigen = CStr(IIf(IsDBNull(Me._BookDocument.dtEnc.Rows(0)("Serie_Folio")), String.Empty, Me._BookDocument.dtEnc.Rows(0)("Serie_Folio")))
                     GridControlDet.DataSource = Me._BookDocument.dtDet

@@ -25,15 +25,15 @@ Imports FuncionesGlobales
 Partial Public Class xFEC500211_33
     Inherits MinetraGeneralXtraForm
     Private _dtDocuments As CLS_Book_Document
-    Private _BllCliente As CLS_ClienteBAL
+    Private _BllCliente As New CLS_ClienteBAL
     Private dtCliente As DataTable
-    Private _BllHamptonQ As CLS_HamptonOnQInfo
+    Private _BllHamptonQ As CLS_HamptonOnQInfo = New CLS_HamptonOnQBAL().LoadGeneralConfiguracion()
     ''' <summary>
     ''' These are whole percentages and are divided by 100 before use, so 10 means 10%.
     ''' </summary>
     Private PorcentajeDescuento As Double
     Private PorcentajeISH As Double
-    Private _bllGeneralConfig As LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.CLS_GeneralConfigBAL
+    Private _bllGeneralConfig As New LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.CLS_GeneralConfigBAL
     Private _GeneralConfig As LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak.CLS_GeneralConfigInfo
     ''' <summary>
     ''' This amount is subtracted from the total in every recalculation.

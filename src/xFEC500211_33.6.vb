@@ -19,7 +19,7 @@ Partial Public Class xFEC500211_33
 
 #Region "Business Objects"
 
-    Private gdg As LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.CLS_GeneralConfigBAL
+    Private gdg As New LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.CLS_GeneralConfigBAL
 
 #End Region
 

@@ -8,7 +8,7 @@ Imports LORVAVEX.PROCNASA.GLOBAL
 ''' Form that invoices sawmill strip retention against one or more comma-separated order numbers.
 ''' </summary>
 Public Class xFEC500214_33
-    Public HamptomOnQConfigInfo As New CLS_HamptonOnQInfo
+    Public HamptomOnQConfigInfo As CLS_HamptonOnQInfo = New BusinessLayer.Interfaces.CLS_HamptonOnQBAL().LoadGeneralConfiguracion()
 
     ''' <summary>
     ''' Nothing is saved if any listed order already appears in the series' book tables.

@@ -1057,3 +1057,17 @@ INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES
     ('CCEPAIS', 'Países', 'FACTURAK_CCE_PAISES'),
     ('CCECODIGOSPOSTALES', 'Códigos postales', 'FACTURAK_CCE_CODIGOSPOSTALES'),
     ('FEC700011', 'Plantillas de addenda', 'FACTURAK_ADDENDAS');
+-- Configuración de la interfaz de prefacturas de hotel (CLS_HamptonOnQInfo): IVA en porciento,
+-- serie de los boletos y pedidos, tipo de cuenta y las opciones del editor y del importador.
+ALTER TABLE FACTURAK_HAMPTONONQ_CONFIG ADD COLUMN IVA numeric NOT NULL DEFAULT 16,
+    ADD COLUMN SerieBoletos text NOT NULL DEFAULT '', ADD COLUMN TipoCuenta integer NOT NULL DEFAULT 0,
+    ADD COLUMN EditarDetalle integer NOT NULL DEFAULT 0, ADD COLUMN FacturaMasDeUnaRazonSocial boolean NOT NULL DEFAULT false,
+    ADD COLUMN DirectorioDeEntrada text NOT NULL DEFAULT '', ADD COLUMN TipoInterfaz integer NOT NULL DEFAULT 0,
+    ADD COLUMN ImprimirFactura boolean NOT NULL DEFAULT false, ADD COLUMN PreFactPorUser boolean NOT NULL DEFAULT false;
+-- Claves de unidad del SAT (Business.CLS_CFDIClaveUnidadBAL).
+CREATE TABLE FACTURAK_CFDI_CLAVEUNIDAD (
+    Clave  text PRIMARY KEY,
+    Nombre text NOT NULL
+);
+INSERT INTO FACTURAK_CFDI_CLAVEUNIDAD (Clave, Nombre) VALUES
+    ('H87', 'Pieza'), ('E48', 'Unidad de servicio'), ('ACT', 'Actividad'), ('KGM', 'Kilogramo');
