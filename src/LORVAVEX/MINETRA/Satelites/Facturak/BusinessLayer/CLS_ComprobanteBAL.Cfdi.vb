@@ -166,16 +166,12 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 
         ''' <summary>
         ''' Cancela el comprobante: lo marca cancelado y pide su cancelación al SAT por medio del PAC
-        ''' (CancelaCFDIRetry). Con Pregunta, antes pide confirmación y muestra el motivo de un
+        ''' (CancelaCFDIRetry); con Pregunta (quien llama ya pidió confirmación) muestra el motivo de un
         ''' rechazo. Devuelve más de 0 cuando quedó cancelado ante el SAT (o cuando, sin timbre, solo se
         ''' cancela en el sistema).
         ''' </summary>
         Public Function CancelaComprobante(ByVal ComprobanteInfo As CLS_ComprobanteInfo, ByVal Pregunta As Boolean) As Integer
             If ComprobanteInfo Is Nothing OrElse ComprobanteInfo.Id <= 0 Then Return 0
-            If Pregunta AndAlso MessageBox.Show(String.Format("¿Desea cancelar el comprobante {0} {1}?", ComprobanteInfo.FolioSeries, ComprobanteInfo.FolioNumber),
-                                                "Cancelar", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then
-                Return 0
-            End If
             If Not ComprobanteInfo.IsCancelled Then
                 ComprobanteInfo.IsCancelled = True
                 ComprobanteInfo.CancelledOn = DateTime.Now
@@ -200,7 +196,6 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             Try
                 Acuse = PAC().Cancelar(ComprobanteInfo.EmisorRFC, ComprobanteInfo.UUID, "02", String.Empty)
             Catch ex As Global.PAC.PACException
-                ComprobanteInfo.EstatusCancelacion = CLS_ComprobanteInfo.eEstatusCancelacion.Ninguno
                 If Pregunta Then MessageBox.Show(ex.Message, "Cancelar", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Return 0
             End Try
@@ -319,7 +314,8 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         ''' <summary>
         ''' Genera la nota de crédito de la operación facturada por el importe de su ExtraNumerico8:
         ''' un comprobante de egreso de la misma serie y receptor, relacionado (tipo 01) con el CFDI de
-        ''' la operación. Devuelve la nota timbrada, o Nothing cuando no hay importe.
+        ''' la operación; la imprime (con PrintNotSend) y la envía como la factura. Devuelve la nota
+        ''' timbrada, o Nothing cuando no hay importe.
         ''' </summary>
         Public Function GeneraNotaCredito(ByVal Operacion As CLS_OperacionInfo, ByVal PrintNotSend As Boolean, ByVal Configuracion As Object) As CLS_ComprobanteInfo
             If Operacion Is Nothing OrElse Operacion.ExtraNumerico8 = 0 Then Return Nothing
@@ -336,7 +332,9 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
                 .ClaveProdServ = "84111506", .ClaveUnidad = "ACT", .Descripcion = "Nota de crédito", .Cantidad = 1,
                 .ValorUnitario = Importe, .Importe = Importe, .IvaPorciento = Tasa * 100D, .IvaImporte = Math.Round(Importe * Tasa, 2)})
             Dim OperacionBAL As New CLS_OperacionBAL With {.ConnectionString = ConnectionString}
-            Return OperacionBAL.GenerarComprobante(Nota, Nothing, Nothing, Nothing, True, False)
+            Dim NotaCredito As CLS_ComprobanteInfo = OperacionBAL.GenerarComprobante(Nota, Nothing, Nothing, Nothing, True, False)
+            PrintAndSendByMail(NotaCredito, PrintNotSend, True)
+            Return NotaCredito
         End Function
 
 #End Region
