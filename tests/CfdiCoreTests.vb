@@ -73,17 +73,20 @@ Public Class CfdiCoreTests
     End Sub
 
     ''' <summary>
-    ''' Without an active certificate nothing is sealed; a seal made with a key that is not the
-    ''' certificate's is refused by the PAC with its reason, and the operation stays not generated.
+    ''' Without a certificate in force at the invoice date nothing is sealed; a seal made with a
+    ''' key that is not the certificate's is refused by the PAC with its reason, and the operation
+    ''' stays not generated.
     ''' </summary>
     <Test>
     Public Sub MissingCertificateOrWrongSealIsRefused()
         Dim op = SavedOperation()
+        op.InvoiceDate = New DateTime(2021, 1, 4)
         Dim ex As Exception = Assert.Throws(Of InvalidOperationException)(Sub() Call New CLS_OperacionBAL().CreateCfdWithLorvavexLibrary2(op))
         StringAssert.Contains("certificado", ex.Message)
 
         Dim cert = SaveCertificate("otra-llave.pfx")
         Try
+            op.InvoiceDate = DateTime.Now
             ex = Assert.Throws(Of PAC.PACException)(Sub() Call New CLS_OperacionBAL().CreateCfdWithLorvavexLibrary2(op))
             StringAssert.Contains("sello", ex.Message)
             Assert.IsFalse(New CLS_OperacionBAL().GetOperacion(op.Serie, op.Id).IsGenerated)
