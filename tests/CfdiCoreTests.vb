@@ -83,6 +83,7 @@ Public Class CfdiCoreTests
         op.InvoiceDate = New DateTime(2021, 1, 4)
         Dim ex As Exception = Assert.Throws(Of InvalidOperationException)(Sub() Call New CLS_OperacionBAL().CreateCfdWithLorvavexLibrary2(op))
         StringAssert.Contains("certificado", ex.Message)
+        Assert.AreEqual(7, New CLS_SerieBAL().GetSeriesBySerie(op.Serie.Serie).NextFolio, "no folio taken")
 
         Dim cert = SaveCertificate("otra-llave.pfx")
         Try

@@ -126,13 +126,11 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         End Sub
 
         ''' <summary>
-        ''' Sella el CFDI con el certificado vigente, lo timbra en el PAC y lo deja en el comprobante
+        ''' Sella el CFDI con el certificado, lo timbra en el PAC y lo deja en el comprobante
         ''' (CFDXML, cadena original, sello y número de certificado). El PAC lanza una excepción con el
         ''' motivo cuando lo rechaza.
         ''' </summary>
-        Friend Shared Sub SellarYTimbrar(ByVal Documento As XDocument, ByVal ComprobanteInfo As CLS_ComprobanteInfo)
-            Dim Fecha As DateTime = DateTime.ParseExact(CStr(Documento.Root.Attribute("Fecha")), FechaCfdi, CultureInfo.InvariantCulture)
-            Dim Certificado As CLS_CertificadoInfo = CertificadoVigente(Fecha)
+        Friend Shared Sub SellarYTimbrar(ByVal Documento As XDocument, ByVal ComprobanteInfo As CLS_ComprobanteInfo, ByVal Certificado As CLS_CertificadoInfo)
             ComprobanteInfo.OriginalString = Sellar(Documento, Certificado)
             ComprobanteInfo.CertificateSerialNumber = Certificado.SerialNumber
             ComprobanteInfo.DigitalSeal = CStr(Documento.Root.Attribute("Sello"))
@@ -295,8 +293,9 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             Dim Documento As XDocument = XDocument.Parse(ComprobanteInfo.CFDXML.Trim())
             Dim Addenda As XElement = Documento.Root.Elements().FirstOrDefault(Function(e) e.Name.LocalName = "Addenda")
             If Addenda IsNot Nothing Then Addenda.Remove()
-            Documento.Root.SetAttributeValue("Fecha", DateTime.Now.ToString(FechaCfdi, CultureInfo.InvariantCulture))
-            SellarYTimbrar(Documento, ComprobanteInfo)
+            Dim Fecha As DateTime = DateTime.Now
+            Documento.Root.SetAttributeValue("Fecha", Fecha.ToString(FechaCfdi, CultureInfo.InvariantCulture))
+            SellarYTimbrar(Documento, ComprobanteInfo, CertificadoVigente(Fecha))
             If Addenda IsNot Nothing Then
                 Dim Timbrado As XDocument = XDocument.Parse(ComprobanteInfo.CFDXML)
                 Timbrado.Root.Add(Addenda)

@@ -87,6 +87,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             End If
 
             Dim Fecha As DateTime = If(Operacion.InvoiceDate.Year > 2000, Operacion.InvoiceDate, DateTime.Now)
+            Dim Certificado As CLS_CertificadoInfo = If(Timbrar, CLS_ComprobanteBAL.CertificadoVigente(Fecha), Nothing)
             Dim Folio As Integer = Operacion.FolioNumber
             If Folio <= 0 Then Folio = If(Timbrar, TomarFolio(Operacion.Serie), CInt(If(Operacion.Serie Is Nothing, 0, Operacion.Serie.NextFolio)))
 
@@ -108,7 +109,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
                 Return Comprobante
             End If
 
-            CLS_ComprobanteBAL.SellarYTimbrar(Documento, Comprobante)
+            CLS_ComprobanteBAL.SellarYTimbrar(Documento, Comprobante, Certificado)
             Dim ComprobanteBAL As New CLS_ComprobanteBAL With {.ConnectionString = ConnectionString}
             ComprobanteBAL.Save(Comprobante)
 
