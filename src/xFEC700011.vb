@@ -481,7 +481,7 @@ Public Class xFEC700011
         Try
             ' Selecting a row fills both customer fields from the catalog. Cancelling returns
             ' Nothing and leaves the fields unchanged.
-            Dim row As DataRow = LORVAVEX.EVRERA.Funciones.ayudaF4x_(dtCatalogoCliente, String.Empty, "Elija el cliente habitual de este libro", "CoreFoundation", "Id", "TAXID", "Nombre", "CUSTNMBR", "Primaria", "CUSTNMBR", "Cliente")
+            Dim row As DataRow = LORVAVEX.PROCNASA.Funciones.ayudaF4x_(dtCatalogoCliente, String.Empty, "Elija el cliente habitual de este libro", "CoreFoundation", "Id", "TAXID", "Nombre", "CUSTNMBR", "Primaria", "CUSTNMBR", "Cliente")
             If Not IsNothing(row) Then
                 txtCliente.Text = row("TAXID").ToString.Trim
                 txtRFC_Cliente.Text = row("CUSTNMBR").ToString.Trim
@@ -521,7 +521,7 @@ Public Class xFEC700011
                         Try
                             Dim fileData() As Byte = oFileFieldAttachmentBal.GetFileData(oBookBal.GetId("FEC700011"), eConfiguracionesLibro.Folder, id, "fec700_nombre_local")
                             If Not fileData Is Nothing Then
-                                LORVAVEX.EVRERA.BusinessLayer.CLS_FileAccess.WriteFile(sPath, fileData)
+                                LORVAVEX.PROCNASA.BusinessLayer.CLS_FileAccess.WriteFile(sPath, fileData)
                                 ' ProcessStartInfo on .NET Framework uses the shell by default, so
                                 ' the file opens in whatever program is registered for its
                                 ' extension.
@@ -572,7 +572,7 @@ Public Class xFEC700011
                         If Not String.IsNullOrEmpty(file.ToString.Trim) Then
                             ' Obtener el contenido del archivo
                             Dim fileData() As Byte = oFileFieldAttachmentBal.GetFileData(oBookBal.GetId("FEC700011"), eConfiguracionesLibro.Folder, id, "fec700_nombre_local")
-                            If Not fileData Is Nothing Then LORVAVEX.EVRERA.BusinessLayer.CLS_FileAccess.WriteFile(file, fileData)
+                            If Not fileData Is Nothing Then LORVAVEX.PROCNASA.BusinessLayer.CLS_FileAccess.WriteFile(file, fileData)
                         End If
                     End If
                 End If

@@ -113,7 +113,15 @@ Namespace Global.LORVAVEX.MINETRA.WinForms
             If BookDataset Is Nothing Then Return
             HeaderGrid.EndEdit()
             If BindingContext IsNot Nothing AndAlso BookDataset.HeaderTable IsNot Nothing Then
-                BindingContext(BookDataset.HeaderTable).EndCurrentEdit()
+                ' Sitting on its new row, the grid keeps an empty row of its own; it is not saved.
+                Dim manager As BindingManagerBase = BindingContext(BookDataset.HeaderTable)
+                Dim current As DataRowView = If(manager.Position >= 0, TryCast(manager.Current, DataRowView), Nothing)
+                If current IsNot Nothing AndAlso current.IsNew AndAlso
+                   BookDataset.HeaderTable.Columns.Cast(Of DataColumn)().All(Function(c) c.AutoIncrement OrElse IsDBNull(current(c.Ordinal))) Then
+                    manager.CancelCurrentEdit()
+                Else
+                    manager.EndCurrentEdit()
+                End If
             End If
             BookDataset.Update()
         End Sub

@@ -91,9 +91,9 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             If book Is Nothing Then Throw New ArgumentException(String.Format("No existe el libro {0}.", AddendaBookId))
             Using cn As New NpgsqlConnection(ConnectionString)
                 cn.Open()
-                Using cmd As New NpgsqlCommand(String.Format("SELECT {0} FROM {1} WHERE ID = @Id AND BOOKID = @BookId ORDER BY {0} LIMIT 1", CLS_Book_Document.KeyColumn, book.HeaderTableName), cn)
-                    cmd.Parameters.AddWithValue("Id", OperationId)
-                    cmd.Parameters.AddWithValue("BookId", OperationBookId)
+                Using cmd As New NpgsqlCommand(String.Format("SELECT {0} FROM {1} WHERE ID::text = @Id AND BOOKID::text = @BookId ORDER BY {0} LIMIT 1", CLS_Book_Document.KeyColumn, book.HeaderTableName), cn)
+                    cmd.Parameters.AddWithValue("Id", OperationId.ToString())
+                    cmd.Parameters.AddWithValue("BookId", OperationBookId.ToString())
                     Dim id As Object = cmd.ExecuteScalar()
                     If id Is Nothing OrElse IsDBNull(id) Then Return 0
                     Return CInt(id)
