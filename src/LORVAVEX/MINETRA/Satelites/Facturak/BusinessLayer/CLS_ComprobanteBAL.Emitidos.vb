@@ -282,15 +282,17 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         End Function
 
         ''' <summary>
-        ''' Envía el comprobante al correo del receptor con el reporte de Crystal de la plantilla
-        ''' (PDF) y su XML, por el servidor de correo de la configuración del cliente.
+        ''' Envía el comprobante al correo del receptor con el reporte de Crystal de la plantilla (o del
+        ''' tipo de comprobante), en PDF, y su XML, por el servidor de correo de la configuración dada.
         ''' </summary>
         ''' <returns>1 cuando se envió.</returns>
         Public Function SendByMail(ByVal ComprobanteInfo As CLS_ComprobanteInfo, ByVal ClientConfig As CLS_EstuderConfigurationInfo, ByVal PrintTemplateInfo As CLS_PrintTemplateInfo) As Integer
             Dim pdf As String = OutputPath(ComprobanteInfo, ".pdf")
+            Dim published As String = If(PrintTemplateInfo IsNot Nothing, New CLS_PrintTemplateBAL().LookForRPTPublished(PrintTemplateInfo), LookForRPTPublished(ComprobanteInfo))
             Using RPT As New ReportDocument()
-                RPT.Load(PrintTemplateInfo.Report)
+                RPT.Load(Path.Combine(CLS_PrintTemplateBAL.TempFolder(), published.TrimStart("\"c)))
                 RPT.SetDataSource(GetReportDataSource(ComprobanteInfo, New CLS_SerieBAL().GetSeriesBySerie(ComprobanteInfo.FolioSeries)))
+                LoadQRCodeParameters(RPT, ComprobanteInfo)
                 RPT.ExportToDisk(ExportFormatType.PortableDocFormat, pdf)
             End Using
             Return SendFiles(ComprobanteInfo, ClientConfig, pdf)
