@@ -823,7 +823,8 @@ CREATE TABLE FACTURAK_COMERCIOEXTERIOR (
     NUM_ORDEN_ENTREGA text,
     NUM_GUIA_REMISION_REMIT text,
     TIPO_DOC_REFERENCIA_OP text,
-    NUM_DOC_REFERENCIA_OP text
+    NUM_DOC_REFERENCIA_OP text,
+    NOMBRE_CLIENTE text
 );
 CREATE FUNCTION facturak_comercioexterior_iscommentary() RETURNS trigger AS $$
 BEGIN
@@ -1121,3 +1122,17 @@ CREATE TABLE FACTURAK_PREPAGOS_TEMP (
 );
 -- Archivo PDF exportado de cada comprobante (CLS_ComprobanteInfo.PDFFile, CLS_FacturaPreview).
 ALTER TABLE FACTURAK_COMPROBANTES ADD COLUMN PDFFile text;
+-- Configuración de la interfaz de prefacturas de hotel (CLS_HamptonOnQInfo): IVA en porciento,
+-- serie de los boletos y pedidos, tipo de cuenta y las opciones del editor y del importador.
+ALTER TABLE FACTURAK_HAMPTONONQ_CONFIG ADD COLUMN IVA numeric NOT NULL DEFAULT 16,
+    ADD COLUMN SerieBoletos text NOT NULL DEFAULT '', ADD COLUMN TipoCuenta integer NOT NULL DEFAULT 0,
+    ADD COLUMN EditarDetalle integer NOT NULL DEFAULT 0, ADD COLUMN FacturaMasDeUnaRazonSocial boolean NOT NULL DEFAULT false,
+    ADD COLUMN DirectorioDeEntrada text NOT NULL DEFAULT '', ADD COLUMN TipoInterfaz integer NOT NULL DEFAULT 0,
+    ADD COLUMN ImprimirFactura boolean NOT NULL DEFAULT false, ADD COLUMN PreFactPorUser boolean NOT NULL DEFAULT false;
+-- Claves de unidad del SAT (Business.CLS_CFDIClaveUnidadBAL).
+CREATE TABLE FACTURAK_CFDI_CLAVEUNIDAD (
+    Clave  text PRIMARY KEY,
+    Nombre text NOT NULL
+);
+INSERT INTO FACTURAK_CFDI_CLAVEUNIDAD (Clave, Nombre) VALUES
+    ('H87', 'Pieza'), ('E48', 'Unidad de servicio'), ('ACT', 'Actividad'), ('KGM', 'Kilogramo');
