@@ -132,12 +132,6 @@ Partial Public Class xFEC610011
     ''' </summary>
     Dim contador As Integer = 0
     Dim importCFDBAL As CLS_ImportCFDBAL
-    ''' <summary>
-    ''' Until it is assigned, this field holds the underlying value 0 of
-    ''' CLS_ComprobanteInfo.eCFDDirection, not any direction the user chose. Code that reads it must
-    ''' not assume a selection has been made.
-    ''' </summary>
-    Dim cfdDirection As CLS_ComprobanteInfo.eCFDDirection
 
     ''' <summary>
     ''' The control fields are Nothing until InitializeComponent assigns them. Any code added to

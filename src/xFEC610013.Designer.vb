@@ -105,6 +105,7 @@ Partial Class xFEC610013
         Me.EmptySpaceItem1 = New DevExpress.XtraLayout.SimpleSeparator()
         Me.SplashScreenManager1 = New DevExpress.XtraSplashScreen.SplashScreenManager(Me, GetType(WaitForm1), True, True)
         Me.XtraProgressControl1 = New LORVAVEX.MINETRA.WinForms.XtraProgressControl()
+        Me.ValidationGrid = New XtraImportCFDGrid()
         CType(Me.RibbonControl, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ClientPanel, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.ClientPanel.SuspendLayout()
@@ -138,6 +139,13 @@ Partial Class xFEC610013
         '
         Me.ClientPanel.Location = New System.Drawing.Point(0, 131)
         Me.ClientPanel.Size = New System.Drawing.Size(845, 417)
+        Me.ClientPanel.Controls.Add(Me.ValidationGrid)
+        Me.ClientPanel.Controls.Add(Me.LayoutControl1)
+        '
+        'ValidationGrid
+        '
+        Me.ValidationGrid.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.ValidationGrid.Name = "ValidationGrid"
         '
         'GeneralSmallImageCollection
         '

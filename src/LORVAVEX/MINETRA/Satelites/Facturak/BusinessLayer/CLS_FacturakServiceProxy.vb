@@ -30,6 +30,16 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             Return ActiveService.ValidateSATRequirements(CInt(CFDDirection), RepositoryPath, Status, ImportCFDXMLTable)
         End Function
 
+        ''' <summary>
+        ''' Validación detallada en el servicio (estructura, sello y estado ante el SAT) de los
+        ''' comprobantes de la tabla; devuelve la tabla con su resultado.
+        ''' </summary>
+        Public Function ValidateSATRequirementsDetallado(ByVal CFDDirection As CLS_ComprobanteInfo.eCFDDirection, ByVal RepositoryPath As String,
+                                                         ByVal Status As FacturakService.eImportStatusCFD, ByVal ImportCFDXMLTable As DataTable) As DataTable
+            If ActiveService Is Nothing Then ActiveService = FacturakServiceActive()
+            Return ActiveService.ValidateSATRequirementsDetallado(CInt(CFDDirection), RepositoryPath, Status, ImportCFDXMLTable)
+        End Function
+
     End Class
 
 End Namespace

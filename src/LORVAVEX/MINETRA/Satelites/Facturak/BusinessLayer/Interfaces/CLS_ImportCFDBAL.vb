@@ -82,6 +82,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Interfaces
                                         ColumnName.cRegistrosSinFolio, ColumnName.cRegistrosSinConcepto, ColumnName.uiDetalleId}
                 dt.Columns.Add(name, GetType(Integer)).DefaultValue = 0
             Next
+            AddValidationColumns(dt)
             Return dt
         End Function
 
@@ -117,6 +118,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Interfaces
                 row("TransactionID") = nextId
                 row(ColumnName.sArhivo) = Path.GetFileNameWithoutExtension(file.Name)
                 row("XMLPath") = file.FullName
+                row(XXML_FILE_NAME) = file.Name
                 Try
                     FillFromXml(row, ReadXml(file.FullName))
                 Catch ex As Exception
@@ -192,6 +194,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Interfaces
                 Try
                     Dim doc As XmlDocument = ReadXml(CStr(row("XMLPath")))
                     Dim root As XmlElement = doc.DocumentElement
+                    FillFromXml(row, doc)
                     If root.LocalName <> "Comprobante" OrElse Not root.NamespaceURI.StartsWith("http://www.sat.gob.mx/cfd/", StringComparison.OrdinalIgnoreCase) Then
                         errores.Add("El archivo no es un comprobante fiscal del SAT")
                     Else
@@ -228,6 +231,13 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Interfaces
             For Each row As DataRow In ImportCFDXMLTable.Rows
                 If CBool(row("Import")) OrElse Not CBool(row("IsValid")) OrElse CBool(row("Exist")) Then Continue For
                 Try
+                    ' Las pantallas que validan en el servicio no leyeron el XML: el UUID sale de él.
+                    FillFromXml(row, ReadXml(CStr(row("XMLPath"))))
+                    If comprobanteBAL.GetComprobanteByUUID(CStr(row("UUID"))) IsNot Nothing Then
+                        row("Exist") = True
+                        row(ColumnName.sDetalleValidacion) = "El comprobante ya existe"
+                        Continue For
+                    End If
                     Dim info As New CLS_ComprobanteInfo()
                     info.CFDXML = File.ReadAllText(CStr(row("XMLPath")))
                     comprobanteBAL.Save(info)
@@ -314,24 +324,17 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Interfaces
 
         ''' <summary>
         ''' Envía al administrador (direcciones separadas por ';') el resultado de la importación,
-        ''' por el servidor SMTP de la configuración de la aplicación (system.net/mailSettings).
+        ''' por el servidor SMTP de la configuración del cliente (CLS_ClientConfiguration).
         ''' </summary>
         ''' <param name="OnlyErrors">Sólo los renglones que no se importaron.</param>
         ''' <returns>Número de correos enviados (0 sin dirección o sin renglones).</returns>
         Public Function SendResultsToAdmin(ByVal EmailAddress As String, ByVal OnlyErrors As Boolean) As Integer
             Dim rows As DataRow() = ImportCFDXMLTable.Rows.Cast(Of DataRow)().Where(Function(r) Not OnlyErrors OrElse Not CBool(r("Result"))).ToArray()
             If String.IsNullOrWhiteSpace(EmailAddress) OrElse rows.Length = 0 Then Return 0
-            Using message As New MailMessage()
-                For Each address As String In EmailAddress.Split(";"c).Where(Function(a) Not String.IsNullOrWhiteSpace(a))
-                    message.To.Add(address.Trim())
-                Next
-                message.Subject = String.Format("Resultado de la importación de CFDI {0:yyyy-MM-dd HH:mm}", Now)
-                message.Body = CreateHTMLResultBody(rows)
-                message.IsBodyHtml = True
-                Using client As New SmtpClient()
-                    client.Send(message)
-                End Using
-            End Using
+            Dim server As CoreFoundation.Estuder.EntityObjects.CLS_EstuderConfigurationInfo = New CoreFoundation.Estuder.BusinessLayer.CLS_ClientConfiguration().GetConfig()
+            Dim recipients As List(Of String) = EmailAddress.Split(";"c).Where(Function(a) Not String.IsNullOrWhiteSpace(a)).Select(Function(a) a.Trim()).ToList()
+            PROCNASA.BusinessLayer.CLS_Email.SendEmailMessage(server.SmtpServer, server.SmtpPort, server.SmtpLogin, server.SmtpPass, server.SmtpLogin, "Importación de CFDI", recipients,
+                                                              String.Format("Resultado de la importación de CFDI {0:yyyy-MM-dd HH:mm}", Now), CreateHTMLResultBody(rows), False, True, Nothing, server.SmtpSSL)
             Return 1
         End Function
 

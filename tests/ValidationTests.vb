@@ -1,0 +1,140 @@
+Imports System.Reflection
+Imports Npgsql
+Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
+Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Interfaces
+Imports LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
+Imports LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects.Interfaces
+Imports LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms
+
+''' <summary>
+''' Import and validation of received CFDI through the import screens and the validation service:
+''' CFDI stamped by the program through the PAC stand-in (a valid one new to the database, one with a
+''' wrong seal, one already stored).
+''' </summary>
+<TestFixture>
+Public Class ValidationTests
+
+    Private Shared ReadOnly DataDir As String = Path.Combine(TestContext.CurrentContext.TestDirectory, "..", "..", "..", "Data")
+    Private _root, _input, _processed As String
+    Private _valid, _wrongSeal, _duplicate As String
+
+    <OneTimeSetUp>
+    Public Sub StampCfdi()
+        Program.CargaConfiguracion()
+        Dim certBAL As New CLS_CertificadoBAL()
+        Dim cert = certBAL.ProcessCertificatePrivateFile(New CLS_CertificadoInfo With {.CetificateFile = Path.Combine(DataDir, "csd.cer"), .KeyFile = Path.Combine(DataDir, "csd.key"), .Password = "12345678a"})
+        certBAL.Save(cert)
+        Try
+            _valid = Stamp(True)
+            _wrongSeal = Stamp(True).Replace("Descripcion=""Servicio""", "Descripcion=""Servicio alterado""")
+            _duplicate = Stamp(False)
+        Finally
+            certBAL.Delete(cert)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A CFDI sealed and stamped by the program; unless Keep, its issued copy leaves the database so
+    ''' that it arrives as a new received CFDI.
+    ''' </summary>
+    Private Shared Function Stamp(ByVal Forget As Boolean) As String
+        Dim serie As New CLS_SerieInfo With {.Serie = "V" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper(), .BookId = 1, .Rfc = "AAA010101AAA", .NextFolio = 1}
+        Call New CLS_SerieBAL().Save(serie, True)
+        Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "PUBLICO EN GENERAL"},
+                                              .FormaPago = "01", .MetodoPago = "PUE", .Moneda = "MXN", .UsoCFDI = "S01"}
+        op.Detalle.Add(New CLS_OperacionDetalleInfo With {.ClaveProdServ = "84111506", .ClaveUnidad = "E48", .Descripcion = "Servicio",
+                                                          .Cantidad = 1, .ValorUnitario = 100, .Importe = 100, .IvaPorciento = 16, .IvaImporte = 16})
+        Dim bal As New CLS_OperacionBAL()
+        Dim cfd = bal.CreateCfdWithLorvavexLibrary2(bal.GetOperacion(serie, bal.Save(serie, op)))
+        If Forget Then
+            Using cn As New NpgsqlConnection(LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString),
+                  cmd As New NpgsqlCommand("DELETE FROM FACTURAK_COMPROBANTES WHERE UUID = @u", cn)
+                cmd.Parameters.AddWithValue("u", cfd.UUID)
+                cn.Open()
+                cmd.ExecuteNonQuery()
+            End Using
+        End If
+        Return cfd.CFDXML
+    End Function
+
+    <SetUp>
+    Public Sub Folders()
+        _root = Path.Combine(Path.GetTempPath(), "validation-" & Guid.NewGuid().ToString("N"))
+        _input = Directory.CreateDirectory(Path.Combine(_root, "in")).FullName
+        _processed = Path.Combine(_root, "out")
+        File.WriteAllText(Path.Combine(_input, "valido.xml"), _valid)
+        File.WriteAllText(Path.Combine(_input, "sello.xml"), _wrongSeal)
+        File.WriteAllText(Path.Combine(_input, "duplicado.xml"), _duplicate)
+        gGeneralConfig.ValidateXMLforWebService = True
+        gGeneralConfig.ImportedDirectory = _processed
+        gGeneralConfig.ImportInputDirectory = String.Empty
+    End Sub
+
+    <TearDown>
+    Public Sub Clean()
+        gGeneralConfig.ValidateXMLforWebService = False
+        If Directory.Exists(_root) Then Directory.Delete(_root, True)
+    End Sub
+
+    Private Shared Function Uuid(ByVal Xml As String) As String
+        Return XDocument.Parse(Xml).Descendants().First(Function(e) e.Name.LocalName = "TimbreFiscalDigital").Attribute("UUID").Value
+    End Function
+
+    Private Shared Sub Click(ByVal Form As Form, ByVal Item As String)
+        DirectCast(Form.GetType().GetProperty(Item, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Form), DevExpress.XtraBars.BarItem).PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Runs the action, closing every message box it shows; returns their texts.
+    ''' </summary>
+    Private Shared Function Answering(ByVal Action As Action) As List(Of String)
+        Dim texts As New List(Of String)
+        Using answer As New Timer With {.Interval = 200}
+            AddHandler answer.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                            texts.Add(box.Text & ": " & String.Join(" ", box.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
+                                            box.DialogResult = DialogResult.OK
+                                        Next
+                                    End Sub
+            answer.Start()
+            Action()
+        End Using
+        Return texts
+    End Function
+
+    Private Shared Function MailTo(ByVal Address As String) As String
+        Dim dir = Path.Combine(If(Environment.GetEnvironmentVariable("EFACTURAS_MAIL"), "/tmp/efacturas/mail"), "new")
+        Return Directory.GetFiles(dir).Select(Function(f) File.ReadAllText(f)).FirstOrDefault(Function(m) m.Contains(Address))
+    End Function
+
+    ''' <summary>
+    ''' xFEC610013: a folder is loaded; "validate, approve, reject and import" stores the valid CFDI,
+    ''' keeps the wrong seal out with its reason, refuses the duplicate, and e-mails the results to
+    ''' the administrator.
+    ''' </summary>
+    <Test>
+    Public Sub ImporterValidatesInTheServiceAndImportsTheValidOne()
+        Dim admin = "admin-" & Guid.NewGuid().ToString("N") & "@example.com"
+        Call New CLS_InterfaseBetaConfigBAL().Save(New CLS_InterfaseBetaConfigInfo With {.EmailForResults = admin, .ImportPath = _input, .ProcessedPath = _processed})
+        Dim table As DataTable
+        Dim boxes = Answering(Sub()
+                                  Using frm As New xFEC610013 With {.AutoProcess = True, .CFDDirection = CLS_ComprobanteInfo.eCFDDirection.Recibido}
+                                      frm.Show()
+                                      frm.LoadFilesFromDirectory(_input)
+                                      Click(frm, "BarButtonItem9")
+                                      table = DirectCast(GetType(xFEC610013).GetField("_importTable", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), DataTable)
+                                  End Using
+                              End Sub)
+        CollectionAssert.IsEmpty(boxes)
+
+        Assert.IsNotNull(New CLS_ComprobanteBAL().GetComprobanteByUUID(Uuid(_valid)))
+        Assert.IsNull(New CLS_ComprobanteBAL().GetComprobanteByUUID(Uuid(_wrongSeal)))
+        Assert.IsTrue(File.Exists(Path.Combine(_processed, "Recibido_valido.xml")))
+        Dim row = Function(name As String) table.Select(String.Format("XML_FILE_NAME = '{0}'", name))(0)
+        Assert.IsFalse(CBool(row("sello.xml")("IsValid")))
+        StringAssert.Contains("sello", CStr(row("sello.xml")(ColumnName.sDetalleValidacion)))
+        Assert.IsTrue(CBool(row("duplicado.xml")("Exist")))
+        Assert.IsNotNull(MailTo(admin))
+    End Sub
+
+End Class
