@@ -22,6 +22,10 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         Private Const FechaCfdi As String = "yyyy-MM-ddTHH:mm:ss"
         Private Const XsiNamespace As String = "http://www.w3.org/2001/XMLSchema-instance"
 
+        Private Shared ReadOnly OrdenComprobante As String() = {"Version", "Serie", "Folio", "Fecha", "Sello", "FormaPago", "NoCertificado", "Certificado", "CondicionesDePago",
+                                                                "SubTotal", "Descuento", "Moneda", "TipoCambio", "Total", "TipoDeComprobante", "Exportacion", "MetodoPago",
+                                                                "LugarExpedicion", "Confirmacion"}
+
         Private Shared _canceloDocumento As Boolean
 
         ''' <summary>
@@ -74,6 +78,9 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             Dim Root As XElement = Documento.Root
             Root.SetAttributeValue("NoCertificado", Certificado.SerialNumber)
             Root.SetAttributeValue("Certificado", Convert.ToBase64String(Certificado.Certificate))
+            Root.SetAttributeValue("Sello", String.Empty)
+            ' Los atributos del comprobante en el orden del esquema, que es el de la cadena original.
+            Root.ReplaceAttributes(Root.Attributes().OrderBy(Function(a) If(a.IsNamespaceDeclaration OrElse a.Name.Namespace <> XNamespace.None, -1, Array.IndexOf(OrdenComprobante, a.Name.LocalName))).ToList())
             Dim Cadena As String = CadenaOriginal(Root)
             Dim Llave As AsymmetricKeyParameter = LlavePrivada(Certificado)
             Dim Signer As ISigner = SignerUtilities.GetSigner("SHA256withRSA")
