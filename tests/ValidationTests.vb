@@ -137,4 +137,45 @@ Public Class ValidationTests
         Assert.IsNotNull(MailTo(admin))
     End Sub
 
+    ''' <summary>
+    ''' xFEC650010: with monitoring on, a header/detail file pair dropped into the inbox folder of
+    ''' the interface configuration is registered once, when its second file arrives.
+    ''' </summary>
+    <Test>
+    Public Sub InboxMonitorRegistersAHeaderDetailPair()
+        Dim configBAL As New CLS_ConfiguracionBAL()
+        Dim before = configBAL.LoadConfiguracionInterfase()
+        configBAL.Save(New CLS_ConfiguracionInfo With {.InputDirectory = _input, .OutputDirectory = _processed})
+        Dim name = "F" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim count As Func(Of Long) = Function()
+                                         Using cn As New NpgsqlConnection(LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString),
+                                               cmd As New NpgsqlCommand("SELECT count(*) FROM FACTURAK_FILEINFO WHERE FileName = @n AND NOT IsProcessed", cn)
+                                             cmd.Parameters.AddWithValue("n", name)
+                                             cn.Open()
+                                             Return CLng(cmd.ExecuteScalar())
+                                         End Using
+                                     End Function
+        Try
+            Dim boxes = Answering(Sub()
+                                      Using frm As New xFEC650010()
+                                          frm.Show()
+                                          Click(frm, "BarBtn_ActivarMonitoreo")
+                                          File.WriteAllText(Path.Combine(_input, name & ".ENC"), "encabezado")
+                                          Threading.Thread.Sleep(1500)
+                                          Assert.AreEqual(0, count())
+                                          File.WriteAllText(Path.Combine(_input, name & ".DET"), "detalle")
+                                          Dim limit = Now.AddSeconds(15)
+                                          While count() = 0 AndAlso Now < limit
+                                              Application.DoEvents()
+                                              Threading.Thread.Sleep(100)
+                                          End While
+                                      End Using
+                                  End Sub)
+            Assert.AreEqual(1, count())
+            Assert.AreEqual(1, boxes.Count)
+        Finally
+            If before IsNot Nothing Then configBAL.Save(before) Else File.Delete(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, CLS_ConfiguracionBAL.DefaultFileName))
+        End Try
+    End Sub
+
 End Class

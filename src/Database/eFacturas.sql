@@ -1136,3 +1136,16 @@ CREATE TABLE FACTURAK_CFDI_CLAVEUNIDAD (
 );
 INSERT INTO FACTURAK_CFDI_CLAVEUNIDAD (Clave, Nombre) VALUES
     ('H87', 'Pieza'), ('E48', 'Unidad de servicio'), ('ACT', 'Actividad'), ('KGM', 'Kilogramo');
+
+-- Pares de archivos de encabezado y detalle recibidos en la carpeta de entrada (monitor xFEC650010,
+-- CLS_FileInfoBAL), en espera de procesarse.
+CREATE TABLE FACTURAK_FILEINFO (
+    Id             serial PRIMARY KEY,
+    FileName       text NOT NULL,
+    FileEncabezado text NOT NULL DEFAULT '',
+    FileDetalle    text NOT NULL DEFAULT '',
+    IsProcessed    boolean NOT NULL DEFAULT false,
+    OperationID    integer NOT NULL DEFAULT 0,
+    ComprobanteID  integer NOT NULL DEFAULT 0,
+    Fecha          timestamp NOT NULL DEFAULT now()
+);
