@@ -673,6 +673,7 @@ Public Class xFEC610013
                 _importCFDBAL.LoadFilesFromDirectory(gGeneralConfig.ImportInputDirectory)
             End If
 
+            Me.XtraProgressControl1.DataBindings.Clear()
             Me.XtraProgressControl1.DataBindings.Add("MinValue", _importCFDBAL.ProgressTable, "MinValue")
             Me.XtraProgressControl1.DataBindings.Add("MaxValue", _importCFDBAL.ProgressTable, "MaxValue")
             Me.XtraProgressControl1.DataBindings.Add("Step", _importCFDBAL.ProgressTable, "Step")

@@ -18,19 +18,21 @@ Public Class ValidationTests
     Private _root, _input, _processed As String
     Private _valid, _wrongSeal, _duplicate As String
 
+    Private _cert As CLS_CertificadoInfo
+
     <OneTimeSetUp>
     Public Sub StampCfdi()
         Program.CargaConfiguracion()
         Dim certBAL As New CLS_CertificadoBAL()
-        Dim cert = certBAL.ProcessCertificatePrivateFile(New CLS_CertificadoInfo With {.CetificateFile = Path.Combine(DataDir, "csd.cer"), .KeyFile = Path.Combine(DataDir, "csd.key"), .Password = "12345678a"})
-        certBAL.Save(cert)
-        Try
-            _valid = Stamp(True)
-            _wrongSeal = Stamp(True).Replace("Descripcion=""Servicio""", "Descripcion=""Servicio alterado""")
-            _duplicate = Stamp(False)
-        Finally
-            certBAL.Delete(cert)
-        End Try
+        _cert = certBAL.ProcessCertificatePrivateFile(New CLS_CertificadoInfo With {.CetificateFile = Path.Combine(DataDir, "csd.cer"), .KeyFile = Path.Combine(DataDir, "csd.key"), .Password = "12345678a"})
+        certBAL.Save(_cert)
+        _wrongSeal = Stamp(True).Replace("Descripcion=""Servicio""", "Descripcion=""Servicio alterado""")
+        _duplicate = Stamp(False)
+    End Sub
+
+    <OneTimeTearDown>
+    Public Sub DeleteCertificate()
+        Call New CLS_CertificadoBAL().Delete(_cert)
     End Sub
 
     ''' <summary>
@@ -62,16 +64,36 @@ Public Class ValidationTests
         _root = Path.Combine(Path.GetTempPath(), "validation-" & Guid.NewGuid().ToString("N"))
         _input = Directory.CreateDirectory(Path.Combine(_root, "in")).FullName
         _processed = Path.Combine(_root, "out")
+        _valid = Stamp(True)
         File.WriteAllText(Path.Combine(_input, "valido.xml"), _valid)
         File.WriteAllText(Path.Combine(_input, "sello.xml"), _wrongSeal)
         File.WriteAllText(Path.Combine(_input, "duplicado.xml"), _duplicate)
         gGeneralConfig.ValidateXMLforWebService = True
         gGeneralConfig.ImportedDirectory = _processed
-        gGeneralConfig.ImportInputDirectory = String.Empty
+        gGeneralConfig.ImportInputDirectory = _input
+    End Sub
+
+    Private _importerConfig As CLS_InterfaseBetaConfigInfo
+
+    ''' <summary>
+    ''' The importer configuration of the test folders; the one found is put back afterwards.
+    ''' </summary>
+    Private Sub ConfigureImporter(ByVal AutoStart As Boolean, ByVal EmailForResults As String)
+        Dim bal As New CLS_InterfaseBetaConfigBAL()
+        _importerConfig = bal.LoadConfiguration()
+        Dim cfg = If(bal.LoadConfiguration(), New CLS_InterfaseBetaConfigInfo())
+        cfg.AutoStart = AutoStart
+        cfg.EmailForResults = EmailForResults
+        cfg.ImportPath = _input
+        cfg.ProcessedPath = _processed
+        bal.Save(cfg)
+        If _importerConfig Is Nothing Then _importerConfig = New CLS_InterfaseBetaConfigInfo With {.Id = cfg.Id}
     End Sub
 
     <TearDown>
     Public Sub Clean()
+        If _importerConfig IsNot Nothing Then Call New CLS_InterfaseBetaConfigBAL().Save(_importerConfig)
+        _importerConfig = Nothing
         gGeneralConfig.ValidateXMLforWebService = False
         If Directory.Exists(_root) Then Directory.Delete(_root, True)
     End Sub
@@ -108,24 +130,27 @@ Public Class ValidationTests
     End Function
 
     ''' <summary>
-    ''' xFEC610013: a folder is loaded; "validate, approve, reject and import" stores the valid CFDI,
-    ''' keeps the wrong seal out with its reason, refuses the duplicate, and e-mails the results to
-    ''' the administrator.
+    ''' xFEC610013: the input folder is loaded; "validate, approve, reject and import" stores the
+    ''' valid CFDI, keeps the wrong seal out with its reason, refuses the duplicate and e-mails the
+    ''' results to the administrator; the results are printed.
     ''' </summary>
     <Test>
     Public Sub ImporterValidatesInTheServiceAndImportsTheValidOne()
         Dim admin = "admin-" & Guid.NewGuid().ToString("N") & "@example.com"
-        Call New CLS_InterfaseBetaConfigBAL().Save(New CLS_InterfaseBetaConfigInfo With {.EmailForResults = admin, .ImportPath = _input, .ProcessedPath = _processed})
+        ConfigureImporter(False, admin)
         Dim table As DataTable
         Dim boxes = Answering(Sub()
                                   Using frm As New xFEC610013 With {.AutoProcess = True, .CFDDirection = CLS_ComprobanteInfo.eCFDDirection.Recibido}
                                       frm.Show()
-                                      frm.LoadFilesFromDirectory(_input)
+                                      DirectCast(frm.Controls.Find("SimpleButton_Search_CFD", True).Single(), Button).PerformClick()
                                       Click(frm, "BarButtonItem9")
+                                      Click(frm, "BarButtonItem15")
                                       table = DirectCast(GetType(xFEC610013).GetField("_importTable", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), DataTable)
                                   End Using
                               End Sub)
-        CollectionAssert.IsEmpty(boxes)
+        Assert.AreEqual(1, boxes.Count, String.Join(vbLf, boxes))
+        Dim printed = boxes(0).Split(ControlChars.Lf).Where(Function(l) l.Contains("116.00")).ToList()
+        Assert.AreEqual(3, printed.Count, boxes(0))
 
         Assert.IsNotNull(New CLS_ComprobanteBAL().GetComprobanteByUUID(Uuid(_valid)))
         Assert.IsNull(New CLS_ComprobanteBAL().GetComprobanteByUUID(Uuid(_wrongSeal)))
@@ -176,6 +201,31 @@ Public Class ValidationTests
         Finally
             If before IsNot Nothing Then configBAL.Save(before) Else File.Delete(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, CLS_ConfiguracionBAL.DefaultFileName))
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' The unattended importer xFEP150010 with AutoStart: on its first activation it imports the
+    ''' CFDI dropped into its folder and moves the file to the processed folder.
+    ''' </summary>
+    <Test>
+    Public Sub UnattendedImporterImportsTheDroppedFile()
+        File.Delete(Path.Combine(_input, "sello.xml"))
+        File.Delete(Path.Combine(_input, "duplicado.xml"))
+        ConfigureImporter(True, String.Empty)
+        Dim boxes = Answering(Sub()
+                                  Using frm As New xFEP150010()
+                                      frm.Show()
+                                      frm.Activate()
+                                      Dim limit = Now.AddSeconds(15)
+                                      While File.Exists(Path.Combine(_input, "valido.xml")) AndAlso Now < limit
+                                          Application.DoEvents()
+                                          Threading.Thread.Sleep(100)
+                                      End While
+                                  End Using
+                              End Sub)
+        CollectionAssert.IsEmpty(boxes)
+        Assert.IsNotNull(New CLS_ComprobanteBAL().GetComprobanteByUUID(Uuid(_valid)))
+        Assert.IsTrue(File.Exists(Path.Combine(_processed, "Received_valido.xml")))
     End Sub
 
 End Class

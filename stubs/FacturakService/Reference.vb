@@ -10,8 +10,9 @@
 '   stand-in: the stamp's UUID has a record in the PAC's folder (setting PACDirectory, format at
 '   the top of stubs/PAC/ServicioTimbrado.vb) with the same RFCs and total, and its status there.
 '   The plain call stops at the first fault; the detailed one gives every fault it finds (a bad
-'   seal and the status at the SAT). Each row comes back with its import status (eImportStatusCFD), IsValid and the
-'   reasons.
+'   seal and the status at the SAT). Each row comes back with the CFDI's data (RFCs, names, series, folio, date,
+'   totals...) in the columns the screen reads, its import status (eImportStatusCFD), IsValid and
+'   the reasons.
 Imports System.Configuration
 Imports System.Globalization
 Imports System.IO
@@ -74,7 +75,9 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.FacturakS
             Dim result As DataTable = Source.Copy()
             For Each row As DataRow In result.Rows
                 Dim errores As New List(Of String)
-                Dim estado As eImportStatusCFD = CheckCfdi(FindXml(row, RepositoryPath), Detallado, errores)
+                Dim xml As String = FindXml(row, RepositoryPath)
+                Dim estado As eImportStatusCFD = CheckCfdi(xml, Detallado, errores)
+                SetData(row, xml)
                 SetResult(row, estado, errores)
             Next
             Return result
@@ -253,6 +256,40 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.FacturakS
             If columnas.Contains(CLS_ImportCFDBAL.XVALIDACION_COMPROBANTE) Then Row(CLS_ImportCFDBAL.XVALIDACION_COMPROBANTE) = valido
             If columnas.Contains(CLS_ImportCFDBAL.XADMIN_NOTE_TEXT) Then Row(CLS_ImportCFDBAL.XADMIN_NOTE_TEXT) = detalle
             If columnas.Contains(CLS_ImportCFDBAL.XIMPORTSTATUS_CFD) Then Row(CLS_ImportCFDBAL.XIMPORTSTATUS_CFD) = CInt(Estado)
+        End Sub
+
+        ''' <summary>
+        ''' Datos del comprobante en las columnas de la pantalla que los llevan.
+        ''' </summary>
+        Private Shared Sub SetData(ByVal Row As DataRow, ByVal Xml As String)
+            Dim doc As New XmlDocument()
+            Try
+                doc.LoadXml(If(Xml, String.Empty).Trim())
+            Catch ex As XmlException
+                Return
+            End Try
+            Dim root As XmlElement = doc.DocumentElement
+            Dim emisor As XmlElement = FirstElement(root, "Emisor")
+            Dim receptor As XmlElement = FirstElement(root, "Receptor")
+            Dim datos As New Dictionary(Of String, String) From {
+                {CLS_ImportCFDBAL.XPROVEEDOR_RFC, Attr(emisor, "Rfc")}, {CLS_ImportCFDBAL.XPROVEEDOR_NOMBRE, Attr(emisor, "Nombre")},
+                {CLS_ImportCFDBAL.XCLIENTE_RFC, Attr(receptor, "Rfc")}, {CLS_ImportCFDBAL.XCLIENTE_NOMBRE, Attr(receptor, "Nombre")},
+                {CLS_ImportCFDBAL.XTIPO_VERSION_CFD, Attr(root, "Version")}, {CLS_ImportCFDBAL.XTIPO_DOCUMENTO, Attr(root, "TipoDeComprobante")},
+                {CLS_ImportCFDBAL.XTIPO_COMPROBANTE, Attr(root, "TipoDeComprobante")}, {CLS_ImportCFDBAL.XIDENT_FOLIO, Attr(root, "Serie")},
+                {CLS_ImportCFDBAL.XFOLIO_COMPROBANTE, Attr(root, "Folio")}, {CLS_ImportCFDBAL.XFECHA_HORA_DOCUMENTO, Attr(root, "Fecha")},
+                {CLS_ImportCFDBAL.XPUNTO_EMISION, Attr(root, "LugarExpedicion")}, {CLS_ImportCFDBAL.XTIPO_MONEDA, Attr(root, "Moneda")},
+                {CLS_ImportCFDBAL.XTIPO_CAMBIO, Attr(root, "TipoCambio")}, {CLS_ImportCFDBAL.XCERTIFICADO_SELLO, Attr(root, "NoCertificado")},
+                {CLS_ImportCFDBAL.XTOTAL_IMPORTE_NETO, Attr(root, "SubTotal")}, {CLS_ImportCFDBAL.XTOTAL_COMPROBANTE, Attr(root, "Total")},
+                {CLS_ImportCFDBAL.XTOTAL_TASA_IVA, Attr(FirstElement(root, "Impuestos"), "TotalImpuestosTrasladados")},
+                {"UUID", Attr(FirstElement(root, "TimbreFiscalDigital"), "UUID")}}
+            For Each dato As KeyValuePair(Of String, String) In datos
+                If Not Row.Table.Columns.Contains(dato.Key) OrElse String.IsNullOrEmpty(dato.Value) Then Continue For
+                Dim columna As DataColumn = Row.Table.Columns(dato.Key)
+                Try
+                    Row(columna) = Convert.ChangeType(dato.Value, columna.DataType, CultureInfo.InvariantCulture)
+                Catch ex As FormatException
+                End Try
+            Next
         End Sub
 
         Private Shared Function FirstElement(ByVal Root As XmlElement, ByVal LocalName As String) As XmlElement

@@ -297,14 +297,16 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Interfaces
 #Region "Resultados"
 
         ''' <summary>
-        ''' Deja en el renglón el resultado de un paso del proceso (Result, ResultDate y el mensaje
-        ''' en DetalleValidacion); con ResultDate el renglón ya no vuelve a notificarse en el envío.
+        ''' Deja en el renglón el resultado de un paso del proceso (Result, ResultDate y el mensaje,
+        ''' tras el detalle de la validación, en DetalleValidacion); con ResultDate el renglón ya no
+        ''' vuelve a notificarse en el envío.
         ''' </summary>
         ''' <param name="StepId">Paso del proceso (8: notificación al proveedor).</param>
         Public Sub SetVerificationStatus(ByVal row As DataRow, ByVal StepId As Integer, ByVal Success As Boolean, ByVal Message As String)
             row("Result") = Success
             row("ResultDate") = Now
-            row(ColumnName.sDetalleValidacion) = Message
+            Dim detalle As String = If(row.IsNull(ColumnName.sDetalleValidacion), String.Empty, CStr(row(ColumnName.sDetalleValidacion)))
+            row(ColumnName.sDetalleValidacion) = If(detalle.Length = 0, Message, String.Concat(detalle, "; ", Message))
         End Sub
 
         ''' <summary>
