@@ -18,7 +18,7 @@ Public Class xFEC670010
     ''' Controls are bound to this one instance. Assigning a new object after the bindings are added
     ''' leaves them pointing at the old one.
     ''' </summary>
-    Private oGeneralConfig As EntityObjects.CLS_GeneralConfigInfo
+    Private oGeneralConfig As CLS_GeneralConfigInfo
 
     Private Sub xFEC670010_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
 
@@ -61,11 +61,11 @@ Public Class xFEC670010
                     End If
 
                     Dim oGeneralConfigBAL As New Facturak.BusinessLayer.CLS_GeneralConfigBAL
-                    oGeneralConfig = CType(oGeneralConfigBAL.LoadGeneralConfiguracion(), EntityObjects.CLS_GeneralConfigInfo)
+                    oGeneralConfig = CType(oGeneralConfigBAL.LoadGeneralConfiguracion(), CLS_GeneralConfigInfo)
                     ' A missing stored configuration is replaced by a default object, so the
                     ' bindings below always have a target.
                     If oGeneralConfig Is Nothing Then
-                        oGeneralConfig = New EntityObjects.CLS_GeneralConfigInfo
+                        oGeneralConfig = New CLS_GeneralConfigInfo
                     End If
 
                     ' Index equals enum value, per the GetNames ordering above. For example, a

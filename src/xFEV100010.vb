@@ -13,7 +13,7 @@ Imports DevExpress.XtraBars
 
 Public Class xFEV100010
 
-    Private ctrlMultiCompany As CFD.CTRL_MultiCompany
+    Private ctrlMultiCompany As CTRL_MultiCompany
 
 #Region "FORMULARIO"
 
@@ -32,7 +32,7 @@ Public Class xFEV100010
         Try
             ' The control is built and loaded before it is added to the tab page. If LoadConfig
             ' throws, the control is never added and the tab stays empty.
-            Me.ctrlMultiCompany = New CFD.CTRL_MultiCompany
+            Me.ctrlMultiCompany = New CTRL_MultiCompany
             Me.ctrlMultiCompany.LoadConfig()
             ' Fill makes the control resize with the tab page.
             Me.ctrlMultiCompany.Dock = System.Windows.Forms.DockStyle.Fill

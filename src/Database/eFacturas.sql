@@ -596,3 +596,25 @@ CREATE TABLE ESTUDER_CONFIGURATION (
 );
 -- The program's mail goes through the local SMTP server that smtp.sh starts.
 INSERT INTO ESTUDER_CONFIGURATION (SmtpServer, SmtpPort, SmtpLogin) VALUES ('127.0.0.1', 2525, 'efacturas@localhost');
+
+-- Configuración y licencia (issue 21): claves de acceso de los satélites que el servicio de
+-- licencias aceptó (Chk_Net.CLS_SatelliteBAL) y solicitudes de cambios (CHK_NET.CLS_CapturaCambioV33BAL).
+CREATE TABLE CHK_SATELLITES (
+    ProgramCode varchar(50) PRIMARY KEY,
+    SerialKey   varchar(200) NOT NULL DEFAULT ''
+);
+CREATE TABLE CAPTURA_CAMBIOS_V33 (
+    Id             serial PRIMARY KEY,
+    Fecha          timestamp NOT NULL DEFAULT now(),
+    RFC            varchar(13) NOT NULL DEFAULT '',
+    Nombre         text NOT NULL DEFAULT '',
+    NombreContacto text NOT NULL DEFAULT '',
+    Telefono       varchar(50) NOT NULL DEFAULT '',
+    Correo         varchar(200) NOT NULL DEFAULT '',
+    Distribuidor   text NOT NULL DEFAULT '',
+    IdLicencia     varchar(100) NOT NULL DEFAULT '',
+    Licencia       varchar(100) NOT NULL DEFAULT '',
+    IdProyecto     varchar(50) NOT NULL DEFAULT '',
+    Usuario        varchar(50) NOT NULL DEFAULT '',
+    Mensaje        text NOT NULL DEFAULT ''
+);
