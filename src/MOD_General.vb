@@ -25,4 +25,9 @@ Public Module MOD_General
     ''' </summary>
     Public gInterfaseBetaConfig As Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects.Interfaces.CLS_InterfaseBetaConfigInfo
 
+    ''' <summary>
+    ''' Título de los mensajes de las pantallas de facturación.
+    ''' </summary>
+    Public Const FE_TITLE_MESSAGE_BOX As String = "eFacturas"
+
 End Module

@@ -32,7 +32,7 @@ Public Class xFEC670211
             LoadCompania()
     End Sub
 
-    Private Sub CmdRegistro_Click(sender As Object, e As EventArgs) Handles CmdToken.Click
+    Private Sub CmdRegistro_Click(sender As Object, e As EventArgs) Handles CmdRegistro.Click
 
         ' IsProductivo selects both the service client and the Integrador value. It is read on
         ' every click, so set it before the form is shown.
@@ -216,7 +216,7 @@ Public Class xFEC670211
 
     End Sub
 
-    Private Sub CmdToken_Click(sender As Object, e As EventArgs) Handles CmdRegistro.Click
+    Private Sub CmdToken_Click(sender As Object, e As EventArgs) Handles CmdToken.Click
 
         If Me.IsProductivo Then
             GetTokenProductivo()

@@ -647,3 +647,54 @@ CREATE TABLE CAPTURA_CAMBIOS_V33 (
     Usuario        varchar(50) NOT NULL DEFAULT '',
     Mensaje        text NOT NULL DEFAULT ''
 );
+-- Datos de la configuración general que liga xFEC670010 (CLS_GeneralConfigInfo).
+ALTER TABLE FACTURAK_GENERALCONFIG
+    ADD COLUMN FacturasSunatAgntRecInf       boolean NOT NULL DEFAULT false,
+    ADD COLUMN FacturasSunatCentro_Autoriza  boolean NOT NULL DEFAULT false,
+    ADD COLUMN Quien_Pide_Key                boolean NOT NULL DEFAULT false,
+    ADD COLUMN nombrepsc                     text    NOT NULL DEFAULT '',
+    ADD COLUMN urlXMLSellos                  text    NOT NULL DEFAULT '',
+    ADD COLUMN CFDICadOriginalNumDecimales30 text    NOT NULL DEFAULT '',
+    ADD COLUMN CFDICadenasCimientoEspacio30  text    NOT NULL DEFAULT '',
+    ADD COLUMN Imprime_footer_Global         integer NOT NULL DEFAULT 0,
+    ADD COLUMN Rutavalesprepago              boolean NOT NULL DEFAULT false,
+    ADD COLUMN ImprimeDetalleCFDI            boolean NOT NULL DEFAULT false,
+    ADD COLUMN cuenta_PSC                    boolean NOT NULL DEFAULT false,
+    ADD COLUMN FacturasSunatGeneraPre        integer NOT NULL DEFAULT 2,
+    ADD COLUMN SegundosConsultarNavisionCFDI text    NOT NULL DEFAULT '',
+    ADD COLUMN CFDICadenasCimientoBd30       text    NOT NULL DEFAULT '';
+-- Libros del asistente de sucursales (xFEC670012): el encabezado de la empresa y el de ventas de
+-- la sucursal, que toma sus datos del primero.
+CREATE TABLE EBOOK_ENCABEZADO (
+    HDRId            serial PRIMARY KEY,
+    SegmentoId       integer,
+    CompaniaId       integer,
+    Ejercicio        integer,
+    UsuarioId        integer,
+    ImportarId       integer,
+    TipoFlujoId      integer,
+    Periodo          integer,
+    FechaImportacion timestamp,
+    PolizaNumero     text,
+    PolizaId         integer,
+    Estatus          text
+);
+CREATE TABLE EBOOK_VENTAS (
+    HDRId            serial PRIMARY KEY,
+    SegmentoId       integer,
+    CompaniaId       integer,
+    Ejercicio        integer,
+    Archivo          text,
+    UsuarioId        integer,
+    ImportarId       integer,
+    TipoFlujoId      integer,
+    Periodo          integer,
+    FechaImportacion timestamp,
+    UUID             text,
+    PolizaNumero     text,
+    PolizaId         integer,
+    Estatus          text
+);
+INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES
+    ('Encabezado', 'Encabezado de la empresa', 'EBOOK_ENCABEZADO'),
+    ('Ventas', 'Ventas de la sucursal', 'EBOOK_VENTAS');

@@ -72,6 +72,14 @@ Namespace Global.LORVAVEX.PROCNASA
             Return Nothing
         End Function
 
+        ''' <summary>
+        ''' El texto con cada comilla simple duplicada, como se escribe dentro de una cadena SQL.
+        ''' </summary>
+        Public Function sqlEscape(ByVal Texto As String) As String
+            If Texto Is Nothing Then Return String.Empty
+            Return Texto.Replace("'", "''")
+        End Function
+
     End Module
 
 End Namespace

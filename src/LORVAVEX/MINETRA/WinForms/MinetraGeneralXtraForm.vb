@@ -43,6 +43,33 @@ Namespace Global.LORVAVEX.MINETRA.WinForms
         Public Sub SetProgramMessage(Optional ByVal Message As String = "")
             StatusMinetraXtraStatusBar.ProgramMessage = Message
         End Sub
+
+        Private _libraryName As String = String.Empty
+
+        ''' <summary>
+        ''' Nombre con que la forma se presenta en su título; sin asignar, el título que trae.
+        ''' </summary>
+        Public Property LibraryName As String
+            Get
+                If String.IsNullOrEmpty(_libraryName) Then Return Text
+                Return _libraryName
+            End Get
+            Set(ByVal value As String)
+                _libraryName = value
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' Título de la ventana; el mismo que LibraryName.
+        ''' </summary>
+        Public Property txtWinFormText As String
+            Get
+                Return LibraryName
+            End Get
+            Set(ByVal value As String)
+                LibraryName = value
+            End Set
+        End Property
 #End Region
 
 #Region "Diseño"

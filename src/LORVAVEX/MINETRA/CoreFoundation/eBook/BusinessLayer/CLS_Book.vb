@@ -75,6 +75,36 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
             Return PROCNASA.DataAccess.SqlHelper.ExecuteDatatable("SELECT Id, Name AS Nombre, Description AS Descripcion FROM " & TableName & " ORDER BY Name", ConnectionString)
         End Function
 
+        ''' <summary>
+        ''' Da de alta el libro con su tabla de encabezado cuando no existe; Updated dice si lo dio de alta.
+        ''' </summary>
+        Public Sub VerifyBookStruct(ByVal BookStructure As CLS_BookInfo, ByRef Updated As Boolean)
+            Updated = False
+            If GetBook(BookStructure.Name) IsNot Nothing Then Return
+            Using cn As New NpgsqlConnection(ConnectionString)
+                cn.Open()
+                Using cmd As New NpgsqlCommand(String.Format("CREATE TABLE IF NOT EXISTS {0} (HDRId serial PRIMARY KEY); " &
+                                                             "INSERT INTO {1} (Name, Description, HeaderTableName) VALUES (@Name, @Description, @HeaderTableName)",
+                                                             BookStructure.HeaderTableName, TableName), cn)
+                    cmd.Parameters.AddWithValue("Name", BookStructure.Name)
+                    cmd.Parameters.AddWithValue("Description", BookStructure.Description)
+                    cmd.Parameters.AddWithValue("HeaderTableName", BookStructure.HeaderTableName)
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+            Updated = True
+        End Sub
+
+        ''' <summary>
+        ''' El primer documento (HDRId) del libro; 0 cuando no tiene ninguno o no existe.
+        ''' </summary>
+        Public Function GetFirstDocumentId(ByVal BookName As String) As Integer
+            Dim info As CLS_BookInfo = GetBook(BookName)
+            If info Is Nothing Then Return 0
+            Dim first As Object = PROCNASA.DataAccess.SqlHelper.ExecuteScalar(String.Format("SELECT min(HDRId) FROM {0}", info.HeaderTableName), ConnectionString)
+            Return If(first Is Nothing OrElse IsDBNull(first), 0, Convert.ToInt32(first))
+        End Function
+
         Private Function ReadBook(ByVal Where As String, ByVal Key As Object) As CLS_BookInfo
             Using cn As New NpgsqlConnection(ConnectionString)
                 cn.Open()

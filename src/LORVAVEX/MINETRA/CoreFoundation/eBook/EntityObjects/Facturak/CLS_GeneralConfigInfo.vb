@@ -101,6 +101,16 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak
         ''' <summary>
         ''' Base de datos del sistema contable (SINF) que se busca para el proyecto.
         ''' </summary>
+        ''' <summary>
+        ''' Libro de prefacturas que abre la configuración general; de 0 sin huecos.
+        ''' </summary>
+        Public Enum eImportProcessPrefacturas
+            None = 0
+            Factura_Galbedex = 1
+            Facturas_GRUPO_RENMELOR = 2
+            Facturas_SELSALIN = 3
+        End Enum
+
         Public Enum eBaseDatosSINF
             eBaseMoneroElectronico = 0
         End Enum
@@ -178,6 +188,22 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak
         Public Property DireccionMunicipio As Boolean
         Public Property DireccionPais As Boolean
         Public Property DireccionLocalidad As Boolean
+
+        ' Datos que la configuración general (xFEC670010) liga por nombre.
+        Public Property FacturasSunatAgntRecInf As Boolean
+        Public Property FacturasSunatCentro_Autoriza As Boolean
+        Public Property Quien_Pide_Key As Boolean
+        Public Property nombrepsc As String = String.Empty
+        Public Property urlXMLSellos As String = String.Empty
+        Public Property CFDICadOriginalNumDecimales30 As String = String.Empty
+        Public Property CFDICadenasCimientoEspacio30 As String = String.Empty
+        Public Property Imprime_footer_Global As Integer
+        Public Property Rutavalesprepago As Boolean
+        Public Property ImprimeDetalleCFDI As Boolean
+        Public Property cuenta_PSC As Boolean
+        Public Property FacturasSunatGeneraPre As Integer
+        Public Property SegundosConsultarNavisionCFDI As String = String.Empty
+        Public Property CFDICadenasCimientoBd30 As String = String.Empty
 
 #End Region
 
