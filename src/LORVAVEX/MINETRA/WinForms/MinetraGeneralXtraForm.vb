@@ -70,6 +70,13 @@ Namespace Global.LORVAVEX.MINETRA.WinForms
                 LibraryName = value
             End Set
         End Property
+
+        ''' <summary>
+        ''' Texto con que se presenta la forma: su título.
+        ''' </summary>
+        Public Function sCGet_TextoAyuda() As String
+            Return Me.Text
+        End Function
 #End Region
 
 #Region "Diseño"
