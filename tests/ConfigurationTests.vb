@@ -195,13 +195,16 @@ Public Class ConfigurationTests
         End Using
         CollectionAssert.Contains(texts.Select(Function(t) t.Contains("Registro exitoso")).ToList(), True, String.Join(" | ", texts))
 
-        Dim client As New Ecodex.Test.Clientes.ClientesClient()
-        Dim token = client.TokenCertificado(New Ecodex.Test.Clientes.SolicitudTokenCertificado With {.RFC = rfc, .ClaveEmisor = ""})
-        Assert.AreNotEqual(Guid.Empty, token.UUID)
-        Dim listaCertificados As Ecodex.Test.Clientes.ListaCertificados = Nothing
-        Assert.AreEqual("Registrado", client.EstatusCuenta(rfc, 0, listaCertificados).Estatus)
-        Assert.Throws(Of ServiceModel.FaultException(Of Ecodex.Test.Clientes.FallaSesion))(
-            Sub() client.TokenCertificado(New Ecodex.Test.Clientes.SolicitudTokenCertificado With {.RFC = "XXX991231XX9", .ClaveEmisor = ""}))
+        ' The client's calls run off the forms' thread, whose synchronization context Mono's WCF client waits on.
+        Task.Run(Sub()
+                     Dim client As New Ecodex.Test.Clientes.ClientesClient()
+                     Dim token = client.TokenCertificado(New Ecodex.Test.Clientes.SolicitudTokenCertificado With {.RFC = rfc, .ClaveEmisor = ""})
+                     Assert.AreNotEqual(Guid.Empty, token.UUID)
+                     Dim listaCertificados As Ecodex.Test.Clientes.ListaCertificados = Nothing
+                     Assert.AreEqual("Registrado", client.EstatusCuenta(rfc, 0, listaCertificados).Estatus)
+                     Assert.Throws(Of ServiceModel.FaultException(Of Ecodex.Test.Clientes.FallaSesion))(
+                         Sub() client.TokenCertificado(New Ecodex.Test.Clientes.SolicitudTokenCertificado With {.RFC = "XXX991231XX9", .ClaveEmisor = ""}))
+                 End Sub).Wait()
     End Sub
 
     ''' <summary>

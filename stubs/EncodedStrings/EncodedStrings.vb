@@ -12,17 +12,3 @@ Namespace Global
     End Module
 
 End Namespace
-
-' Stand-in for a second table of the program's hidden strings (ai.ez, read by the designer of
-' xFEC640010): like Decode above, it decodes nothing and answers an empty string.
-Namespace Global
-
-    Public Module ai
-
-        Public Function ez(ByVal id As Integer) As String
-            Return String.Empty
-        End Function
-
-    End Module
-
-End Namespace

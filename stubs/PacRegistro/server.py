@@ -102,6 +102,8 @@ ACTIONS = {"Registrar": registrar, "TokenCertificado": token, "EstatusCuenta": e
 
 
 class Handler(BaseHTTPRequestHandler):
+    protocol_version = "HTTP/1.1"
+
     def do_POST(self):
         data = self.rfile.read(int(self.headers.get("Content-Length", 0)))
         action = self.headers.get("SOAPAction", "").strip('"').rsplit("/", 1)[-1]
@@ -113,8 +115,10 @@ class Handler(BaseHTTPRequestHandler):
         self.send_response(status)
         self.send_header("Content-Type", "text/xml; charset=utf-8")
         self.send_header("Content-Length", str(len(reply)))
+        self.send_header("Connection", "close")
         self.end_headers()
         self.wfile.write(reply)
+        self.close_connection = True
 
     def log_message(self, *args):
         pass
