@@ -126,13 +126,11 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         End Sub
 
         ''' <summary>
-        ''' Sella el CFDI con el certificado vigente, lo timbra en el PAC y lo deja en el comprobante
+        ''' Sella el CFDI con el certificado, lo timbra en el PAC y lo deja en el comprobante
         ''' (CFDXML, cadena original, sello y número de certificado). El PAC lanza una excepción con el
         ''' motivo cuando lo rechaza.
         ''' </summary>
-        Friend Shared Sub SellarYTimbrar(ByVal Documento As XDocument, ByVal ComprobanteInfo As CLS_ComprobanteInfo)
-            Dim Fecha As DateTime = DateTime.ParseExact(CStr(Documento.Root.Attribute("Fecha")), FechaCfdi, CultureInfo.InvariantCulture)
-            Dim Certificado As CLS_CertificadoInfo = CertificadoVigente(Fecha)
+        Friend Shared Sub SellarYTimbrar(ByVal Documento As XDocument, ByVal ComprobanteInfo As CLS_ComprobanteInfo, ByVal Certificado As CLS_CertificadoInfo)
             ComprobanteInfo.OriginalString = Sellar(Documento, Certificado)
             ComprobanteInfo.CertificateSerialNumber = Certificado.SerialNumber
             ComprobanteInfo.DigitalSeal = CStr(Documento.Root.Attribute("Sello"))
@@ -166,16 +164,12 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 
         ''' <summary>
         ''' Cancela el comprobante: lo marca cancelado y pide su cancelación al SAT por medio del PAC
-        ''' (CancelaCFDIRetry). Con Pregunta, antes pide confirmación y muestra el motivo de un
+        ''' (CancelaCFDIRetry); con Pregunta (quien llama ya pidió confirmación) muestra el motivo de un
         ''' rechazo. Devuelve más de 0 cuando quedó cancelado ante el SAT (o cuando, sin timbre, solo se
         ''' cancela en el sistema).
         ''' </summary>
         Public Function CancelaComprobante(ByVal ComprobanteInfo As CLS_ComprobanteInfo, ByVal Pregunta As Boolean) As Integer
             If ComprobanteInfo Is Nothing OrElse ComprobanteInfo.Id <= 0 Then Return 0
-            If Pregunta AndAlso MessageBox.Show(String.Format("¿Desea cancelar el comprobante {0} {1}?", ComprobanteInfo.FolioSeries, ComprobanteInfo.FolioNumber),
-                                                "Cancelar", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then
-                Return 0
-            End If
             If Not ComprobanteInfo.IsCancelled Then
                 ComprobanteInfo.IsCancelled = True
                 ComprobanteInfo.CancelledOn = DateTime.Now
@@ -200,7 +194,6 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             Try
                 Acuse = PAC().Cancelar(ComprobanteInfo.EmisorRFC, ComprobanteInfo.UUID, "02", String.Empty)
             Catch ex As Global.PAC.PACException
-                ComprobanteInfo.EstatusCancelacion = CLS_ComprobanteInfo.eEstatusCancelacion.Ninguno
                 If Pregunta Then MessageBox.Show(ex.Message, "Cancelar", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Return 0
             End Try
@@ -300,8 +293,9 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             Dim Documento As XDocument = XDocument.Parse(ComprobanteInfo.CFDXML.Trim())
             Dim Addenda As XElement = Documento.Root.Elements().FirstOrDefault(Function(e) e.Name.LocalName = "Addenda")
             If Addenda IsNot Nothing Then Addenda.Remove()
-            Documento.Root.SetAttributeValue("Fecha", DateTime.Now.ToString(FechaCfdi, CultureInfo.InvariantCulture))
-            SellarYTimbrar(Documento, ComprobanteInfo)
+            Dim Fecha As DateTime = DateTime.Now
+            Documento.Root.SetAttributeValue("Fecha", Fecha.ToString(FechaCfdi, CultureInfo.InvariantCulture))
+            SellarYTimbrar(Documento, ComprobanteInfo, CertificadoVigente(Fecha))
             If Addenda IsNot Nothing Then
                 Dim Timbrado As XDocument = XDocument.Parse(ComprobanteInfo.CFDXML)
                 Timbrado.Root.Add(Addenda)
@@ -319,7 +313,8 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         ''' <summary>
         ''' Genera la nota de crédito de la operación facturada por el importe de su ExtraNumerico8:
         ''' un comprobante de egreso de la misma serie y receptor, relacionado (tipo 01) con el CFDI de
-        ''' la operación. Devuelve la nota timbrada, o Nothing cuando no hay importe.
+        ''' la operación; la imprime (con PrintNotSend) y la envía como la factura. Devuelve la nota
+        ''' timbrada, o Nothing cuando no hay importe.
         ''' </summary>
         Public Function GeneraNotaCredito(ByVal Operacion As CLS_OperacionInfo, ByVal PrintNotSend As Boolean, ByVal Configuracion As Object) As CLS_ComprobanteInfo
             If Operacion Is Nothing OrElse Operacion.ExtraNumerico8 = 0 Then Return Nothing
@@ -336,7 +331,9 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
                 .ClaveProdServ = "84111506", .ClaveUnidad = "ACT", .Descripcion = "Nota de crédito", .Cantidad = 1,
                 .ValorUnitario = Importe, .Importe = Importe, .IvaPorciento = Tasa * 100D, .IvaImporte = Math.Round(Importe * Tasa, 2)})
             Dim OperacionBAL As New CLS_OperacionBAL With {.ConnectionString = ConnectionString}
-            Return OperacionBAL.GenerarComprobante(Nota, Nothing, Nothing, Nothing, True, False)
+            Dim NotaCredito As CLS_ComprobanteInfo = OperacionBAL.GenerarComprobante(Nota, Nothing, Nothing, Nothing, True, False)
+            PrintAndSendByMail(NotaCredito, PrintNotSend, True)
+            Return NotaCredito
         End Function
 
 #End Region

@@ -282,15 +282,17 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         End Function
 
         ''' <summary>
-        ''' Envía el comprobante al correo del receptor con el reporte de Crystal de la plantilla
-        ''' (PDF) y su XML, por el servidor de correo de la configuración del cliente.
+        ''' Envía el comprobante al correo del receptor con el reporte de Crystal de la plantilla (o del
+        ''' tipo de comprobante), en PDF, y su XML, por el servidor de correo de la configuración dada.
         ''' </summary>
         ''' <returns>1 cuando se envió.</returns>
         Public Function SendByMail(ByVal ComprobanteInfo As CLS_ComprobanteInfo, ByVal ClientConfig As CLS_EstuderConfigurationInfo, ByVal PrintTemplateInfo As CLS_PrintTemplateInfo) As Integer
             Dim pdf As String = OutputPath(ComprobanteInfo, ".pdf")
+            Dim published As String = If(PrintTemplateInfo IsNot Nothing, New CLS_PrintTemplateBAL().LookForRPTPublished(PrintTemplateInfo), LookForRPTPublished(ComprobanteInfo))
             Using RPT As New ReportDocument()
-                RPT.Load(PrintTemplateInfo.Report)
+                RPT.Load(Path.Combine(CLS_PrintTemplateBAL.TempFolder(), published.TrimStart("\"c)))
                 RPT.SetDataSource(GetReportDataSource(ComprobanteInfo, New CLS_SerieBAL().GetSeriesBySerie(ComprobanteInfo.FolioSeries)))
+                LoadQRCodeParameters(RPT, ComprobanteInfo)
                 RPT.ExportToDisk(ExportFormatType.PortableDocFormat, pdf)
             End Using
             Return SendFiles(ComprobanteInfo, ClientConfig, pdf)
@@ -374,8 +376,16 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             Dim subject As String = String.Format("Comprobante fiscal {0}{1} {2}", ComprobanteInfo.FolioSeries, ComprobanteInfo.FolioNumber, ComprobanteInfo.UUID).Trim()
             Dim body As String = String.Format("Se adjunta el comprobante fiscal {0}{1} emitido por {2} a {3}, por un total de {4:N2} {5}.",
                                                ComprobanteInfo.FolioSeries, ComprobanteInfo.FolioNumber, ComprobanteInfo.EmisorRFC, ComprobanteInfo.ReceptorName, ComprobanteInfo.Total, ComprobanteInfo.Moneda)
+            ' Una regla de envío que aplica al comprobante da el asunto (el suyo o el de su plantilla)
+            ' y el texto HTML de su plantilla.
+            Dim ruler As CLS_EmailRulersInfo = New CLS_EmailRulerBAL().GetRulerFor(ComprobanteInfo, GetReportDataSource(ComprobanteInfo, New CLS_SerieBAL().GetSeriesBySerie(ComprobanteInfo.FolioSeries)))
+            Dim template As CLS_MailTemplateInfo = If(ruler Is Nothing, Nothing, New CLS_MailTemplateBAL().GetMailTemplate(ruler.IdEmailTemplate))
+            If template IsNot Nothing Then
+                subject = If(String.IsNullOrWhiteSpace(ruler.Description), template.Subject, ruler.Description)
+                body = template.Body
+            End If
             CLS_Email.SendEmailMessage(ClientConfig.SmtpServer, ClientConfig.SmtpPort, ClientConfig.SmtpLogin, ClientConfig.SmtpPass,
-                                       ClientConfig.SmtpLogin, ComprobanteInfo.EmisorRFC, recipients, subject, body, False, False,
+                                       ClientConfig.SmtpLogin, ComprobanteInfo.EmisorRFC, recipients, subject, body, False, template IsNot Nothing,
                                        New List(Of String) From {PdfFile, xml}, ClientConfig.SmtpSSL)
             ComprobanteInfo.IsSent = True
             SetStatusEnvio(ComprobanteInfo)
