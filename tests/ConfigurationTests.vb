@@ -92,20 +92,26 @@ Public Class ConfigurationTests
         Dim name = "Sucursal " & Guid.NewGuid().ToString("N").Substring(0, 8)
         Dim texts As New List(Of String)
         Dim ventas = Convert.ToInt32(Scalar("SELECT count(*) FROM EBOOK_VENTAS"))
-        Using frm As New xFEC670012(), answer = ConfigurationTests.Answer(frm, DialogResult.OK, texts)
-            frm.Show()
-            Application.DoEvents()
-            Dim wizard = CType(Control(frm, "WizardControl1"), Control)
-            Dim nextButton = wizard.Controls.Cast(Of Control)().SelectMany(Function(c) c.Controls.OfType(Of Button)()).ElementAt(1)
-            nextButton.PerformClick()
-            nextButton.PerformClick()
-            CType(Control(frm, "txtNombreRazonSocial"), Control).Text = name
-            frm.ValidateChildren()
-            nextButton.PerformClick()
-        End Using
-        Assert.IsEmpty(texts)
-        Assert.AreEqual(ventas + 1, Convert.ToInt32(Scalar("SELECT count(*) FROM EBOOK_VENTAS")))
-        Assert.AreEqual(name, New CLS_InterfaseBetaConfigBAL().LoadConfiguration().RazonSocial)
+        Dim importerConfigs = Convert.ToInt32(Scalar("SELECT count(*) FROM FACTURAK_INTERFASEBETACONFIG"))
+        Try
+            Using frm As New xFEC670012(), answer = ConfigurationTests.Answer(frm, DialogResult.OK, texts)
+                frm.Show()
+                Application.DoEvents()
+                Dim wizard = CType(Control(frm, "WizardControl1"), Control)
+                Dim nextButton = wizard.Controls.Cast(Of Control)().SelectMany(Function(c) c.Controls.OfType(Of Button)()).ElementAt(1)
+                nextButton.PerformClick()
+                nextButton.PerformClick()
+                CType(Control(frm, "txtNombreRazonSocial"), Control).Text = name
+                frm.ValidateChildren()
+                nextButton.PerformClick()
+            End Using
+            Assert.IsEmpty(texts)
+            Assert.AreEqual(ventas + 1, Convert.ToInt32(Scalar("SELECT count(*) FROM EBOOK_VENTAS")))
+            Assert.AreEqual(name, New CLS_InterfaseBetaConfigBAL().LoadConfiguration().RazonSocial)
+        Finally
+            If importerConfigs = 0 Then Scalar("DELETE FROM FACTURAK_INTERFASEBETACONFIG")
+            MOD_General.gInterfaseBetaConfig = Nothing
+        End Try
     End Sub
 
     ''' <summary>
@@ -180,12 +186,12 @@ Public Class ConfigurationTests
     ''' </summary>
     <Test>
     Public Sub IssuerRegisteredAtThePacGetsItsTokenAndUnknownIsRefused()
-        Dim rfc = "T" & Guid.NewGuid().ToString("N").Substring(0, 2).ToUpper() & "010101AB1"
-        Scalar("DELETE FROM EBOOK_COMPANIA")
-        Using cn As New NpgsqlConnection(LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString), cmd As New NpgsqlCommand("INSERT INTO EBOOK_COMPANIA (Rfc, RazonSocial) VALUES (@r, 'Emisor de prueba')", cn)
-            cmd.Parameters.AddWithValue("r", rfc)
-            cn.Open() : cmd.ExecuteNonQuery()
-        End Using
+        ' The issuer is the company of the database; one is added when there is none.
+        Dim rfc = TryCast(Scalar("SELECT Rfc FROM EBOOK_COMPANIA ORDER BY Id LIMIT 1"), String)
+        If rfc Is Nothing Then
+            rfc = "TES010101AB1"
+            Scalar("INSERT INTO EBOOK_COMPANIA (Rfc, RazonSocial) VALUES ('TES010101AB1', 'Emisor de prueba')")
+        End If
         Dim texts As New List(Of String)
         Using frm As New xFEC670211(), answer = ConfigurationTests.Answer(frm, DialogResult.OK, texts)
             frm.Show()
