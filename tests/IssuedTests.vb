@@ -1,66 +1,159 @@
+Imports System.Reflection
 Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
+Imports LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
 Imports LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms
+Imports LORVAVEX.MINETRA.WinForms
+Imports LORVAVEX.MINETRA.WinForms.Common
 
 ''' <summary>
-''' Issued CFDI: the month's lists, e-mail through the local SMTP server (smtp.sh) and the archive.
+''' Issued CFDI: invoices stamped through the program (PAC stand-in, test CSD under tests/Data) are
+''' listed for their month and handled through the grid actions of CLS_Invoices; e-mail reaches the
+''' local SMTP server (smtp.sh); the archive (Guardata) takes and cancels them.
 ''' </summary>
 <TestFixture>
 Public Class IssuedTests
 
+    Private Shared ReadOnly DataDir As String = Path.Combine(TestContext.CurrentContext.TestDirectory, "..", "..", "..", "Data")
     Private Shared ReadOnly MailDir As String = Path.Combine(If(Environment.GetEnvironmentVariable("EFACTURAS_MAIL"), "/tmp/efacturas/mail"), "new")
+    Private cert As CLS_CertificadoInfo
 
     <OneTimeSetUp>
-    Public Sub LoadConfiguration()
+    Public Sub Connect()
         Program.CargaConfiguracion()
+        Dim bal As New CLS_CertificadoBAL()
+        cert = bal.ProcessCertificatePrivateFile(New CLS_CertificadoInfo With {.CetificateFile = Path.Combine(DataDir, "csd.cer"), .KeyFile = Path.Combine(DataDir, "csd.key"), .Password = "12345678a"})
+        bal.Save(cert)
     End Sub
 
-    ''' <summary>A stamped issued invoice of March 2024 for the receptor's address, stored through the business layer.</summary>
-    Private Shared Function StampedInvoice(ByVal Email As String) As CLS_ComprobanteInfo
-        Dim uuid = Guid.NewGuid().ToString()
-        Dim xml = "<?xml version=""1.0"" encoding=""utf-8""?>" &
-            "<cfdi:Comprobante xmlns:cfdi=""http://www.sat.gob.mx/cfd/4"" xmlns:tfd=""http://www.sat.gob.mx/TimbreFiscalDigital"" Version=""4.0"" Serie=""E"" Folio=""41"" Fecha=""2024-03-05T10:00:00"" SubTotal=""100.00"" Total=""116.00"" Moneda=""MXN"">" &
-            "<cfdi:Emisor Rfc=""EKU9003173C9"" Nombre=""EMISOR""/><cfdi:Receptor Rfc=""XAXX010101000"" Nombre=""PUBLICO""/>" &
-            "<cfdi:Impuestos TotalImpuestosTrasladados=""16.00""><cfdi:Traslados><cfdi:Traslado Impuesto=""002"" TasaOCuota=""0.160000"" Importe=""16.00""/></cfdi:Traslados></cfdi:Impuestos>" &
-            "<cfdi:Complemento><tfd:TimbreFiscalDigital UUID=""" & uuid & """ FechaTimbrado=""2024-03-05T10:01:00"" NoCertificadoSAT=""30001000000500003456""/></cfdi:Complemento>" &
-            "</cfdi:Comprobante>"
-        Dim info As New CLS_ComprobanteInfo With {.ComprobanteBookId = 7, .CFDXML = xml, .Email = Email}
-        Dim bal As New CLS_ComprobanteBAL()
-        bal.Save(info)
-        Return bal.GetComprobanteByUUID(uuid)
+    <OneTimeTearDown>
+    Public Sub RemoveCertificate()
+        Call New CLS_CertificadoBAL().Delete(cert)
+    End Sub
+
+    ''' <summary>An operation of 100.00 plus 16% VAT in a series of its own, stamped by the program.</summary>
+    Private Shared Function StampedInvoice() As CLS_ComprobanteInfo
+        Dim serie As New CLS_SerieInfo With {.Serie = "I" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper(), .BookId = 1, .Rfc = "AAA010101AAA", .NextFolio = 1}
+        Call New CLS_SerieBAL().Save(serie, True)
+        Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "PUBLICO EN GENERAL"},
+                                              .FormaPago = "01", .MetodoPago = "PUE", .Moneda = "MXN", .UsoCFDI = "S01"}
+        op.Detalle.Add(New CLS_OperacionDetalleInfo With {.ClaveProdServ = "84111506", .ClaveUnidad = "E48", .Descripcion = "Servicio",
+                                                          .Cantidad = 2, .ValorUnitario = 50, .Importe = 100, .IvaPorciento = 16, .IvaImporte = 16})
+        Dim bal As New CLS_OperacionBAL()
+        Return New CLS_OperacionBAL().CreateCfdWithLorvavexLibrary2(bal.GetOperacion(serie, bal.Save(serie, op)))
     End Function
 
-    ''' <summary>The messages at the local SMTP server sent to the address.</summary>
-    Private Shared Function MailsTo(ByVal Address As String) As List(Of String)
-        If Not Directory.Exists(MailDir) Then Return New List(Of String)
-        Return Directory.GetFiles(MailDir).Select(Function(f) File.ReadAllText(f)).Where(Function(t) t.Contains(Address)).ToList()
+    ''' <summary>The month's issued list in a grid, with the invoice's row check-marked (none when Nothing).</summary>
+    Private Shared Function Selection(ByVal Invoice As CLS_ComprobanteInfo) As GridCheckMarksSelection
+        Dim table = New CLS_ComprobanteBAL().GetComprobantesEmitidosTable(Now.Year, Now.Month)
+        Dim grid As New DevExpress.XtraGrid.GridControl()
+        Dim view As New DevExpress.XtraGrid.Views.Grid.GridView()
+        grid.MainView = view
+        grid.DataSource = table
+        Dim marks As New GridCheckMarksSelection(view)
+        If Invoice IsNot Nothing Then
+            Dim index = table.Rows.IndexOf(table.Select("Id = " & Invoice.Id).Single())
+            marks.SelectRow(view.GetRowHandle(index), True)
+        End If
+        Return marks
+    End Function
+
+    ''' <summary>Runs the action answering each message box it opens with Result; returns their texts.</summary>
+    Private Shared Function Answering(ByVal Action As Action, Optional ByVal Result As DialogResult = DialogResult.Yes) As List(Of String)
+        Dim texts As New List(Of String)
+        Using answer As New Timer With {.Interval = 100}
+            AddHandler answer.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                            texts.Add(If(CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(box)), box.Text))
+                                            box.DialogResult = Result
+                                        Next
+                                    End Sub
+            answer.Start()
+            Action()
+        End Using
+        Return texts
     End Function
 
     ''' <summary>
-    ''' Resending an issued invoice reaches the local SMTP server with its PDF and XML, and marks it sent.
+    ''' A stamped invoice is in its month's issued list; resending it from the grid reaches the local
+    ''' SMTP server at the address of the grid with its PDF and XML, and marks it sent; its preview shows
+    ''' the invoice report.
     ''' </summary>
     <Test>
-    Public Sub ResentInvoiceReachesTheMailServerWithPdfAndXml()
+    Public Sub ListedInvoiceIsResentWithPdfAndXml()
+        Dim info = StampedInvoice()
+        Dim marks = Selection(info)
         Dim address = String.Format("cliente-{0}@example.test", Guid.NewGuid().ToString("N"))
-        Dim info = StampedInvoice(address)
-        Dim bal As New CLS_ComprobanteBAL()
+        CType(marks.GetSelectedRow(0), DataRowView)("EmailReceptor") = address
 
-        Assert.AreEqual(1, bal.SendByMailEx(info, New XtraReportFactura, bal.GetComprobantePrintRule(info)))
+        Dim texts = Answering(Sub() Assert.IsTrue(New CLS_Invoices().ReSendByEmail(marks, New XtraProgressControl())))
 
-        Dim mails = MailsTo(address)
+        Assert.Contains("Envio realizado exitosamente.", texts)
+        Dim mails = Directory.GetFiles(MailDir).Select(Function(f) File.ReadAllText(f)).Where(Function(t) t.Contains(address)).ToList()
         Assert.AreEqual(1, mails.Count)
-        Dim name = bal.GetComprobanteOutputFileName(info)
+        Dim name = New CLS_ComprobanteBAL().GetComprobanteOutputFileName(info)
         StringAssert.Contains(name & ".pdf", mails(0))
         StringAssert.Contains(name & ".xml", mails(0))
-        Assert.IsTrue(bal.GetComprobanteByUUID(info.UUID).IsSent)
+        Assert.IsTrue(New CLS_ComprobanteBAL().GetComprobanteByUUID(info.UUID).IsSent)
+
+        texts = Answering(Sub() Assert.IsTrue(New CLS_Invoices().PrintPreview(Selection(info))), DialogResult.OK)
+        Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+        StringAssert.Contains("XtraReportFactura", texts(0))
     End Sub
 
     ''' <summary>
-    ''' The archive (Guardata) takes a stamped invoice with its taxes, then its cancellation, and reads
-    ''' both back by UUID; the invoice records that it is cancelled in the archive.
+    ''' Cancelling from the grid cancels at the PAC stand-in and shows it in the row; cancelling it
+    ''' again only says it was cancelled before. With no row marked, the actions say so.
+    ''' </summary>
+    <Test>
+    Public Sub InvoiceIsCancelledOnceAndTheChecksGiveTheirMessages()
+        Dim info = StampedInvoice()
+        Dim marks = Selection(info)
+        Dim texts = Answering(Sub() Assert.IsTrue(New CLS_Invoices().Cancel(marks, New XtraProgressControl())))
+        Assert.AreEqual(1, CType(marks.GetSelectedRow(0), DataRowView)("EsCancelado"))
+        Assert.AreEqual("Cancelado", New CLS_ComprobanteBAL().EstatusAnteSAT(info.EmisorRFC, info.ReceptorRfc, 116, info.UUID))
+
+        texts = Answering(Sub() Assert.IsFalse(New CLS_Invoices().Cancel(Selection(info), New XtraProgressControl())))
+        Assert.IsTrue(texts.Any(Function(t) t.Contains("ya ha sido cancelado antes")), String.Join("|", texts))
+
+        Dim none = Selection(Nothing)
+        texts = Answering(Sub()
+                              Call New CLS_Invoices().ReSendByEmail(none, New XtraProgressControl())
+                              Call New CLS_Invoices().CopyOperation(none, New XtraProgressControl())
+                          End Sub)
+        CollectionAssert.AreEqual({"Debe seleccionar al menos un registro.", "Debe seleccionar al menos un registro"}, texts)
+    End Sub
+
+    ''' <summary>
+    ''' Copying an invoice from the grid makes a new, not generated operation with its lines; an
+    ''' invoice with no receptor address is not resent and says why.
+    ''' </summary>
+    <Test>
+    Public Sub InvoiceIsCopiedIntoANewOperation()
+        Dim info = StampedInvoice()
+        Dim serie = New CLS_SerieBAL().GetSeriesBySerie(info.FolioSeries)
+        Dim before = New CLS_OperacionBAL().GetOperacion(serie, info.OperationId)
+
+        Dim texts = Answering(Sub() Assert.IsTrue(New CLS_Invoices().CopyOperation(Selection(info), New XtraProgressControl())))
+
+        Assert.Contains("Proceso Finalizado", texts)
+        Dim copy = New CLS_OperacionBAL().GetOperacion(serie, before.Id + 1)
+        Assert.IsNotNull(copy)
+        Assert.IsFalse(copy.IsGenerated)
+        Assert.AreEqual(0, copy.CfdId)
+        Assert.AreEqual(1, copy.Detalle.Count)
+        Assert.AreEqual(100D, copy.Detalle(0).Importe)
+
+        texts = Answering(Sub() Call New CLS_Invoices().ReSendByEmail(Selection(info), New XtraProgressControl()))
+        Assert.IsTrue(texts.Any(Function(t) t.Contains("no tiene correo")), String.Join("|", texts))
+    End Sub
+
+    ''' <summary>
+    ''' The archive (Guardata) takes a stamped invoice, then its cancellation, and reads both back by
+    ''' UUID; the invoice records that it is cancelled in the archive. An unknown UUID is an error.
     ''' </summary>
     <Test>
     Public Sub ArchiveTakesStampedThenCancelledInvoice()
-        Dim info = StampedInvoice("archivo@example.test")
+        Dim info = StampedInvoice()
         Dim archive = LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString
         Dim guardata As New CLS_Interface2Guardata
         Dim counter As Integer
@@ -77,19 +170,8 @@ Public Class IssuedTests
             Assert.IsTrue(cancelled.Cancelado)
             Assert.IsTrue(New CLS_ComprobanteBAL().GetComprobanteByUUID(info.UUID).IsCancelledInGuardata)
 
-            Dim missing = guardata.StartImportation(Guid.NewGuid().ToString(), archive, splash, "Emitido", counter)
-            Assert.AreEqual(1, missing.Count)
+            Assert.AreEqual(1, guardata.StartImportation(Guid.NewGuid().ToString(), archive, splash, "Emitido", counter).Count)
         End Using
-    End Sub
-
-    ''' <summary>An invoice with no receptor address is not sent and stays unsent.</summary>
-    <Test>
-    Public Sub InvoiceWithoutAddressIsNotSent()
-        Dim info = StampedInvoice(String.Empty)
-        Dim bal As New CLS_ComprobanteBAL()
-        Dim ex = Assert.Throws(Of Exception)(Sub() bal.SendByMailEx(info, New XtraReportFactura, Nothing))
-        StringAssert.Contains("no tiene correo", ex.Message)
-        Assert.IsFalse(bal.GetComprobanteByUUID(info.UUID).IsSent)
     End Sub
 
 End Class
