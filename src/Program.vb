@@ -62,7 +62,8 @@ Public Module Program
 
     ''' <summary>
     ''' Sesión del usuario, que el anfitrión iniciaba: el de "USR=" cuando el programa se relanzó,
-    ''' si no el de App.config (UserLogin, UserName) o el del equipo, con los permisos por número de UserPermissions.
+    ''' si no el de App.config (UserLogin, UserName) o el del equipo, con los permisos por número de UserPermissions
+    ''' y, cuando está en los usuarios del sistema (ABCP_USUARIOS), sus iniciales.
     ''' </summary>
     Public Sub IniciaSesion(ByVal strSesion As String)
         Dim datos As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
@@ -76,6 +77,7 @@ Public Module Program
             .Login = strLogin,
             .Password = If(datos.ContainsKey("PWD"), datos("PWD"), String.Empty),
             .Nombre = Setting("UserName", strLogin),
+            .Iniciales = If(LORVAVEX.PROCNASA.GLOBAL.CONFIG Is Nothing, String.Empty, If(New LORVAVEX.MINETRA.CoreFoundation.ABCP.BusinessLayer.CLS_User().GetUserByLogin(strLogin)?.Iniciales, String.Empty)),
             .Permisos = Enumerable.Range(0, 32).Select(Function(n) strPermisos.Contains(n.ToString)).ToArray}
     End Sub
 

@@ -1057,3 +1057,47 @@ INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES
     ('CCEPAIS', 'Países', 'FACTURAK_CCE_PAISES'),
     ('CCECODIGOSPOSTALES', 'Códigos postales', 'FACTURAK_CCE_CODIGOSPOSTALES'),
     ('FEC700011', 'Plantillas de addenda', 'FACTURAK_ADDENDAS');
+
+-- Print formats (print templates), print rules with their field filters (the book ReglasImpresion: xFEC710010,
+-- xFEC830010, xFEC101010), the system's users (xFER130010) and the inboxes assigned to each user (Forms.xFER140010).
+CREATE TABLE FACTURAK_PRINTTEMPLATES (
+    Id          serial PRIMARY KEY,
+    Descripcion varchar(200) NOT NULL DEFAULT '',
+    Report      text NOT NULL DEFAULT '',
+    ReportName  varchar(200) NOT NULL DEFAULT '',
+    ReportType  varchar(100) NOT NULL DEFAULT ''
+);
+CREATE TABLE FACTURAK_PRINTRULES (
+    HDRId        serial PRIMARY KEY,
+    Nombre       varchar(200) NOT NULL DEFAULT '',
+    TemplateId   integer NOT NULL DEFAULT 0,
+    TemplateName varchar(200) NOT NULL DEFAULT '',
+    Copias       integer NOT NULL DEFAULT 1,
+    PrinterName  varchar(200) NOT NULL DEFAULT '',
+    Prioridad    integer NOT NULL DEFAULT 0
+);
+CREATE TABLE FACTURAK_PRINTRULES_FIELDS (
+    Id             serial PRIMARY KEY,
+    HDRId          integer NOT NULL REFERENCES FACTURAK_PRINTRULES (HDRId),
+    RuleFieldName  varchar(200) NOT NULL DEFAULT '',
+    RuleFieldValue varchar(500) NOT NULL DEFAULT ''
+);
+INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName, DetailTableName) VALUES ('ReglasImpresion', 'Reglas de impresión', 'FACTURAK_PRINTRULES', 'FACTURAK_PRINTRULES_FIELDS');
+CREATE TABLE ABCP_USUARIOS (
+    Id        serial PRIMARY KEY,
+    Login     varchar(100) NOT NULL UNIQUE,
+    Nombre    varchar(200) NOT NULL DEFAULT '',
+    Iniciales varchar(20) NOT NULL DEFAULT '',
+    Level     integer NOT NULL DEFAULT 0
+);
+INSERT INTO ABCP_USUARIOS (Login, Nombre, Iniciales, Level) VALUES ('admin', 'Administrador', 'ADM', 1);
+-- The electronic-document books the user administration (xFER130010) checks for.
+INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES ('DOC_ELECTRONICO', 'Documentos electrónicos', 'FACTURAK_COMPROBANTES'),
+    ('DOC_ELECTRONICO_CANCEL', 'Documentos electrónicos cancelados', 'FACTURAK_COMPROBANTES');
+CREATE TABLE FACTURAK_USUARIO_AGRUPACION (
+    Id               serial PRIMARY KEY,
+    IdUsuario        varchar(100) NOT NULL,
+    IdAgrupacion     integer NOT NULL DEFAULT 0,
+    NombreAgrupacion varchar(200) NOT NULL DEFAULT ''
+);
+ALTER TABLE ESTUDER_CONFIGURATION ADD COLUMN ClientName varchar(200) NOT NULL DEFAULT '';

@@ -303,6 +303,12 @@ Namespace My.Resources
             End Get
         End Property
 
+        Friend ReadOnly Property [Crear_Regla_de_Impresion_Drop_Field_value]() As String
+            Get
+                Return "Crear regla de impresión, agregar campo: "
+            End Get
+        End Property
+
         Friend ReadOnly Property [Crear_Regla_de_Impresion_Limpiar_Formulario_0]() As String
             Get
                 Return "Crear regla de impresión, limpiar formulario: {0}"

@@ -38,6 +38,12 @@ Namespace Global.DevExpress.XtraEditors
             Return If(index < 0 OrElse index >= Items.Count, Nothing, Items(index))
         End Function
 
+        ''' <summary>A bound list starts on its first item.</summary>
+        Protected Overrides Sub SetItemsCore(items As IList)
+            MyBase.SetItemsCore(items)
+            If Me.Items.Count > 0 AndAlso SelectedIndex < 0 Then SelectedIndex = 0
+        End Sub
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
@@ -81,6 +87,13 @@ Namespace Global.DevExpress.XtraEditors
             If index < 0 OrElse index >= Items.Count Then Return Nothing
             Return GetItemText(Items(index))
         End Function
+
+        ''' <summary>The checked items, each a CheckedListBoxItem (a plain value is wrapped in one).</summary>
+        Public Shadows ReadOnly Property CheckedItems As List(Of CheckedListBoxItem)
+            Get
+                Return MyBase.CheckedItems.Cast(Of Object)().Select(Function(o) If(TryCast(o, CheckedListBoxItem), New CheckedListBoxItem(o))).ToList()
+            End Get
+        End Property
 
         Public Sub CheckAll()
             For i As Integer = 0 To Items.Count - 1

@@ -74,6 +74,13 @@ Namespace Global.LORVAVEX.MINETRA.WinForms
             ProgramMessageBarStaticItem.Caption = Message
             RibbonStatusBar.Refresh()
         End Sub
+
+        ''' <summary>
+        ''' Título con que se muestra la forma: su texto.
+        ''' </summary>
+        Public Function ShowFormName() As String
+            Return Me.Text
+        End Function
 #End Region
 
 #Region "Diseño"

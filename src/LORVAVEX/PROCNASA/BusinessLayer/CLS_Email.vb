@@ -30,9 +30,9 @@ Namespace Global.LORVAVEX.PROCNASA.BusinessLayer
         ''' <param name="HighPriority">Envía el correo con prioridad alta.</param>
         ''' <param name="IsBodyHtml">El cuerpo es HTML.</param>
         Public Shared Sub SendEmailMessage(ByVal SmtpServer As String, ByVal SmtpPort As Integer, ByVal SmtpLogin As String, ByVal SmtpPass As String,
-                                           ByVal From As String, ByVal FromName As String, ByVal Recipients As List(Of String),
+                                           ByVal From As String, ByVal FromName As String, ByVal Recipients As IEnumerable(Of String),
                                            ByVal Subject As String, ByVal Body As String, ByVal HighPriority As Boolean, ByVal IsBodyHtml As Boolean,
-                                           Optional ByVal Attachments As List(Of String) = Nothing, Optional ByVal EnableSsl As Boolean = False)
+                                           Optional ByVal Attachments As IEnumerable(Of String) = Nothing, Optional ByVal EnableSsl As Boolean = False)
             Using message As New MailMessage()
                 message.From = New MailAddress(From, FromName)
                 For Each address As String In Recipients
@@ -53,6 +53,17 @@ Namespace Global.LORVAVEX.PROCNASA.BusinessLayer
                     client.Send(message)
                 End Using
             End Using
+        End Sub
+
+        ''' <summary>
+        ''' Como la anterior, con los destinatarios en un texto separados por ";" o ",".
+        ''' </summary>
+        Public Shared Sub SendEmailMessage(ByVal SmtpServer As String, ByVal SmtpPort As Integer, ByVal SmtpLogin As String, ByVal SmtpPass As String,
+                                           ByVal From As String, ByVal FromName As String, ByVal Recipients As String,
+                                           ByVal Subject As String, ByVal Body As String, ByVal HighPriority As Boolean, ByVal IsBodyHtml As Boolean,
+                                           Optional ByVal Attachments As IEnumerable(Of String) = Nothing, Optional ByVal EnableSsl As Boolean = False)
+            SendEmailMessage(SmtpServer, SmtpPort, SmtpLogin, SmtpPass, From, FromName, If(Recipients, String.Empty).Split({";"c, ","c}, StringSplitOptions.RemoveEmptyEntries).ToList(),
+                             Subject, Body, HighPriority, IsBodyHtml, Attachments, EnableSsl)
         End Sub
 
     End Class

@@ -6,7 +6,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
     ''' Plantillas de impresión: publica su reporte en la carpeta temporal del sistema, de donde lo
     ''' cargan las exportaciones.
     ''' </summary>
-    Public Class CLS_PrintTemplateBAL
+    Partial Public Class CLS_PrintTemplateBAL
 
         ''' <summary>
         ''' Publica el reporte de la plantilla y devuelve su nombre de archivo, precedido del

@@ -39,6 +39,16 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         End Function
 
         ''' <summary>
+        ''' Los tipos con su reporte, como los lista la pantalla de formatos (xFEC530011): Id como
+        ''' ID_CATEGORIA, descripción como ID_SISTEMA, ReportType como REPORT_LAYOUT_DES, ReportName
+        ''' como REPORT_LAYOUT_NAME y FEC_MOD (sin fecha de cambio guardada).
+        ''' </summary>
+        Public Function GetTiposComprobanteWithReportTable() As DataTable
+            Return Query("SELECT Id AS ID_CATEGORIA, Descripcion AS ID_SISTEMA, ReportType AS REPORT_LAYOUT_DES, ReportName AS REPORT_LAYOUT_NAME, " &
+                         "CAST(NULL AS timestamp) AS FEC_MOD, Report FROM FACTURAK_TIPOSCOMPROBANTE ORDER BY Id")
+        End Function
+
+        ''' <summary>
         ''' Guarda el reporte del tipo con su ReportName y ReportType; devuelve los renglones cambiados.
         ''' </summary>
         Public Function SaveReportLayout(ByVal TipoComprobante As CLS_TipoComprobanteInfo, ByVal Report As String) As Integer
