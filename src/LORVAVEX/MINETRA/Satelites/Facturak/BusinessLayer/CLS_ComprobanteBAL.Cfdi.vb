@@ -22,6 +22,10 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         Private Const FechaCfdi As String = "yyyy-MM-ddTHH:mm:ss"
         Private Const XsiNamespace As String = "http://www.w3.org/2001/XMLSchema-instance"
 
+        Private Shared ReadOnly OrdenComprobante As String() = {"Version", "Serie", "Folio", "Fecha", "Sello", "FormaPago", "NoCertificado", "Certificado", "CondicionesDePago",
+                                                                "SubTotal", "Descuento", "Moneda", "TipoCambio", "Total", "TipoDeComprobante", "Exportacion", "MetodoPago",
+                                                                "LugarExpedicion", "Confirmacion"}
+
         Private Shared _canceloDocumento As Boolean
 
         ''' <summary>
@@ -74,6 +78,9 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             Dim Root As XElement = Documento.Root
             Root.SetAttributeValue("NoCertificado", Certificado.SerialNumber)
             Root.SetAttributeValue("Certificado", Convert.ToBase64String(Certificado.Certificate))
+            Root.SetAttributeValue("Sello", String.Empty)
+            ' Los atributos del comprobante en el orden del esquema, que es el de la cadena original.
+            Root.ReplaceAttributes(Root.Attributes().OrderBy(Function(a) If(a.IsNamespaceDeclaration OrElse a.Name.Namespace <> XNamespace.None, -1, Array.IndexOf(OrdenComprobante, a.Name.LocalName))).ToList())
             Dim Cadena As String = CadenaOriginal(Root)
             Dim Llave As AsymmetricKeyParameter = LlavePrivada(Certificado)
             Dim Signer As ISigner = SignerUtilities.GetSigner("SHA256withRSA")
@@ -126,13 +133,11 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         End Sub
 
         ''' <summary>
-        ''' Sella el CFDI con el certificado vigente, lo timbra en el PAC y lo deja en el comprobante
+        ''' Sella el CFDI con el certificado, lo timbra en el PAC y lo deja en el comprobante
         ''' (CFDXML, cadena original, sello y número de certificado). El PAC lanza una excepción con el
         ''' motivo cuando lo rechaza.
         ''' </summary>
-        Friend Shared Sub SellarYTimbrar(ByVal Documento As XDocument, ByVal ComprobanteInfo As CLS_ComprobanteInfo)
-            Dim Fecha As DateTime = DateTime.ParseExact(CStr(Documento.Root.Attribute("Fecha")), FechaCfdi, CultureInfo.InvariantCulture)
-            Dim Certificado As CLS_CertificadoInfo = CertificadoVigente(Fecha)
+        Friend Shared Sub SellarYTimbrar(ByVal Documento As XDocument, ByVal ComprobanteInfo As CLS_ComprobanteInfo, ByVal Certificado As CLS_CertificadoInfo)
             ComprobanteInfo.OriginalString = Sellar(Documento, Certificado)
             ComprobanteInfo.CertificateSerialNumber = Certificado.SerialNumber
             ComprobanteInfo.DigitalSeal = CStr(Documento.Root.Attribute("Sello"))
@@ -166,16 +171,12 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 
         ''' <summary>
         ''' Cancela el comprobante: lo marca cancelado y pide su cancelación al SAT por medio del PAC
-        ''' (CancelaCFDIRetry). Con Pregunta, antes pide confirmación y muestra el motivo de un
+        ''' (CancelaCFDIRetry); con Pregunta (quien llama ya pidió confirmación) muestra el motivo de un
         ''' rechazo. Devuelve más de 0 cuando quedó cancelado ante el SAT (o cuando, sin timbre, solo se
         ''' cancela en el sistema).
         ''' </summary>
         Public Function CancelaComprobante(ByVal ComprobanteInfo As CLS_ComprobanteInfo, ByVal Pregunta As Boolean) As Integer
             If ComprobanteInfo Is Nothing OrElse ComprobanteInfo.Id <= 0 Then Return 0
-            If Pregunta AndAlso MessageBox.Show(String.Format("¿Desea cancelar el comprobante {0} {1}?", ComprobanteInfo.FolioSeries, ComprobanteInfo.FolioNumber),
-                                                "Cancelar", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then
-                Return 0
-            End If
             If Not ComprobanteInfo.IsCancelled Then
                 ComprobanteInfo.IsCancelled = True
                 ComprobanteInfo.CancelledOn = DateTime.Now
@@ -200,7 +201,6 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             Try
                 Acuse = PAC().Cancelar(ComprobanteInfo.EmisorRFC, ComprobanteInfo.UUID, "02", String.Empty)
             Catch ex As Global.PAC.PACException
-                ComprobanteInfo.EstatusCancelacion = CLS_ComprobanteInfo.eEstatusCancelacion.Ninguno
                 If Pregunta Then MessageBox.Show(ex.Message, "Cancelar", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Return 0
             End Try
@@ -300,8 +300,9 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             Dim Documento As XDocument = XDocument.Parse(ComprobanteInfo.CFDXML.Trim())
             Dim Addenda As XElement = Documento.Root.Elements().FirstOrDefault(Function(e) e.Name.LocalName = "Addenda")
             If Addenda IsNot Nothing Then Addenda.Remove()
-            Documento.Root.SetAttributeValue("Fecha", DateTime.Now.ToString(FechaCfdi, CultureInfo.InvariantCulture))
-            SellarYTimbrar(Documento, ComprobanteInfo)
+            Dim Fecha As DateTime = DateTime.Now
+            Documento.Root.SetAttributeValue("Fecha", Fecha.ToString(FechaCfdi, CultureInfo.InvariantCulture))
+            SellarYTimbrar(Documento, ComprobanteInfo, CertificadoVigente(Fecha))
             If Addenda IsNot Nothing Then
                 Dim Timbrado As XDocument = XDocument.Parse(ComprobanteInfo.CFDXML)
                 Timbrado.Root.Add(Addenda)

@@ -87,6 +87,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             End If
 
             Dim Fecha As DateTime = If(Operacion.InvoiceDate.Year > 2000, Operacion.InvoiceDate, DateTime.Now)
+            Dim Certificado As CLS_CertificadoInfo = If(Timbrar, CLS_ComprobanteBAL.CertificadoVigente(Fecha), Nothing)
             Dim Folio As Integer = Operacion.FolioNumber
             If Folio <= 0 Then Folio = If(Timbrar, TomarFolio(Operacion.Serie), CInt(If(Operacion.Serie Is Nothing, 0, Operacion.Serie.NextFolio)))
 
@@ -108,8 +109,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
                 Return Comprobante
             End If
 
-            CLS_ComprobanteBAL.SellarYTimbrar(Documento, Comprobante)
-            If Addenda IsNot Nothing Then GetAddendaToCfd(Comprobante, Operacion, Addenda)
+            CLS_ComprobanteBAL.SellarYTimbrar(Documento, Comprobante, Certificado)
             Dim ComprobanteBAL As New CLS_ComprobanteBAL With {.ConnectionString = ConnectionString}
             ComprobanteBAL.Save(Comprobante)
 
@@ -120,6 +120,11 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             Operacion.Version = Version
             Operacion.IsGenerated = True
             If Operacion.Id > 0 Then UpdateStatusGenerado(Operacion)
+            ' La addenda va fuera del sello; se agrega ya guardado el comprobante timbrado.
+            If Addenda IsNot Nothing Then
+                GetAddendaToCfd(Comprobante, Operacion, Addenda)
+                ComprobanteBAL.Save(Comprobante)
+            End If
             Return Comprobante
         End Function
 
