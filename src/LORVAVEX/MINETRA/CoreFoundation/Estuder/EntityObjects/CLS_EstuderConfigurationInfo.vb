@@ -14,8 +14,6 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.Estuder.EntityObjects
         Public Property SmtpLogin As String = String.Empty
         Public Property SmtpPass As String = String.Empty
         Public Property SmtpSSL As Boolean
-        ''' <summary>Nombre del remitente (el cliente).</summary>
-        Public Property ClientName As String = String.Empty
     End Class
 
 End Namespace
