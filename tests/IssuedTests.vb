@@ -75,8 +75,8 @@ Public Class IssuedTests
 
     ''' <summary>
     ''' A stamped invoice is in its month's issued list; resending it from the grid reaches the local
-    ''' SMTP server at the address of the grid with its PDF and XML, and marks it sent; its preview shows
-    ''' the invoice report.
+    ''' SMTP server at the address of the grid with its PDF and XML, and marks it sent; its PDF is exported
+    ''' from the report of its type and its preview shows the invoice report.
     ''' </summary>
     <Test>
     Public Sub ListedInvoiceIsResentWithPdfAndXml()
@@ -94,6 +94,10 @@ Public Class IssuedTests
         StringAssert.Contains(name & ".pdf", mails(0))
         StringAssert.Contains(name & ".xml", mails(0))
         Assert.IsTrue(New CLS_ComprobanteBAL().GetComprobanteByUUID(info.UUID).IsSent)
+
+        texts = Answering(Sub() Assert.IsTrue(New CLS_Invoices().ShowPDF(Selection(info), Nothing)))
+        Dim temp = MOD_General.gSystemConfig.TempDirectory.Replace("\", "/") & "x"
+        Assert.AreEqual(1, Directory.GetFiles(Path.GetDirectoryName(temp), String.Format("*{0}_{1}_{2:yyyy}-*.pdf", info.FolioSeries, info.FolioNumber, Now)).Length, String.Join("|", texts))
 
         texts = Answering(Sub() Assert.IsTrue(New CLS_Invoices().PrintPreview(Selection(info))), DialogResult.OK)
         Assert.AreEqual(1, texts.Count, String.Join("|", texts))
