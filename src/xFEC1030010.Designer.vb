@@ -77,4 +77,103 @@ Partial Class xFEC1030010
     Friend WithEvents auk As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents aul As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents aum As DevExpress.XtraLayout.LayoutControlItem
+
+    Private Sub InitializeComponent()
+        Me.arp = New DevExpress.XtraBars.BarButtonItem()
+        Me.arq = New DevExpress.XtraBars.Ribbon.RibbonPage()
+        Me.arr = New DevExpress.XtraBars.Ribbon.RibbonPageGroup()
+        Me.ars = New DevExpress.XtraLayout.LayoutControl()
+        Me.art = New DevExpress.XtraLayout.LayoutControlGroup()
+        Me.ayj = New DevExpress.XtraEditors.DateEdit()
+        Me.ayi = New DevExpress.XtraEditors.TextEdit()
+        Me.ayl = New DevExpress.XtraEditors.TextEdit()
+        Me.ayq = New DevExpress.XtraEditors.TextEdit()
+        Me.ayp = New DevExpress.XtraEditors.TextEdit()
+        Me.ayo = New DevExpress.XtraEditors.TextEdit()
+        Me.ayn = New DevExpress.XtraEditors.TextEdit()
+        Me.ayv = New DevExpress.XtraEditors.TextEdit()
+        Me.ayx = New DevExpress.XtraEditors.TextEdit()
+        Me.ayz = New DevExpress.XtraEditors.TextEdit()
+        Me.azb = New DevExpress.XtraEditors.TextEdit()
+        Me.azk = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.azf = New DevExpress.XtraEditors.TextEdit()
+        Me.aze = New DevExpress.XtraEditors.TextEdit()
+        Me.azi = New DevExpress.XtraEditors.TextEdit()
+        Me.SuspendLayout()
+        '
+        'arp
+        '
+        Me.arp.Caption = "Guardar"
+        Me.arp.Name = "arp"
+        AddHandler Me.arp.ItemClick, AddressOf Me.xFEC1030010_ItemClick
+        Me.RibbonControl.Items.Add(Me.arp)
+        Me.arr.ItemLinks.Add(Me.arp)
+        Me.arr.Name = "arr"
+        Me.arq.Groups.Add(Me.arr)
+        Me.arq.Name = "arq"
+        Me.arq.Text = "Inicio"
+        Me.RibbonControl.Pages.Add(Me.arq)
+        '
+        'ars: one editor a row, its caption beside it
+        '
+        Me.ars.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.ars.Name = "ars"
+        Me.ars.Root = Me.art
+        Me.art.Name = "art"
+        Me.art.GroupBordersVisible = False
+        Me.ayj.Name = "ayj"
+        Me.ars.Controls.Add(Me.ayj)
+        Me.art.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.ayj, .Text = "ayj", .Location = New System.Drawing.Point(0, 0), .Size = New System.Drawing.Size(440, 26)})
+        Me.ayi.Name = "ayi"
+        Me.ars.Controls.Add(Me.ayi)
+        Me.art.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.ayi, .Text = "ayi", .Location = New System.Drawing.Point(0, 26), .Size = New System.Drawing.Size(440, 26)})
+        Me.ayl.Name = "ayl"
+        Me.ars.Controls.Add(Me.ayl)
+        Me.art.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.ayl, .Text = "ayl", .Location = New System.Drawing.Point(0, 52), .Size = New System.Drawing.Size(440, 26)})
+        Me.ayq.Name = "ayq"
+        Me.ars.Controls.Add(Me.ayq)
+        Me.art.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.ayq, .Text = "ayq", .Location = New System.Drawing.Point(0, 78), .Size = New System.Drawing.Size(440, 26)})
+        Me.ayp.Name = "ayp"
+        Me.ars.Controls.Add(Me.ayp)
+        Me.art.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.ayp, .Text = "ayp", .Location = New System.Drawing.Point(0, 104), .Size = New System.Drawing.Size(440, 26)})
+        Me.ayo.Name = "ayo"
+        Me.ars.Controls.Add(Me.ayo)
+        Me.art.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.ayo, .Text = "ayo", .Location = New System.Drawing.Point(0, 130), .Size = New System.Drawing.Size(440, 26)})
+        Me.ayn.Name = "ayn"
+        Me.ars.Controls.Add(Me.ayn)
+        Me.art.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.ayn, .Text = "ayn", .Location = New System.Drawing.Point(0, 156), .Size = New System.Drawing.Size(440, 26)})
+        Me.ayv.Name = "ayv"
+        Me.ars.Controls.Add(Me.ayv)
+        Me.art.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.ayv, .Text = "ayv", .Location = New System.Drawing.Point(0, 182), .Size = New System.Drawing.Size(440, 26)})
+        Me.ayx.Name = "ayx"
+        Me.ars.Controls.Add(Me.ayx)
+        Me.art.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.ayx, .Text = "ayx", .Location = New System.Drawing.Point(0, 208), .Size = New System.Drawing.Size(440, 26)})
+        Me.ayz.Name = "ayz"
+        Me.ars.Controls.Add(Me.ayz)
+        Me.art.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.ayz, .Text = "ayz", .Location = New System.Drawing.Point(0, 234), .Size = New System.Drawing.Size(440, 26)})
+        Me.azb.Name = "azb"
+        Me.ars.Controls.Add(Me.azb)
+        Me.art.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.azb, .Text = "azb", .Location = New System.Drawing.Point(0, 260), .Size = New System.Drawing.Size(440, 26)})
+        Me.azk.Name = "azk"
+        Me.ars.Controls.Add(Me.azk)
+        Me.art.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.azk, .Text = "azk", .Location = New System.Drawing.Point(0, 286), .Size = New System.Drawing.Size(440, 26)})
+        Me.azf.Name = "azf"
+        Me.ars.Controls.Add(Me.azf)
+        Me.art.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.azf, .Text = "azf", .Location = New System.Drawing.Point(0, 312), .Size = New System.Drawing.Size(440, 26)})
+        Me.aze.Name = "aze"
+        Me.ars.Controls.Add(Me.aze)
+        Me.art.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.aze, .Text = "aze", .Location = New System.Drawing.Point(0, 338), .Size = New System.Drawing.Size(440, 26)})
+        Me.azi.Name = "azi"
+        Me.ars.Controls.Add(Me.azi)
+        Me.art.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.azi, .Text = "azi", .Location = New System.Drawing.Point(0, 364), .Size = New System.Drawing.Size(440, 26)})
+        Me.ClientPanel.Controls.Add(Me.ars)
+        '
+        'xFEC1030010
+        '
+        Me.ClientSize = New System.Drawing.Size(460, 590)
+        Me.Name = "xFEC1030010"
+        Me.Text = "xFEC1030010"
+        Me.ResumeLayout(False)
+    End Sub
+
 End Class

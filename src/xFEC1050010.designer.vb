@@ -76,4 +76,83 @@ Partial Class xFEC1050010
     Friend WithEvents bdm As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents bdn As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents bdo As DevExpress.XtraLayout.LayoutControlItem
+
+    Private Sub InitializeComponent()
+        Me.bas = New DevExpress.XtraBars.BarButtonItem()
+        Me.bat = New DevExpress.XtraBars.Ribbon.RibbonPage()
+        Me.bau = New DevExpress.XtraBars.Ribbon.RibbonPageGroup()
+        Me.bav = New DevExpress.XtraLayout.LayoutControl()
+        Me.baw = New DevExpress.XtraLayout.LayoutControlGroup()
+        Me.cliModelo = New DevExpress.XtraEditors.TextEdit()
+        Me.cliNumero = New DevExpress.XtraEditors.TextEdit()
+        Me.cliPorcentaje = New DevExpress.XtraEditors.TextEdit()
+        Me.cliTipoDoc = New DevExpress.XtraEditors.TextEdit()
+        Me.cliAkaLocal = New DevExpress.XtraEditors.TextEdit()
+        Me._NcliTipoDocDest = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me._NcliNumeroDocDest = New DevExpress.XtraEditors.TextEdit()
+        Me.cliPasaporte = New DevExpress.XtraEditors.TextEdit()
+        Me.cliNombreFantasia = New DevExpress.XtraEditors.TextEdit()
+        Me.cliEmailFacturacion = New DevExpress.XtraEditors.TextEdit()
+        Me.SuspendLayout()
+        '
+        'bas
+        '
+        Me.bas.Caption = "Guardar"
+        Me.bas.Name = "bas"
+        AddHandler Me.bas.ItemClick, AddressOf Me._SaveBarButtonItem_ItemClick
+        Me.RibbonControl.Items.Add(Me.bas)
+        Me.bau.ItemLinks.Add(Me.bas)
+        Me.bau.Name = "bau"
+        Me.bat.Groups.Add(Me.bau)
+        Me.bat.Name = "bat"
+        Me.bat.Text = "Inicio"
+        Me.RibbonControl.Pages.Add(Me.bat)
+        '
+        'bav: one editor a row, its caption beside it
+        '
+        Me.bav.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.bav.Name = "bav"
+        Me.bav.Root = Me.baw
+        Me.baw.Name = "baw"
+        Me.baw.GroupBordersVisible = False
+        Me.cliModelo.Name = "cliModelo"
+        Me.bav.Controls.Add(Me.cliModelo)
+        Me.baw.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.cliModelo, .Text = "Número de documento", .Location = New System.Drawing.Point(0, 0), .Size = New System.Drawing.Size(440, 26)})
+        Me.cliNumero.Name = "cliNumero"
+        Me.bav.Controls.Add(Me.cliNumero)
+        Me.baw.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.cliNumero, .Text = "Número", .Location = New System.Drawing.Point(0, 26), .Size = New System.Drawing.Size(440, 26)})
+        Me.cliPorcentaje.Name = "cliPorcentaje"
+        Me.bav.Controls.Add(Me.cliPorcentaje)
+        Me.baw.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.cliPorcentaje, .Text = "Porcentaje", .Location = New System.Drawing.Point(0, 52), .Size = New System.Drawing.Size(440, 26)})
+        Me.cliTipoDoc.Name = "cliTipoDoc"
+        Me.bav.Controls.Add(Me.cliTipoDoc)
+        Me.baw.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.cliTipoDoc, .Text = "Nombre del cliente", .Location = New System.Drawing.Point(0, 78), .Size = New System.Drawing.Size(440, 26)})
+        Me.cliAkaLocal.Name = "cliAkaLocal"
+        Me.bav.Controls.Add(Me.cliAkaLocal)
+        Me.baw.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.cliAkaLocal, .Text = "Razón social", .Location = New System.Drawing.Point(0, 104), .Size = New System.Drawing.Size(440, 26)})
+        Me._NcliTipoDocDest.Name = "_NcliTipoDocDest"
+        Me.bav.Controls.Add(Me._NcliTipoDocDest)
+        Me.baw.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me._NcliTipoDocDest, .Text = "Tipo de documento", .Location = New System.Drawing.Point(0, 130), .Size = New System.Drawing.Size(440, 26)})
+        Me._NcliNumeroDocDest.Name = "_NcliNumeroDocDest"
+        Me.bav.Controls.Add(Me._NcliNumeroDocDest)
+        Me.baw.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me._NcliNumeroDocDest, .Text = "Número de documento destino", .Location = New System.Drawing.Point(0, 156), .Size = New System.Drawing.Size(440, 26)})
+        Me.cliPasaporte.Name = "cliPasaporte"
+        Me.bav.Controls.Add(Me.cliPasaporte)
+        Me.baw.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.cliPasaporte, .Text = "Pasaporte", .Location = New System.Drawing.Point(0, 182), .Size = New System.Drawing.Size(440, 26)})
+        Me.cliNombreFantasia.Name = "cliNombreFantasia"
+        Me.bav.Controls.Add(Me.cliNombreFantasia)
+        Me.baw.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.cliNombreFantasia, .Text = "Nombre de fantasía", .Location = New System.Drawing.Point(0, 208), .Size = New System.Drawing.Size(440, 26)})
+        Me.cliEmailFacturacion.Name = "cliEmailFacturacion"
+        Me.bav.Controls.Add(Me.cliEmailFacturacion)
+        Me.baw.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.cliEmailFacturacion, .Text = "Correo de facturación", .Location = New System.Drawing.Point(0, 234), .Size = New System.Drawing.Size(440, 26)})
+        Me.ClientPanel.Controls.Add(Me.bav)
+        '
+        'xFEC1050010
+        '
+        Me.ClientSize = New System.Drawing.Size(460, 460)
+        Me.Name = "xFEC1050010"
+        Me.Text = "xFEC1050010"
+        Me.ResumeLayout(False)
+    End Sub
+
 End Class

@@ -223,4 +223,62 @@ Public Partial Class xFEC1070010
 		End Try
 	End Sub
 
+
+	''' <summary>
+	''' La fila que edita el diálogo; el llamador la asigna antes de abrirlo.
+	''' </summary>
+	Public Property EditingRow As DataRow
+		Get
+			Return dataRowActual
+		End Get
+		Set(ByVal value As DataRow)
+			dataRowActual = value
+		End Set
+	End Property
+
+	Private Sub InitializeComponent()
+		Me.BarButtonItem1 = New DevExpress.XtraBars.BarButtonItem()
+		Me.RibbonPage1 = New DevExpress.XtraBars.Ribbon.RibbonPage()
+		Me.RibbonPageGroup1 = New DevExpress.XtraBars.Ribbon.RibbonPageGroup()
+		Me.LayoutControl1 = New DevExpress.XtraLayout.LayoutControl()
+		Me.LayoutControlGroup1 = New DevExpress.XtraLayout.LayoutControlGroup()
+		Me.TextEdit1 = New DevExpress.XtraEditors.TextEdit()
+		Me.TextEdit2 = New DevExpress.XtraEditors.TextEdit()
+		Me.SuspendLayout()
+		'
+		'BarButtonItem1
+		'
+		Me.BarButtonItem1.Caption = "Guardar"
+		Me.BarButtonItem1.Name = "BarButtonItem1"
+		Me.RibbonControl.Items.Add(Me.BarButtonItem1)
+		Me.RibbonPageGroup1.ItemLinks.Add(Me.BarButtonItem1)
+		Me.RibbonPageGroup1.Name = "RibbonPageGroup1"
+		Me.RibbonPage1.Groups.Add(Me.RibbonPageGroup1)
+		Me.RibbonPage1.Name = "RibbonPage1"
+		Me.RibbonPage1.Text = "Inicio"
+		Me.RibbonControl.Pages.Add(Me.RibbonPage1)
+		'
+		'LayoutControl1: one editor a row, its caption beside it
+		'
+		Me.LayoutControl1.Dock = System.Windows.Forms.DockStyle.Fill
+		Me.LayoutControl1.Name = "LayoutControl1"
+		Me.LayoutControl1.Root = Me.LayoutControlGroup1
+		Me.LayoutControlGroup1.Name = "LayoutControlGroup1"
+		Me.LayoutControlGroup1.GroupBordersVisible = False
+		Me.TextEdit1.Name = "TextEdit1"
+		Me.LayoutControl1.Controls.Add(Me.TextEdit1)
+		Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.TextEdit1, .Text = "", .Location = New System.Drawing.Point(0, 0), .Size = New System.Drawing.Size(440, 26)})
+		Me.TextEdit2.Name = "TextEdit2"
+		Me.LayoutControl1.Controls.Add(Me.TextEdit2)
+		Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.TextEdit2, .Text = "", .Location = New System.Drawing.Point(0, 26), .Size = New System.Drawing.Size(440, 26)})
+		Me.ClientPanel.Controls.Add(Me.LayoutControl1)
+		'
+		'xFEC1070010
+		'
+		Me.ClientSize = New System.Drawing.Size(460, 252)
+		Me.Name = "xFEC1070010"
+		Me.Text = "xFEC1070010"
+		Me.ResumeLayout(False)
+	End Sub
+
 End Class

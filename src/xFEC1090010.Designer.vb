@@ -83,4 +83,51 @@ Partial Class xFEC1090010
     Friend WithEvents lci82 As LayoutControlItem
 #End Region 'Código generado por el Diseñador de Windows Forms 
 
+
+    Private Sub InitializeComponent()
+        Me.BarButtonItem7 = New DevExpress.XtraBars.BarButtonItem()
+        Me.RibbonPage1 = New DevExpress.XtraBars.Ribbon.RibbonPage()
+        Me.RibbonPageGroup1 = New DevExpress.XtraBars.Ribbon.RibbonPageGroup()
+        Me.LayoutControl1 = New DevExpress.XtraLayout.LayoutControl()
+        Me.LayoutControlGroup1 = New DevExpress.XtraLayout.LayoutControlGroup()
+        Me.bxw = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.bxu = New DevExpress.XtraEditors.TextEdit()
+        Me.SuspendLayout()
+        '
+        'BarButtonItem7
+        '
+        Me.BarButtonItem7.Caption = "Guardar"
+        Me.BarButtonItem7.Name = "BarButtonItem7"
+        AddHandler Me.BarButtonItem7.ItemClick, AddressOf Me.btnAceptar_ItemClick
+        Me.RibbonControl.Items.Add(Me.BarButtonItem7)
+        Me.RibbonPageGroup1.ItemLinks.Add(Me.BarButtonItem7)
+        Me.RibbonPageGroup1.Name = "RibbonPageGroup1"
+        Me.RibbonPage1.Groups.Add(Me.RibbonPageGroup1)
+        Me.RibbonPage1.Name = "RibbonPage1"
+        Me.RibbonPage1.Text = "Inicio"
+        Me.RibbonControl.Pages.Add(Me.RibbonPage1)
+        '
+        'LayoutControl1: one editor a row, its caption beside it
+        '
+        Me.LayoutControl1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.LayoutControl1.Name = "LayoutControl1"
+        Me.LayoutControl1.Root = Me.LayoutControlGroup1
+        Me.LayoutControlGroup1.Name = "LayoutControlGroup1"
+        Me.LayoutControlGroup1.GroupBordersVisible = False
+        Me.bxw.Name = "bxw"
+        Me.LayoutControl1.Controls.Add(Me.bxw)
+        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.bxw, .Text = "Usuario", .Location = New System.Drawing.Point(0, 0), .Size = New System.Drawing.Size(440, 26)})
+        Me.bxu.Name = "bxu"
+        Me.LayoutControl1.Controls.Add(Me.bxu)
+        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.bxu, .Text = "Clave", .Location = New System.Drawing.Point(0, 26), .Size = New System.Drawing.Size(440, 26)})
+        Me.ClientPanel.Controls.Add(Me.LayoutControl1)
+        '
+        'xFEC1090010
+        '
+        Me.ClientSize = New System.Drawing.Size(460, 252)
+        Me.Name = "xFEC1090010"
+        Me.Text = "xFEC1090010"
+        Me.ResumeLayout(False)
+    End Sub
+
 End Class

@@ -77,4 +77,59 @@ Partial Class xFEC1110010
     Friend WithEvents LayoutControlItem41 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents LayoutControlItem42 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents LayoutControlItem43 As DevExpress.XtraLayout.LayoutControlItem
+
+    Private Sub InitializeComponent()
+        Me.btnBorrador = New DevExpress.XtraBars.BarButtonItem()
+        Me.rpConceptos = New DevExpress.XtraBars.Ribbon.RibbonPage()
+        Me.rpgConceptosImagen = New DevExpress.XtraBars.Ribbon.RibbonPageGroup()
+        Me.lcGeneral = New DevExpress.XtraLayout.LayoutControl()
+        Me.lcgGeneral = New DevExpress.XtraLayout.LayoutControlGroup()
+        Me.cfw = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cfx = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cfu = New DevExpress.XtraEditors.TextEdit()
+        Me.cfr = New DevExpress.XtraEditors.TextEdit()
+        Me.SuspendLayout()
+        '
+        'btnBorrador
+        '
+        Me.btnBorrador.Caption = "Guardar"
+        Me.btnBorrador.Name = "btnBorrador"
+        AddHandler Me.btnBorrador.ItemClick, AddressOf Me.mApplyPageofItem1_ItemClick
+        Me.RibbonControl.Items.Add(Me.btnBorrador)
+        Me.rpgConceptosImagen.ItemLinks.Add(Me.btnBorrador)
+        Me.rpgConceptosImagen.Name = "rpgConceptosImagen"
+        Me.rpConceptos.Groups.Add(Me.rpgConceptosImagen)
+        Me.rpConceptos.Name = "rpConceptos"
+        Me.rpConceptos.Text = "Inicio"
+        Me.RibbonControl.Pages.Add(Me.rpConceptos)
+        '
+        'lcGeneral: one editor a row, its caption beside it
+        '
+        Me.lcGeneral.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.lcGeneral.Name = "lcGeneral"
+        Me.lcGeneral.Root = Me.lcgGeneral
+        Me.lcgGeneral.Name = "lcgGeneral"
+        Me.lcgGeneral.GroupBordersVisible = False
+        Me.cfw.Name = "cfw"
+        Me.lcGeneral.Controls.Add(Me.cfw)
+        Me.lcgGeneral.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.cfw, .Text = "Domicilio del Punto de Distribución", .Location = New System.Drawing.Point(0, 0), .Size = New System.Drawing.Size(440, 26)})
+        Me.cfx.Name = "cfx"
+        Me.lcGeneral.Controls.Add(Me.cfx)
+        Me.lcgGeneral.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.cfx, .Text = "Ciudad del Punto de Distribución", .Location = New System.Drawing.Point(0, 26), .Size = New System.Drawing.Size(440, 26)})
+        Me.cfu.Name = "cfu"
+        Me.lcGeneral.Controls.Add(Me.cfu)
+        Me.lcgGeneral.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.cfu, .Text = "Consigna Facturar Sur", .Location = New System.Drawing.Point(0, 52), .Size = New System.Drawing.Size(440, 26)})
+        Me.cfr.Name = "cfr"
+        Me.lcGeneral.Controls.Add(Me.cfr)
+        Me.lcgGeneral.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.cfr, .Text = "Consigna Facturar Norte", .Location = New System.Drawing.Point(0, 78), .Size = New System.Drawing.Size(440, 26)})
+        Me.ClientPanel.Controls.Add(Me.lcGeneral)
+        '
+        'xFEC1110010
+        '
+        Me.ClientSize = New System.Drawing.Size(460, 304)
+        Me.Name = "xFEC1110010"
+        Me.Text = "xFEC1110010"
+        Me.ResumeLayout(False)
+    End Sub
+
 End Class

@@ -52,7 +52,6 @@ Partial Public Class xFEC1120010
     ''' <summary>
     ''' These auto-properties start as Nothing until a caller assigns them.
     ''' </summary>
-    Public Property Pago As CLS_Pago
     Public Property Monedas As List(Of CLS_CFDIMonedaInfo)
     ''' <summary>
     ''' This property is separate from the cpk field and is not WithEvents.

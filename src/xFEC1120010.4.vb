@@ -15,17 +15,11 @@ Partial Public Class xFEC1120010
     Private cpw As DataTable
     ' ID de Cuenta Contable
     Private cpx As String
-    Private cpy As eFacturasCore.CLS_RecepcionPagos
+    Private cpy As CLS_RecepcionPagos
     Private cpz As String
     Private cqa As LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Sinf.CLS_GeneralConfigInfo
     Private cqb As LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.CLS_SucursalBAL
     Private cqd As List(Of CLS_SurcursalInfo)
-#Region "Recepcion De Cobros"
-    Public Property Pago As CLS_Pago
-    Public Property Monedas As List(Of CLS_CFDIMonedaInfo)
-    Public Property SplashScreenManager3 As DevExpress.XtraSplashScreen.SplashScreenManager
-    Public Property ImpSaldoAntList As List(Of String)
-#End Region
     Private Sub xFEC1120010_Load(ByVal e As Object, ByVal g As System.EventArgs) Handles MyBase.Load
         Try
             ' Show and DoEvents paint the form before the blocking loads below, which run on the
@@ -52,7 +46,7 @@ Partial Public Class xFEC1120010
             SetProgramMessage("Obteniendo objeto con la información general para Recepción de Cobros...")
 
             Me.cpw = (New CLS_CFDIMetodoPagoBAL).GetSimpleHelpTable
-            Me.cpy = New eFacturasCore.CLS_RecepcionPagos With {
+            Me.cpy = New CLS_RecepcionPagos With {
                 .ProgramMessageBarStaticItem = Me.ProgramMessageBarStaticItem
             }
 
@@ -431,10 +425,6 @@ Partial Public Class xFEC1120010
     End Sub
 
     Private Sub RFCTextEdit_EditValueChanged(ByVal e As Object, ByVal g As System.EventArgs)
-        cqj()
-    End Sub
-
-    Private Sub NumOperacionTextEdit_EditValueChanged(ByVal e As Object, ByVal g As System.EventArgs)
         cqj()
     End Sub
 

@@ -49,7 +49,6 @@ Partial Public Class xFEC1120110
   Friend WithEvents lcIIOpera As LayoutControlItem
   Friend WithEvents lcIIGeren As LayoutControlItem
 
-  Public Property Pago As CLS_Pago
   Public Property Monedas As List(Of CLS_CFDIMonedaInfo)
 
   Private _TableMetodoDePago As DataTable

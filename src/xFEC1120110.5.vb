@@ -16,8 +16,6 @@ Partial Public Class xFEC1120110
     Private dlh As String
     Private dlj As String
 
-    Public Property Pago As CLS_Pago
-
     ''' <summary>
     ''' Validates the payment before saving and returns True only when every check passes. Each
     ''' failed check focuses the control or grid cell at fault, then throws with a message for the

@@ -128,7 +128,7 @@ Partial Public Class xFEC1120110
     ''' <summary>
     ''' Only the first matching help entry is used. With no match, nothing is shown.
     ''' </summary>
-    Private Sub MostrarAyuda(control As Object) Handles MyBase.Load
+    Private Sub MostrarAyuda(control As Object, e As EventArgs) Handles MyBase.Load
         Dim ayudas As List(Of CLS_TabEstInfo) = New CLS_HELP().FindBy(New CLS_TabEstInfo With {.Description = ""})
         If ayudas IsNot Nothing AndAlso ayudas.Count > 0 Then
             Call New CLS_PERFORMHELP(control, ayudas(0), False, String.Empty, 0).PerformHelp()

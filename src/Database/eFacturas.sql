@@ -596,3 +596,48 @@ CREATE TABLE ESTUDER_CONFIGURATION (
 );
 -- The program's mail goes through the local SMTP server that smtp.sh starts.
 INSERT INTO ESTUDER_CONFIGURATION (SmtpServer, SmtpPort, SmtpLogin) VALUES ('127.0.0.1', 2525, 'efacturas@localhost');
+
+-- Complemento de recepción de pagos de una operación: los libros de la cadena de pantallas
+-- xFEC1020010 → xFEC1030010, xFEC1040010 → xFEC1050010, xFEC1060010 → xFEC1070010,
+-- xFEC1080010 → xFEC1090010, xFEC1100010 → xFEC1110010 (CLS_RecepcionPagosBAL.BookName..BookName6).
+CREATE TABLE CFDI_DOCTO_ENCABEZADO_RP (
+    Id                serial PRIMARY KEY,
+    Operacion_Id      integer NOT NULL DEFAULT 0,
+    Operacion_Book_Id integer NOT NULL DEFAULT 0,
+    Version           varchar(10) NOT NULL DEFAULT ''
+);
+CREATE TABLE CFDI_DOCTO_COMPROBANTE_PAGOS (
+    Id               serial PRIMARY KEY,
+    Encabezado_RP_id integer NOT NULL DEFAULT 0
+);
+CREATE TABLE CFDI_DOCTO_PAGOS_RP (
+    Id                      serial PRIMARY KEY,
+    OperationID             integer NOT NULL DEFAULT 0,
+    ModelDocterceros        varchar(100),
+    NumeroDoc               varchar(50),
+    Porcentaje              numeric(18,6),
+    ClienteTipoDoc          varchar(100),
+    clienteRaSo             varchar(250),
+    idTipoDoc               varchar(50),
+    Pasaporte               varchar(50),
+    Rasocia                 varchar(250),
+    ClienteEmailFacturacion varchar(250)
+);
+CREATE TABLE CFDI_DOCTO_COMPLEMENTO_RP (
+    Id          serial PRIMARY KEY,
+    OperationID integer NOT NULL DEFAULT 0
+);
+CREATE TABLE CFDI_DOCTO_USUARIOS_RP (
+    Id                      serial PRIMARY KEY,
+    PayrollsTotal_PayrollID integer NOT NULL DEFAULT 0,
+    Usuario                 varchar(100),
+    Clave                   varchar(100)
+);
+CREATE TABLE CFDI_DOCTO_SUCURSALES_RP (
+    Id          serial PRIMARY KEY,
+    OperationID integer NOT NULL DEFAULT 0,
+    Domicilio   varchar(250),
+    Ciudad      varchar(100),
+    Estado      varchar(100),
+    Codigo      varchar(20)
+);
