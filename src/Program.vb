@@ -42,12 +42,14 @@ Public Module Program
     End Function
 
     ''' <summary>
-    ''' Busca entre los tipos del programa la pantalla (Form) con ese nombre de clase.
+    ''' Busca entre los tipos del programa la pantalla (Form) con ese nombre de clase: primero por su
+    ''' nombre dentro del espacio de nombres del programa (xFEC840010, Forms.xFEC840010), luego por
+    ''' su nombre solo.
     ''' </summary>
     Public Function BuscaPantalla(ByVal strNombre As String) As Type
-        Return GetType(Program).Assembly.GetTypes().FirstOrDefault(
-            Function(t) String.Equals(t.Name, strNombre, StringComparison.OrdinalIgnoreCase) AndAlso
-                        GetType(Form).IsAssignableFrom(t) AndAlso Not t.IsAbstract)
+        Dim pantallas = GetType(Program).Assembly.GetTypes().Where(Function(t) GetType(Form).IsAssignableFrom(t) AndAlso Not t.IsAbstract).ToList()
+        Return If(pantallas.FirstOrDefault(Function(t) String.Equals(t.FullName, GetType(Program).Namespace & "." & strNombre, StringComparison.OrdinalIgnoreCase)),
+                  pantallas.FirstOrDefault(Function(t) String.Equals(t.Name, strNombre, StringComparison.OrdinalIgnoreCase)))
     End Function
 
     ''' <summary>
@@ -60,7 +62,7 @@ Public Module Program
 
     ''' <summary>
     ''' Sesión del usuario, que el anfitrión iniciaba: el de "USR=" cuando el programa se relanzó,
-    ''' si no el de App.config (UserLogin, UserName) o el del equipo. Sin permisos especiales.
+    ''' si no el de App.config (UserLogin, UserName) o el del equipo, con los permisos por número de UserPermissions.
     ''' </summary>
     Public Sub IniciaSesion(ByVal strSesion As String)
         Dim datos As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
@@ -69,11 +71,12 @@ Public Module Program
             If partes.Length = 2 Then datos(partes(0).Trim) = partes(1)
         Next
         Dim strLogin As String = If(datos.ContainsKey("USR"), datos("USR"), Setting("UserLogin", Environment.UserName))
+        Dim strPermisos() As String = Setting("UserPermissions", String.Empty).Split(","c).Select(Function(p) p.Trim).ToArray
         LORVAVEX.PROCNASA.GLOBAL.gUsuario = New LORVAVEX.PROCNASA.Classes.CLS_UsuarioInfo With {
             .Login = strLogin,
             .Password = If(datos.ContainsKey("PWD"), datos("PWD"), String.Empty),
             .Nombre = Setting("UserName", strLogin),
-            .Permisos = New Boolean(31) {}}
+            .Permisos = Enumerable.Range(0, 32).Select(Function(n) strPermisos.Contains(n.ToString)).ToArray}
     End Sub
 
     ''' <summary>

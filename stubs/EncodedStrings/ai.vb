@@ -1,14 +1,16 @@
-' Stand-in for the second table that hides some of the program's own strings (see README): ai.ez
-' answers the hidden text of a number. The hidden strings are not decoded here: ez answers an empty
-' text, so a column named by it is not found and a message or filter made from it is empty.
+' Stand-in for the second entry of the string table that hides some of the program's own strings
+' (see README): ai.ez reads the same table as EncodedStrings.Decode and decodes nothing either.
 Namespace Global
 
-    Public Module ai
+    Public NotInheritable Class ai
 
-        Public Function ez(ByVal id As Integer) As String
-            Return String.Empty
+        Private Sub New()
+        End Sub
+
+        Public Shared Function ez(ByVal id As Integer) As String
+            Return EncodedStrings.Decode(id)
         End Function
 
-    End Module
+    End Class
 
 End Namespace
