@@ -1104,6 +1104,49 @@ INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES
     ('CCECODIGOSPOSTALES', 'Códigos postales', 'FACTURAK_CCE_CODIGOSPOSTALES'),
     ('FEC700011', 'Plantillas de addenda', 'FACTURAK_ADDENDAS');
 
+-- Print formats (print templates), print rules with their field filters (the book ReglasImpresion: xFEC710010,
+-- xFEC830010, xFEC101010), the system's users (xFER130010) and the inboxes assigned to each user (Forms.xFER140010).
+CREATE TABLE FACTURAK_PRINTTEMPLATES (
+    Id          serial PRIMARY KEY,
+    Descripcion varchar(200) NOT NULL DEFAULT '',
+    Report      text NOT NULL DEFAULT '',
+    ReportName  varchar(200) NOT NULL DEFAULT '',
+    ReportType  varchar(100) NOT NULL DEFAULT ''
+);
+CREATE TABLE FACTURAK_PRINTRULES (
+    HDRId        serial PRIMARY KEY,
+    Nombre       varchar(200) NOT NULL DEFAULT '',
+    TemplateId   integer NOT NULL DEFAULT 0,
+    TemplateName varchar(200) NOT NULL DEFAULT '',
+    Copias       integer NOT NULL DEFAULT 1,
+    PrinterName  varchar(200) NOT NULL DEFAULT '',
+    Prioridad    integer NOT NULL DEFAULT 0
+);
+CREATE TABLE FACTURAK_PRINTRULES_FIELDS (
+    Id             serial PRIMARY KEY,
+    HDRId          integer NOT NULL REFERENCES FACTURAK_PRINTRULES (HDRId),
+    RuleFieldName  varchar(200) NOT NULL DEFAULT '',
+    RuleFieldValue varchar(500) NOT NULL DEFAULT ''
+);
+INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName, DetailTableName) VALUES ('ReglasImpresion', 'Reglas de impresión', 'FACTURAK_PRINTRULES', 'FACTURAK_PRINTRULES_FIELDS');
+CREATE TABLE ABCP_USUARIOS (
+    Id        serial PRIMARY KEY,
+    Login     varchar(100) NOT NULL UNIQUE,
+    Nombre    varchar(200) NOT NULL DEFAULT '',
+    Iniciales varchar(20) NOT NULL DEFAULT '',
+    Level     integer NOT NULL DEFAULT 0
+);
+INSERT INTO ABCP_USUARIOS (Login, Nombre, Iniciales, Level) VALUES ('admin', 'Administrador', 'ADM', 1);
+-- The electronic-document books the user administration (xFER130010) checks for.
+INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES ('DOC_ELECTRONICO', 'Documentos electrónicos', 'FACTURAK_COMPROBANTES'),
+    ('DOC_ELECTRONICO_CANCEL', 'Documentos electrónicos cancelados', 'FACTURAK_COMPROBANTES');
+CREATE TABLE FACTURAK_USUARIO_AGRUPACION (
+    Id               serial PRIMARY KEY,
+    IdUsuario        varchar(100) NOT NULL,
+    IdAgrupacion     integer NOT NULL DEFAULT 0,
+    NombreAgrupacion varchar(200) NOT NULL DEFAULT ''
+);
+
 -- Tipos de relación entre comprobantes (CLS_TipoRelacionBAL; xFEC590010, xFEC590111): Index e Id son
 -- su clave (la del SAT, c_TipoRelacion, o la interna), y Factura, Cobranza, NotaCredito y NotaDebito
 -- (1) los tipos de documento que la ofrecen.
@@ -1181,3 +1224,92 @@ CREATE TABLE FACTURAK_CFDI_CLAVEUNIDAD (
 );
 INSERT INTO FACTURAK_CFDI_CLAVEUNIDAD (Clave, Nombre) VALUES
     ('H87', 'Pieza'), ('E48', 'Unidad de servicio'), ('ACT', 'Actividad'), ('KGM', 'Kilogramo');
+
+-- Pares de archivos de encabezado y detalle recibidos en la carpeta de entrada (monitor xFEC650010,
+-- CLS_FileInfoBAL), en espera de procesarse.
+CREATE TABLE FACTURAK_FILEINFO (
+    Id             serial PRIMARY KEY,
+    FileName       text NOT NULL,
+    FileEncabezado text NOT NULL DEFAULT '',
+    FileDetalle    text NOT NULL DEFAULT '',
+    IsProcessed    boolean NOT NULL DEFAULT false,
+    OperationID    integer NOT NULL DEFAULT 0,
+    ComprobanteID  integer NOT NULL DEFAULT 0,
+    Fecha          timestamp NOT NULL DEFAULT now()
+);
+
+-- Nombre del remitente de los correos (CLS_EstuderConfigurationInfo.ClientName, xFER120010).
+ALTER TABLE ESTUDER_CONFIGURATION ADD COLUMN ClientName varchar(200) NOT NULL DEFAULT '';
+
+-- Configuración y licencia (issue 21): claves de acceso de los satélites que el servicio de
+-- licencias aceptó (Chk_Net.CLS_SatelliteBAL) y solicitudes de cambios (CHK_NET.CLS_CapturaCambioV33BAL).
+CREATE TABLE CHK_SATELLITES (
+    ProgramCode varchar(50) PRIMARY KEY,
+    SerialKey   varchar(200) NOT NULL DEFAULT ''
+);
+CREATE TABLE CAPTURA_CAMBIOS_V33 (
+    Id             serial PRIMARY KEY,
+    Fecha          timestamp NOT NULL DEFAULT now(),
+    RFC            varchar(13) NOT NULL DEFAULT '',
+    Nombre         text NOT NULL DEFAULT '',
+    NombreContacto text NOT NULL DEFAULT '',
+    Telefono       varchar(50) NOT NULL DEFAULT '',
+    Correo         varchar(200) NOT NULL DEFAULT '',
+    Distribuidor   text NOT NULL DEFAULT '',
+    IdLicencia     varchar(100) NOT NULL DEFAULT '',
+    Licencia       varchar(100) NOT NULL DEFAULT '',
+    IdProyecto     varchar(50) NOT NULL DEFAULT '',
+    Usuario        varchar(50) NOT NULL DEFAULT '',
+    Mensaje        text NOT NULL DEFAULT ''
+);
+-- Datos de la configuración general que liga xFEC670010 (CLS_GeneralConfigInfo).
+ALTER TABLE FACTURAK_GENERALCONFIG
+    ADD COLUMN FacturasSunatAgntRecInf       boolean NOT NULL DEFAULT false,
+    ADD COLUMN FacturasSunatCentro_Autoriza  boolean NOT NULL DEFAULT false,
+    ADD COLUMN Quien_Pide_Key                boolean NOT NULL DEFAULT false,
+    ADD COLUMN nombrepsc                     text    NOT NULL DEFAULT '',
+    ADD COLUMN urlXMLSellos                  text    NOT NULL DEFAULT '',
+    ADD COLUMN CFDICadOriginalNumDecimales30 text    NOT NULL DEFAULT '',
+    ADD COLUMN CFDICadenasCimientoEspacio30  text    NOT NULL DEFAULT '',
+    ADD COLUMN Imprime_footer_Global         integer NOT NULL DEFAULT 0,
+    ADD COLUMN Rutavalesprepago              boolean NOT NULL DEFAULT false,
+    ADD COLUMN ImprimeDetalleCFDI            boolean NOT NULL DEFAULT false,
+    ADD COLUMN cuenta_PSC                    boolean NOT NULL DEFAULT false,
+    ADD COLUMN FacturasSunatGeneraPre        integer NOT NULL DEFAULT 2,
+    ADD COLUMN SegundosConsultarNavisionCFDI text    NOT NULL DEFAULT '',
+    ADD COLUMN CFDICadenasCimientoBd30       text    NOT NULL DEFAULT '';
+-- Libros del asistente de sucursales (xFEC670012): el encabezado de la empresa y el de ventas de
+-- la sucursal, que toma sus datos del primero.
+CREATE TABLE EBOOK_ENCABEZADO (
+    HDRId            serial PRIMARY KEY,
+    SegmentoId       integer,
+    CompaniaId       integer,
+    Ejercicio        integer,
+    UsuarioId        integer,
+    ImportarId       integer,
+    TipoFlujoId      integer,
+    Periodo          integer,
+    FechaImportacion timestamp,
+    PolizaNumero     text,
+    PolizaId         integer,
+    Estatus          text
+);
+CREATE TABLE EBOOK_VENTAS (
+    HDRId            serial PRIMARY KEY,
+    SegmentoId       integer,
+    CompaniaId       integer,
+    Ejercicio        integer,
+    Archivo          text,
+    UsuarioId        integer,
+    ImportarId       integer,
+    TipoFlujoId      integer,
+    Periodo          integer,
+    FechaImportacion timestamp,
+    UUID             text,
+    PolizaNumero     text,
+    PolizaId         integer,
+    Estatus          text
+);
+INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES
+    ('Encabezado', 'Encabezado de la empresa', 'EBOOK_ENCABEZADO'),
+    ('Ventas', 'Ventas de la sucursal', 'EBOOK_VENTAS');
