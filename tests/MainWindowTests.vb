@@ -18,7 +18,7 @@ Public Class MainWindowTests
 
     ''' <summary>
     ''' The start opens the main window; on load it checks the certificate first, and without one
-    ''' it says so and opens no child screen.
+    ''' it says so and opens no child screen; its navigation opens the type and series dialog.
     ''' </summary>
     <Test>
     Public Sub MainWindowOpensAndReportsMissingCertificate()
@@ -33,8 +33,12 @@ Public Class MainWindowTests
             Assert.AreEqual("eFacturak Enterprise", frm.Text)
             Assert.IsTrue(frm.IsMdiContainer)
             Assert.AreEqual(0, frm.MdiChildren.Length)
+            ' Its "Principal" item asks for the type and series of a new operation (FC210010).
+            Dim principal = Control(frm, "NavBarItem1")
+            principal.GetType().GetMethod("RaiseLinkClicked", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(principal, {Nothing})
         End Using
         Assert.IsTrue(texts.Any(Function(t) t.Contains("No se cuenta con un certificado")), String.Join("|", texts))
+        Assert.IsTrue(texts.Any(Function(t) t.StartsWith("Seleccionar Serie y Tipo")), String.Join("|", texts))
     End Sub
 
     ''' <summary>
