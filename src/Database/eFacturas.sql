@@ -597,6 +597,51 @@ CREATE TABLE ESTUDER_CONFIGURATION (
 -- The program's mail goes through the local SMTP server that smtp.sh starts.
 INSERT INTO ESTUDER_CONFIGURATION (SmtpServer, SmtpPort, SmtpLogin) VALUES ('127.0.0.1', 2525, 'efacturas@localhost');
 
+-- Complemento de recepción de pagos de una operación: los libros de la cadena de pantallas
+-- xFEC1020010 → xFEC1030010, xFEC1040010 → xFEC1050010, xFEC1060010 → xFEC1070010,
+-- xFEC1080010 → xFEC1090010, xFEC1100010 → xFEC1110010 (CLS_RecepcionPagosBAL.BookName..BookName6).
+CREATE TABLE CFDI_DOCTO_ENCABEZADO_RP (
+    Id                serial PRIMARY KEY,
+    Operacion_Id      integer NOT NULL DEFAULT 0,
+    Operacion_Book_Id integer NOT NULL DEFAULT 0,
+    Version           varchar(10) NOT NULL DEFAULT ''
+);
+CREATE TABLE CFDI_DOCTO_COMPROBANTE_PAGOS (
+    Id               serial PRIMARY KEY,
+    Encabezado_RP_id integer NOT NULL DEFAULT 0
+);
+CREATE TABLE CFDI_DOCTO_PAGOS_RP (
+    Id                      serial PRIMARY KEY,
+    OperationID             integer NOT NULL DEFAULT 0,
+    ModelDocterceros        varchar(100),
+    NumeroDoc               varchar(50),
+    Porcentaje              numeric(18,6),
+    ClienteTipoDoc          varchar(100),
+    clienteRaSo             varchar(250),
+    idTipoDoc               varchar(50),
+    Pasaporte               varchar(50),
+    Rasocia                 varchar(250),
+    ClienteEmailFacturacion varchar(250)
+);
+CREATE TABLE CFDI_DOCTO_COMPLEMENTO_RP (
+    Id          serial PRIMARY KEY,
+    OperationID integer NOT NULL DEFAULT 0
+);
+CREATE TABLE CFDI_DOCTO_USUARIOS_RP (
+    Id                      serial PRIMARY KEY,
+    PayrollsTotal_PayrollID integer NOT NULL DEFAULT 0,
+    Usuario                 varchar(100),
+    Clave                   varchar(100)
+);
+CREATE TABLE CFDI_DOCTO_SUCURSALES_RP (
+    Id          serial PRIMARY KEY,
+    OperationID integer NOT NULL DEFAULT 0,
+    Domicilio   varchar(250),
+    Ciudad      varchar(100),
+    Estado      varchar(100),
+    Codigo      varchar(20)
+);
+
 -- E-mail templates and the sending rules that pick them (xFEC220012, xFEC250111, xFEC250011, xFEC840010, xFEC850010).
 CREATE TABLE FACTURAK_MAILTEMPLATES (
     Id                   serial PRIMARY KEY,
@@ -1059,6 +1104,49 @@ INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES
     ('CCECODIGOSPOSTALES', 'Códigos postales', 'FACTURAK_CCE_CODIGOSPOSTALES'),
     ('FEC700011', 'Plantillas de addenda', 'FACTURAK_ADDENDAS');
 
+-- Print formats (print templates), print rules with their field filters (the book ReglasImpresion: xFEC710010,
+-- xFEC830010, xFEC101010), the system's users (xFER130010) and the inboxes assigned to each user (Forms.xFER140010).
+CREATE TABLE FACTURAK_PRINTTEMPLATES (
+    Id          serial PRIMARY KEY,
+    Descripcion varchar(200) NOT NULL DEFAULT '',
+    Report      text NOT NULL DEFAULT '',
+    ReportName  varchar(200) NOT NULL DEFAULT '',
+    ReportType  varchar(100) NOT NULL DEFAULT ''
+);
+CREATE TABLE FACTURAK_PRINTRULES (
+    HDRId        serial PRIMARY KEY,
+    Nombre       varchar(200) NOT NULL DEFAULT '',
+    TemplateId   integer NOT NULL DEFAULT 0,
+    TemplateName varchar(200) NOT NULL DEFAULT '',
+    Copias       integer NOT NULL DEFAULT 1,
+    PrinterName  varchar(200) NOT NULL DEFAULT '',
+    Prioridad    integer NOT NULL DEFAULT 0
+);
+CREATE TABLE FACTURAK_PRINTRULES_FIELDS (
+    Id             serial PRIMARY KEY,
+    HDRId          integer NOT NULL REFERENCES FACTURAK_PRINTRULES (HDRId),
+    RuleFieldName  varchar(200) NOT NULL DEFAULT '',
+    RuleFieldValue varchar(500) NOT NULL DEFAULT ''
+);
+INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName, DetailTableName) VALUES ('ReglasImpresion', 'Reglas de impresión', 'FACTURAK_PRINTRULES', 'FACTURAK_PRINTRULES_FIELDS');
+CREATE TABLE ABCP_USUARIOS (
+    Id        serial PRIMARY KEY,
+    Login     varchar(100) NOT NULL UNIQUE,
+    Nombre    varchar(200) NOT NULL DEFAULT '',
+    Iniciales varchar(20) NOT NULL DEFAULT '',
+    Level     integer NOT NULL DEFAULT 0
+);
+INSERT INTO ABCP_USUARIOS (Login, Nombre, Iniciales, Level) VALUES ('admin', 'Administrador', 'ADM', 1);
+-- The electronic-document books the user administration (xFER130010) checks for.
+INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES ('DOC_ELECTRONICO', 'Documentos electrónicos', 'FACTURAK_COMPROBANTES'),
+    ('DOC_ELECTRONICO_CANCEL', 'Documentos electrónicos cancelados', 'FACTURAK_COMPROBANTES');
+CREATE TABLE FACTURAK_USUARIO_AGRUPACION (
+    Id               serial PRIMARY KEY,
+    IdUsuario        varchar(100) NOT NULL,
+    IdAgrupacion     integer NOT NULL DEFAULT 0,
+    NombreAgrupacion varchar(200) NOT NULL DEFAULT ''
+);
+
 -- Tipos de relación entre comprobantes (CLS_TipoRelacionBAL; xFEC590010, xFEC590111): Index e Id son
 -- su clave (la del SAT, c_TipoRelacion, o la interna), y Factura, Cobranza, NotaCredito y NotaDebito
 -- (1) los tipos de documento que la ofrecen.
@@ -1152,3 +1240,76 @@ CREATE TABLE FACTURAK_FILEINFO (
 
 -- Nombre del remitente de los correos (CLS_EstuderConfigurationInfo.ClientName, xFER120010).
 ALTER TABLE ESTUDER_CONFIGURATION ADD COLUMN ClientName varchar(200) NOT NULL DEFAULT '';
+
+-- Configuración y licencia (issue 21): claves de acceso de los satélites que el servicio de
+-- licencias aceptó (Chk_Net.CLS_SatelliteBAL) y solicitudes de cambios (CHK_NET.CLS_CapturaCambioV33BAL).
+CREATE TABLE CHK_SATELLITES (
+    ProgramCode varchar(50) PRIMARY KEY,
+    SerialKey   varchar(200) NOT NULL DEFAULT ''
+);
+CREATE TABLE CAPTURA_CAMBIOS_V33 (
+    Id             serial PRIMARY KEY,
+    Fecha          timestamp NOT NULL DEFAULT now(),
+    RFC            varchar(13) NOT NULL DEFAULT '',
+    Nombre         text NOT NULL DEFAULT '',
+    NombreContacto text NOT NULL DEFAULT '',
+    Telefono       varchar(50) NOT NULL DEFAULT '',
+    Correo         varchar(200) NOT NULL DEFAULT '',
+    Distribuidor   text NOT NULL DEFAULT '',
+    IdLicencia     varchar(100) NOT NULL DEFAULT '',
+    Licencia       varchar(100) NOT NULL DEFAULT '',
+    IdProyecto     varchar(50) NOT NULL DEFAULT '',
+    Usuario        varchar(50) NOT NULL DEFAULT '',
+    Mensaje        text NOT NULL DEFAULT ''
+);
+-- Datos de la configuración general que liga xFEC670010 (CLS_GeneralConfigInfo).
+ALTER TABLE FACTURAK_GENERALCONFIG
+    ADD COLUMN FacturasSunatAgntRecInf       boolean NOT NULL DEFAULT false,
+    ADD COLUMN FacturasSunatCentro_Autoriza  boolean NOT NULL DEFAULT false,
+    ADD COLUMN Quien_Pide_Key                boolean NOT NULL DEFAULT false,
+    ADD COLUMN nombrepsc                     text    NOT NULL DEFAULT '',
+    ADD COLUMN urlXMLSellos                  text    NOT NULL DEFAULT '',
+    ADD COLUMN CFDICadOriginalNumDecimales30 text    NOT NULL DEFAULT '',
+    ADD COLUMN CFDICadenasCimientoEspacio30  text    NOT NULL DEFAULT '',
+    ADD COLUMN Imprime_footer_Global         integer NOT NULL DEFAULT 0,
+    ADD COLUMN Rutavalesprepago              boolean NOT NULL DEFAULT false,
+    ADD COLUMN ImprimeDetalleCFDI            boolean NOT NULL DEFAULT false,
+    ADD COLUMN cuenta_PSC                    boolean NOT NULL DEFAULT false,
+    ADD COLUMN FacturasSunatGeneraPre        integer NOT NULL DEFAULT 2,
+    ADD COLUMN SegundosConsultarNavisionCFDI text    NOT NULL DEFAULT '',
+    ADD COLUMN CFDICadenasCimientoBd30       text    NOT NULL DEFAULT '';
+-- Libros del asistente de sucursales (xFEC670012): el encabezado de la empresa y el de ventas de
+-- la sucursal, que toma sus datos del primero.
+CREATE TABLE EBOOK_ENCABEZADO (
+    HDRId            serial PRIMARY KEY,
+    SegmentoId       integer,
+    CompaniaId       integer,
+    Ejercicio        integer,
+    UsuarioId        integer,
+    ImportarId       integer,
+    TipoFlujoId      integer,
+    Periodo          integer,
+    FechaImportacion timestamp,
+    PolizaNumero     text,
+    PolizaId         integer,
+    Estatus          text
+);
+CREATE TABLE EBOOK_VENTAS (
+    HDRId            serial PRIMARY KEY,
+    SegmentoId       integer,
+    CompaniaId       integer,
+    Ejercicio        integer,
+    Archivo          text,
+    UsuarioId        integer,
+    ImportarId       integer,
+    TipoFlujoId      integer,
+    Periodo          integer,
+    FechaImportacion timestamp,
+    UUID             text,
+    PolizaNumero     text,
+    PolizaId         integer,
+    Estatus          text
+);
+INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES
+    ('Encabezado', 'Encabezado de la empresa', 'EBOOK_ENCABEZADO'),
+    ('Ventas', 'Ventas de la sucursal', 'EBOOK_VENTAS');
