@@ -26,6 +26,22 @@ Public Module MOD_Funciones
     Public Const ConstCfdModule33Alert As String = "CFDMODULE33"
 
     ''' <summary>
+    ''' Cadena de conexión de la base de datos del sistema contable (SINF): la del proyecto
+    ''' gGeneralConfig.IdSINFProject (o, sin él, la del proyecto actual, CONFIG.ProjectCode) del
+    ''' archivo de proyectos. La deja también en gSinfConnectionString; vacía cuando no hay tal
+    ''' proyecto.
+    ''' </summary>
+    Public Function GetSinfConnectionString() As String
+        If gGeneralConfig Is Nothing Then gGeneralConfig = New CLS_GeneralConfigBAL().LoadGeneralConfiguracion()
+        Dim ProjectId As Integer = gGeneralConfig.IdSINFProject
+        If ProjectId = 0 Then Integer.TryParse(LORVAVEX.PROCNASA.GLOBAL.CONFIG.ProjectCode, ProjectId)
+        Dim Project = New LORVAVEX.MINETRA.CoreFoundation.Chk_Net.BusinessLayer.CLS_Project().GetProjectFromSys(ProjectId)
+        gSinfConnectionString = If(Project Is Nothing, String.Empty,
+                                   LORVAVEX.PROCNASA.DataAccess.SqlHelper.BuildSQLConnectionString(Project.EbookServer, Project.EbookUser, Project.EbookPassword, Project.EbookDatabase))
+        Return gSinfConnectionString
+    End Function
+
+    ''' <summary>
     ''' Aviso de licencia del satélite: Nothing cuando su clave está registrada en el sistema
     ''' (tabla CHK_SATELLITES de la conexión dada), o el texto del aviso cuando no.
     ''' </summary>
