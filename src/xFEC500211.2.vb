@@ -317,7 +317,7 @@ Partial Public Class xFEC500211
             ' Totals are recalculated before the detail is saved, so the stored document matches
             ' the footer.
             Recalcula()
-            GuardarDetalleToXmlModificado()
+            CxGrabar_Click()
             MessageBox.Show(My.Resources.MESSSAGE_026, My.Resources.TITLE_MESSAGE_1244, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.Close()
         Catch ex As Exception
@@ -341,7 +341,7 @@ Partial Public Class xFEC500211
         Try
             ' The detail is saved before the preview is built. On Cancel nothing is saved.
             If MessageBox.Show(My.Resources.CFD1006, String.Empty, MessageBoxButtons.OKCancel) = DialogResult.OK Then
-                GuardarDetalleToXmlModificado()
+                CxGrabar_Click()
                 Dim OperationBAL As New CLS_OperacionBAL
                 Dim OperationId As String = OperationInfo.Id
                 Dim SerieInfo As CLS_SerieInfo = (New CLS_SerieBAL).GetSeriesBySerie(OperationInfo.FolioSerie)

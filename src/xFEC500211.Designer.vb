@@ -24,7 +24,7 @@ Partial Class xFEC500211
     'Se puede modificar usando el Diseñador de Windows Forms.  
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponent() Handles Me.Activated
+    Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
     Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(xFEC500211))
     Dim SuperToolTip4 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
@@ -1638,4 +1638,196 @@ Partial Class xFEC500211
 
     End Sub
 
+    Friend WithEvents imgcCACFonline As DevExpress.Utils.ImageCollection
+    Friend WithEvents imglCACFonline As DevExpress.Utils.ImageCollection
+    Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
+    Friend WithEvents cmdPUP As DevExpress.XtraBars.BarLargeButtonItem
+    Friend WithEvents cmdDevolucion As DevExpress.XtraBars.BarLargeButtonItem
+    Friend WithEvents cmdImportarExcel As DevExpress.XtraBars.BarLargeButtonItem
+    Friend WithEvents BarStaticItem8 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents cmdRenovar As DevExpress.XtraBars.BarLargeButtonItem
+    Friend WithEvents lblAmbiente As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents iLogout As DevExpress.XtraBars.BarLargeButtonItem
+    Friend WithEvents TiempoCierre As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemSpinEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemSpinEdit
+    Friend WithEvents cbxListaModos As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents ListaModos As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents cmdLocation As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdBuscar As DevExpress.XtraBars.BarLargeButtonItem
+    Friend WithEvents cmdNuevo As DevExpress.XtraBars.BarLargeButtonItem
+    Friend WithEvents cmdCancelar As DevExpress.XtraBars.BarLargeButtonItem
+    Friend WithEvents txtBuscarPor As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents xTraCFDs As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents tpCFD As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents spEncabezado As System.Windows.Forms.Panel
+    Friend WithEvents LabelControl8 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtLugarExpedicion As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl16 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtFolioFiscal As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbxEstatusRegistro As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents splMaestro_Detalle As System.Windows.Forms.Panel
+    Friend WithEvents txtNumCtaPago As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtSerieOrden As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtLugarExpedicionPrincipal As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtFechaPago As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtFechaEmision As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtFolioOrden As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtFechaTimbrado As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlGroup1 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem13 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem33 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem27 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem7 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem11 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem8 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents spBotones_Maestro_Detalle As System.Windows.Forms.Panel
+    Friend WithEvents btnVistaPreviaLista As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnImprimirLista As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnCancelarCFD As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents grdControlCFDs As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewCFDs As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grdViewColumn1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents grdViewColumn2 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents grdViewColumn3 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents grdViewColumn4 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents grdViewColumnCliente As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents grdViewColumn6 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents grdViewColumn8 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents grdViewColumnEstatus As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents grdViewColumnDescargado As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents repositoryItemEstatus As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents GridColumnCancelar As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents grdViewColumnDuplicado As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumnTableBookmarkEstatus As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents CboColumSort1 As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents xliCheckImporteReqIVA As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents xliCheckImporteReqTa As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents xPageBotonesFooter As System.Windows.Forms.Panel
+    Friend WithEvents LayoutControl3 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents txtcurrentUNI2colLinCantidad As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents prgItemsImport As XtraImportCFDGrid
+    Friend WithEvents txtColCFDkey As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtFechaTimbre As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtFechaCancela As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents btnHidenEstatus As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents txtColTotal As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtColSubTotal As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtColImpuestoIVA As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtColTaTexto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtColTaImpuesto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtcolTablebookMark As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtcolBookmarkEstatus As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtcolColDescglOut As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtColMArca As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtColUsoDocumento As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtColDefault As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtEstatusTransaccion As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtNomUsuario As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCveUsuario As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtNumSerieTimbre As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlGroup3 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem9 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem10 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem19 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem20 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem21 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem22 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem23 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem24 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem25 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem26 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem3 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem4 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem5 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem6 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem12 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem15 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem16 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem17 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem18 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LookAndFeel1 As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents rptCFDListado As CachedRpt_Fctrk_CFDsListado
+    Friend WithEvents rptCFDListado_old As CachedRpt_Fctrk_CFDsListado
+    Friend WithEvents rptCFDXtraInvoice20_old As CachedRpt_Fctrk_CFDsListado
+    Friend WithEvents rptCFD_CachedReport_CFD32Clasico As CachedRpt_Fctrk_CFDsListado
+    Friend WithEvents rptCFD_CachedReport As CachedRpt_Fctrk_CFDsListado
+    Friend WithEvents rptCFDRetenciones_CachedReport As CachedRpt_Fctrk_CFDsListado
+    Friend WithEvents ControlNavigator1 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents rptCFDConcentrado As CachedRpt_Fctrk_CFDsListado
+    Friend WithEvents rptCFDRetenciones As CachedRpt_Fctrk_Retencion
+    ' Controles que usan las otras piezas y que InitializeComponent no crea: existen desde la construcción de la forma.
+    Friend WithEvents BarCalcularImpuestos As New DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarEdit1005 As New DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarEdit1006 As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents BarEdit1008 As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents BarEditIEPS As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents BarEditIsh As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents BarEditItem1 As New DevExpress.XtraBars.BarEditItem
+    Friend WithEvents BarEditIva As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents BarEditUndersub As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents BarGridLookUp_Dec_neto As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents BarGridLookUp_IVA As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents BarSubItemImportar As New DevExpress.XtraBars.BarSubItem
+    Friend WithEvents CCedfec500221_04 As New DevExpress.XtraGrid.GridControl
+    Friend WithEvents CExtraNumerico3 As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CTotalDespuesIEPS As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CTotalFlete As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CTotalImporte As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CeMail As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CmetodoPago As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CsubTotal As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CtotalFac As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CtotalISH As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CvObservaciones4 As New DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents CvObservaciones5 As New DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents CxCalle As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CxCodigoPostal As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CxColonia As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CxEstado As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CxMunicipio As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CxNoExterior As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CxNoInterior As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CxNomCom As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CxNumCtaPago As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CxObservaciones1 As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CxObservaciones2 As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CxObservaciones3 As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CxPais As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CxRFC_R As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CxRazonSocial As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CxUsuario As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents DetailGridControl As New DevExpress.XtraGrid.GridControl
+    Friend WithEvents DetailGridView As New DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents RepositoryItemGridLookUpEdit_Forma_Pago As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents RepositoryItemGridLookUpEdit_Moneda As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents RepositoryItemGridLookUpEdit_Prov As New DevExpress.XtraEditors.GridLookUpEdit
+    Friend WithEvents RepositoryItemTextEdit10 As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents RepositoryItemTextEdit11 As New DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemTextEdit12 As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents RepositoryItemTextEdit13 As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents RepositoryItemTextEdit15 As New DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemTextEdit16 As New DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemTextEdit17 As New DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemTextEdit18 As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents RepositoryItemTextEdit19 As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents RepositoryItemTextEdit21 As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents RepositoryItemTextEdit23 As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents RepositoryItemTextEdit25 As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents RepositoryItemTextEdit5 As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents RepositoryItemTextEdit6 As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents RepositoryItemTextEdit7 As New DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemTextEdit8 As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents RepositoryItemTextEdit9 As New DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemTextEdit_Caracteristica As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents RepositoryItem_IVA As New DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents bar_Fecha As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents bar_Total_Neto As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtDatoAdicional1 As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtDatoAdicional2 As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtNoEconomico As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtPeriodoAl As New DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtPeriodoDel As New DevExpress.XtraEditors.DateEdit
 End Class

@@ -6,7 +6,7 @@ Imports LORVAVEX.PROCNASA.GLOBAL
 Imports LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects
 
 Public Class xFEC500214
-    Public RenvovikOnQConfigInfo As New CLS_HamptonOnQInfo()
+    Public RenvovikOnQConfigInfo As CLS_HamptonOnQInfo = New BusinessLayer.Interfaces.CLS_HamptonOnQBAL().LoadGeneralConfiguracion()
     Sub New()
 
         ' This call is required by the designer.
@@ -133,9 +133,9 @@ Public Class xFEC500214
         End If
 
         OperacionInfo.NumeroControl = OperacionInfo.NumeroOrden
-        OperacionInfo.Subtotal = DetalleInfo.Importe
+        OperacionInfo.Subtotal = SubTotal
         OperacionInfo.TotalIva = Convert.ToDouble(OperacionInfo.Subtotal) * (RenvovikOnQConfigInfo.IVA / 100)
-        OperacionInfo.TotalImporte = OperacionInfo.Subtotal + OperacionInfo.IvaRetenido
+        OperacionInfo.TotalImporte = OperacionInfo.Subtotal + OperacionInfo.TotalIva
 
         ' The returned Id is stored before the review form is opened.
         OperacionInfo.Id = OperacionBAL.Save(SerieInfo, OperacionInfo)

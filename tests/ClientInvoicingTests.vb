@@ -159,4 +159,91 @@ Public Class ClientInvoicingTests
         Assert.AreEqual("pagos@cliente.mx", Execute("SELECT Email FROM FACTURAK_CLIENTES WHERE Id = @p0", clienteId))
     End Sub
 
+    ''' <summary>
+    ''' xFEC500214_33: two orders of 1,160 (IVA included) become one operation with a line of 500 plus
+    ''' 16 % IVA per order; an order invoiced on its own is refused the second time.
+    ''' </summary>
+    <Test>
+    Public Sub OrdersAreInvoicedOnceEach()
+        Dim serie = NewSerie("CIP", "FACTURAK_OPERACIONES", "FACTURAK_OPERACIONES_DETALLE")
+        Execute("DELETE FROM FACTURAK_HAMPTONONQ_CONFIG")
+        Execute("INSERT INTO FACTURAK_HAMPTONONQ_CONFIG (IVA, SerieBoletos) VALUES (16, 'CIP')")
+        Dim Invoice = Function(pedidos As String) As List(Of String)
+                          Using frm As New xFEC500214_33()
+                              frm.Show()
+                              Application.DoEvents()
+                              CType(Member(frm, "PedidoTextEdit"), Control).Text = pedidos
+                              CType(Member(frm, "KilosSpinEdit"), DevExpress.XtraEditors.SpinEdit).Value = 1160
+                              Return Answering(Sub() CType(Member(frm, "GenerarFacturaSimpleButton"), Button).PerformClick())
+                          End Using
+                      End Function
+        Invoice("1001,1002")
+        Dim op = New CLS_OperacionBAL().GetOperacion(serie, CInt(Execute("SELECT MAX(Id) FROM FACTURAK_OPERACIONES WHERE BookId = @p0", serie.BookId)))
+        StringAssert.StartsWith("CR-", op.NumeroOrden)
+        CollectionAssert.AreEqual({"1001 500.00 80.00", "1002 500.00 80.00"}, op.Detalle.Select(Function(d) String.Format("{0} {1:0.00} {2:0.00}", d.Observaciones8, d.Importe, d.IvaImporte)))
+        Assert.AreEqual(1160D, Math.Round(op.TotalImporte, 2))
+        Dim first = Invoice("1003")
+        Assert.IsNotNull(first, String.Join("|", first))
+        Dim count As Object = Execute("SELECT COUNT(*) FROM FACTURAK_OPERACIONES WHERE BookId = @p0", serie.BookId)
+        StringAssert.Contains("No puede volver a Facturarse", String.Join("|", Invoice("1003")), String.Join("|", first))
+        Assert.AreEqual(count, Execute("SELECT COUNT(*) FROM FACTURAK_OPERACIONES WHERE BookId = @p0", serie.BookId))
+    End Sub
+
+    ''' <summary>
+    ''' xFEC500214: two tickets paid with 1,160 (IVA included) become one operation with a line of 500
+    ''' per ticket, a subtotal of 1,000 and a total of 1,160.
+    ''' </summary>
+    <Test>
+    Public Sub TicketsAreInvoicedInOneOperation()
+        Execute("CREATE TABLE IF NOT EXISTS ci_boletos_enc (HDRId serial PRIMARY KEY, Id integer, HeaderId integer, Fecha timestamp, ExtraAlfanumerico3 text)")
+        Execute("CREATE TABLE IF NOT EXISTS ci_boletos_det (HDRId serial PRIMARY KEY, Id integer, HeaderId integer, Fecha timestamp, Observaciones8 text)")
+        Dim serie = NewSerie("CIB", "ci_boletos_enc", "ci_boletos_det")
+        Execute("DELETE FROM FACTURAK_HAMPTONONQ_CONFIG")
+        Execute("INSERT INTO FACTURAK_HAMPTONONQ_CONFIG (IVA, SerieBoletos) VALUES (16, 'CIB')")
+        Using frm As New xFEC500214()
+            frm.Show()
+            Application.DoEvents()
+            CType(Member(frm, "TextEdit1"), Control).Text = "501,502"
+            CType(Member(frm, "SpinEdit1"), DevExpress.XtraEditors.SpinEdit).Value = 1160
+            Answering(Sub() CType(Member(frm, "SimpleButton1"), Button).PerformClick())
+        End Using
+        Dim op = New CLS_OperacionBAL().GetOperacion(serie, CInt(Execute("SELECT MAX(Id) FROM FACTURAK_OPERACIONES WHERE BookId = @p0", serie.BookId)))
+        CollectionAssert.AreEqual({"501 500.00", "502 500.00"}, op.Detalle.Select(Function(d) String.Format("{0} {1:0.00}", d.Observaciones8, d.Importe)))
+        Assert.AreEqual("1000.00 160.00 1160.00", String.Format("{0:0.00} {1:0.00} {2:0.00}", op.Subtotal, op.TotalIva, op.TotalImporte))
+    End Sub
+
+    ''' <summary>
+    ''' xFEC660010: the operation of a stamped invoice of this month is rebuilt from its XML: amounts,
+    ''' receiver, concepts and type come from the document and it is marked generated.
+    ''' </summary>
+    <Test>
+    Public Sub OperationIsRebuiltFromItsStampedXml()
+        Dim serie = NewSerie("CIR", "ci_ops_enc", Nothing)
+        Dim sucursal As Integer = CInt(Execute("INSERT INTO FACTURAK_SUCURSALES (Id, Nombre) VALUES (9001, 'Matriz CIR') ON CONFLICT (Id) DO UPDATE SET Nombre = EXCLUDED.Nombre RETURNING Id"))
+        Dim op As New CLS_OperacionInfo With {.NumeroControl = "CIR-7", .Subtotal = 1, .TotalImporte = 1, .FechaFactura = Now, .Sucursal = New CLS_SurcursalInfo With {.Id = sucursal}}
+        Dim opId As Integer = New CLS_OperacionBAL().Save(serie, op)
+        Dim xml As String = "<cfdi:Comprobante xmlns:cfdi=""http://www.sat.gob.mx/cfd/3"" Version=""3.3"" Serie=""CIR"" Folio=""7"" Fecha=""" & Now.ToString("yyyy-MM-ddTHH:mm:ss") & """ FormaPago=""03"" MetodoPago=""PUE"" " &
+            "SubTotal=""1000.00"" Moneda=""MXN"" Total=""1160.00"" TipoDeComprobante=""I""><cfdi:Emisor Rfc=""AAA010101AAA"" Nombre=""Emisor""/><cfdi:Receptor Rfc=""CIR010101AAA"" Nombre=""Cliente Reconstruido""/>" &
+            "<cfdi:Conceptos><cfdi:Concepto NoIdentificacion=""P1"" Cantidad=""2"" Unidad=""Pieza"" Descripcion=""Producto"" ValorUnitario=""500.00"" Importe=""1000.00""/></cfdi:Conceptos>" &
+            "<cfdi:Impuestos TotalImpuestosTrasladados=""160.00""><cfdi:Traslados><cfdi:Traslado Impuesto=""002"" TipoFactor=""Tasa"" TasaOCuota=""0.160000"" Importe=""160.00""/></cfdi:Traslados></cfdi:Impuestos></cfdi:Comprobante>"
+        Dim compId As Integer = CInt(Execute("INSERT INTO FACTURAK_COMPROBANTES (ComprobanteBookId, OperationId, OperationBookId, FolioSeries, FolioNumber, Version, CFDXML, InvoiceDate, ReceptorRfc) " &
+                                             "VALUES (1, @p0, @p1, 'CIR', 7, '3.3', @p2, now(), 'CIR010101AAA') RETURNING Id", opId, serie.BookId, xml))
+        Directory.CreateDirectory(MOD_General.gSystemConfig.TempDirectory)
+        Dim messages As List(Of String)
+        Using frm As New xFEC660010()
+            frm.Show()
+            Application.DoEvents()
+            CType(Member(frm, "bei_FormaPago"), DevExpress.XtraBars.BarEditItem).EditValue = Choose(Now.Month, "enero", "febrero", "marzo", "abril", "mayo", "junio", "julio", "agosto", "septiembre", "octubre", "noviembre", "diciembre")
+            Answering(Sub() CType(Member(frm, "bbiActualizar"), DevExpress.XtraBars.BarItem).PerformClick())
+            Dim view = CType(Member(frm, "DbGridView"), DevExpress.XtraGrid.Views.Grid.GridView)
+            Dim handle = Enumerable.Range(0, view.DataRowCount).First(Function(h) CInt(view.GetDataRow(h)("ComprobanteId")) = compId)
+            CType(Member(frm, "ObjGridSelection"), LORVAVEX.MINETRA.WinForms.Common.GridCheckMarksSelection).SelectRow(handle, True)
+            messages = Answering(Sub() CType(Member(frm, "bbiPrint"), DevExpress.XtraBars.BarItem).PerformClick())
+        End Using
+        StringAssert.Contains("Comprobante agregado satisfactoriamente", String.Join("|", messages))
+        Dim rebuilt = New CLS_OperacionBAL().GetOperacion(serie, opId)
+        Assert.AreEqual("1000.00 160.00 1160.00 True CIR010101AAA", String.Format("{0:0.00} {1:0.00} {2:0.00} {3} {4}", rebuilt.Subtotal, rebuilt.TotalIva, rebuilt.TotalImporte, rebuilt.IsGenerated, rebuilt.Receptor.Rfc))
+        CollectionAssert.AreEqual({"P1 2 Producto 1000.00"}, rebuilt.Detalle.Select(Function(d) String.Format("{0} {1:0} {2} {3:0.00}", d.Codigo, d.Cantidad, d.Descripcion, d.Importe)))
+    End Sub
+
 End Class

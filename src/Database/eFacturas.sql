@@ -1268,3 +1268,9 @@ CREATE TABLE EBOOK_VENTAS (
 INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES
     ('Encabezado', 'Encabezado de la empresa', 'EBOOK_ENCABEZADO'),
     ('Ventas', 'Ventas de la sucursal', 'EBOOK_VENTAS');
+-- Nombre comercial del receptor en la otra razón social, usuario y fecha en que se grabó (CLS_OperacionInfo).
+ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN NombreComercialOtraRazonSocial text, ADD COLUMN UserGrabador text, ADD COLUMN Fecha_Grabo timestamp;
+-- Clave de cada tipo de comprobante (FC factura, NC nota de crédito, PF prefactura) y si es de
+-- emitidos (0) o recibidos (1) (CLS_TipoComprobanteBAL.GetTipoComprobanteByClave/FindBy).
+ALTER TABLE FACTURAK_TIPOSCOMPROBANTE ADD COLUMN Clave text NOT NULL DEFAULT '', ADD COLUMN CFDDirection integer NOT NULL DEFAULT 0;
+UPDATE FACTURAK_TIPOSCOMPROBANTE SET Clave = CASE Descripcion WHEN 'Factura' THEN 'FC' WHEN 'Nota de crédito' THEN 'NC' ELSE 'PF' END;

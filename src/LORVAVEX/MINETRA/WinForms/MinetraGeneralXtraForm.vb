@@ -91,7 +91,7 @@ Namespace Global.LORVAVEX.MINETRA.WinForms
             MyBase.Dispose(disposing)
         End Sub
 
-        Private Sub InitializeComponent()
+        Protected Sub InitializeComponent()
             Me.components = New System.ComponentModel.Container()
             Me.StatusMinetraXtraStatusBar = New MinetraXtraStatusBar()
             Me.SuspendLayout()

@@ -26,7 +26,8 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             "c.InvoiceDate AS Fecha, c.FechaTimbrado, c.Version, c.EmisorRFC, c.ReceptorRfc AS ReceptorRFC, c.ReceptorName AS ReceptorNombre, " &
             "c.Email AS EmailReceptor, CAST(c.IsSent AS integer) AS EmailEnviados, c.SubTotal, c.Iva, c.Total, c.Moneda, c.Paridad AS TipoCambio, " &
             "CAST(c.IsCancelled AS integer) AS EsCancelado, CAST(c.isCancelledSAT AS integer) AS EsCanceladoSAT, " &
-            "CAST(c.IsCancelledInGuardata AS integer) AS Cancelado_Guardata, c.EstatusSAT AS StatusSAT, c.OperationId, c.OperationBookId " &
+            "CAST(c.IsCancelledInGuardata AS integer) AS Cancelado_Guardata, c.EstatusSAT AS StatusSAT, c.OperationId, c.OperationBookId, " &
+            "c.Id AS ComprobanteId, c.ComprobanteBookId, c.OperationBookId AS Files, c.OperationId AS Semestre " &
             "FROM FACTURAK_COMPROBANTES c " &
             "WHERE EXTRACT(YEAR FROM c.InvoiceDate) = @Anio AND EXTRACT(MONTH FROM c.InvoiceDate) = @Mes"
 
