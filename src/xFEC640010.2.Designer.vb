@@ -2,7 +2,7 @@ Partial Public Class xFEC640010
     Inherits LORVAVEX.MINETRA.WinForms.MinetraGeneralXtraForm
 
     <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponent() Handles Me.Activated
+    Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(xFEC640010))
         Dim SuperToolTip1 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
         Dim ToolTipTitleItem1 As DevExpress.Utils.ToolTipTitleItem = New DevExpress.Utils.ToolTipTitleItem()
@@ -1278,6 +1278,80 @@ Partial Public Class xFEC640010
         CType(Me.lciBtnRegimenFiscal, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.pnlBotones, System.ComponentModel.ISupportInitialize).EndInit()
         Me.pnlBotones.ResumeLayout(False)
+        '
+        'xtraTabPage: la interfaz de importación, su repositorio de destino y su conexión
+        '
+        Me.xtraTabPage = New DevExpress.XtraTab.XtraTabControl() With {.Name = "xtraTabPage", .Dock = System.Windows.Forms.DockStyle.Fill}
+        Me.xtpInterfase = New DevExpress.XtraTab.XtraTabPage() With {.Name = "xtpInterfase", .Text = "Interfaz"}
+        Me.xtpRepositorios = New DevExpress.XtraTab.XtraTabPage() With {.Name = "xtpRepositorios", .Text = "Repositorios"}
+        Me.xtpConexion = New DevExpress.XtraTab.XtraTabPage() With {.Name = "xtpConexion", .Text = "Repositorio de destino"}
+        Me.tlpRepositorios = New System.Windows.Forms.TableLayoutPanel() With {.Name = "tlpRepositorios", .Dock = System.Windows.Forms.DockStyle.Fill, .ColumnCount = 2, .AutoScroll = True}
+        Me.tlpRepositorios.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 220.0!))
+        Me.tlpRepositorios.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
+        Me.txtServidorPrincipal = New DevExpress.XtraEditors.TextEdit() With {.Name = "txtServidorPrincipal", .Dock = System.Windows.Forms.DockStyle.Fill}
+        Me.tlpRepositorios.Controls.Add(New DevExpress.XtraEditors.LabelControl() With {.Text = "Servidor principal", .AutoSize = True})
+        Me.tlpRepositorios.Controls.Add(Me.txtServidorPrincipal)
+        Me.txtCarpetaPrincipal = New DevExpress.XtraEditors.ButtonEdit() With {.Name = "txtCarpetaPrincipal", .Dock = System.Windows.Forms.DockStyle.Fill}
+        Me.tlpRepositorios.Controls.Add(New DevExpress.XtraEditors.LabelControl() With {.Text = "Carpeta principal", .AutoSize = True})
+        Me.tlpRepositorios.Controls.Add(Me.txtCarpetaPrincipal)
+        Me.txtArchivoPrincipal = New DevExpress.XtraEditors.TextEdit() With {.Name = "txtArchivoPrincipal", .Dock = System.Windows.Forms.DockStyle.Fill}
+        Me.tlpRepositorios.Controls.Add(New DevExpress.XtraEditors.LabelControl() With {.Text = "Máscara de archivos principal", .AutoSize = True})
+        Me.tlpRepositorios.Controls.Add(Me.txtArchivoPrincipal)
+        Me.txtServidorRemoto = New DevExpress.XtraEditors.TextEdit() With {.Name = "txtServidorRemoto", .Dock = System.Windows.Forms.DockStyle.Fill}
+        Me.tlpRepositorios.Controls.Add(New DevExpress.XtraEditors.LabelControl() With {.Text = "Servidor remoto", .AutoSize = True})
+        Me.tlpRepositorios.Controls.Add(Me.txtServidorRemoto)
+        Me.txtCarpetaRemoto = New DevExpress.XtraEditors.ButtonEdit() With {.Name = "txtCarpetaRemoto", .Dock = System.Windows.Forms.DockStyle.Fill}
+        Me.tlpRepositorios.Controls.Add(New DevExpress.XtraEditors.LabelControl() With {.Text = "Carpeta remota", .AutoSize = True})
+        Me.tlpRepositorios.Controls.Add(Me.txtCarpetaRemoto)
+        Me.txtArchivoRemoto = New DevExpress.XtraEditors.TextEdit() With {.Name = "txtArchivoRemoto", .Dock = System.Windows.Forms.DockStyle.Fill}
+        Me.tlpRepositorios.Controls.Add(New DevExpress.XtraEditors.LabelControl() With {.Text = "Máscara de archivos remota", .AutoSize = True})
+        Me.tlpRepositorios.Controls.Add(Me.txtArchivoRemoto)
+        Me.txtServidorPendientes = New DevExpress.XtraEditors.TextEdit() With {.Name = "txtServidorPendientes", .Dock = System.Windows.Forms.DockStyle.Fill}
+        Me.tlpRepositorios.Controls.Add(New DevExpress.XtraEditors.LabelControl() With {.Text = "Servidor de pendientes", .AutoSize = True})
+        Me.tlpRepositorios.Controls.Add(Me.txtServidorPendientes)
+        Me.txtCarpetaPendientes = New DevExpress.XtraEditors.ButtonEdit() With {.Name = "txtCarpetaPendientes", .Dock = System.Windows.Forms.DockStyle.Fill}
+        Me.tlpRepositorios.Controls.Add(New DevExpress.XtraEditors.LabelControl() With {.Text = "Carpeta de pendientes", .AutoSize = True})
+        Me.tlpRepositorios.Controls.Add(Me.txtCarpetaPendientes)
+        Me.txtArchivoPendientes = New DevExpress.XtraEditors.TextEdit() With {.Name = "txtArchivoPendientes", .Dock = System.Windows.Forms.DockStyle.Fill}
+        Me.tlpRepositorios.Controls.Add(New DevExpress.XtraEditors.LabelControl() With {.Text = "Máscara de archivos pendientes", .AutoSize = True})
+        Me.tlpRepositorios.Controls.Add(Me.txtArchivoPendientes)
+        Me.txtCarpetaRespaldo = New DevExpress.XtraEditors.ButtonEdit() With {.Name = "txtCarpetaRespaldo", .Dock = System.Windows.Forms.DockStyle.Fill}
+        Me.tlpRepositorios.Controls.Add(New DevExpress.XtraEditors.LabelControl() With {.Text = "Carpeta de respaldo", .AutoSize = True})
+        Me.tlpRepositorios.Controls.Add(Me.txtCarpetaRespaldo)
+        Me.txtArchivoRespaldo = New DevExpress.XtraEditors.TextEdit() With {.Name = "txtArchivoRespaldo", .Dock = System.Windows.Forms.DockStyle.Fill}
+        Me.tlpRepositorios.Controls.Add(New DevExpress.XtraEditors.LabelControl() With {.Text = "Máscara de archivos de respaldo", .AutoSize = True})
+        Me.tlpRepositorios.Controls.Add(Me.txtArchivoRespaldo)
+        Me.txtRutaDB = New DevExpress.XtraEditors.TextEdit() With {.Name = "txtRutaDB", .Dock = System.Windows.Forms.DockStyle.Fill}
+        Me.tlpRepositorios.Controls.Add(New DevExpress.XtraEditors.LabelControl() With {.Text = "Ruta de la base de datos", .AutoSize = True})
+        Me.tlpRepositorios.Controls.Add(Me.txtRutaDB)
+        Me.txtClaveInterfase = New DevExpress.XtraEditors.TextEdit() With {.Name = "txtClaveInterfase", .Dock = System.Windows.Forms.DockStyle.Fill}
+        Me.tlpRepositorios.Controls.Add(New DevExpress.XtraEditors.LabelControl() With {.Text = "Clave de la interfaz", .AutoSize = True})
+        Me.tlpRepositorios.Controls.Add(Me.txtClaveInterfase)
+        Me.cboTipoInterface = New DevExpress.XtraEditors.ComboBoxEdit() With {.Name = "cboTipoInterface", .Dock = System.Windows.Forms.DockStyle.Fill}
+        Me.tlpRepositorios.Controls.Add(New DevExpress.XtraEditors.LabelControl() With {.Text = "Repositorio de destino", .AutoSize = True})
+        Me.tlpRepositorios.Controls.Add(Me.cboTipoInterface)
+        Me.cboTipoInterfaceprocesos = New DevExpress.XtraEditors.ComboBoxEdit() With {.Name = "cboTipoInterfaceprocesos", .Dock = System.Windows.Forms.DockStyle.Fill}
+        Me.tlpRepositorios.Controls.Add(New DevExpress.XtraEditors.LabelControl() With {.Text = "Proceso de importación", .AutoSize = True})
+        Me.tlpRepositorios.Controls.Add(Me.cboTipoInterfaceprocesos)
+        Me.CboTipoFeedback = New DevExpress.XtraEditors.ComboBoxEdit() With {.Name = "CboTipoFeedback", .Dock = System.Windows.Forms.DockStyle.Fill}
+        Me.tlpRepositorios.Controls.Add(New DevExpress.XtraEditors.LabelControl() With {.Text = "Proceso de retroalimentación", .AutoSize = True})
+        Me.tlpRepositorios.Controls.Add(Me.CboTipoFeedback)
+        Me.chkTipoAmbiente = New DevExpress.XtraEditors.CheckEdit() With {.Name = "chkTipoAmbiente", .Text = "Ambiente de producción"}
+        Me.tlpRepositorios.Controls.Add(Me.chkTipoAmbiente)
+        Me.btnConfigurarProceso = New DevExpress.XtraEditors.SimpleButton() With {.Name = "btnConfigurarProceso", .Text = "Configurar proceso"}
+        Me.tlpRepositorios.Controls.Add(Me.btnConfigurarProceso)
+        Me.xtpRepositorios.Controls.Add(Me.tlpRepositorios)
+        Me.ctrlConfInterface = New LORVAVEX.MINETRA.WinForms.CTRL_SQLDatabaseConnectionXtraUserControl() With {.Name = "ctrlConfInterface", .Dock = System.Windows.Forms.DockStyle.Top}
+        Me.flpConexion = New System.Windows.Forms.FlowLayoutPanel() With {.Name = "flpConexion", .Dock = System.Windows.Forms.DockStyle.Bottom, .Height = 36}
+        Me.btnValidarConexion = New DevExpress.XtraEditors.SimpleButton() With {.Name = "btnValidarConexion", .Text = "Validar conexión", .Width = 130}
+        Me.btnCrearRepositorio = New DevExpress.XtraEditors.SimpleButton() With {.Name = "btnCrearRepositorio", .Text = "Crear repositorio", .Width = 130}
+        Me.btnDesconectar = New DevExpress.XtraEditors.SimpleButton() With {.Name = "btnDesconectar", .Text = "Conexión Xline 1.2", .Width = 130}
+        Me.flpConexion.Controls.AddRange(New System.Windows.Forms.Control() {Me.btnValidarConexion, Me.btnCrearRepositorio, Me.btnDesconectar})
+        Me.xtpConexion.Controls.Add(Me.ctrlConfInterface)
+        Me.xtpConexion.Controls.Add(Me.flpConexion)
+        Me.xtraTabPage.TabPages.AddRange(New DevExpress.XtraTab.XtraTabPage() {Me.xtpRepositorios, Me.xtpConexion})
+        Me.xtpInterfase.Controls.Add(Me.xtraTabPage)
+        Me.xtcBooks.TabPages.Add(Me.xtpInterfase)
         Me.ResumeLayout(False)
     End Sub
 
@@ -1356,4 +1430,30 @@ Partial Public Class xFEC640010
     Friend WithEvents lblRegimenCFDI As DevExpress.XtraEditors.LabelControl
     Friend WithEvents btnGuardar2 As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents config As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents xtraTabPage As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents xtpInterfase As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents xtpRepositorios As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents xtpConexion As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents tlpRepositorios As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents flpConexion As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents txtServidorPrincipal As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCarpetaPrincipal As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txtArchivoPrincipal As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtServidorRemoto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCarpetaRemoto As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txtArchivoRemoto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtServidorPendientes As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCarpetaPendientes As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txtArchivoPendientes As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCarpetaRespaldo As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents txtArchivoRespaldo As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtRutaDB As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtClaveInterfase As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cboTipoInterface As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cboTipoInterfaceprocesos As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents CboTipoFeedback As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents btnConfigurarProceso As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents ctrlConfInterface As LORVAVEX.MINETRA.WinForms.CTRL_SQLDatabaseConnectionXtraUserControl
+    Friend WithEvents btnValidarConexion As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnCrearRepositorio As DevExpress.XtraEditors.SimpleButton
 End Class

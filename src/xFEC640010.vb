@@ -135,12 +135,12 @@ Partial Public Class xFEC640010
 
     End Sub
 
-    Private Sub Cerrar_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub Cerrar_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSalir.ItemClick
         Me.Close()
     End Sub
 
 
-    Private Sub Guardar_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub Guardar_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnGuardar.ItemClick
         If bEnableEvents Then
             bEnableEvents = False
 
@@ -180,7 +180,7 @@ Partial Public Class xFEC640010
         End If
 
     End Sub
-    Private Sub ValidarConexion_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ValidarConexion_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnValidarConexion.Click
 
         If bEnableEvents Then
             bEnableEvents = False
@@ -211,7 +211,7 @@ Partial Public Class xFEC640010
 
 
     End Sub
-    Private Sub CrearRepositorio_Click(sender As Object, e As EventArgs)
+    Private Sub CrearRepositorio_Click(sender As Object, e As EventArgs) Handles btnCrearRepositorio.Click
         If bEnableEvents Then
             bEnableEvents = False
             Cursor = Cursors.WaitCursor
@@ -267,7 +267,7 @@ Partial Public Class xFEC640010
 
         End If
     End Sub
-    Private Sub ConfigurarProceso_Click(sender As Object, e As EventArgs)
+    Private Sub ConfigurarProceso_Click(sender As Object, e As EventArgs) Handles btnConfigurarProceso.Click
 
         If bEnableEvents Then
             bEnableEvents = False
@@ -307,7 +307,7 @@ Partial Public Class xFEC640010
         End If
 
     End Sub
-    Private Sub SeleccionarDirectorio_ButtonClick(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs)
+    Private Sub SeleccionarDirectorio_ButtonClick(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles txtCarpetaPrincipal.ButtonClick, txtCarpetaRemoto.ButtonClick, txtCarpetaPendientes.ButtonClick, txtCarpetaRespaldo.ButtonClick
 
         If bEnableEvents Then
             bEnableEvents = False

@@ -70,4 +70,24 @@ Partial Class xFEC640110
     Friend WithEvents SimpleSeparator16 As DevExpress.XtraLayout.SimpleSeparator
     Friend WithEvents ckRetencion3 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents LayoutControlItem26 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents KryptonNumericUpDown1 As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents TextEdit7 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TextEdit10 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TextEdit11 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TextEdit23 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TextEdit24 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TextEdit29 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TextEdit30 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TextEdit31 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TextEdit46 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TextEdit48 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TextEdit49 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TextEdit50 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TextEdit52 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TextBoxEncoding As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents rgTipoInterfaz As DevExpress.XtraEditors.RadioGroup
+    Friend WithEvents rgProcesoImportacion As DevExpress.XtraEditors.RadioGroup
+    Friend WithEvents rgProcesoRetroalimentacion As DevExpress.XtraEditors.RadioGroup
+    Friend WithEvents kryptonConfiguración As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents xtrTabTime As DevExpress.XtraTab.XtraTabPage
 End Class

@@ -29,7 +29,7 @@ Partial Class xFEC640110
 
 #Region "    Funciones Públicas"
 
-    Private Sub jhb(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub jhb(ByVal sender As Object, ByVal e As EventArgs) Handles btnTestDatabaseConnection.Click
         ' bEnableEvents works as a re-entrancy guard: it is cleared before any work, so events
         ' raised while the test runs are ignored. The Finally block always restores it, including
         ' after the early Return below.
@@ -38,7 +38,7 @@ Partial Class xFEC640110
             Me.Cursor = Cursors.WaitCursor
 
             Try
-                Dim VCTRL_SQLDatabaseConnection As CTRL_SQLDatabaseConnectionXtraUserControl = SqlDatabaseConnectionControl
+                Dim VCTRL_SQLDatabaseConnection As CTRL_SQLDatabaseConnectionXtraUserControl = CtrlSQLDatabaseConnectionXtraUserControl1
                 If VCTRL_SQLDatabaseConnection.DataIsValid() Then
                     Dim ServerName As String = VCTRL_SQLDatabaseConnection.ServerTextEdit.Text
                     Dim Username As String = VCTRL_SQLDatabaseConnection.UserNameTextEdit.Text
@@ -165,7 +165,7 @@ Partial Class xFEC640110
                     Return False
                 End If
             ElseIf jgq.InterfaseType = CLS_ConfiguracionInfo.eInterfaseType.ODBC OrElse jgq.InterfaseType = CLS_ConfiguracionInfo.eInterfaseType.SqlServerSat OrElse jgq.InterfaseType = CLS_ConfiguracionInfo.eInterfaseType.StoreProcedure Then
-                If Not SqlDatabaseConnectionControl.DataIsValid Then
+                If Not CtrlSQLDatabaseConnectionXtraUserControl1.DataIsValid Then
                     MessageBox.Show("")
                     Return False
                 End If

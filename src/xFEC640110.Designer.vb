@@ -4,7 +4,7 @@ Partial Class xFEC640110
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponent() Handles Me.Activated
+    Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(xFEC640110))
         Dim SuperToolTip1 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip
@@ -1471,4 +1471,74 @@ Partial Class xFEC640110
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents UserLookAndFeel1 As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents dxbiResetFilterCriteria As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tbcMain As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents tbpCFDsToGenerate As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents grcCFDsToGenerate As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents cbePostReview As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cbePostGenerate As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cbePostFilterCriteria As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents neLimitToFacturas As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents ceLimitGeneration As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cbeVersionFormat As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbePreReview As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cbpreGenerate As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents seCopies As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents seVersion As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents teSpacesCount As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents teDecimalsCount As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cbeSpaces As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents ceDecimals As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents ceVersions As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents beSpecificReportFile As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents teExportFilePath As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents beExportFileSchemaPath As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents beTemporalFilePath As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents teGeneratedFile As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cbeAutomaticallySend As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents ceSort As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cbeSort As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents lcgGroup3 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem42 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem43 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem44 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem45 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem49 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem50 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem51 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents SimpleSeparator9 As DevExpress.XtraLayout.SimpleSeparator
+    Friend WithEvents SimpleSeparator10 As DevExpress.XtraLayout.SimpleSeparator
+    Friend WithEvents LayoutControlItem36 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem37 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem38 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem39 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem40 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem59 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem52 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem53 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem54 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents xgvGenerationResult As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GridControl1 As System.Windows.Forms.DataGridView
+    Friend WithEvents tbpPropertiesConnection As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents lcPropertiesConnection As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents btnPropertiesSaveConnection As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents CtrlSQLDatabaseConnectionXtraUserControl1 As LORVAVEX.MINETRA.WinForms.CTRL_SQLDatabaseConnectionXtraUserControl
+    Friend WithEvents lcgDatabaseConnection As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cbeDatabaseName As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents btnTestDatabaseConnection As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cbeDatabaseServer As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents btnObtenerServidoresSQL As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnObteneraBasesdeDatos As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnUseThisDatabaseConnection As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lcgConnectionMainGroup As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents SimpleLabelItem2 As DevExpress.XtraLayout.SimpleLabelItem
+    Friend WithEvents LayoutControlItem41 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents SimpleSeparator8 As DevExpress.XtraLayout.SimpleSeparator
+    Friend WithEvents xtpRenameFiles As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents xtraPropertiesFileName As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents xtraFullFileName As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciMessageBarControl As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents grcgv_CFDsListado As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents lcgGroup1 As DevExpress.XtraLayout.LayoutControlGroup
 End Class

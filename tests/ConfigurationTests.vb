@@ -7,6 +7,7 @@ Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Interfaces
 Imports LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
 Imports LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms
 Imports Npgsql
+Imports LORVAVEX.MINETRA.CoreFoundation.Common.BusinessLayer
 Imports FacturakBAL = LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 Imports Ecodex = LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.Ecodex
 
@@ -46,12 +47,97 @@ Public Class ConfigurationTests
         Return owner.GetType().GetField(name, flags).GetValue(owner)
     End Function
 
+    ''' <summary>Clicks the button as the user does, also when its tab page is not the one shown.</summary>
+    Private Shared Sub Click(ByVal Button As Object)
+        Button.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Button, {EventArgs.Empty})
+    End Sub
+
     Private Shared Function Scalar(ByVal SQL As String) As Object
         Using cn As New NpgsqlConnection(LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString), cmd As New NpgsqlCommand(SQL, cn)
             cn.Open()
             Return cmd.ExecuteScalar()
         End Using
     End Function
+
+    Private Shared Sub Credentials(ByVal ctrl As Object, ByVal Password As String, ByVal Database As String)
+        CType(Control(ctrl, "ServerTextEdit"), Control).Text = "127.0.0.1"
+        CType(Control(ctrl, "UserNameTextEdit"), Control).Text = "efacturas"
+        CType(Control(ctrl, "PasswordTextEdit"), Control).Text = Password
+        CType(Control(ctrl, "DatabaseTextEdit"), Control).Text = Database
+    End Sub
+
+    Private Shared Function ConnectionTo(ByVal Database As String) As String
+        Return LORVAVEX.PROCNASA.DataAccess.SqlHelper.BuildSQLConnectionString("127.0.0.1", "efacturas", "efacturas", Database)
+    End Function
+
+    Private Shared Sub DropDatabase(ByVal Database As String)
+        NpgsqlConnection.ClearAllPools()
+        Using cn As New NpgsqlConnection(ConnectionTo("postgres")), cmd As New NpgsqlCommand(String.Format("DROP DATABASE IF EXISTS ""{0}""", Database), cn)
+            cn.Open() : cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The database setup (xFEC640010) accepts good credentials, refuses wrong ones, and creates a new
+    ''' database with the program's tables and its invoice repository.
+    ''' </summary>
+    <Test>
+    Public Sub DatabaseSetupTestsCredentialsAndCreatesTheRepository()
+        Dim database = "efacturas_repo_" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim texts As New List(Of String)
+        Try
+            Using frm As New xFEC640010(), answer = ConfigurationTests.Answer(frm, DialogResult.OK, texts)
+                frm.Show()
+                Application.DoEvents()
+                Dim ctrl = Control(frm, "ctrlConfInterface")
+                Credentials(ctrl, "incorrecta", LORVAVEX.PROCNASA.GLOBAL.CONFIG.DbSystem)
+                Click(Control(frm, "btnValidarConexion"))
+                Credentials(ctrl, "efacturas", LORVAVEX.PROCNASA.GLOBAL.CONFIG.DbSystem)
+                Click(Control(frm, "btnValidarConexion"))
+                Credentials(ctrl, "efacturas", database)
+                Click(Control(frm, "btnCrearRepositorio"))
+            End Using
+            Assert.AreEqual(3, texts.Count, String.Join(" | ", texts))
+            StringAssert.Contains("repositorio valido", texts(0))
+            StringAssert.Contains("correctos", texts(1))
+            StringAssert.Contains("se creó satisfactoriamente", texts(2))
+            Assert.IsTrue(CLS_SQL.TableExists("FACTURAK_GENERALCONFIG", ConnectionTo(database)))
+            Assert.IsTrue(CLS_SQL.TableExists("Satelites_Facturak_Interface_Invoices", ConnectionTo(database)))
+        Finally
+            DropDatabase(database)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The generation setup (xFEC640110) reports wrong credentials, and in a new database that holds
+    ''' only the tables that mark it as the program's, it creates the program's tables once confirmed.
+    ''' </summary>
+    <Test>
+    Public Sub GenerationSetupCreatesTheProgramTablesInANewDatabase()
+        Dim database = "efacturas_new_" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        CLS_SQL.CreateDatabase("127.0.0.1", "efacturas", "efacturas", database)
+        Dim texts As New List(Of String)
+        Try
+            Using cn As New NpgsqlConnection(ConnectionTo(database)), cmd As New NpgsqlCommand("CREATE TABLE SISTEMA (Id serial PRIMARY KEY); CREATE TABLE Facturak_Integracion (Id serial PRIMARY KEY)", cn)
+                cn.Open() : cmd.ExecuteNonQuery()
+            End Using
+            Using frm As New xFEC640110(), answer = ConfigurationTests.Answer(frm, DialogResult.Yes, texts)
+                frm.Show()
+                Application.DoEvents()
+                Dim ctrl = Control(frm, "CtrlSQLDatabaseConnectionXtraUserControl1")
+                Credentials(ctrl, "incorrecta", database)
+                Click(Control(frm, "btnTestDatabaseConnection"))
+                Credentials(ctrl, "efacturas", database)
+                Click(Control(frm, "btnTestDatabaseConnection"))
+            End Using
+            Assert.AreEqual(3, texts.Count, String.Join(" | ", texts))
+            StringAssert.Contains("Error al validar la conexion", texts(0))
+            StringAssert.Contains("actualizadas satisfactoriamente", texts(2))
+            Assert.IsTrue(CLS_SQL.TableExists("FACTURAK_GENERALCONFIG", ConnectionTo(database)))
+        Finally
+            DropDatabase(database)
+        End Try
+    End Sub
 
     ''' <summary>
     ''' Version, PAC and certificate path changed in "Configuración General" (xFEC670010) are what the

@@ -1225,3 +1225,15 @@ CREATE TABLE EBOOK_VENTAS (
 INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES
     ('Encabezado', 'Encabezado de la empresa', 'EBOOK_ENCABEZADO'),
     ('Ventas', 'Ventas de la sucursal', 'EBOOK_VENTAS');
+-- Tablas con que las pantallas de configuración (xFEC640010, xFEC640110) reconocen una base de
+-- datos del programa y su repositorio de facturas (CLS_InterfaseGenericSQLBAL las crea con este esquema).
+CREATE TABLE IF NOT EXISTS SISTEMA (
+    Id      serial PRIMARY KEY,
+    Version text NOT NULL DEFAULT ''
+);
+CREATE TABLE IF NOT EXISTS Facturak_Integracion (
+    Id serial PRIMARY KEY
+);
+CREATE TABLE IF NOT EXISTS Satelites_Facturak_Interface_Invoices (
+    Id serial PRIMARY KEY
+);

@@ -31,6 +31,13 @@ Namespace Global.LORVAVEX.MINETRA.WinForms
         ''' <summary>Descripción de la forma (información del programa).</summary>
         Public Property DescripcionFormulario As String = String.Empty
 
+        ''' <summary>Usuario de la sesión (GLOBAL.gUsuario).</summary>
+        Public ReadOnly Property User As PROCNASA.Classes.CLS_UsuarioInfo
+            Get
+                Return PROCNASA.GLOBAL.gUsuario
+            End Get
+        End Property
+
         ''' <summary>Programador que creó la forma.</summary>
         Public Property ProgramadorAutor As String = String.Empty
 

@@ -6,6 +6,12 @@ Namespace Global.LORVAVEX.PROCNASA.Classes
     Public Class CLS_UsuarioInfo
 
         Public Property ID As Integer
+        ''' <summary>El mismo ID, como lo leen las pantallas de configuración.</summary>
+        Public ReadOnly Property UserId As Integer
+            Get
+                Return ID
+            End Get
+        End Property
         Public Property Login As String = String.Empty
         Public Property Password As String = String.Empty
         Public Property Nombre As String = String.Empty
