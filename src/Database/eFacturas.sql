@@ -597,6 +597,51 @@ CREATE TABLE ESTUDER_CONFIGURATION (
 -- The program's mail goes through the local SMTP server that smtp.sh starts.
 INSERT INTO ESTUDER_CONFIGURATION (SmtpServer, SmtpPort, SmtpLogin) VALUES ('127.0.0.1', 2525, 'efacturas@localhost');
 
+-- Complemento de recepción de pagos de una operación: los libros de la cadena de pantallas
+-- xFEC1020010 → xFEC1030010, xFEC1040010 → xFEC1050010, xFEC1060010 → xFEC1070010,
+-- xFEC1080010 → xFEC1090010, xFEC1100010 → xFEC1110010 (CLS_RecepcionPagosBAL.BookName..BookName6).
+CREATE TABLE CFDI_DOCTO_ENCABEZADO_RP (
+    Id                serial PRIMARY KEY,
+    Operacion_Id      integer NOT NULL DEFAULT 0,
+    Operacion_Book_Id integer NOT NULL DEFAULT 0,
+    Version           varchar(10) NOT NULL DEFAULT ''
+);
+CREATE TABLE CFDI_DOCTO_COMPROBANTE_PAGOS (
+    Id               serial PRIMARY KEY,
+    Encabezado_RP_id integer NOT NULL DEFAULT 0
+);
+CREATE TABLE CFDI_DOCTO_PAGOS_RP (
+    Id                      serial PRIMARY KEY,
+    OperationID             integer NOT NULL DEFAULT 0,
+    ModelDocterceros        varchar(100),
+    NumeroDoc               varchar(50),
+    Porcentaje              numeric(18,6),
+    ClienteTipoDoc          varchar(100),
+    clienteRaSo             varchar(250),
+    idTipoDoc               varchar(50),
+    Pasaporte               varchar(50),
+    Rasocia                 varchar(250),
+    ClienteEmailFacturacion varchar(250)
+);
+CREATE TABLE CFDI_DOCTO_COMPLEMENTO_RP (
+    Id          serial PRIMARY KEY,
+    OperationID integer NOT NULL DEFAULT 0
+);
+CREATE TABLE CFDI_DOCTO_USUARIOS_RP (
+    Id                      serial PRIMARY KEY,
+    PayrollsTotal_PayrollID integer NOT NULL DEFAULT 0,
+    Usuario                 varchar(100),
+    Clave                   varchar(100)
+);
+CREATE TABLE CFDI_DOCTO_SUCURSALES_RP (
+    Id          serial PRIMARY KEY,
+    OperationID integer NOT NULL DEFAULT 0,
+    Domicilio   varchar(250),
+    Ciudad      varchar(100),
+    Estado      varchar(100),
+    Codigo      varchar(20)
+);
+
 -- E-mail templates and the sending rules that pick them (xFEC220012, xFEC250111, xFEC250011, xFEC840010, xFEC850010).
 CREATE TABLE FACTURAK_MAILTEMPLATES (
     Id                   serial PRIMARY KEY,
@@ -1058,6 +1103,49 @@ INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES
     ('CCEPAIS', 'Países', 'FACTURAK_CCE_PAISES'),
     ('CCECODIGOSPOSTALES', 'Códigos postales', 'FACTURAK_CCE_CODIGOSPOSTALES'),
     ('FEC700011', 'Plantillas de addenda', 'FACTURAK_ADDENDAS');
+
+-- Print formats (print templates), print rules with their field filters (the book ReglasImpresion: xFEC710010,
+-- xFEC830010, xFEC101010), the system's users (xFER130010) and the inboxes assigned to each user (Forms.xFER140010).
+CREATE TABLE FACTURAK_PRINTTEMPLATES (
+    Id          serial PRIMARY KEY,
+    Descripcion varchar(200) NOT NULL DEFAULT '',
+    Report      text NOT NULL DEFAULT '',
+    ReportName  varchar(200) NOT NULL DEFAULT '',
+    ReportType  varchar(100) NOT NULL DEFAULT ''
+);
+CREATE TABLE FACTURAK_PRINTRULES (
+    HDRId        serial PRIMARY KEY,
+    Nombre       varchar(200) NOT NULL DEFAULT '',
+    TemplateId   integer NOT NULL DEFAULT 0,
+    TemplateName varchar(200) NOT NULL DEFAULT '',
+    Copias       integer NOT NULL DEFAULT 1,
+    PrinterName  varchar(200) NOT NULL DEFAULT '',
+    Prioridad    integer NOT NULL DEFAULT 0
+);
+CREATE TABLE FACTURAK_PRINTRULES_FIELDS (
+    Id             serial PRIMARY KEY,
+    HDRId          integer NOT NULL REFERENCES FACTURAK_PRINTRULES (HDRId),
+    RuleFieldName  varchar(200) NOT NULL DEFAULT '',
+    RuleFieldValue varchar(500) NOT NULL DEFAULT ''
+);
+INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName, DetailTableName) VALUES ('ReglasImpresion', 'Reglas de impresión', 'FACTURAK_PRINTRULES', 'FACTURAK_PRINTRULES_FIELDS');
+CREATE TABLE ABCP_USUARIOS (
+    Id        serial PRIMARY KEY,
+    Login     varchar(100) NOT NULL UNIQUE,
+    Nombre    varchar(200) NOT NULL DEFAULT '',
+    Iniciales varchar(20) NOT NULL DEFAULT '',
+    Level     integer NOT NULL DEFAULT 0
+);
+INSERT INTO ABCP_USUARIOS (Login, Nombre, Iniciales, Level) VALUES ('admin', 'Administrador', 'ADM', 1);
+-- The electronic-document books the user administration (xFER130010) checks for.
+INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES ('DOC_ELECTRONICO', 'Documentos electrónicos', 'FACTURAK_COMPROBANTES'),
+    ('DOC_ELECTRONICO_CANCEL', 'Documentos electrónicos cancelados', 'FACTURAK_COMPROBANTES');
+CREATE TABLE FACTURAK_USUARIO_AGRUPACION (
+    Id               serial PRIMARY KEY,
+    IdUsuario        varchar(100) NOT NULL,
+    IdAgrupacion     integer NOT NULL DEFAULT 0,
+    NombreAgrupacion varchar(200) NOT NULL DEFAULT ''
+);
 
 -- Tipos de relación entre comprobantes (CLS_TipoRelacionBAL; xFEC590010, xFEC590111): Index e Id son
 -- su clave (la del SAT, c_TipoRelacion, o la interna), y Factura, Cobranza, NotaCredito y NotaDebito

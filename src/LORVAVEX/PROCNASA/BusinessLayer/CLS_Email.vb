@@ -55,6 +55,17 @@ Namespace Global.LORVAVEX.PROCNASA.BusinessLayer
             End Using
         End Sub
 
+        ''' <summary>
+        ''' Como la anterior, con los destinatarios en un texto separados por ";" o ",".
+        ''' </summary>
+        Public Shared Sub SendEmailMessage(ByVal SmtpServer As String, ByVal SmtpPort As Integer, ByVal SmtpLogin As String, ByVal SmtpPass As String,
+                                           ByVal From As String, ByVal FromName As String, ByVal Recipients As String,
+                                           ByVal Subject As String, ByVal Body As String, ByVal HighPriority As Boolean, ByVal IsBodyHtml As Boolean,
+                                           Optional ByVal Attachments As IEnumerable(Of String) = Nothing, Optional ByVal EnableSsl As Boolean = False)
+            SendEmailMessage(SmtpServer, SmtpPort, SmtpLogin, SmtpPass, From, FromName, If(Recipients, String.Empty).Split({";"c, ","c}, StringSplitOptions.RemoveEmptyEntries).ToList(),
+                             Subject, Body, HighPriority, IsBodyHtml, Attachments, EnableSsl)
+        End Sub
+
     End Class
 
 End Namespace
