@@ -1268,3 +1268,10 @@ CREATE TABLE EBOOK_VENTAS (
 INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES
     ('Encabezado', 'Encabezado de la empresa', 'EBOOK_ENCABEZADO'),
     ('Ventas', 'Ventas de la sucursal', 'EBOOK_VENTAS');
+
+-- Folio movements downloaded from or returned to the licence (xFEC270010; the balance xFEC260010 sums them).
+CREATE TABLE FACTURAK_FOLIOSCONTROL (
+    Id     serial PRIMARY KEY,
+    Folios integer NOT NULL,
+    Fecha  timestamp NOT NULL DEFAULT now()
+);

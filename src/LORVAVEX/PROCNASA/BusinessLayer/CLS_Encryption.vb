@@ -19,6 +19,13 @@ Namespace Global.LORVAVEX.PROCNASA.BusinessLayer
             Return String.Empty
         End Function
 
+        ''' <summary>
+        ''' Texto vacío: como el descifrado, el cifrado del programa no se reproduce aquí.
+        ''' </summary>
+        Public Shared Function Encrypt(ByVal PlainText As String) As String
+            Return String.Empty
+        End Function
+
     End Class
 
 End Namespace

@@ -1,17 +1,12 @@
 Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
 
     ''' <summary>
-    ''' Saldo de folios: autorizados, consumidos (timbrados) y la lista de los consumidos.
+    ''' Saldo de folios (el del servicio de folios de la licencia) con la lista de los timbrados.
     ''' </summary>
     Public Class CLS_FoliosControlInfo
-        Public Property FoliosComprados As Long
-        Public Property Folios As DataTable
+        Inherits CoreFoundation.MinetraLicenseService.CLS_FoliosControlInfo
 
-        Public ReadOnly Property FolioConsumidos As Long
-            Get
-                Return If(Folios Is Nothing, 0, Folios.Rows.Count)
-            End Get
-        End Property
+        Public Property Folios As DataTable
     End Class
 
 End Namespace
