@@ -597,6 +597,51 @@ CREATE TABLE ESTUDER_CONFIGURATION (
 -- The program's mail goes through the local SMTP server that smtp.sh starts.
 INSERT INTO ESTUDER_CONFIGURATION (SmtpServer, SmtpPort, SmtpLogin) VALUES ('127.0.0.1', 2525, 'efacturas@localhost');
 
+-- Complemento de recepción de pagos de una operación: los libros de la cadena de pantallas
+-- xFEC1020010 → xFEC1030010, xFEC1040010 → xFEC1050010, xFEC1060010 → xFEC1070010,
+-- xFEC1080010 → xFEC1090010, xFEC1100010 → xFEC1110010 (CLS_RecepcionPagosBAL.BookName..BookName6).
+CREATE TABLE CFDI_DOCTO_ENCABEZADO_RP (
+    Id                serial PRIMARY KEY,
+    Operacion_Id      integer NOT NULL DEFAULT 0,
+    Operacion_Book_Id integer NOT NULL DEFAULT 0,
+    Version           varchar(10) NOT NULL DEFAULT ''
+);
+CREATE TABLE CFDI_DOCTO_COMPROBANTE_PAGOS (
+    Id               serial PRIMARY KEY,
+    Encabezado_RP_id integer NOT NULL DEFAULT 0
+);
+CREATE TABLE CFDI_DOCTO_PAGOS_RP (
+    Id                      serial PRIMARY KEY,
+    OperationID             integer NOT NULL DEFAULT 0,
+    ModelDocterceros        varchar(100),
+    NumeroDoc               varchar(50),
+    Porcentaje              numeric(18,6),
+    ClienteTipoDoc          varchar(100),
+    clienteRaSo             varchar(250),
+    idTipoDoc               varchar(50),
+    Pasaporte               varchar(50),
+    Rasocia                 varchar(250),
+    ClienteEmailFacturacion varchar(250)
+);
+CREATE TABLE CFDI_DOCTO_COMPLEMENTO_RP (
+    Id          serial PRIMARY KEY,
+    OperationID integer NOT NULL DEFAULT 0
+);
+CREATE TABLE CFDI_DOCTO_USUARIOS_RP (
+    Id                      serial PRIMARY KEY,
+    PayrollsTotal_PayrollID integer NOT NULL DEFAULT 0,
+    Usuario                 varchar(100),
+    Clave                   varchar(100)
+);
+CREATE TABLE CFDI_DOCTO_SUCURSALES_RP (
+    Id          serial PRIMARY KEY,
+    OperationID integer NOT NULL DEFAULT 0,
+    Domicilio   varchar(250),
+    Ciudad      varchar(100),
+    Estado      varchar(100),
+    Codigo      varchar(20)
+);
+
 -- E-mail templates and the sending rules that pick them (xFEC220012, xFEC250111, xFEC250011, xFEC840010, xFEC850010).
 CREATE TABLE FACTURAK_MAILTEMPLATES (
     Id                   serial PRIMARY KEY,
@@ -1275,3 +1320,10 @@ CREATE TABLE FACTURAK_FOLIOSCONTROL (
     Folios integer NOT NULL,
     Fecha  timestamp NOT NULL DEFAULT now()
 );
+
+-- Nombre comercial del receptor en la otra razón social, usuario y fecha en que se grabó (CLS_OperacionInfo).
+ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN NombreComercialOtraRazonSocial text, ADD COLUMN UserGrabador text, ADD COLUMN Fecha_Grabo timestamp;
+-- Clave de cada tipo de comprobante (FC factura, NC nota de crédito, PF prefactura) y si es de
+-- emitidos (0) o recibidos (1) (CLS_TipoComprobanteBAL.GetTipoComprobanteByClave/FindBy).
+ALTER TABLE FACTURAK_TIPOSCOMPROBANTE ADD COLUMN Clave text NOT NULL DEFAULT '', ADD COLUMN CFDDirection integer NOT NULL DEFAULT 0;
+UPDATE FACTURAK_TIPOSCOMPROBANTE SET Clave = CASE Descripcion WHEN 'Factura' THEN 'FC' WHEN 'Nota de crédito' THEN 'NC' ELSE 'PF' END;

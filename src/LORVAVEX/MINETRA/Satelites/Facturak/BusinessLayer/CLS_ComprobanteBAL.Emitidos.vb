@@ -26,7 +26,8 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             "c.InvoiceDate AS Fecha, c.FechaTimbrado, c.Version, c.EmisorRFC, c.ReceptorRfc AS ReceptorRFC, c.ReceptorName AS ReceptorNombre, " &
             "c.Email AS EmailReceptor, CAST(c.IsSent AS integer) AS EmailEnviados, c.SubTotal, c.Iva, c.Total, c.Moneda, c.Paridad AS TipoCambio, " &
             "CAST(c.IsCancelled AS integer) AS EsCancelado, CAST(c.isCancelledSAT AS integer) AS EsCanceladoSAT, " &
-            "CAST(c.IsCancelledInGuardata AS integer) AS Cancelado_Guardata, c.EstatusSAT AS StatusSAT, c.OperationId, c.OperationBookId " &
+            "CAST(c.IsCancelledInGuardata AS integer) AS Cancelado_Guardata, c.EstatusSAT AS StatusSAT, c.OperationId, c.OperationBookId, " &
+            "c.Id AS ComprobanteId, c.ComprobanteBookId, c.OperationBookId AS Files, c.OperationId AS Semestre " &
             "FROM FACTURAK_COMPROBANTES c " &
             "WHERE EXTRACT(YEAR FROM c.InvoiceDate) = @Anio AND EXTRACT(MONTH FROM c.InvoiceDate) = @Mes"
 
@@ -245,19 +246,19 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 #Region "Envío por correo"
 
         ''' <summary>
-        ''' Plantilla de impresión que una regla de impresión asigna al comprobante. Las reglas de
-        ''' impresión no se guardan en esta base de datos, así que ninguna aplica y el tipo de
-        ''' comprobante decide el formato.
+        ''' Plantilla de impresión que una regla de impresión asigna al comprobante; Nothing cuando
+        ''' ninguna aplica y el tipo de comprobante decide el formato.
         ''' </summary>
         Public Function GetComprobantePrintRule(ByVal ComprobanteInfo As CLS_ComprobanteInfo) As CLS_PrintTemplateInfo
-            Return Nothing
+            Dim SerieInfo As CLS_SerieInfo = New CLS_SerieBAL().GetSeriesBySerie(ComprobanteInfo.FolioSeries)
+            Return GetComprobantePrintRule(ComprobanteInfo, SerieInfo, GetReportDataSource(ComprobanteInfo, SerieInfo))
         End Function
 
         ''' <summary>
         ''' Como GetComprobantePrintRule(ComprobanteInfo), con la serie y los datos del reporte.
         ''' </summary>
         Public Function GetComprobantePrintRule(ByVal ComprobanteInfo As CLS_ComprobanteInfo, ByVal SerieInfo As CLS_SerieInfo, ByVal ReportData As DataSet) As CLS_PrintTemplateInfo
-            Return GetComprobantePrintRule(ComprobanteInfo)
+            Return New CLS_PrintRuleBAL().GetPrintTemplateFor(ReportData)
         End Function
 
         ''' <summary>
