@@ -1327,3 +1327,16 @@ ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN NombreComercialOtraRazonSocial text,
 -- emitidos (0) o recibidos (1) (CLS_TipoComprobanteBAL.GetTipoComprobanteByClave/FindBy).
 ALTER TABLE FACTURAK_TIPOSCOMPROBANTE ADD COLUMN Clave text NOT NULL DEFAULT '', ADD COLUMN CFDDirection integer NOT NULL DEFAULT 0;
 UPDATE FACTURAK_TIPOSCOMPROBANTE SET Clave = CASE Descripcion WHEN 'Factura' THEN 'FC' WHEN 'Nota de crédito' THEN 'NC' ELSE 'PF' END;
+
+-- Tablas con que las pantallas de configuración (xFEC640010, xFEC640110) reconocen una base de
+-- datos del programa y su repositorio de facturas (CLS_InterfaseGenericSQLBAL las crea con este esquema).
+CREATE TABLE IF NOT EXISTS SISTEMA (
+    Id      serial PRIMARY KEY,
+    Version text NOT NULL DEFAULT ''
+);
+CREATE TABLE IF NOT EXISTS Facturak_Integracion (
+    Id serial PRIMARY KEY
+);
+CREATE TABLE IF NOT EXISTS Satelites_Facturak_Interface_Invoices (
+    Id serial PRIMARY KEY
+);
