@@ -30,6 +30,21 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         End Function
 
         ''' <summary>
+        ''' La plantilla de la primera regla, por prioridad, cuyos filtros coinciden todos con los datos
+        ''' del reporte del comprobante (cada campo ⦅Tabla.Columna⦆ del primer renglón de su tabla);
+        ''' Nothing cuando ninguna aplica.
+        ''' </summary>
+        Public Function GetPrintTemplateFor(ByVal ReportData As DataSet) As CLS_PrintTemplateInfo
+            For Each row As DataRow In GetPrintRulesTable().Rows
+                Dim rule As CLS_RuleInfo = GetPrintRule(CInt(row("Numero")))
+                If rule.Rules.All(Function(f) String.Equals(CLS_EmailRulerBAL.ValorDeCampo(ReportData, f.RuleFieldName), If(f.RuleFieldValue, String.Empty).Trim(), StringComparison.OrdinalIgnoreCase)) Then
+                    Return New CLS_PrintTemplateBAL().GetPrintTemplate(rule.TemplateId)
+                End If
+            Next
+            Return Nothing
+        End Function
+
+        ''' <summary>
         ''' Guarda la regla con sus filtros (los de antes se reemplazan); una regla con Numero 0 se da
         ''' de alta y recibe su número. Devuelve los renglones guardados de la regla.
         ''' </summary>
