@@ -868,7 +868,7 @@ Partial Public Class xFEC610015
                         Else
                             dtValidation = proxy.ValidateSATRequirementsDetallado(Me.ImportDirectionComboBoxEdit.SelectedIndex, Me.ButtonEdit1.Text, ComboBoxEdit2.SelectedIndex, dtresult)
                         End If
-                        UpdateCFD(dtValidation, newrow(LoteClass.ColumnsName.colFileName))
+                        UpdateCFD(dtValidation, newrow(LoteClass.ColumnsName.colFullFileName))
 
                         Dim SearchedPDFFile As String = String.Empty
                         If gGeneralConfig.IsPDFRequired Then
@@ -1135,7 +1135,7 @@ Partial Public Class xFEC610015
                     LastRowValidation = ValidatedFilesGridControl.ValidateFilesGridView.IsLastVisibleRow
                     ValidatedFilesGridControl.ValidateFilesGridView.MoveNext()
                     System.Windows.Forms.Application.DoEvents()
-                    UpdateCFD(CFDView.Table, result)
+                    UpdateCFD(Nothing, result)
 
                 End Try
             Loop

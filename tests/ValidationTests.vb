@@ -114,7 +114,8 @@ Public Class ValidationTests
         Using answer As New Timer With {.Interval = 200}
             AddHandler answer.Tick, Sub()
                                         For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
-                                            texts.Add(box.Text & ": " & String.Join(" ", box.Controls.Cast(Of Control)().Select(Function(c) c.Text)))
+                                            Dim message = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                            texts.Add(box.Text & ": " & If(message Is Nothing, String.Join(" ", box.Controls.Cast(Of Control)().Select(Function(c) c.Text)), CStr(message.GetValue(box))))
                                             box.DialogResult = DialogResult.OK
                                         Next
                                     End Sub
@@ -226,6 +227,38 @@ Public Class ValidationTests
         CollectionAssert.IsEmpty(boxes)
         Assert.IsNotNull(New CLS_ComprobanteBAL().GetComprobanteByUUID(Uuid(_valid)))
         Assert.IsTrue(File.Exists(Path.Combine(_processed, "Received_valido.xml")))
+    End Sub
+
+    ''' <summary>
+    ''' xFEC610015: the folder given is loaded; "validate" checks each CFDI in the service, stores the
+    ''' valid one and mails the results to the supplier registered under the issuer's RFC; the wrong
+    ''' seal and the duplicate are not stored.
+    ''' </summary>
+    <Test>
+    Public Sub SupplierImporterNotifiesTheSupplier()
+        Dim supplier = "proveedor-" & Guid.NewGuid().ToString("N") & "@example.com"
+        Using cn As New NpgsqlConnection(LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString),
+              cmd As New NpgsqlCommand("INSERT INTO FACTURAK_PROVEEDORES (Rfc, Nombre, Email) VALUES ('AAA010101AAA', 'Proveedor', @e)", cn)
+            cmd.Parameters.AddWithValue("e", supplier)
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+        ConfigureImporter(False, String.Empty)
+        gGeneralConfig.ImportInputDirectory = String.Empty
+        Dim table As DataTable = Nothing
+        Dim boxes = Answering(Sub()
+                                  Using frm As New xFEC610015 With {.AutoProcess = True, .Path = _input, .CFDDirection = CLS_ComprobanteInfo.eCFDDirection.Recibidos}
+                                      frm.Show()
+                                      Click(frm, "ImportFromServerBarButtonItem")
+                                      table = DirectCast(GetType(xFEC610015).GetField("dtXMLTable", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), DataTable)
+                                  End Using
+                              End Sub)
+        CollectionAssert.IsEmpty(boxes)
+        Assert.AreEqual(3, table.Rows.Count)
+        Assert.IsNotNull(New CLS_ComprobanteBAL().GetComprobanteByUUID(Uuid(_valid)))
+        Assert.IsNull(New CLS_ComprobanteBAL().GetComprobanteByUUID(Uuid(_wrongSeal)))
+        Assert.AreEqual(InvalidStatus, table.Select("XML_FILE_NAME = 'sello.xml'")(0)("ReturnStatus"))
+        Assert.IsNotNull(MailTo(supplier))
     End Sub
 
 End Class

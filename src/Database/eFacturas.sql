@@ -1340,3 +1340,23 @@ CREATE TABLE IF NOT EXISTS Facturak_Integracion (
 CREATE TABLE IF NOT EXISTS Satelites_Facturak_Interface_Invoices (
     Id serial PRIMARY KEY
 );
+
+-- Importación de CFDI recibidos (CLS_ImportCFDBAL): proveedores por RFC con su correo para los
+-- acuses, listas de RFC (por ejemplo las del SAT) en que se busca al emisor, y en el comprobante
+-- el resultado de su validación interna y las listas en que aparece su emisor.
+CREATE TABLE FACTURAK_PROVEEDORES (
+    Clave  serial PRIMARY KEY,
+    Rfc    varchar(13) NOT NULL,
+    Nombre text NOT NULL DEFAULT '',
+    Email  text NOT NULL DEFAULT ''
+);
+CREATE TABLE FACTURAK_LISTASRFC (
+    IdLista integer NOT NULL,
+    Rfc     varchar(13) NOT NULL,
+    PRIMARY KEY (IdLista, Rfc)
+);
+ALTER TABLE FACTURAK_COMPROBANTES ADD COLUMN ValidacionInterna text, ADD COLUMN ListasRFC text;
+-- Plantilla con que se notifica a los proveedores el resultado de sus CFDI (CLS_ImportCFD.SendResultsToSuppliers).
+INSERT INTO INTERFASEBETA_EMAILTEMPLATES (Name, Subject, Body) VALUES
+    ('VerificaNotificacionDeArchivos', 'Resultado de la validación de su CFDI @Serie@Folio',
+     '<p>@RazonSocial recibió sus comprobantes del @Fecha:</p>@GridResultList');

@@ -256,6 +256,10 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.FacturakS
             If columnas.Contains(CLS_ImportCFDBAL.XVALIDACION_COMPROBANTE) Then Row(CLS_ImportCFDBAL.XVALIDACION_COMPROBANTE) = valido
             If columnas.Contains(CLS_ImportCFDBAL.XADMIN_NOTE_TEXT) Then Row(CLS_ImportCFDBAL.XADMIN_NOTE_TEXT) = detalle
             If columnas.Contains(CLS_ImportCFDBAL.XIMPORTSTATUS_CFD) Then Row(CLS_ImportCFDBAL.XIMPORTSTATUS_CFD) = CInt(Estado)
+            If columnas.Contains(LoteClass.ColumnsName.colValidado) Then Row(LoteClass.ColumnsName.colValidado) = If(valido, 1, 0)
+            If columnas.Contains(LoteClass.ColumnsName.colRetStatus) Then
+                Row(LoteClass.ColumnsName.colRetStatus) = If(valido, ValidStatus, If(Estado = eImportStatusCFD.CANC, CancelAccepted, If(Estado = eImportStatusCFD.No_encontrado, NotFoundStatus, InvalidStatus)))
+            End If
         End Sub
 
         ''' <summary>
@@ -281,7 +285,11 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.FacturakS
                 {CLS_ImportCFDBAL.XTIPO_CAMBIO, Attr(root, "TipoCambio")}, {CLS_ImportCFDBAL.XCERTIFICADO_SELLO, Attr(root, "NoCertificado")},
                 {CLS_ImportCFDBAL.XTOTAL_IMPORTE_NETO, Attr(root, "SubTotal")}, {CLS_ImportCFDBAL.XTOTAL_COMPROBANTE, Attr(root, "Total")},
                 {CLS_ImportCFDBAL.XTOTAL_TASA_IVA, Attr(FirstElement(root, "Impuestos"), "TotalImpuestosTrasladados")},
-                {"UUID", Attr(FirstElement(root, "TimbreFiscalDigital"), "UUID")}}
+                {"UUID", Attr(FirstElement(root, "TimbreFiscalDigital"), "UUID")},
+                {LoteClass.ColumnsName.colFechaTimbrado, Attr(FirstElement(root, "TimbreFiscalDigital"), "FechaTimbrado")},
+                {LoteClass.ColumnsName.colNumCertSAT, Attr(FirstElement(root, "TimbreFiscalDigital"), "NoCertificadoSAT")},
+                {LoteClass.ColumnsName.colFormaPago, Attr(root, "FormaPago")}, {LoteClass.ColumnsName.colCondPago, Attr(root, "CondicionesDePago")},
+                {LoteClass.ColumnsName.colDescuento, Attr(root, "Descuento")}}
             For Each dato As KeyValuePair(Of String, String) In datos
                 If Not Row.Table.Columns.Contains(dato.Key) OrElse String.IsNullOrEmpty(dato.Value) Then Continue For
                 Dim columna As DataColumn = Row.Table.Columns(dato.Key)

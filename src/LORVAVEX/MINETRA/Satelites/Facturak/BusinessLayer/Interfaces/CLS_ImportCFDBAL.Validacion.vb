@@ -1,5 +1,7 @@
 Imports System.IO
 Imports System.Text
+Imports System.Xml
+Imports Npgsql
 
 Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Interfaces
 
@@ -52,7 +54,22 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Interfaces
                 dt.Columns.Add(name, GetType(String))
             Next
             dt.Columns.Add(XIMPORTSTATUS_CFD, GetType(Integer)).DefaultValue = eImportStatusCFD.OK
+            For Each name As String In {ColumnName.colSeImportoComprobante, ColumnName.colComprobanteImportado, ColumnName.colValidado}
+                dt.Columns.Add(name, GetType(Integer)).DefaultValue = 0
+            Next
+            For Each name As String In {ColumnName.colRetStatus, ColumnName.colFechaTimbrado, ColumnName.colDescuento, ColumnName.colNumCertSAT,
+                                        ColumnName.colCancelada, ColumnName.colFormaPago, ColumnName.colCondPago, ColumnName.colCollectionStatus}
+                dt.Columns.Add(name, GetType(String))
+            Next
         End Sub
+
+        ''' <summary>
+        ''' Los nombres de columna del lote (LoteClass.ColumnsName) también bajo el nombre de esta
+        ''' clase.
+        ''' </summary>
+        Public Class ColumnName
+            Inherits LoteClass.ColumnsName
+        End Class
 
 #End Region
 
@@ -69,7 +86,8 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Interfaces
         Public Property ValidarSoloEnSAT As Boolean
 
         ''' <summary>
-        ''' Un renglón con MinValue, MaxValue y Step del avance del proceso.
+        ''' Un renglón con el avance del proceso: MinValue, MaxValue y Step, o MaxProgress, Progress
+        ''' y ShowPorcentage.
         ''' </summary>
         Public ReadOnly Property ProgressTable As DataTable
             Get
@@ -78,7 +96,10 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Interfaces
                     _ProgressTable.Columns.Add("MinValue", GetType(Integer))
                     _ProgressTable.Columns.Add("MaxValue", GetType(Integer))
                     _ProgressTable.Columns.Add("Step", GetType(Integer))
-                    _ProgressTable.Rows.Add(0, 100, 0)
+                    _ProgressTable.Columns.Add("MaxProgress", GetType(Integer))
+                    _ProgressTable.Columns.Add("Progress", GetType(Integer))
+                    _ProgressTable.Columns.Add("ShowPorcentage", GetType(Boolean))
+                    _ProgressTable.Rows.Add(0, 100, 0, 100, 0, False)
                 End If
                 Return _ProgressTable
             End Get
@@ -104,6 +125,138 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Interfaces
             If FileEncoding Is Nothing Then Return File.ReadAllText(FilePath)
             Return File.ReadAllText(FilePath, FileEncoding)
         End Function
+
+#Region "Importación por renglón"
+
+        Private ReadOnly Property ConnectionString As String
+            Get
+                Return PROCNASA.GLOBAL.CONFIG.SystemConnectionString
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' Clave y correo del proveedor de cada renglón, por el RFC del emisor (FACTURAK_PROVEEDORES).
+        ''' </summary>
+        Public Sub LoadSupplierInfo()
+            Using cn As New NpgsqlConnection(ConnectionString)
+                cn.Open()
+                For Each row As DataRow In ImportCFDXMLTable.Rows
+                    If row.IsNull(ColumnName.cRfc) OrElse CStr(row(ColumnName.cRfc)).Length = 0 Then Continue For
+                    Using cmd As New NpgsqlCommand("SELECT Clave, Email FROM FACTURAK_PROVEEDORES WHERE UPPER(Rfc) = UPPER(@Rfc) ORDER BY Clave LIMIT 1", cn)
+                        cmd.Parameters.AddWithValue("Rfc", CStr(row(ColumnName.cRfc)).Trim())
+                        Using dr As NpgsqlDataReader = cmd.ExecuteReader()
+                            If dr.Read() Then
+                                row("Clave") = CStr(dr.GetInt32(0))
+                                row("ProviderEmail") = dr.GetString(1)
+                            End If
+                        End Using
+                    End Using
+                Next
+            End Using
+        End Sub
+
+        ''' <summary>
+        ''' Si el comprobante del renglón puede guardarse: pasó la validación y su UUID no está ya
+        ''' guardado (entonces queda marcado como existente).
+        ''' </summary>
+        Public Function IsValidForImport(ByVal Comprobante As EntityObjects.CLS_CFDIDocumento, ByVal row As DataRow, ByRef IDEstruct As Integer, ByVal CompleteOnly As Boolean,
+                                         ByVal ShowMessages As Boolean, ByVal Owner As Object) As Boolean
+            FillFromXml(row, ReadXml(CStr(row("XMLPath"))))
+            If New CLS_ComprobanteBAL().GetComprobanteByUUID(CStr(row("UUID"))) IsNot Nothing Then
+                row("Exist") = True
+                row(ColumnName.colValidado) = 0
+                row(ColumnName.colRetStatus) = InvalidStatus
+                row(ColumnName.sDetalleValidacion) = "El comprobante ya existe"
+                Return False
+            End If
+            Return CInt(row(ColumnName.colValidado)) = 1 OrElse CBool(row("IsValid"))
+        End Function
+
+        ''' <summary>
+        ''' Guarda el comprobante del renglón y mueve su archivo a la carpeta de procesados.
+        ''' </summary>
+        ''' <returns>True cuando quedó guardado.</returns>
+        Public Function ImportCFD(ByVal XmlPath As String, ByVal Version As String, ByVal row As DataRow, ByVal Origen As String, ByVal ShowMessages As Boolean, ByVal Owner As Object) As Boolean
+            Dim info As New CLS_ComprobanteInfo With {.CFDXML = File.ReadAllText(XmlPath)}
+            Call New CLS_ComprobanteBAL().Save(info)
+            FillFromXml(row, ReadXml(XmlPath))
+            row(ColumnName.uiDetalleId) = info.Id
+            row(ColumnName.uiImportado) = True
+            row(ColumnName.colSeImportoComprobante) = 1
+            row(ColumnName.colComprobanteImportado) = 1
+            row(ColumnName.colCollectionStatus) = RecibosClass.ValidStatusText
+            row("Result") = True
+            row("XMLPath") = MoveToProcessed(XmlPath)
+            row("Import") = True
+            Return True
+        End Function
+
+        ''' <summary>
+        ''' Guarda el resultado de la validación interna del comprobante.
+        ''' </summary>
+        Public Sub ValInterna(ByVal Resultado As String, ByVal IdComprobante As Object)
+            Execute("UPDATE FACTURAK_COMPROBANTES SET ValidacionInterna = @Valor WHERE Id = @Id", Resultado, IdComprobante)
+        End Sub
+
+        ''' <summary>
+        ''' Listas (FACTURAK_LISTASRFC) en que aparece el RFC.
+        ''' </summary>
+        Public Function ListasRFC(ByVal Rfc As Object) As List(Of Integer)
+            Dim listas As New List(Of Integer)
+            Using cn As New NpgsqlConnection(ConnectionString)
+                cn.Open()
+                Using cmd As New NpgsqlCommand("SELECT IdLista FROM FACTURAK_LISTASRFC WHERE UPPER(Rfc) = UPPER(@Rfc) ORDER BY IdLista", cn)
+                    cmd.Parameters.AddWithValue("Rfc", CStr(Rfc).Trim())
+                    Using dr As NpgsqlDataReader = cmd.ExecuteReader()
+                        While dr.Read()
+                            listas.Add(dr.GetInt32(0))
+                        End While
+                    End Using
+                End Using
+            End Using
+            Return listas
+        End Function
+
+        ''' <summary>
+        ''' Guarda en el comprobante las listas (separadas por comas) en que aparece su emisor.
+        ''' </summary>
+        Public Sub UpdInLista(ByVal IdListas As String, ByVal IdComprobante As Object)
+            Execute("UPDATE FACTURAK_COMPROBANTES SET ListasRFC = @Valor WHERE Id = @Id", IdListas, IdComprobante)
+        End Sub
+
+        Private Sub Execute(ByVal Sql As String, ByVal Valor As String, ByVal IdComprobante As Object)
+            Using cn As New NpgsqlConnection(ConnectionString)
+                cn.Open()
+                Using cmd As New NpgsqlCommand(Sql, cn)
+                    cmd.Parameters.AddWithValue("Valor", If(Valor, String.Empty))
+                    cmd.Parameters.AddWithValue("Id", Convert.ToInt32(IdComprobante))
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+        End Sub
+
+        ''' <summary>
+        ''' Envía a cada proveedor (ProviderEmail) el acuse de recepción de sus comprobantes: cada
+        ''' uno con su resultado, por el servidor SMTP de la configuración del cliente.
+        ''' </summary>
+        ''' <returns>Número de proveedores a los que se envió.</returns>
+        Public Function EnviaAcuseAProveedores() As Integer
+            Dim server As CoreFoundation.Estuder.EntityObjects.CLS_EstuderConfigurationInfo = New CoreFoundation.Estuder.BusinessLayer.CLS_ClientConfiguration().GetConfig()
+            Dim enviados As Integer = 0
+            Dim rows = ImportCFDXMLTable.Rows.Cast(Of DataRow)().Where(Function(r) Not r.IsNull("ProviderEmail") AndAlso CStr(r("ProviderEmail")).Trim().Length > 0)
+            For Each proveedor In rows.GroupBy(Function(r) CStr(r("ProviderEmail")).Trim())
+                Dim recipients As List(Of String) = proveedor.Key.Split(";"c).Where(Function(a) Not String.IsNullOrWhiteSpace(a)).Select(Function(a) a.Trim()).ToList()
+                PROCNASA.BusinessLayer.CLS_Email.SendEmailMessage(server.SmtpServer, server.SmtpPort, server.SmtpLogin, server.SmtpPass, server.SmtpLogin, "Recepción de CFDI", recipients,
+                                                                  "Acuse de recepción de CFDI", CreateHTMLResultBody(proveedor.ToArray()), False, True, Nothing, server.SmtpSSL)
+                For Each row As DataRow In proveedor
+                    SetVerificationStatus(row, 8, True, "Acuse enviado")
+                Next
+                enviados += 1
+            Next
+            Return enviados
+        End Function
+
+#End Region
 
     End Class
 

@@ -4,7 +4,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Interfaces
     ''' Nombres de las columnas de CLS_ImportCFDBAL.ImportCFDXMLTable que leen y escriben el
     ''' importador y el servicio de validación.
     ''' </summary>
-    Public NotInheritable Class ColumnName
+    Public Class ColumnName
         Public Const sArhivo As String = "Archivo"
         Public Const cVersionSAT As String = "VersionSAT"
         Public Const sTipoComprobante As String = "TipoComprobante"
