@@ -1340,3 +1340,75 @@ CREATE TABLE IF NOT EXISTS Facturak_Integracion (
 CREATE TABLE IF NOT EXISTS Satelites_Facturak_Interface_Invoices (
     Id serial PRIMARY KEY
 );
+
+-- Fixed (recurring) invoices: the books of their series (EFC840010, with the detail Carta_Porte), of their
+-- process (001-FACT-FIJ-PROC) and of the fixed credit and debit notes (FEC840111). Each document's number
+-- (Numero, Id, IdNumDocto, NumDocFacturaSinTalon) is its HDRId, filled when it is saved.
+CREATE FUNCTION FACTURAK_FACFIJAS_NUMERO() RETURNS trigger LANGUAGE plpgsql AS $$
+BEGIN
+    IF TG_TABLE_NAME = 'facturak_facfijas' THEN NEW.Numero := NEW.HDRId; NEW.Id := NEW.HDRId;
+    ELSIF TG_TABLE_NAME = 'facturak_facfijas_proc' THEN NEW.IdNumDocto := NEW.HDRId;
+    ELSE NEW.NumDocFacturaSinTalon := NEW.HDRId;
+    END IF;
+    RETURN NEW;
+END $$;
+CREATE TABLE FACTURAK_FACFIJAS (
+    HDRId             serial PRIMARY KEY,
+    Numero            integer,
+    Id                integer,
+    Career_Clave      text,
+    Encabezado        text,
+    Pie               text,
+    Carta_Intercambio text,
+    FechaCreacion     timestamp,
+    Tiempo_Vigencia   timestamp,
+    FechaBaja         timestamp,
+    Ultimo_Num_Docto  integer
+);
+CREATE TABLE FACTURAK_FACFIJAS_DET (
+    DETId       serial PRIMARY KEY,
+    HDRId       integer,
+    Carta_Porte text
+);
+CREATE TABLE FACTURAK_FACFIJAS_PROC (
+    HDRId            serial PRIMARY KEY,
+    IdNumDocto       integer,
+    IdDoc            integer,
+    IdVer            integer,
+    Folio            text,
+    Parametro        text,
+    Frecuencia       text,
+    FechaGeneracion  timestamp,
+    FechaEnvio       timestamp,
+    Cargos           numeric(18,6),
+    IMP              numeric(18,6),
+    LIVA             numeric(18,6),
+    Observaciones    text,
+    ObservacionesDoc text
+);
+CREATE TABLE FACTURAK_FACFIJAS_NOTAS (
+    HDRId                      serial PRIMARY KEY,
+    NumDocFacturaSinTalon      integer,
+    idPedidoAsociado           integer,
+    DescripcionTipoComprobante text,
+    CampoLetra                 text,
+    RFC                        text,
+    RazonSocial                text,
+    Folio                      text,
+    Descripcion                text,
+    Notas                      text,
+    Status                     text,
+    TipoMoneda                 text,
+    Cargo                      numeric(18,6),
+    Abono                      numeric(18,6),
+    Saldo                      numeric(18,6),
+    FechaFacturacion           timestamp,
+    VigenciaInicio             timestamp
+);
+CREATE TRIGGER FACTURAK_FACFIJAS_NUMERO BEFORE INSERT OR UPDATE ON FACTURAK_FACFIJAS FOR EACH ROW EXECUTE FUNCTION FACTURAK_FACFIJAS_NUMERO();
+CREATE TRIGGER FACTURAK_FACFIJAS_NUMERO BEFORE INSERT OR UPDATE ON FACTURAK_FACFIJAS_PROC FOR EACH ROW EXECUTE FUNCTION FACTURAK_FACFIJAS_NUMERO();
+CREATE TRIGGER FACTURAK_FACFIJAS_NUMERO BEFORE INSERT OR UPDATE ON FACTURAK_FACFIJAS_NOTAS FOR EACH ROW EXECUTE FUNCTION FACTURAK_FACFIJAS_NUMERO();
+INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName, DetailTableName) VALUES
+    ('EFC840010', 'Series de facturas fijas', 'FACTURAK_FACFIJAS', 'FACTURAK_FACFIJAS_DET'),
+    ('001-FACT-FIJ-PROC', 'Facturas fijas', 'FACTURAK_FACFIJAS_PROC', NULL),
+    ('FEC840111', 'Notas fijas', 'FACTURAK_FACFIJAS_NOTAS', NULL);

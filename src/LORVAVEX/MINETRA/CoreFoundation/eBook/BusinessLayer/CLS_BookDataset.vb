@@ -23,7 +23,7 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
         ''' <summary>
         ''' Encabezados de los documentos del libro.
         ''' </summary>
-        Public ReadOnly Property HeaderTable As DataTable
+        Public Property HeaderTable As DataTable
 
         ''' <summary>
         ''' Los mismos encabezados (dtEnc), con el nombre con el que los enlazan las pantallas.
