@@ -1319,3 +1319,7 @@ ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN NombreComercialOtraRazonSocial text,
 -- emitidos (0) o recibidos (1) (CLS_TipoComprobanteBAL.GetTipoComprobanteByClave/FindBy).
 ALTER TABLE FACTURAK_TIPOSCOMPROBANTE ADD COLUMN Clave text NOT NULL DEFAULT '', ADD COLUMN CFDDirection integer NOT NULL DEFAULT 0;
 UPDATE FACTURAK_TIPOSCOMPROBANTE SET Clave = CASE Descripcion WHEN 'Factura' THEN 'FC' WHEN 'Nota de crédito' THEN 'NC' ELSE 'PF' END;
+-- Nombres que usa el SQL dado de xFEC500210 (borrar una operación de un libro cuyas tablas son las
+-- de las operaciones): BookScd del encabezado y BookId del detalle.
+ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN BookScd integer NOT NULL DEFAULT 0;
+ALTER TABLE FACTURAK_OPERACIONES_DETALLE ADD COLUMN BookId integer NOT NULL DEFAULT 0;
