@@ -1313,12 +1313,33 @@ CREATE TABLE EBOOK_VENTAS (
 INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES
     ('Encabezado', 'Encabezado de la empresa', 'EBOOK_ENCABEZADO'),
     ('Ventas', 'Ventas de la sucursal', 'EBOOK_VENTAS');
+
+-- Folio movements downloaded from or returned to the licence (xFEC270010; the balance xFEC260010 sums them).
+CREATE TABLE FACTURAK_FOLIOSCONTROL (
+    Id     serial PRIMARY KEY,
+    Folios integer NOT NULL,
+    Fecha  timestamp NOT NULL DEFAULT now()
+);
+
 -- Nombre comercial del receptor en la otra razón social, usuario y fecha en que se grabó (CLS_OperacionInfo).
 ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN NombreComercialOtraRazonSocial text, ADD COLUMN UserGrabador text, ADD COLUMN Fecha_Grabo timestamp;
 -- Clave de cada tipo de comprobante (FC factura, NC nota de crédito, PF prefactura) y si es de
 -- emitidos (0) o recibidos (1) (CLS_TipoComprobanteBAL.GetTipoComprobanteByClave/FindBy).
 ALTER TABLE FACTURAK_TIPOSCOMPROBANTE ADD COLUMN Clave text NOT NULL DEFAULT '', ADD COLUMN CFDDirection integer NOT NULL DEFAULT 0;
 UPDATE FACTURAK_TIPOSCOMPROBANTE SET Clave = CASE Descripcion WHEN 'Factura' THEN 'FC' WHEN 'Nota de crédito' THEN 'NC' ELSE 'PF' END;
+
+-- Tablas con que las pantallas de configuración (xFEC640010, xFEC640110) reconocen una base de
+-- datos del programa y su repositorio de facturas (CLS_InterfaseGenericSQLBAL las crea con este esquema).
+CREATE TABLE IF NOT EXISTS SISTEMA (
+    Id      serial PRIMARY KEY,
+    Version text NOT NULL DEFAULT ''
+);
+CREATE TABLE IF NOT EXISTS Facturak_Integracion (
+    Id serial PRIMARY KEY
+);
+CREATE TABLE IF NOT EXISTS Satelites_Facturak_Interface_Invoices (
+    Id serial PRIMARY KEY
+);
 -- Nombres que usa el SQL dado de xFEC500210 (borrar una operación de un libro cuyas tablas son las
 -- de las operaciones): BookScd del encabezado y BookId del detalle.
 ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN BookScd integer NOT NULL DEFAULT 0;
