@@ -105,6 +105,26 @@ Public Class IssuedTests
     End Sub
 
     ''' <summary>
+    ''' A print rule for the invoice's series gives its format: a Crystal format (report type
+    ''' FEC77001S) sends the invoice with that report exported to PDF.
+    ''' </summary>
+    <Test>
+    Public Sub PrintRuleOfTheSeriesSendsWithItsFormat()
+        Dim info = StampedInvoice()
+        Dim template As New CLS_PrintTemplateInfo With {.Descripcion = "Formato " & info.FolioSeries, .ReportName = info.FolioSeries & ".rpt", .Report = "rpt", .ReportType = "FEC77001S"}
+        Call New CLS_PrintTemplateBAL().Save(template)
+        Dim rule As New CLS_RuleInfo With {.Nombre = info.FolioSeries, .TemplateId = template.Id}
+        rule.Rules.Add(New CLS_RuleInfo.CLS_RuleFieldsInfo With {.RuleFieldName = "⦅Comprobante.Serie⦆", .RuleFieldValue = info.FolioSeries})
+        Call New CLS_PrintRuleBAL().Save(rule)
+        Assert.AreEqual(template.Id, New CLS_ComprobanteBAL().GetComprobantePrintRule(info).Id)
+
+        info.Email = String.Format("regla-{0}@example.test", Guid.NewGuid().ToString("N"))
+        Assert.AreEqual(1, New CLS_Invoices().SendByMailSelector(info))
+        Dim mail = Directory.GetFiles(MailDir).Select(Function(f) File.ReadAllText(f)).Single(Function(t) t.Contains(info.Email))
+        StringAssert.Contains(New CLS_ComprobanteBAL().GetComprobanteOutputFileName(info) & ".pdf", mail)
+    End Sub
+
+    ''' <summary>
     ''' Cancelling from the grid cancels at the PAC stand-in and shows it in the row; cancelling it
     ''' again only says it was cancelled before. With no row marked, the actions say so.
     ''' </summary>

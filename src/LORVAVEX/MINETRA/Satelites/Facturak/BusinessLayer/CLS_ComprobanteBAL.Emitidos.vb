@@ -245,19 +245,37 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 #Region "Envío por correo"
 
         ''' <summary>
-        ''' Plantilla de impresión que una regla de impresión asigna al comprobante. Las reglas de
-        ''' impresión no se guardan en esta base de datos, así que ninguna aplica y el tipo de
-        ''' comprobante decide el formato.
+        ''' Plantilla de impresión (formato) que las reglas de impresión asignan al comprobante, según
+        ''' los datos de su reporte; Nothing cuando ninguna aplica y el tipo de comprobante decide el
+        ''' formato.
         ''' </summary>
         Public Function GetComprobantePrintRule(ByVal ComprobanteInfo As CLS_ComprobanteInfo) As CLS_PrintTemplateInfo
-            Return Nothing
+            Dim SerieInfo As CLS_SerieInfo = New CLS_SerieBAL().GetSeriesBySerie(ComprobanteInfo.FolioSeries)
+            Return GetComprobantePrintRule(ComprobanteInfo, SerieInfo, GetReportDataSource(ComprobanteInfo, SerieInfo))
         End Function
 
         ''' <summary>
-        ''' Como GetComprobantePrintRule(ComprobanteInfo), con la serie y los datos del reporte.
+        ''' El formato de la primera regla de impresión (por prioridad y número) cuyos filtros
+        ''' coinciden todos con los datos del reporte: cada campo ⦅Tabla.Columna⦆ se lee del primer
+        ''' renglón de esa tabla; Nothing cuando ninguna aplica.
         ''' </summary>
         Public Function GetComprobantePrintRule(ByVal ComprobanteInfo As CLS_ComprobanteInfo, ByVal SerieInfo As CLS_SerieInfo, ByVal ReportData As DataSet) As CLS_PrintTemplateInfo
-            Return GetComprobantePrintRule(ComprobanteInfo)
+            Dim Reglas As New CLS_PrintRuleBAL()
+            For Each row As DataRow In Reglas.GetPrintRulesTable().Rows
+                Dim Regla As CLS_RuleInfo = Reglas.GetPrintRule(CInt(row("Numero")))
+                If Regla.Rules.All(Function(f) String.Equals(ValorDeCampo(ReportData, f.RuleFieldName), If(f.RuleFieldValue, String.Empty).Trim(), StringComparison.OrdinalIgnoreCase)) Then
+                    Return New CLS_PrintTemplateBAL().GetPrintTemplate(Regla.TemplateId)
+                End If
+            Next
+            Return Nothing
+        End Function
+
+        Private Shared Function ValorDeCampo(ByVal Datos As DataSet, ByVal Campo As String) As String
+            Dim partes() As String = If(Campo, String.Empty).Trim("⦅"c, "⦆"c).Split({"."c}, 2)
+            If Datos Is Nothing OrElse partes.Length < 2 OrElse Not Datos.Tables.Contains(partes(0)) Then Return Nothing
+            Dim tabla As DataTable = Datos.Tables(partes(0))
+            If tabla.Rows.Count = 0 OrElse Not tabla.Columns.Contains(partes(1)) Then Return Nothing
+            Return Convert.ToString(tabla.Rows(0)(partes(1))).Trim()
         End Function
 
         ''' <summary>
