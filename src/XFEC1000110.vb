@@ -77,8 +77,8 @@ Public Class xFEC1000110
                         Counter += 1
                         Me.WaitFormSplashScreenManager1.SetWaitFormDescription(String.Format("Obteniendo Estatus SAT de Comprobante {0} de {1}", Counter, dtComprobantesParaPagar.Rows.Count))
                         ' These column names must match what GetComprobantesPagoByFechas returns.
-                        ' "Serie" holds an integer series id, and "folio" must parse as an integer
-                        ' for GetComprobante2.
+                        ' "Serie" holds the receipt's book id, which GetComprobante2 takes with the
+                        ' UUID.
                         Dim comID As Integer = CInt(RowItem.Item("Id"))
                         Dim bookinfo As New CoreFoundation.eBook.BusinessLayer.CLS_Book
                         Dim serieID As Integer = RowItem.Item("Serie")
@@ -91,7 +91,7 @@ Public Class xFEC1000110
                         ComprobanteItem.Id = comID
                         ComprobanteItem.ComprobanteBookId = serieID
                         ComprobanteItem.FolioSeries = Serie
-                        ComprobanteItem = compdal.GetComprobante2(Uuid, CInt(folio))
+                        ComprobanteItem = compdal.GetComprobante2(Uuid, serieID)
                         If ComprobanteItem IsNot Nothing Then
                             If ComprobanteItem.Id > 0 Then
                                 Dim CanConsult As Boolean = False
@@ -186,7 +186,7 @@ Public Class xFEC1000110
                                     ComprobanteItem.Id = comID
                                     ComprobanteItem.ComprobanteBookId = serieID
                                     ComprobanteItem.FolioSeries = Serie
-                                    ComprobanteItem = CompBAL.GetComprobante2(Uuid, CInt(folio))
+                                    ComprobanteItem = CompBAL.GetComprobante2(Uuid, serieID)
                                     ComprobanteItem.InvoiceDate = dtFecha
 
                                     Dim ClsOperacion As New CLS_OperacionInfo

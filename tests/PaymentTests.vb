@@ -1,9 +1,15 @@
 Imports System.Reflection
+Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
+Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Complementos
+Imports LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
+Imports LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects.Complementos
 Imports LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms
 Imports Npgsql
 
 <TestFixture>
 Public Class PaymentTests
+
+    Private Shared ReadOnly DataDir As String = Path.Combine(TestContext.CurrentContext.TestDirectory, "..", "..", "..", "Data")
 
     ''' <summary>
     ''' The payment chain of an operation: the header screen (xFEC1020010) leaves the operation's
@@ -27,6 +33,73 @@ Public Class PaymentTests
         Walk(New xFEC1100010 With {.OperationID = op}, {"bbiNuevo", "bbiModificar", "bbiEliminar"}, "btnBorrador",
              {"cfw", "cfx", "cfu", "cfr"}, "SELECT Domicilio FROM CFDI_DOCTO_SUCURSALES_RP WHERE OperationID = @p", op)
     End Sub
+
+    ''' <summary>
+    ''' Receipts pending stamping (XFEC1000110): a payment receipt of the day that the SAT doesn't know
+    ''' is listed; stamping it makes a new receipt of its series that pays the same invoice and
+    ''' substitutes it, and the row shows the new UUID.
+    ''' </summary>
+    <Test>
+    Public Sub PendingReceiptIsListedAndStampedAgain()
+        Program.CargaConfiguracion()
+        Dim certBAL As New CLS_CertificadoBAL()
+        Dim cert = certBAL.ProcessCertificatePrivateFile(New CLS_CertificadoInfo With {.CetificateFile = Path.Combine(DataDir, "csd.cer"), .KeyFile = Path.Combine(DataDir, "csd.key"), .Password = "12345678a"})
+        certBAL.Save(cert)
+        Try
+            Dim invoice = StampedInvoice()
+            Dim tipo = CInt(Scalar("INSERT INTO FACTURAK_TIPOSCOMPROBANTE (Descripcion, TipoCfd, TipoOperacion) VALUES ('Pago', 4, 4) RETURNING Id", 0))
+            Dim serie As New CLS_SerieInfo With {.Serie = "P" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper(), .BookId = 1, .Rfc = "AAA010101AAA", .NextFolio = 1, .OperationType = tipo}
+            Call New CLS_SerieBAL().Save(serie, True)
+            Dim bal As New CLS_RecepcionPagosBAL()
+            Dim pago As New CLS_Pago With {.FechaPago = Now.ToString("yyyy-MM-ddTHH:mm:ss"), .FormaDePagoP = "03", .MonedaP = "MXN", .Monto = "116"}
+            pago.Documentos.Add(New CLS_DoctoRelacionado With {.IdDocumento = invoice.UUID, .Serie = invoice.FolioSeries, .ImpSaldoAnt = "116", .ImpPagado = "116", .ImpSaldoInsoluto = "0"})
+            Dim cfdi As XNamespace = "http://www.sat.gob.mx/cfd/4"
+            Dim xml = New XElement(cfdi + "Comprobante", New XAttribute("Version", "4.0"), New XAttribute("TipoDeComprobante", "P"), New XAttribute("Total", "0"),
+                                   New XElement(cfdi + "Complemento", bal.ConvertPagotoCFDPago(New List(Of CLS_Pago) From {pago}))).ToString()
+            Dim pending = Guid.NewGuid().ToString().ToUpper()
+            Using cn As New NpgsqlConnection(LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString),
+                  cmd As New NpgsqlCommand("INSERT INTO FACTURAK_COMPROBANTES (ComprobanteBookId, FolioSeries, FolioNumber, UUID, CFDXML, InvoiceDate, EmisorRFC, ReceptorRfc, ReceptorName) " &
+                                           "VALUES (1, @s, 1, @u, @x, now(), 'AAA010101AAA', 'XAXX010101000', 'PUBLICO EN GENERAL')", cn)
+                cmd.Parameters.AddWithValue("s", serie.Serie)
+                cmd.Parameters.AddWithValue("u", pending)
+                cmd.Parameters.AddWithValue("x", xml)
+                cn.Open()
+                cmd.ExecuteNonQuery()
+            End Using
+
+            Using form As New xFEC1000110(), boxes = Answer(Nothing)
+                form.Show()
+                Member(form, "SubmitSimpleButton").PerformClick()
+                Dim table As DataTable = Member(form, "dtComprobantesParaPagar")
+                Dim row = table.Select(String.Format("[Folio Fiscal] = '{0}'", pending)).Single()
+                Dim view = Member(form, "GridView1")
+                Member(form, "GridCheckMarksSelection").SelectRow(view.GetRowHandle(table.Rows.IndexOf(row)), True)
+                Member(form, "AddPagoButtonItem").PerformClick()
+
+                Assert.IsTrue(CBool(row("Orden SAT")))
+                Dim stamped = XDocument.Parse(New CLS_ComprobanteBAL().GetComprobanteByUUID(CStr(row("Folio Fiscal"))).CFDXML)
+                Assert.AreEqual(serie.Serie, CStr(stamped.Root.Attribute("Serie")))
+                Assert.AreEqual(pending, CStr(stamped.Descendants().Single(Function(e) e.Name.LocalName = "CfdiRelacionado").Attribute("UUID")))
+                Assert.AreEqual(invoice.UUID, CStr(stamped.Descendants().Single(Function(e) e.Name.LocalName = "DoctoRelacionado").Attribute("IdDocumento")))
+            End Using
+        Finally
+            certBAL.Delete(cert)
+        End Try
+    End Sub
+
+    ''' <summary>An operation of 100.00 plus 16% VAT issued at a branch, in a series of its own, stamped by the program.</summary>
+    Private Shared Function StampedInvoice() As CLS_ComprobanteInfo
+        Dim serie As New CLS_SerieInfo With {.Serie = "I" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper(), .BookId = 1, .Rfc = "AAA010101AAA", .NextFolio = 1}
+        Call New CLS_SerieBAL().Save(serie, True)
+        Dim sucursal = CInt(Scalar("INSERT INTO FACTURAK_SUCURSALES (Nombre, Rfc, CodigoPostal) VALUES ('Matriz', 'AAA010101AAA', '06000') RETURNING Id", 0))
+        Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "PUBLICO EN GENERAL"},
+                                              .ExpedidoEn = New CLS_SucursalBAL().GetSucursal(sucursal),
+                                              .FormaPago = "99", .MetodoPago = "PPD", .Moneda = "MXN", .UsoCFDI = "S01"}
+        op.Detalle.Add(New CLS_OperacionDetalleInfo With {.ClaveProdServ = "84111506", .ClaveUnidad = "E48", .Descripcion = "Servicio",
+                                                          .Cantidad = 2, .ValorUnitario = 50, .Importe = 100, .IvaPorciento = 16, .IvaImporte = 16})
+        Dim bal As New CLS_OperacionBAL()
+        Return bal.CreateCfdWithLorvavexLibrary2(bal.GetOperacion(serie, bal.Save(serie, op)))
+    End Function
 
     ''' <summary>
     ''' Adds a row through the screen's dialog, edits it, deletes it; query reads the row's first field.
