@@ -51,7 +51,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
                 r.RulerFieldName.All(Function(f) String.Equals(ValorDeCampo(Datos, f.FieldName), If(f.FieldValue, String.Empty).Trim(), StringComparison.OrdinalIgnoreCase)))
         End Function
 
-        Private Shared Function ValorDeCampo(ByVal Datos As DataSet, ByVal Campo As String) As String
+        Friend Shared Function ValorDeCampo(ByVal Datos As DataSet, ByVal Campo As String) As String
             Dim partes() As String = If(Campo, String.Empty).Trim("⦅"c, "⦆"c).Split({"."c}, 2)
             If partes.Length < 2 OrElse Not Datos.Tables.Contains(partes(0)) Then Return Nothing
             Dim tabla As DataTable = Datos.Tables(partes(0))
