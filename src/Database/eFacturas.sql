@@ -1412,3 +1412,8 @@ INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName, DetailTableName) VA
     ('EFC840010', 'Series de facturas fijas', 'FACTURAK_FACFIJAS', 'FACTURAK_FACFIJAS_DET'),
     ('001-FACT-FIJ-PROC', 'Facturas fijas', 'FACTURAK_FACFIJAS_PROC', NULL),
     ('FEC840111', 'Notas fijas', 'FACTURAK_FACFIJAS_NOTAS', NULL);
+
+-- Nombres que usa el SQL dado de xFEC500210 (borrar una operación de un libro cuyas tablas son las
+-- de las operaciones): BookScd del encabezado y BookId del detalle.
+ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN BookScd integer NOT NULL DEFAULT 0;
+ALTER TABLE FACTURAK_OPERACIONES_DETALLE ADD COLUMN BookId integer NOT NULL DEFAULT 0;
