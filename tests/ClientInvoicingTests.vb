@@ -246,4 +246,23 @@ Public Class ClientInvoicingTests
         CollectionAssert.AreEqual({"P1 2 Producto 1000.00"}, rebuilt.Detalle.Select(Function(d) String.Format("{0} {1:0} {2} {3:0.00}", d.Codigo, d.Cantidad, d.Descripcion, d.Importe)))
     End Sub
 
+    ''' <summary>
+    ''' xFEC500215: parts that no longer add up to the operation are refused and the operation stays.
+    ''' </summary>
+    <Test>
+    Public Sub SplitThatDoesNotAddUpIsRefused()
+        Dim serie = NewSerie("CIU", "ci_ops_enc", Nothing)
+        Dim op As New CLS_OperacionInfo With {.NumeroControl = "T200", .TotalImporte = 1160, .ExtraNumerico3 = 1160, .TasaIva = 16, .FechaFactura = Now}
+        Dim original As Integer = New CLS_OperacionBAL().Save(serie, op)
+        Dim messages As List(Of String)
+        Using frm As New xFEC500215 With {.OperationInfo = op}
+            frm.Show()
+            Application.DoEvents()
+            frm.dt.Rows(0)("Importe sin IVA") = 600
+            messages = Answering(Sub() CType(Member(frm, "BarButtonItem1"), DevExpress.XtraBars.BarItem).PerformClick())
+        End Using
+        StringAssert.Contains("no es igual al total del importe de la operación", String.Join("|", messages))
+        Assert.AreEqual(1, CInt(Execute("SELECT COUNT(*) FROM FACTURAK_OPERACIONES WHERE BookId = @p0 AND Id = @p1 AND NumeroControl = 'T200'", serie.BookId, original)))
+    End Sub
+
 End Class
