@@ -30,4 +30,9 @@ Public Module MOD_General
     ''' </summary>
     Public Const FE_TITLE_MESSAGE_BOX As String = "eFacturas"
 
+    ''' <summary>
+    ''' Título de los mensajes de los asistentes del sistema.
+    ''' </summary>
+    Public Const NOMBRE_MINETRA As String = "MINETRA"
+
 End Module

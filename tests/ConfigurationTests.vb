@@ -300,20 +300,21 @@ Public Class ConfigurationTests
     End Sub
 
     ''' <summary>
-    ''' A licence code is validated against the licence service and refused.
+    ''' A licence code entered in the catalogue wizard (xFEC114010) is validated by the licence service
+    ''' and refused.
     ''' </summary>
     <Test>
     Public Sub LicenceCodeIsRefused()
         Dim texts As New List(Of String)
-        Using frm As New LORVAVEX.MINETRA.WinForms.Chk_Net.Forms.xCNC250010(), answer = ConfigurationTests.Answer(frm, DialogResult.OK, texts)
+        Using frm As New xFEC114010(), answer = ConfigurationTests.Answer(frm, DialogResult.OK, texts)
             frm.Show()
-            Dim key = frm.ValidateSatelliteSerialKeyXtraUserControl1
-            key.ProgramCode = "IfrsCxC"
+            Application.DoEvents()
+            Dim key = CType(Control(frm, "ValidateSatelliteSerialKeyXtraUserControl1"), LORVAVEX.MINETRA.WinForms.Chk_Net.Controls.ValidateSatelliteSerialKeyXtraUserControl)
             key.SerialKey = "AAAA-BBBB-CCCC-DDDD"
-            CType(Control(key, "ValidateSimpleButton"), Button).PerformClick()
+            Click(Control(key, "ValidateSimpleButton"))
             Assert.IsFalse(key.IsValid)
         End Using
-        StringAssert.Contains("no es válida", String.Join(" | ", texts))
+        StringAssert.Contains("no es válida para IfrsCxC", String.Join(" | ", texts))
     End Sub
 
 End Class

@@ -1332,3 +1332,9 @@ CREATE TABLE IF NOT EXISTS Facturak_Integracion (
 CREATE TABLE IF NOT EXISTS Satelites_Facturak_Interface_Invoices (
     Id serial PRIMARY KEY
 );
+-- Departamentos de la contabilidad y su cuenta (DefaultBooks.CLS_DepartamentoBAL, asistente xFEC114010).
+CREATE TABLE EBOOK_DEPARTAMENTOS (
+    Id           serial PRIMARY KEY,
+    Departamento text NOT NULL,
+    CveCta       text NOT NULL DEFAULT ''
+);

@@ -18,6 +18,7 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.Chk_Net.BusinessLayer
         End Enum
 
         Public Property ActiveService As eActiveService
+        Public Property Proxy As System.Net.IWebProxy
 
         ''' <summary>
         ''' Elige el servicio con que trabaja el cliente.

@@ -38,8 +38,8 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
             Me.New(BookName, String.Empty)
         End Sub
 
-        Public Sub New(ByVal BookName As String, ByVal Filter As String)
-            Me.New(BookName, String.Empty, Filter, Nothing)
+        Public Sub New(ByVal Book_Name As String, ByVal TableSQLCriteria As String)
+            Me.New(Book_Name, String.Empty, TableSQLCriteria, Nothing)
         End Sub
 
         ''' <summary>

@@ -12,6 +12,13 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.Business
         Public Sub ActualizarBooksCFDI33(ByVal Owner As IWin32Window)
         End Sub
 
+        ''' <summary>
+        ''' Catálogos del SAT de CFDI 3.3 (regímenes fiscales y los demás): vienen con el esquema de la
+        ''' base de datos, así que no hay nada que descargar.
+        ''' </summary>
+        Public Sub DescargarCatalogosCfdi33(ByVal Owner As IWin32Window)
+        End Sub
+
     End Class
 
 End Namespace
