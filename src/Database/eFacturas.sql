@@ -1340,6 +1340,11 @@ CREATE TABLE IF NOT EXISTS Facturak_Integracion (
 CREATE TABLE IF NOT EXISTS Satelites_Facturak_Interface_Invoices (
     Id serial PRIMARY KEY
 );
+-- Nombres que usa el SQL dado de xFEC500210 (borrar una operación de un libro cuyas tablas son las
+-- de las operaciones): BookScd del encabezado y BookId del detalle.
+ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN BookScd integer NOT NULL DEFAULT 0;
+ALTER TABLE FACTURAK_OPERACIONES_DETALLE ADD COLUMN BookId integer NOT NULL DEFAULT 0;
+
 -- Departamentos de la contabilidad y su cuenta (DefaultBooks.CLS_DepartamentoBAL, asistente xFEC114010).
 CREATE TABLE EBOOK_DEPARTAMENTOS (
     Id           serial PRIMARY KEY,
