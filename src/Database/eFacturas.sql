@@ -1436,3 +1436,10 @@ INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName, DetailTableName) VA
 -- de las operaciones): BookScd del encabezado y BookId del detalle.
 ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN BookScd integer NOT NULL DEFAULT 0;
 ALTER TABLE FACTURAK_OPERACIONES_DETALLE ADD COLUMN BookId integer NOT NULL DEFAULT 0;
+
+-- Departamentos de la contabilidad y su cuenta (DefaultBooks.CLS_DepartamentoBAL, asistente xFEC114010).
+CREATE TABLE EBOOK_DEPARTAMENTOS (
+    Id           serial PRIMARY KEY,
+    Departamento text NOT NULL,
+    CveCta       text NOT NULL DEFAULT ''
+);
