@@ -261,4 +261,23 @@ Public Class ValidationTests
         Assert.IsNotNull(MailTo(supplier))
     End Sub
 
+    ''' <summary>
+    ''' xCUS010010: the input folder is loaded and "import" validates each CFDI in the service and
+    ''' stores the valid one only.
+    ''' </summary>
+    <Test>
+    Public Sub RfcImporterImportsTheValidOne()
+        ConfigureImporter(False, String.Empty)
+        Dim boxes = Answering(Sub()
+                                  Using frm As New xCUS010010 With {.AutoProcess = True, .CFDDirection = CLS_ComprobanteInfo.eCFDDirection.Recibidos}
+                                      frm.Show()
+                                      Click(frm, "ImportBarButtonItem")
+                                  End Using
+                              End Sub)
+        CollectionAssert.IsEmpty(boxes)
+        Assert.IsNotNull(New CLS_ComprobanteBAL().GetComprobanteByUUID(Uuid(_valid)))
+        Assert.IsNull(New CLS_ComprobanteBAL().GetComprobanteByUUID(Uuid(_wrongSeal)))
+        Assert.IsTrue(File.Exists(Path.Combine(_processed, "Recibidos_valido.xml")))
+    End Sub
+
 End Class

@@ -1061,7 +1061,7 @@ Namespace My.Resources
 
         Friend ReadOnly Property [ImpFltr002]() As String
             Get
-                Return "FilePath = '{0}'"
+                Return "XML_FILE_NAME = '{0}'"
             End Get
         End Property
 

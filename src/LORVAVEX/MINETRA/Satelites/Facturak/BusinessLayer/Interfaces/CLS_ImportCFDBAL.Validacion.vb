@@ -61,6 +61,12 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Interfaces
                                         ColumnName.colCancelada, ColumnName.colFormaPago, ColumnName.colCondPago, ColumnName.colCollectionStatus}
                 dt.Columns.Add(name, GetType(String))
             Next
+            dt.Columns.Add(CFDConstants.ConstantChkMarks, GetType(Boolean)).DefaultValue = False
+            dt.Columns.Add(CFDConstants.ConstantFacturasObtenidasVuelta, GetType(Integer)).DefaultValue = 0
+            For Each name As String In {CFDConstants.ConstantFechaMerge, CFDConstants.ConstantFileDateImported, CFDConstants.ConstantFormatoCBB, CFDConstants.ConstantListFilesAttach,
+                                        CFDConstants.ConstantSoloConcentradoNomina, CFDConstants.ConstantGrpFlsTck}
+                dt.Columns.Add(name, GetType(String))
+            Next
         End Sub
 
         ''' <summary>
@@ -86,8 +92,8 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Interfaces
         Public Property ValidarSoloEnSAT As Boolean
 
         ''' <summary>
-        ''' Un renglón con el avance del proceso: MinValue, MaxValue y Step, o MaxProgress, Progress
-        ''' y ShowPorcentage.
+        ''' Un renglón con el avance del proceso: MinValue, MaxValue y Step, o MaxProgress, Progress,
+        ''' ShowPorcentage y Message.
         ''' </summary>
         Public ReadOnly Property ProgressTable As DataTable
             Get
@@ -99,7 +105,8 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Interfaces
                     _ProgressTable.Columns.Add("MaxProgress", GetType(Integer))
                     _ProgressTable.Columns.Add("Progress", GetType(Integer))
                     _ProgressTable.Columns.Add("ShowPorcentage", GetType(Boolean))
-                    _ProgressTable.Rows.Add(0, 100, 0, 100, 0, False)
+                    _ProgressTable.Columns.Add("Message", GetType(String))
+                    _ProgressTable.Rows.Add(0, 100, 0, 100, 0, False, String.Empty)
                 End If
                 Return _ProgressTable
             End Get
@@ -189,6 +196,30 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Interfaces
             row("XMLPath") = MoveToProcessed(XmlPath)
             row("Import") = True
             Return True
+        End Function
+
+        ''' <summary>
+        ''' Importación de CFDI por RFC: todos los renglones válidos y nuevos, como ImportCFDs.
+        ''' </summary>
+        Public Function ImportCFDs_MultiRFC() As Integer
+            Return ImportCFDs()
+        End Function
+
+        ''' <summary>
+        ''' Si el comprobante del renglón puede guardarse (ver IsValidForImport); ValidationCode
+        ''' queda en 0 si puede y en 1 si no.
+        ''' </summary>
+        Public Function IsValidForImport_MultiRFC(ByVal Comprobante As EntityObjects.CLS_CFDIDocumento, ByVal row As DataRow, ByRef ValidationCode As Integer) As Boolean
+            Dim valido As Boolean = IsValidForImport(Comprobante, row, 0, False, False, Nothing)
+            ValidationCode = If(valido, 0, 1)
+            Return valido
+        End Function
+
+        ''' <summary>
+        ''' Guarda el comprobante del renglón (ver ImportCFD).
+        ''' </summary>
+        Public Function ImportCFD_MultiRFC(ByVal XmlPath As String, ByVal Version As String, ByVal row As DataRow) As Boolean
+            Return ImportCFD(XmlPath, Version, row, String.Empty, False, Nothing)
         End Function
 
         ''' <summary>
