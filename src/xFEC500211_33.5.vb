@@ -134,7 +134,7 @@ Partial Public Class xFEC500211_33
     ''' This runs every time the form is activated, because it handles Me.Activated. It rebuilds all
     ''' the totals from the grid.
     ''' </summary>
-    Private Sub gfvDocumentosAburap_CellValueChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles Me.Activated
+    Private Sub gfvDocumentosAburap_CellValueChanged(sender As Object, e As EventArgs) Handles Me.Activated
         Dim Subtotal As Double = 0
         Dim Imp As Double = 0
         Dim Descuento As Double
