@@ -86,6 +86,7 @@ Public Class xFEC113010
             CapturaInfo.IdProyecto = txtIdProyecto.Text
             CapturaInfo.Usuario = gUsuario.Iniciales
             CapturaInfo.Mensaje = "Inserción simulada para el Capturador de Cambios V3"
+            Call New CoreFoundation.CHK_NET.CLS_CapturaCambioV33BAL().SendInfo(CapturaInfo)
             ' This must be set before Close, because FormClosing reads it to skip the discard
             ' prompt.
             _Capturado = True

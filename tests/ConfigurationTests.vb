@@ -244,7 +244,7 @@ Public Class ConfigurationTests
     End Sub
 
     ''' <summary>
-    ''' The change request captured in xFEC113010 is stored and e-mailed to its contact.
+    ''' The change request saved in xFEC113010 is stored and e-mailed to its contact.
     ''' </summary>
     <Test>
     Public Sub ChangeRequestIsSavedAndMailed()
@@ -258,7 +258,6 @@ Public Class ConfigurationTests
             CType(Control(frm, "txtDistribuidor"), Control).Text = "Distribuidor Centro"
             CType(Control(frm, "btnGuardar"), DevExpress.XtraBars.BarItem).PerformClick()
             Assert.IsTrue(frm.Capturado, String.Join(" | ", texts))
-            Assert.IsTrue(New CLS_CapturaCambioV33BAL().SendInfo(frm.CapturaInfo))
         End Using
 
         Dim mails = Directory.GetFiles(MailDir).Select(Function(f) File.ReadAllText(f)).Where(Function(t) t.Contains(address)).ToList()
