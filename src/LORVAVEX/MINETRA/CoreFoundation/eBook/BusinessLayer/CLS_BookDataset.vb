@@ -23,7 +23,7 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
         ''' <summary>
         ''' Encabezados de los documentos del libro.
         ''' </summary>
-        Public ReadOnly Property HeaderTable As DataTable
+        Public Property HeaderTable As DataTable
 
         ''' <summary>
         ''' Los mismos encabezados (dtEnc), con el nombre con el que los enlazan las pantallas.
@@ -38,8 +38,8 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
             Me.New(BookName, String.Empty)
         End Sub
 
-        Public Sub New(ByVal BookName As String, ByVal Filter As String)
-            Me.New(BookName, String.Empty, Filter, Nothing)
+        Public Sub New(ByVal Book_Name As String, ByVal TableSQLCriteria As String)
+            Me.New(Book_Name, String.Empty, TableSQLCriteria, Nothing)
         End Sub
 
         ''' <summary>
