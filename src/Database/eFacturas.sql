@@ -1443,3 +1443,32 @@ CREATE TABLE EBOOK_DEPARTAMENTOS (
     Departamento text NOT NULL,
     CveCta       text NOT NULL DEFAULT ''
 );
+
+-- Diálogos de pago (cls_RecepcionPagos, xFEC1120010): bitácora del sistema (Estuder CLS_Bitacora),
+-- movimientos de las pólizas por documento (DefaultBooks.CLS_PolizaBAL, GenerarPolizaPago), la cuenta
+-- del cliente en moneda extranjera (Procesos.DorlaTix.CLS_ContabilizaBAL) y la ayuda de las cuentas de
+-- pago (cuentas de nivel 8 del catálogo: CLS_CuentaContableBAL.GetHelp_CuentaNivel8).
+CREATE TABLE ESTUDER_BITACORA (
+    Id      serial    PRIMARY KEY,
+    UserId  integer   NOT NULL DEFAULT 0,
+    Tipo    integer   NOT NULL DEFAULT 0,
+    Mensaje text,
+    Fecha   timestamp NOT NULL DEFAULT now()
+);
+CREATE TABLE EBOOK_POLIZAS_MOVIMIENTOS (
+    Id       serial        PRIMARY KEY,
+    Poliza   text          NOT NULL,
+    Fecha    timestamp     NOT NULL DEFAULT now(),
+    Concepto text,
+    CveCta   text          NOT NULL,
+    Serie    text          NOT NULL DEFAULT '',
+    Folio    text          NOT NULL DEFAULT '',
+    Cargo    numeric(18,6) NOT NULL DEFAULT 0,
+    Abono    numeric(18,6) NOT NULL DEFAULT 0
+);
+CREATE SEQUENCE EBOOK_POLIZAS_FOLIO;
+ALTER TABLE EBOOK_CLIENTES ADD COLUMN CveCtaContableME text;
+CREATE VIEW EBOOK_CUENTASPAGO AS
+    SELECT CveCta AS IdCuentaBanco, Descripcion, CtaBeneficiario FROM EBOOK_CUENTASCONTABLES WHERE NivelSum = 8;
+INSERT INTO EBOOK_HELPS (Description, TableName, Field1, Field2, Field3, Header1, Header2, Header3)
+    VALUES ('CuentasContables_Nivel8', 'EBOOK_CUENTASPAGO', 'IdCuentaBanco', 'Descripcion', 'CtaBeneficiario', 'Cuenta', 'Descripción', 'Cuenta beneficiaria');

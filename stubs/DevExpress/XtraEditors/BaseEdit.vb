@@ -114,6 +114,17 @@ Namespace Global.DevExpress.XtraEditors
             End Get
         End Property
 
+        ''' <summary>The same as Properties.ReadOnly.</summary>
+        <Browsable(False)>
+        Public Property [ReadOnly] As Boolean
+            Get
+                Return fProperties.ReadOnly
+            End Get
+            Set(value As Boolean)
+                fProperties.ReadOnly = value
+            End Set
+        End Property
+
         ''' <summary>The control underneath (TextBox, ComboBox, ...).</summary>
         <Browsable(False)>
         Public ReadOnly Property InnerControl As Control

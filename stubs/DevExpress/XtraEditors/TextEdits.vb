@@ -302,6 +302,11 @@ Namespace Global.DevExpress.XtraEditors
         End Sub
     End Class
 
+    ''' <summary>A calculator edit: a text box holding a number.</summary>
+    Public Class CalcEdit
+        Inherits TextEdit
+    End Class
+
     ''' <summary>A numeric editor: a NumericUpDown inside; EditValue and Value are Decimal.</summary>
     Public Class SpinEdit
         Inherits ButtonEdit
