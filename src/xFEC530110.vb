@@ -7,6 +7,8 @@ Imports LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
 
 Public Class xFEC530110
 
+    ''' <summary>Grupo de los anexos de los tipos de comprobante (el mismo que usa xFEC530130).</summary>
+    Private ReadOnly liApp As String = CLS_TipoComprobanteInfo.TypeName
     Private mfaFileAttachInfo As CLS_FileAttachInfo
     Private mfaTipoComprobanteBAL As CLS_TipoComprobanteBAL
     Private mfaTipoComprobanteInfo As CLS_TipoComprobanteInfo

@@ -1417,3 +1417,15 @@ INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName, DetailTableName) VA
 -- de las operaciones): BookScd del encabezado y BookId del detalle.
 ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN BookScd integer NOT NULL DEFAULT 0;
 ALTER TABLE FACTURAK_OPERACIONES_DETALLE ADD COLUMN BookId integer NOT NULL DEFAULT 0;
+
+-- Archivos anexos a los registros (CLS_FileAttach): el reporte de un tipo de comprobante
+-- (xFEC530110) o la plantilla de un formato de impresión (xFEC710111), por grupo e Id del registro.
+CREATE TABLE EBOOK_FILEATTACH (
+    Id          serial PRIMARY KEY,
+    Grupo       text    NOT NULL,
+    IdSec       integer NOT NULL,
+    FileName    text    NOT NULL DEFAULT '',
+    FileData    bytea,
+    ContentType text    NOT NULL DEFAULT '',
+    UNIQUE (Grupo, IdSec)
+);
