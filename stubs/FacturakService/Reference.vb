@@ -13,6 +13,8 @@
 '   seal and the status at the SAT). Each row comes back with the CFDI's data (RFCs, names, series, folio, date,
 '   totals...) in the columns the screen reads, its import status (eImportStatusCFD), IsValid and
 '   the reasons.
+' - GetCFDIsXFechas answers, like the SAT's download service, the CFDI the PAC stand-in stamped
+'   for a receiver RFC between two dates, with their data and XML.
 Imports System.Configuration
 Imports System.Globalization
 Imports System.IO
@@ -308,6 +310,61 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.FacturakS
             If Element Is Nothing Then Return String.Empty
             Dim a As XmlAttribute = Element.Attributes.OfType(Of XmlAttribute)().FirstOrDefault(Function(x) String.Equals(x.LocalName, Name, StringComparison.OrdinalIgnoreCase))
             Return If(a Is Nothing, String.Empty, a.Value)
+        End Function
+
+#End Region
+
+#Region "Descarga"
+
+        ''' <summary>
+        ''' Los CFDI timbrados (registros del PAC) recibidos por el RFC con fecha de timbrado entre
+        ''' las dos fechas (días completos): un renglón cada uno con sus datos y su XML (CFDXML).
+        ''' </summary>
+        Public Function GetCFDIsXFechas(ByVal Rfc As String, ByVal FechaInicial As DateTime, ByVal FechaFinal As DateTime) As DataTable
+            Dim dt As New DataTable("CFDIs")
+            For Each name As String In {"FECHAEMISION", "NOMBRE", "RFCPROVEEDOR", "EMISORRFC", "SERIECOMPROBANTE", "FOLIOCOMPROBANTE", "EMISORDOMICILIO", "UUID", "FECHATIMBRADO", "CODIGO", "CFDXML"}
+                dt.Columns.Add(name, GetType(String))
+            Next
+            For Each name As String In {"TOTAL", "RETENCIONIVA", "RETENCIONISR", "RETENCIONIEPS"}
+                dt.Columns.Add(name, GetType(Decimal)).DefaultValue = 0D
+            Next
+            dt.Columns.Add("DESCARGAS", GetType(Integer)).DefaultValue = 0
+            If String.IsNullOrWhiteSpace(PACDirectory) OrElse Not Directory.Exists(PACDirectory) Then Return dt
+
+            For Each registro As String In Directory.GetFiles(PACDirectory, "*.txt")
+                Dim valores As Dictionary(Of String, String) = ReadPacRecord(Path.GetFileNameWithoutExtension(registro))
+                Dim timbrado As DateTime
+                If valores Is Nothing OrElse Not SameText(valores, "RfcReceptor", If(Rfc, String.Empty)) OrElse
+                   Not DateTime.TryParse(valores("FechaTimbrado"), CultureInfo.InvariantCulture, DateTimeStyles.None, timbrado) OrElse
+                   timbrado < FechaInicial.Date OrElse timbrado >= FechaFinal.Date.AddDays(1) Then Continue For
+                Dim rutaXml As String = Path.ChangeExtension(registro, ".xml")
+                If Not File.Exists(rutaXml) Then Continue For
+                Dim xml As String = File.ReadAllText(rutaXml)
+                Dim doc As New XmlDocument()
+                doc.LoadXml(xml)
+                Dim root As XmlElement = doc.DocumentElement
+                Dim emisor As XmlElement = FirstElement(root, "Emisor")
+                Dim row As DataRow = dt.NewRow()
+                row("FECHAEMISION") = Attr(root, "Fecha")
+                row("NOMBRE") = Attr(emisor, "Nombre")
+                row("RFCPROVEEDOR") = Attr(emisor, "Rfc")
+                row("EMISORRFC") = Attr(emisor, "Rfc")
+                row("SERIECOMPROBANTE") = Attr(root, "Serie")
+                row("FOLIOCOMPROBANTE") = Attr(root, "Folio")
+                row("CODIGO") = Attr(root, "Folio")
+                row("UUID") = valores("UUID")
+                row("FECHATIMBRADO") = valores("FechaTimbrado")
+                row("CFDXML") = xml
+                Dim total As Decimal
+                If Decimal.TryParse(Attr(root, "Total"), NumberStyles.Number, CultureInfo.InvariantCulture, total) Then row("TOTAL") = total
+                For Each retencion As XmlElement In root.GetElementsByTagName("*").OfType(Of XmlElement)().Where(Function(e) e.LocalName = "Retencion")
+                    Dim columna As String = If(Attr(retencion, "Impuesto") = "002", "RETENCIONIVA", If(Attr(retencion, "Impuesto") = "001", "RETENCIONISR", If(Attr(retencion, "Impuesto") = "003", "RETENCIONIEPS", Nothing)))
+                    Dim importe As Decimal
+                    If columna IsNot Nothing AndAlso Decimal.TryParse(Attr(retencion, "Importe"), NumberStyles.Number, CultureInfo.InvariantCulture, importe) Then row(columna) = CDec(row(columna)) + importe
+                Next
+                dt.Rows.Add(row)
+            Next
+            Return dt
         End Function
 
 #End Region

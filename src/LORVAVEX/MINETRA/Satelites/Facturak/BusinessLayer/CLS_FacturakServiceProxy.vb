@@ -40,6 +40,14 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             Return ActiveService.ValidateSATRequirementsDetallado(CInt(CFDDirection), RepositoryPath, Status, ImportCFDXMLTable)
         End Function
 
+        ''' <summary>
+        ''' Los CFDI recibidos por el RFC timbrados entre las dos fechas, con su XML.
+        ''' </summary>
+        Public Function GetCFDIsXFechas(ByVal Rfc As String, ByVal FechaInicial As DateTime, ByVal FechaFinal As DateTime) As DataTable
+            If ActiveService Is Nothing Then ActiveService = FacturakServiceActive()
+            Return ActiveService.GetCFDIsXFechas(Rfc, FechaInicial, FechaFinal)
+        End Function
+
     End Class
 
 End Namespace
