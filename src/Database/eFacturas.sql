@@ -1455,3 +1455,15 @@ CREATE TABLE EBOOK_FILEATTACH (
     ContentType text    NOT NULL DEFAULT '',
     UNIQUE (Grupo, IdSec)
 );
+
+-- Folios que el SAT tiene registrados (CLS_SerieBAL.FoliosAreValidForSAT, listado xFEC240310):
+-- RFC, serie, número y año de aprobación y rango de folios.
+CREATE TABLE FACTURAK_FOLIOSSAT (
+    Id             serial  PRIMARY KEY,
+    Rfc            text    NOT NULL,
+    Serie          text    NOT NULL DEFAULT '',
+    ApprovalNumber integer NOT NULL,
+    ApprovalYear   integer NOT NULL,
+    FirstFolio     bigint  NOT NULL,
+    LastFolio      bigint  NOT NULL
+);

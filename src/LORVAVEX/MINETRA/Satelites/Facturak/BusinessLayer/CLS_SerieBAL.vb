@@ -41,7 +41,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         End Function
 
         ''' <summary>
-        ''' Una fila por serie con su libro (BookId), su tipo de comprobante y su avance de folios; la columna xml
+        ''' Una fila por serie con su libro (BookId), su tipo de comprobante (también Tipo), su aprobación (NoAprobacion), su Estado y su avance de folios (FoliosDisponibles); la columna xml
         ''' (el nombre de la serie) la liga con GetSeriesDetailsTable.
         ''' </summary>
         Public Function GetSeriesTable() As DataTable
@@ -52,14 +52,16 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             "SELECT s.Serie AS xml, s.Id, s.BookId, s.Serie, s.Serie AS Series, COALESCE(t.Descripcion, '') AS TipoComprobante, " &
             "s.OperationType AS TipoComprobanteId, s.OperationType AS idTipoDocumento, s.TipoSerie, s.TipoSerie AS T_DescripcionTipoSerie, s.NextFolio AS CurrentFolio, " &
             "GREATEST(s.LastFolio - s.NextFolio + 1, 0) AS RemainingFolios, " &
-            "GREATEST(s.NextFolio - s.FirstFolio, 0) AS GeneratedQuantity " &
+            "GREATEST(s.NextFolio - s.FirstFolio, 0) AS GeneratedQuantity, " &
+            "GREATEST(s.LastFolio - s.NextFolio + 1, 0) AS FoliosDisponibles, s.OperationType AS Tipo, s.ApprovalNumber AS NoAprobacion, " &
+            "CASE WHEN s.Active THEN 'Activa' ELSE 'Inactiva' END AS Estado " &
             "FROM FACTURAK_SERIES s LEFT JOIN FACTURAK_TIPOSCOMPROBANTE t ON t.Id = s.OperationType"
 
         ''' <summary>
-        ''' Una fila por autorización de folios de cada serie, ligada a su serie por la columna xml.
+        ''' Una fila por autorización de folios de cada serie, ligada a su serie por la columna xml o por su Id.
         ''' </summary>
         Public Function GetSeriesDetailsTable() As DataTable
-            Return Query("SELECT s.Serie AS xml, f.ApprovalNumber, f.ApprovalYear, s.Serie AS SerieName, " &
+            Return Query("SELECT s.Serie AS xml, s.Id, f.ApprovalNumber, f.ApprovalYear, s.Serie AS SerieName, s.OperationType AS Tipo, " &
                          "f.LastFolio - f.FirstFolio + 1 AS FoliosCount " &
                          "FROM FACTURAK_FOLIOS f JOIN FACTURAK_SERIES s ON s.Id = f.SerieId ORDER BY s.Serie, f.Id")
         End Function
