@@ -299,8 +299,8 @@ Public Class CLS_InvoicesPagos
                 End If
                 ' Nothing is written or opened when no file name is returned.
                 If String.IsNullOrEmpty(FileName) = False Then
-                    LORVAVEX.PROCNASA.BusinessLayer.CLS_Excel.Save2ExcelFile(DT, FileName)
-                    LORVAVEX.PROCNASA.BusinessLayer.CLS_Excel.OpenExcelFile(FileName)
+                    LORVAVEX.MINETRA.WinForms.Common.Classes.CLS_Excel.Save2ExcelFile(DT, FileName)
+                    LORVAVEX.MINETRA.WinForms.Common.Classes.CLS_Excel.OpenExcelFile(FileName)
                 End If
 
             Else
@@ -332,8 +332,8 @@ Public Class CLS_InvoicesPagos
                     FileName = LORVAVEX.MINETRA.WinForms.Common.Classes.CLS_Excel.AskForExcelFileNameToSave()
                 End If
                 If String.IsNullOrEmpty(FileName) = False Then
-                    LORVAVEX.PROCNASA.BusinessLayer.CLS_Excel.Save2ExcelFile(DT, FileName)
-                    LORVAVEX.PROCNASA.BusinessLayer.CLS_Excel.OpenExcelFile(FileName)
+                    LORVAVEX.MINETRA.WinForms.Common.Classes.CLS_Excel.Save2ExcelFile(DT, FileName)
+                    LORVAVEX.MINETRA.WinForms.Common.Classes.CLS_Excel.OpenExcelFile(FileName)
                 End If
 
             Else
@@ -1684,7 +1684,7 @@ Public Class CLS_InvoicesPagos
 
                         ' The attached bytes are written as they are under the gc11420 name,
                         ' and the item counts as exported.
-                        CLS_FileAccess.WriteFile(String.Format(gc00141, selFolder, FileNameOutput), xDATA)
+                        LORVAVEX.PROCNASA.BusinessLayer.CLS_FileAccess.WriteFile(String.Format(gc00141, selFolder, FileNameOutput), xDATA)
                         index = index + 1
                         Continue For
                     End If

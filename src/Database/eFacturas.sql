@@ -1443,3 +1443,17 @@ CREATE TABLE EBOOK_DEPARTAMENTOS (
     Departamento text NOT NULL,
     CveCta       text NOT NULL DEFAULT ''
 );
+
+-- Pólizas de los pagos y de su cancelación (CLS_RecepcionPagosBAL.GenerarPolizaPago*, que CLS_InvoicesPagos
+-- llama al cancelar un comprobante de pago): el folio de cada una.
+CREATE SEQUENCE facturak_polizas_pagos_folio_seq;
+CREATE TABLE FACTURAK_POLIZAS_PAGOS (
+    Id            serial PRIMARY KEY,
+    Folio         text NOT NULL DEFAULT ('PP' || lpad(nextval('facturak_polizas_pagos_folio_seq')::text, 6, '0')),
+    PagoId        integer NOT NULL DEFAULT 0,
+    ClienteId     integer NOT NULL DEFAULT 0,
+    Cancelacion   boolean NOT NULL DEFAULT false,
+    Importe       numeric(18, 2) NOT NULL DEFAULT 0,
+    FolioOriginal text,
+    Fecha         timestamp NOT NULL DEFAULT now()
+);
