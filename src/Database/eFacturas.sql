@@ -1457,3 +1457,15 @@ CREATE TABLE FACTURAK_POLIZAS_PAGOS (
     FolioOriginal text,
     Fecha         timestamp NOT NULL DEFAULT now()
 );
+
+-- Archivos anexos a los registros (CLS_FileAttach): el reporte de un tipo de comprobante
+-- (xFEC530110) o la plantilla de un formato de impresión (xFEC710111), por grupo e Id del registro.
+CREATE TABLE EBOOK_FILEATTACH (
+    Id          serial PRIMARY KEY,
+    Grupo       text    NOT NULL,
+    IdSec       integer NOT NULL,
+    FileName    text    NOT NULL DEFAULT '',
+    FileData    bytea,
+    ContentType text    NOT NULL DEFAULT '',
+    UNIQUE (Grupo, IdSec)
+);
