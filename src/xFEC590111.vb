@@ -121,7 +121,7 @@ Public Class xFEC590111
                 For i As Integer = 0 To itemSelection.SelectedCount - 1
                     Dim folio As Integer = TryCast(itemSelection.GetSelectedRow(i), DataRowView).Item("FolioNumber")
                     Dim serieComprobante As String = TryCast(itemSelection.GetSelectedRow(i), DataRowView).Item("FolioSeries")
-                    Dim uuid As String = TryCast(itemSelection.GetSelectedRow(i), DataRowView).Item("Fecha")
+                    Dim uuid As String = TryCast(itemSelection.GetSelectedRow(i), DataRowView).Item("UUID")
                     Dim montoAplicado As String = TryCast(itemSelection.GetSelectedRow(i), DataRowView).Item("Aplicado")
 
                     ' Joins values with "|" and no leading separator, e.g. "A" then "B" gives
@@ -270,7 +270,7 @@ Public Class xFEC590111
 
                 Dim objCLS_OperacionBAL As New CLS_OperacionBAL()
 
-                Dim objOperacionReferencia As CLS_OperacionInfo = objCLS_OperacionBAL.GetOperacionByComprobante(Nothing, drEgresos.Item("IdComprobanteReferencia"), drEgresos.Item("ComprobanteBookIdReferencia"))
+                Dim objOperacionReferencia As CLS_OperacionInfo = objCLS_OperacionBAL.GetOperacionByComprobante(Nothing, drEgresos.Item("ComprobanteBookIdReferencia"), drEgresos.Item("IdComprobanteReferencia"))
                 If Not (objOperacionReferencia Is Nothing) Then
                     drEgresos.Item("Saldo") = objOperacionReferencia.Observaciones2
                     drEgresos.Item("CalcularPorcentaje") = objOperacionReferencia.ExtraNumerico1

@@ -132,17 +132,46 @@ Public Class MainWindowTests
         Assert.IsFalse(texts.Any(Function(t) t.Contains("No se")), String.Join("|", texts))
     End Sub
 
+    ''' <summary>
+    ''' The related-documents screen of a pending operation (xFEC590111) lists the issued egress
+    ''' documents of its receptor; saving with one checked relates the operation to its UUID.
+    ''' </summary>
+    <Test>
+    Public Sub PendingOperationIsRelatedToAnIssuedEgressDocument()
+        Dim serie = New CLS_SerieBAL().GetSeriesBySerie(NewSerie(1))
+        Dim rfc = "R" & Guid.NewGuid().ToString("N").Substring(0, 11).ToUpper()
+        Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = rfc, .RazonSocial = "Cliente"}, .TotalImporte = 116}
+        Call New CLS_OperacionBAL().Save(serie, op)
+        Dim egreso = Issue(NewSerie(2), "E-" & Guid.NewGuid().ToString("N"), rfc)
+        Issue(NewSerie(1), "I-" & Guid.NewGuid().ToString("N"), rfc)
+        Dim texts As New List(Of String)
+        Using frm As New xFEC590111 With {.SerieInfo = serie, .OperationId = op.Id}, boxes = Answer(texts, DialogResult.OK)
+            frm.Show()
+            Application.DoEvents()
+            Dim rows = CType(CType(Control(frm, "GridControl1"), DevExpress.XtraGrid.GridControl).DataSource, DataTable).Rows
+            CollectionAssert.AreEqual({egreso.UUID}, rows.Cast(Of DataRow).Select(Function(r) r("UUID")).ToArray())
+            rows(0)("Aplicado") = "50"
+            Dim seleccion = CType(frm.GetType().GetField("itemSelection", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm), LORVAVEX.MINETRA.WinForms.Common.GridCheckMarksSelection)
+            seleccion.SelectRow(0, True)
+            CType(Control(frm, "btnInsertItem_F_EC_590"), DevExpress.XtraBars.BarButtonItem).PerformClick()
+        End Using
+        Dim relacionada = New CLS_OperacionBAL().GetOperacion(serie, op.Id)
+        Assert.AreEqual(egreso.UUID, relacionada.UUIDCFDIRelacionado, String.Join("|", texts))
+        Dim docs = New CLS_DocumentoRelacionBAL().GetDocumentoRelacionTable(serie.BookId, op.Id)
+        Assert.AreEqual({50D}, docs.Select(Function(d) d.Monto).ToArray())
+    End Sub
+
 #Region "Ayudas"
 
     ''' <summary>An operation of the series and its issued comprobante (folio 7, the given UUID).</summary>
-    Private Shared Function Issue(ByVal Serie As String, ByVal UUID As String) As CLS_ComprobanteInfo
+    Private Shared Function Issue(ByVal Serie As String, ByVal UUID As String, Optional ByVal Rfc As String = "XAXX010101000") As CLS_ComprobanteInfo
         Dim serieInfo = New CLS_SerieBAL().GetSeriesBySerie(Serie)
         Dim op As New CLS_OperacionInfo With {.FolioNumber = 7, .UUID = UUID, .Moneda = "MXN", .Paridad = 1, .Subtotal = 100, .TotalIva = 16, .TotalImporte = 116, .IsGenerated = True,
-                                              .Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "Cliente"}}
+                                              .Receptor = New CLS_ClienteInfo With {.Rfc = Rfc, .RazonSocial = "Cliente"}}
         op.Detalle.Add(New CLS_OperacionDetalleInfo With {.Descripcion = "Servicio", .Cantidad = 1, .ValorUnitario = 100, .Importe = 100, .IvaImporte = 16})
         Call New CLS_OperacionBAL().Save(serieInfo, op)
         Dim cfd As New CLS_ComprobanteInfo With {.ComprobanteBookId = serieInfo.BookId, .OperationId = op.Id, .OperationBookId = serieInfo.BookId, .OperationType = serieInfo.OperationType,
-                                                 .FolioSeries = Serie, .FolioNumber = 7, .UUID = UUID, .ReceptorRfc = "XAXX010101000", .ReceptorName = "Cliente",
+                                                 .FolioSeries = Serie, .FolioNumber = 7, .UUID = UUID, .ReceptorRfc = Rfc, .ReceptorName = "Cliente",
                                                  .SubTotal = 100, .Iva = 16, .Total = 116, .Moneda = "MXN", .Paridad = 1, .InvoiceDate = Now, .FechaTimbrado = Now}
         Call New CLS_ComprobanteBAL().Save(cfd)
         Return cfd

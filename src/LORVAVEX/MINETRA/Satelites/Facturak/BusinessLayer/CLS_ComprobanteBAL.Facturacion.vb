@@ -45,6 +45,48 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             Return ds
         End Function
 
+        ''' <summary>
+        ''' Comprobantes emitidos al RFC, en la base de datos dada (vacía, la del sistema), de series
+        ''' cuyo tipo es de esa operación (Todos: cualquiera). Filtro es una fecha (los emitidos desde
+        ''' ella), una condición sobre las columnas del resultado (TipoDeComprobante in ('E')) o el
+        ''' concepto que se pone en la columna Concepto.
+        ''' </summary>
+        Public Function GetComprobantesEmitidos33Table(ByVal Rfc As String, ByVal Database As String, ByVal Operacion As TipoOperacion, ByVal Filtro As String) As DataTable
+            Filtro = If(Filtro, String.Empty).Trim()
+            Dim desde As DateTime
+            Dim esFecha As Boolean = DateTime.TryParse(Filtro, Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, desde)
+            Dim esCondicion As Boolean = Not esFecha AndAlso System.Text.RegularExpressions.Regex.IsMatch(Filtro, "[=<>]|\s(in|like)\s", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+            Dim sql As String =
+                "SELECT c.Id AS ComprobanteId, c.ComprobanteBookId, c.ComprobanteBookId AS BookId, c.OperationBookId AS BaseBookId, c.OperationId AS BaseComprobanteId, " &
+                "c.OperationId AS IdComprobanteReferencia, c.OperationBookId AS ComprobanteBookIdReferencia, " &
+                "c.FolioSeries, c.FolioNumber, c.FolioSeries AS DocumentSerie, c.FolioNumber AS DocumentNumber, c.UUID, c.ReceptorRfc AS RFC, " &
+                "c.InvoiceDate AS Fecha, c.SubTotal, c.Iva, c.Total, c.Total AS Impagado, c.Moneda, c.Moneda AS MonedaCodigo, c.OperationType, " &
+                "CASE t.TipoCfd WHEN 1 THEN 'I' WHEN 2 THEN 'E' WHEN 3 THEN 'T' WHEN 4 THEN 'P' ELSE '' END AS TipoDeComprobante, " &
+                "CASE WHEN c.IsCancelled THEN 'Cancelado' ELSE 'Vigente' END AS Estatus, @Concepto AS Concepto " &
+                "FROM FACTURAK_COMPROBANTES c LEFT JOIN FACTURAK_TIPOSCOMPROBANTE t ON t.Id = c.OperationType " &
+                "WHERE UPPER(COALESCE(c.ReceptorRfc, '')) = UPPER(@Rfc) AND NOT c.IsCancelled AND (@Operacion = -1 OR t.TipoOperacion = @Operacion)"
+            If esFecha Then sql &= " AND c.InvoiceDate >= @Desde"
+            sql &= " ORDER BY c.FolioSeries, c.FolioNumber, c.Id"
+            Dim dt As New DataTable("Emitidos")
+            Using cn As New NpgsqlConnection(ProjectConnectionString(Database))
+                cn.Open()
+                Using cmd As New NpgsqlCommand(sql, cn)
+                    cmd.Parameters.AddWithValue("Rfc", If(Rfc, String.Empty).Trim())
+                    cmd.Parameters.AddWithValue("Operacion", CInt(Operacion))
+                    cmd.Parameters.AddWithValue("Concepto", If(esFecha OrElse esCondicion, String.Empty, Filtro))
+                    If esFecha Then cmd.Parameters.AddWithValue("Desde", desde)
+                    Using da As New NpgsqlDataAdapter(cmd)
+                        da.Fill(dt)
+                    End Using
+                End Using
+            End Using
+            If esCondicion Then
+                Dim dv As New DataView(dt) With {.RowFilter = Filtro}
+                dt = dv.ToTable("Emitidos")
+            End If
+            Return dt
+        End Function
+
     End Class
 
 End Namespace
