@@ -1313,6 +1313,14 @@ CREATE TABLE EBOOK_VENTAS (
 INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES
     ('Encabezado', 'Encabezado de la empresa', 'EBOOK_ENCABEZADO'),
     ('Ventas', 'Ventas de la sucursal', 'EBOOK_VENTAS');
+
+-- Folio movements downloaded from or returned to the licence (xFEC270010; the balance xFEC260010 sums them).
+CREATE TABLE FACTURAK_FOLIOSCONTROL (
+    Id     serial PRIMARY KEY,
+    Folios integer NOT NULL,
+    Fecha  timestamp NOT NULL DEFAULT now()
+);
+
 -- Nombre comercial del receptor en la otra razón social, usuario y fecha en que se grabó (CLS_OperacionInfo).
 ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN NombreComercialOtraRazonSocial text, ADD COLUMN UserGrabador text, ADD COLUMN Fecha_Grabo timestamp;
 -- Clave de cada tipo de comprobante (FC factura, NC nota de crédito, PF prefactura) y si es de
