@@ -255,7 +255,9 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         End Function
 
         ''' <summary>
-        ''' Como GetComprobantePrintRule(ComprobanteInfo), con la serie y los datos del reporte.
+        ''' El formato de la primera regla de impresión (por prioridad y número) cuyos filtros
+        ''' coinciden todos con los datos del reporte: cada campo ⦅Tabla.Columna⦆ se lee del primer
+        ''' renglón de esa tabla; Nothing cuando ninguna aplica.
         ''' </summary>
         Public Function GetComprobantePrintRule(ByVal ComprobanteInfo As CLS_ComprobanteInfo, ByVal SerieInfo As CLS_SerieInfo, ByVal ReportData As DataSet) As CLS_PrintTemplateInfo
             Return New CLS_PrintRuleBAL().GetPrintTemplateFor(ReportData)
