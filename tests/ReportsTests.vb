@@ -3,34 +3,45 @@ Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 Imports LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
 Imports LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms
 Imports LORVAVEX.PROCNASA.DataAccess
+Imports LORVAVEX.MINETRA.WinForms.Common
 
 ''' <summary>
 ''' Reports and queries over the issued CFDI, on invoices stamped through the program (PAC
-''' stand-in, test CSD under tests/Data): folio statistics (Forms.xFEP140010), an invoice with its
-''' payments (xFER150010).
+''' stand-in, test CSD under tests/Data): pending e-mail (xFEC510010), cancelled and pending-SAT
+''' cancellations (xFEC550010, xFEC600010), the monthly SAT report (xFEC560010), folio statistics
+''' (Forms.xFEP140010), the date-range export (xFEC820110), the SQL interface (xFEC760010) and an
+''' invoice with its payments (xFER150010). Mail reaches the local SMTP server (smtp.sh).
 ''' </summary>
 <TestFixture>
 Public Class ReportsTests
 
     Private Shared ReadOnly DataDir As String = Path.Combine(TestContext.CurrentContext.TestDirectory, "..", "..", "..", "Data")
+    Private Shared ReadOnly MailDir As String = Path.Combine(If(Environment.GetEnvironmentVariable("EFACTURAS_MAIL"), "/tmp/efacturas/mail"), "new")
     Private cert As CLS_CertificadoInfo
+    Private Shared tipoId As Integer
+    Private usuario As LORVAVEX.PROCNASA.Classes.CLS_UsuarioInfo
 
     <OneTimeSetUp>
     Public Sub LoadConfiguration()
         Program.CargaConfiguracion()
+        usuario = LORVAVEX.PROCNASA.GLOBAL.gUsuario
+        LORVAVEX.PROCNASA.GLOBAL.gUsuario = New LORVAVEX.PROCNASA.Classes.CLS_UsuarioInfo With {.Login = "listas", .Nombre = "Listas", .Permisos = Enumerable.Repeat(True, 32).ToArray()}
         Dim bal As New CLS_CertificadoBAL()
         cert = bal.ProcessCertificatePrivateFile(New CLS_CertificadoInfo With {.CetificateFile = Path.Combine(DataDir, "csd.cer"), .KeyFile = Path.Combine(DataDir, "csd.key"), .Password = "12345678a"})
         bal.Save(cert)
+        tipoId = CInt(SqlHelper.ExecuteScalar("INSERT INTO FACTURAK_TIPOSCOMPROBANTE (Descripcion, ReportType) VALUES ('Factura listas', 'XtraReportFactura') RETURNING Id",
+                                              LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString))
     End Sub
 
     <OneTimeTearDown>
     Public Sub RemoveCertificate()
         Call New CLS_CertificadoBAL().Delete(cert)
+        LORVAVEX.PROCNASA.GLOBAL.gUsuario = usuario
     End Sub
 
     ''' <summary>An operation of 100.00 plus 16% VAT, in a series of its own, stamped by the program.</summary>
     Private Shared Function StampedInvoice() As CLS_ComprobanteInfo
-        Dim serie As New CLS_SerieInfo With {.Serie = "R" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper(), .BookId = 1, .Rfc = "AAA010101AAA", .NextFolio = 1}
+        Dim serie As New CLS_SerieInfo With {.Serie = "R" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper(), .BookId = 1, .Rfc = "AAA010101AAA", .NextFolio = 1, .OperationType = tipoId}
         Call New CLS_SerieBAL().Save(serie, True)
         Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "CLIENTE " & serie.Serie},
                                               .FormaPago = "99", .MetodoPago = "PPD", .Moneda = "MXN", .UsoCFDI = "G03"}
@@ -59,6 +70,156 @@ Public Class ReportsTests
     Private Shared Function Find(Of T As Class)(ByVal Form As Form, ByVal Name As String) As T
         Return TryCast(Form.Controls.Find(Name, True)(0), T)
     End Function
+
+    ''' <summary>A member of the form (a bar item, a field) by its name.</summary>
+    Private Shared Function Member(Of T As Class)(ByVal Form As Object, ByVal Name As String) As T
+        Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
+        Dim prop = Form.GetType().GetProperty(Name, Flags)
+        Return TryCast(If(prop IsNot Nothing, prop.GetValue(Form), Form.GetType().GetField(Name, Flags).GetValue(Form)), T)
+    End Function
+
+    ''' <summary>Check-marks, in the form's selection over the view, the rows that match; returns the selection.</summary>
+    Private Shared Function Mark(ByVal Form As Form, ByVal Selection As String, ByVal View As String, ByVal Match As Func(Of DataRow, Boolean)) As GridCheckMarksSelection
+        Dim marks = Member(Of GridCheckMarksSelection)(Form, Selection)
+        Dim gv = Member(Of DevExpress.XtraGrid.Views.Grid.GridView)(Form, View)
+        For handle = 0 To gv.RowCount - 1
+            If Match(gv.GetDataRow(handle)) Then marks.SelectRow(handle, True)
+        Next
+        Return marks
+    End Function
+
+    ''' <summary>
+    ''' A stamped invoice pending e-mail is sent from xFEC510010 to the receptor's address, with its
+    ''' PDF and XML, and is marked sent in its row and in the database.
+    ''' </summary>
+    <Test>
+    Public Sub PendingInvoiceIsSentByMailAndMarkedSent()
+        Dim address = String.Format("pendiente-{0}@example.test", Guid.NewGuid().ToString("N"))
+        Dim info = StampedInvoice()
+        Using form As New xFEC510010()
+            form.Show()
+            Application.DoEvents()
+            Dim marks = Mark(form, "gridCheckMarksSelection", "GridView1", Function(r) CInt(r("RegistrosId")) = info.Id)
+            Assert.AreEqual(1, marks.SelectedCount)
+            Dim row = CType(marks.GetSelectedRow(0), DataRowView)
+            row("Email") = address
+
+            Dim texts = Answering(Sub() Member(Of DevExpress.XtraBars.BarItem)(form, "ebbButton2").PerformClick())
+
+            Assert.Contains("Envío(s) realizado(s) exitosamente.", texts, String.Join("|", texts))
+            Assert.AreEqual(1, row("EnvioEmail"))
+        End Using
+        Dim mails = Directory.GetFiles(MailDir).Select(Function(f) File.ReadAllText(f)).Where(Function(m) m.Contains(address)).ToList()
+        Assert.AreEqual(1, mails.Count)
+        StringAssert.Contains(".xml", mails(0))
+        Assert.IsTrue(New CLS_ComprobanteBAL().GetComprobanteByUUID(info.UUID).IsSent)
+        Assert.IsFalse(New CLS_ComprobanteBAL().GetComprobantesPendientesEnvioTableSS().Rows.Cast(Of DataRow).Any(Function(r) CInt(r("RegistrosId")) = info.Id))
+    End Sub
+
+    ''' <summary>
+    ''' Two invoices cancelled in the system and pending at the SAT are listed in xFEC600010 and
+    ''' cancelled together at the SAT; one already cancelled at the SAT is not offered. xFEC550010
+    ''' lists a cancelled invoice of its series.
+    ''' </summary>
+    <Test>
+    Public Sub PendingCancellationsAreCancelledAtTheSat()
+        Dim pendientes = {StampedInvoice(), StampedInvoice()}
+        Dim yaCancelada = StampedInvoice()
+        Dim bal As New CLS_ComprobanteBAL()
+        Assert.AreEqual(1, bal.CancelaCFDIRetry(bal.GetComprobanteByUUID(yaCancelada.UUID), False))
+        SqlHelper.ExecuteNonQuery(String.Format("UPDATE FACTURAK_COMPROBANTES SET IsCancelled = true WHERE Id IN ({0}, {1})", pendientes(0).Id, pendientes(1).Id),
+                                  LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString)
+        Dim ids = {pendientes(0).Id, pendientes(1).Id, yaCancelada.Id}
+
+        Using form As New xFEC600010()
+            form.Show()
+            Application.DoEvents()
+            Assert.AreEqual(2, Mark(form, "checkSelection", "GridView1", Function(r) ids.Contains(CInt(r("Id")))).SelectedCount)
+
+            Dim texts = Answering(Sub() Member(Of DevExpress.XtraBars.BarItem)(form, "CancelarBarButtonItem").PerformClick())
+
+            Assert.IsFalse(texts.Any(Function(m) m.StartsWith("Hubo un fallo")), String.Join("|", texts))
+            Assert.IsFalse(CType(Find(Of DevExpress.XtraGrid.GridControl)(form, "GridControl1").DataSource, DataView).Cast(Of DataRowView).Any(Function(r) ids.Contains(CInt(r("Id")))))
+        End Using
+        For Each info In pendientes
+            Assert.IsTrue(bal.GetComprobanteByUUID(info.UUID).isCancelledSAT)
+            Assert.AreEqual("Cancelado", bal.EstatusAnteSAT(info.EmisorRFC, info.ReceptorRfc, info.Total, info.UUID))
+        Next
+
+        Using form As New xFEC550010 With {.ViewSeries = yaCancelada.FolioSeries}
+            form.Show()
+            Application.DoEvents()
+            Dim rows = CType(Find(Of DevExpress.XtraGrid.GridControl)(form, "GridControl1").DataSource, DataView)
+            Assert.AreEqual(1, rows.Count, rows.RowFilter & " " & String.Join(",", rows.Cast(Of DataRowView).Select(Function(r) r("Serie").ToString() & r("Estatus").ToString())))
+            Assert.AreEqual(yaCancelada.UUID, rows(0)("Referencia"))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The month's stamped invoices are listed in xFEC560010 and written to the monthly SAT report,
+    ''' one line per invoice with its receptor, series, folio, amounts, status and effect.
+    ''' </summary>
+    <Test>
+    Public Sub MonthlySatReportHasOneLinePerInvoiceOfTheMonth()
+        Dim info = StampedInvoice()
+        Dim file = Path.Combine(Path.GetTempPath(), "listas-" & info.UUID & ".txt")
+        Using form As New xFEC560010()
+            form.Show()
+            Application.DoEvents()
+            Member(Of DevExpress.XtraEditors.SpinEdit)(form, "SpinEdit1").EditValue = info.InvoiceDate.Year
+            Member(Of DevExpress.XtraEditors.ComboBoxEdit)(form, "RibbonComboBox").EditValue = {"ENERO", "FEBRERO", "MARZO", "ABRIL", "MAYO", "JUNIO", "JULIO", "AGOSTO", "SEPTIEMBRE", "OCTUBRE", "NOVIEMBRE", "DICIEMBRE"}(info.InvoiceDate.Month - 1)
+            Member(Of DevExpress.XtraEditors.SimpleButton)(form, "SimpleButton1").PerformClick()
+            Dim table = CType(Find(Of DevExpress.XtraGrid.GridControl)(form, "GridControl1").DataSource, DataView).Table
+            Call New CLS_ComprobanteBAL().CreateMonthlySatReport(table, file, info.InvoiceDate.Year, info.InvoiceDate.Month)
+        End Using
+        Dim lines = IO.File.ReadAllLines(file).Where(Function(l) l.Contains(info.UUID)).ToList()
+        Assert.AreEqual(1, lines.Count)
+        Assert.AreEqual(String.Format("|XAXX010101000|{0}|{1}|{2}|{3:dd/MM/yyyy HH:mm:ss}|116.00|16.00|1|I||||", info.FolioSeries, info.FolioNumber, info.UUID, info.InvoiceDate), lines(0))
+    End Sub
+
+    ''' <summary>
+    ''' xFEC820110 lists the invoices issued in the date range, and its interface file has one CSV line
+    ''' for each; received ones are not listed.
+    ''' </summary>
+    <Test>
+    Public Sub DateRangeExportListsTheIssuedInvoices()
+        Dim info = StampedInvoice()
+        Dim file = Path.Combine(Path.GetTempPath(), "listas-" & info.UUID & ".csv")
+        Using form As New xFEC820110 With {.SourceDataFrom = xFEC820110.TypeSource.Facturak}
+            form.Show()
+            Application.DoEvents()
+            Member(Of DevExpress.XtraEditors.DateEdit)(form, "DateEdit1").EditValue = info.InvoiceDate.Date.AddDays(-1)
+            Member(Of DevExpress.XtraEditors.SimpleButton)(form, "SimpleButton1").PerformClick()
+            Dim table = CType(Find(Of DevExpress.XtraGrid.GridControl)(form, "GridControl1").DataSource, DataView).Table
+            Assert.AreEqual(1, table.Select(String.Format("UUID = '{0}'", info.UUID)).Length)
+            Call New LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Interfaces.CLS_InterfazAlbedorBAL().CreateInterfazFileReport(table, file)
+
+            form.SourceDataFrom = xFEC820110.TypeSource.ValidaNET
+            Member(Of DevExpress.XtraEditors.SimpleButton)(form, "SimpleButton1").PerformClick()
+            table = CType(Find(Of DevExpress.XtraGrid.GridControl)(form, "GridControl1").DataSource, DataView).Table
+            Assert.AreEqual(0, table.Select(String.Format("UUID = '{0}'", info.UUID)).Length)
+        End Using
+        Dim lines = IO.File.ReadAllLines(file)
+        StringAssert.Contains(",Folio,Serie,Número de serie,Fecha,Nombre,RFC,", lines(0))
+        Assert.AreEqual(1, lines.Count(Function(l) l.Contains(info.UUID) AndAlso l.Contains(",116.000000,Factura listas,Vigente,MXN,")))
+    End Sub
+
+    ''' <summary>
+    ''' xFEC760010 shows today's invoices and payments of the SQL interface, and filters those with an error.
+    ''' </summary>
+    <Test>
+    Public Sub SqlInterfaceShowsTodaysInvoicesAndPayments()
+        Dim clave = Guid.NewGuid().ToString("N")
+        SqlHelper.ExecuteNonQuery(String.Format("INSERT INTO Satelites_Facturak_Interface_Invoices (CVE_INTERFAZ, C_RESULTADO) VALUES ('{0}', 'OK'); " &
+            "INSERT INTO Satelites_Facturak_Interface_Invoices (CVE_INTERFAZ, FC_CREACION) VALUES ('{0}', now() - interval '3 days'); " &
+            "INSERT INTO Satelites_Facturak_Interface_Payments (CVE_INTERFAZ, C_RESULTADO) VALUES ('{0}', 'Error')", clave), LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString)
+        Using form As New xFEC760010()
+            form.Show()
+            Application.DoEvents()
+            Dim rows = CType(Find(Of DevExpress.XtraGrid.GridControl)(form, "GridControl").DataSource, DataTable).Select(String.Format("CVE_INTERFAZ = '{0}'", clave))
+            CollectionAssert.AreEquivalent({0, 1}, rows.Select(Function(r) CInt(r("ES_PAGO"))))
+        End Using
+    End Sub
 
     ''' <summary>
     ''' The folio statistics list the invoices issued up to the cut-off day, with the folio range

@@ -1332,3 +1332,16 @@ CREATE TABLE IF NOT EXISTS Facturak_Integracion (
 CREATE TABLE IF NOT EXISTS Satelites_Facturak_Interface_Invoices (
     Id serial PRIMARY KEY
 );
+
+-- Listas y consultas (issue 15): tipo de addenda de los clientes especiales (CLS_AddendaTypeBAL) y
+-- los registros de la interfaz genérica SQL, facturas y cobros (CLS_InterfaseGenericSQLBAL, xFEC760010).
+ALTER TABLE FACTURAK_CLIENTES ADD COLUMN AddendaTypeCode text NOT NULL DEFAULT '';
+ALTER TABLE Satelites_Facturak_Interface_Invoices
+    ADD COLUMN CVE_INTERFAZ text NOT NULL DEFAULT '', ADD COLUMN C_CLIENTE text NOT NULL DEFAULT '',
+    ADD COLUMN ES_RFC text NOT NULL DEFAULT '', ADD COLUMN ES_PAGO integer NOT NULL DEFAULT 0,
+    ADD COLUMN F_FACTURA text NOT NULL DEFAULT '', ADD COLUMN FC_CREACION timestamp NOT NULL DEFAULT now(),
+    ADD COLUMN C_FACT_GENERADA integer NOT NULL DEFAULT 0, ADD COLUMN CERTIFICADO text NOT NULL DEFAULT '',
+    ADD COLUMN C_REDONDEO_IMPORTES numeric NOT NULL DEFAULT 0, ADD COLUMN TIPO_ESTATUS text NOT NULL DEFAULT '',
+    ADD COLUMN DESCRIPCION_MSG text NOT NULL DEFAULT '', ADD COLUMN C_RESULTADO text NOT NULL DEFAULT '';
+CREATE TABLE Satelites_Facturak_Interface_Payments (LIKE Satelites_Facturak_Interface_Invoices INCLUDING DEFAULTS);
+ALTER TABLE Satelites_Facturak_Interface_Payments ALTER COLUMN ES_PAGO SET DEFAULT 1;

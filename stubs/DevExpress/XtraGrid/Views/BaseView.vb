@@ -133,6 +133,8 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private _prevFocused As Integer = Global.DevExpress.XtraGrid.GridControl.InvalidRowHandle
         Private _activeFilter As String = ""
         Private _findText As String = ""
+        ' The RowFilter of a DataView bound as the data source: the grid's filters narrow it further.
+        Private _viewFilter As String = ""
         Private _sortLock As Integer
 
         Public ReadOnly Property Columns As GridColumnCollection
@@ -167,6 +169,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             _layoutLock += 1
             Try
                 Binding.DataMember = ""
+                _viewFilter = If(TryCast(dataSource, DataView)?.RowFilter, "")
                 Binding.DataSource = dataSource
                 If dataSource IsNot Nothing AndAlso dataMember <> "" Then Binding.DataMember = dataMember
                 If Columns.Count = 0 AndAlso dataSource IsNot Nothing Then PopulateColumns()
@@ -722,6 +725,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private Sub ApplyFilter()
             If Binding.DataSource Is Nothing OrElse Not Binding.SupportsFiltering Then Return
             Dim parts As New List(Of String)
+            If _viewFilter <> "" Then parts.Add("(" & _viewFilter & ")")
             If _activeFilter <> "" Then parts.Add("(" & _activeFilter & ")")
             If _findText <> "" Then
                 Dim esc = _findText.Replace("'", "''").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]")

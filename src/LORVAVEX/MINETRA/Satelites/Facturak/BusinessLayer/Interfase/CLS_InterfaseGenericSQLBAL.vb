@@ -14,7 +14,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Interfase
         ''' <summary>Tabla del programa que dice si la base de datos ya tiene su esquema.</summary>
         Private Const ProgramTable As String = "FACTURAK_GENERALCONFIG"
 
-        Private Sub New()
+        Public Sub New()
         End Sub
 
         ''' <summary>
