@@ -244,7 +244,7 @@ Public Class ConfigurationTests
     End Sub
 
     ''' <summary>
-    ''' The change request captured in xFEC113010 is stored and e-mailed to its contact.
+    ''' The change request saved in xFEC113010 is stored and e-mailed to its contact.
     ''' </summary>
     <Test>
     Public Sub ChangeRequestIsSavedAndMailed()
@@ -258,7 +258,6 @@ Public Class ConfigurationTests
             CType(Control(frm, "txtDistribuidor"), Control).Text = "Distribuidor Centro"
             CType(Control(frm, "btnGuardar"), DevExpress.XtraBars.BarItem).PerformClick()
             Assert.IsTrue(frm.Capturado, String.Join(" | ", texts))
-            Assert.IsTrue(New CLS_CapturaCambioV33BAL().SendInfo(frm.CapturaInfo))
         End Using
 
         Dim mails = Directory.GetFiles(MailDir).Select(Function(f) File.ReadAllText(f)).Where(Function(t) t.Contains(address)).ToList()
@@ -300,20 +299,21 @@ Public Class ConfigurationTests
     End Sub
 
     ''' <summary>
-    ''' A licence code is validated against the licence service and refused.
+    ''' A licence code entered in the catalogue wizard (xFEC114010) is validated by the licence service
+    ''' and refused.
     ''' </summary>
     <Test>
     Public Sub LicenceCodeIsRefused()
         Dim texts As New List(Of String)
-        Using frm As New LORVAVEX.MINETRA.WinForms.Chk_Net.Forms.xCNC250010(), answer = ConfigurationTests.Answer(frm, DialogResult.OK, texts)
+        Using frm As New xFEC114010(), answer = ConfigurationTests.Answer(frm, DialogResult.OK, texts)
             frm.Show()
-            Dim key = frm.ValidateSatelliteSerialKeyXtraUserControl1
-            key.ProgramCode = "IfrsCxC"
+            Application.DoEvents()
+            Dim key = CType(Control(frm, "ValidateSatelliteSerialKeyXtraUserControl1"), LORVAVEX.MINETRA.WinForms.Chk_Net.Controls.ValidateSatelliteSerialKeyXtraUserControl)
             key.SerialKey = "AAAA-BBBB-CCCC-DDDD"
-            CType(Control(key, "ValidateSimpleButton"), Button).PerformClick()
+            Click(Control(key, "ValidateSimpleButton"))
             Assert.IsFalse(key.IsValid)
         End Using
-        StringAssert.Contains("no es válida", String.Join(" | ", texts))
+        StringAssert.Contains("no es válida para IfrsCxC", String.Join(" | ", texts))
     End Sub
 
 End Class

@@ -1313,6 +1313,14 @@ CREATE TABLE EBOOK_VENTAS (
 INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES
     ('Encabezado', 'Encabezado de la empresa', 'EBOOK_ENCABEZADO'),
     ('Ventas', 'Ventas de la sucursal', 'EBOOK_VENTAS');
+
+-- Folio movements downloaded from or returned to the licence (xFEC270010; the balance xFEC260010 sums them).
+CREATE TABLE FACTURAK_FOLIOSCONTROL (
+    Id     serial PRIMARY KEY,
+    Folios integer NOT NULL,
+    Fecha  timestamp NOT NULL DEFAULT now()
+);
+
 -- Nombre comercial del receptor en la otra razón social, usuario y fecha en que se grabó (CLS_OperacionInfo).
 ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN NombreComercialOtraRazonSocial text, ADD COLUMN UserGrabador text, ADD COLUMN Fecha_Grabo timestamp;
 -- Clave de cada tipo de comprobante (FC factura, NC nota de crédito, PF prefactura) y si es de
@@ -1331,6 +1339,121 @@ CREATE TABLE IF NOT EXISTS Facturak_Integracion (
 );
 CREATE TABLE IF NOT EXISTS Satelites_Facturak_Interface_Invoices (
     Id serial PRIMARY KEY
+);
+
+-- Importación de CFDI recibidos (CLS_ImportCFDBAL): proveedores por RFC con su correo para los
+-- acuses, listas de RFC (por ejemplo las del SAT) en que se busca al emisor, y en el comprobante
+-- el resultado de su validación interna y las listas en que aparece su emisor.
+CREATE TABLE FACTURAK_PROVEEDORES (
+    Clave  serial PRIMARY KEY,
+    Rfc    varchar(13) NOT NULL,
+    Nombre text NOT NULL DEFAULT '',
+    Email  text NOT NULL DEFAULT ''
+);
+CREATE TABLE FACTURAK_LISTASRFC (
+    IdLista integer NOT NULL,
+    Rfc     varchar(13) NOT NULL,
+    PRIMARY KEY (IdLista, Rfc)
+);
+ALTER TABLE FACTURAK_COMPROBANTES ADD COLUMN ValidacionInterna text, ADD COLUMN ListasRFC text;
+-- Plantilla con que se notifica a los proveedores el resultado de sus CFDI (CLS_ImportCFD.SendResultsToSuppliers).
+INSERT INTO INTERFASEBETA_EMAILTEMPLATES (Name, Subject, Body) VALUES
+    ('VerificaNotificacionDeArchivos', 'Resultado de la validación de su CFDI @Serie@Folio',
+     '<p>@RazonSocial recibió sus comprobantes del @Fecha:</p>@GridResultList');
+-- Fixed (recurring) invoices: the books of their series (EFC840010, with the detail Carta_Porte), of their
+-- process (001-FACT-FIJ-PROC) and of the fixed credit and debit notes (FEC840111). Each document's number
+-- (Numero, Id, IdNumDocto, NumDocFacturaSinTalon) is its HDRId, filled when it is saved.
+CREATE FUNCTION FACTURAK_FACFIJAS_NUMERO() RETURNS trigger LANGUAGE plpgsql AS $$
+BEGIN
+    IF TG_TABLE_NAME = 'facturak_facfijas' THEN NEW.Numero := NEW.HDRId; NEW.Id := NEW.HDRId;
+    ELSIF TG_TABLE_NAME = 'facturak_facfijas_proc' THEN NEW.IdNumDocto := NEW.HDRId;
+    ELSE NEW.NumDocFacturaSinTalon := NEW.HDRId;
+    END IF;
+    RETURN NEW;
+END $$;
+CREATE TABLE FACTURAK_FACFIJAS (
+    HDRId             serial PRIMARY KEY,
+    Numero            integer,
+    Id                integer,
+    Career_Clave      text,
+    Encabezado        text,
+    Pie               text,
+    Carta_Intercambio text,
+    FechaCreacion     timestamp,
+    Tiempo_Vigencia   timestamp,
+    FechaBaja         timestamp,
+    Ultimo_Num_Docto  integer
+);
+CREATE TABLE FACTURAK_FACFIJAS_DET (
+    DETId       serial PRIMARY KEY,
+    HDRId       integer,
+    Carta_Porte text
+);
+CREATE TABLE FACTURAK_FACFIJAS_PROC (
+    HDRId            serial PRIMARY KEY,
+    IdNumDocto       integer,
+    IdDoc            integer,
+    IdVer            integer,
+    Folio            text,
+    Parametro        text,
+    Frecuencia       text,
+    FechaGeneracion  timestamp,
+    FechaEnvio       timestamp,
+    Cargos           numeric(18,6),
+    IMP              numeric(18,6),
+    LIVA             numeric(18,6),
+    Observaciones    text,
+    ObservacionesDoc text
+);
+CREATE TABLE FACTURAK_FACFIJAS_NOTAS (
+    HDRId                      serial PRIMARY KEY,
+    NumDocFacturaSinTalon      integer,
+    idPedidoAsociado           integer,
+    DescripcionTipoComprobante text,
+    CampoLetra                 text,
+    RFC                        text,
+    RazonSocial                text,
+    Folio                      text,
+    Descripcion                text,
+    Notas                      text,
+    Status                     text,
+    TipoMoneda                 text,
+    Cargo                      numeric(18,6),
+    Abono                      numeric(18,6),
+    Saldo                      numeric(18,6),
+    FechaFacturacion           timestamp,
+    VigenciaInicio             timestamp
+);
+CREATE TRIGGER FACTURAK_FACFIJAS_NUMERO BEFORE INSERT OR UPDATE ON FACTURAK_FACFIJAS FOR EACH ROW EXECUTE FUNCTION FACTURAK_FACFIJAS_NUMERO();
+CREATE TRIGGER FACTURAK_FACFIJAS_NUMERO BEFORE INSERT OR UPDATE ON FACTURAK_FACFIJAS_PROC FOR EACH ROW EXECUTE FUNCTION FACTURAK_FACFIJAS_NUMERO();
+CREATE TRIGGER FACTURAK_FACFIJAS_NUMERO BEFORE INSERT OR UPDATE ON FACTURAK_FACFIJAS_NOTAS FOR EACH ROW EXECUTE FUNCTION FACTURAK_FACFIJAS_NUMERO();
+INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName, DetailTableName) VALUES
+    ('EFC840010', 'Series de facturas fijas', 'FACTURAK_FACFIJAS', 'FACTURAK_FACFIJAS_DET'),
+    ('001-FACT-FIJ-PROC', 'Facturas fijas', 'FACTURAK_FACFIJAS_PROC', NULL),
+    ('FEC840111', 'Notas fijas', 'FACTURAK_FACFIJAS_NOTAS', NULL);
+
+-- Nombres que usa el SQL dado de xFEC500210 (borrar una operación de un libro cuyas tablas son las
+-- de las operaciones): BookScd del encabezado y BookId del detalle.
+ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN BookScd integer NOT NULL DEFAULT 0;
+ALTER TABLE FACTURAK_OPERACIONES_DETALLE ADD COLUMN BookId integer NOT NULL DEFAULT 0;
+
+-- Departamentos de la contabilidad y su cuenta (DefaultBooks.CLS_DepartamentoBAL, asistente xFEC114010).
+CREATE TABLE EBOOK_DEPARTAMENTOS (
+    Id           serial PRIMARY KEY,
+    Departamento text NOT NULL,
+    CveCta       text NOT NULL DEFAULT ''
+);
+
+-- Archivos anexos a los registros (CLS_FileAttach): el reporte de un tipo de comprobante
+-- (xFEC530110) o la plantilla de un formato de impresión (xFEC710111), por grupo e Id del registro.
+CREATE TABLE EBOOK_FILEATTACH (
+    Id          serial PRIMARY KEY,
+    Grupo       text    NOT NULL,
+    IdSec       integer NOT NULL,
+    FileName    text    NOT NULL DEFAULT '',
+    FileData    bytea,
+    ContentType text    NOT NULL DEFAULT '',
+    UNIQUE (Grupo, IdSec)
 );
 
 -- Listas y consultas (issue 15): tipo de addenda de los clientes especiales (CLS_AddendaTypeBAL) y

@@ -10,8 +10,11 @@
 '   stand-in: the stamp's UUID has a record in the PAC's folder (setting PACDirectory, format at
 '   the top of stubs/PAC/ServicioTimbrado.vb) with the same RFCs and total, and its status there.
 '   The plain call stops at the first fault; the detailed one gives every fault it finds (a bad
-'   seal and the status at the SAT). Each row comes back with its import status (eImportStatusCFD), IsValid and the
-'   reasons.
+'   seal and the status at the SAT). Each row comes back with the CFDI's data (RFCs, names, series, folio, date,
+'   totals...) in the columns the screen reads, its import status (eImportStatusCFD), IsValid and
+'   the reasons.
+' - GetCFDIsXFechas answers, like the SAT's download service, the CFDI the PAC stand-in stamped
+'   for a receiver RFC between two dates, with their data and XML.
 Imports System.Configuration
 Imports System.Globalization
 Imports System.IO
@@ -74,7 +77,9 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.FacturakS
             Dim result As DataTable = Source.Copy()
             For Each row As DataRow In result.Rows
                 Dim errores As New List(Of String)
-                Dim estado As eImportStatusCFD = CheckCfdi(FindXml(row, RepositoryPath), Detallado, errores)
+                Dim xml As String = FindXml(row, RepositoryPath)
+                Dim estado As eImportStatusCFD = CheckCfdi(xml, Detallado, errores)
+                SetData(row, xml)
                 SetResult(row, estado, errores)
             Next
             Return result
@@ -253,6 +258,48 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.FacturakS
             If columnas.Contains(CLS_ImportCFDBAL.XVALIDACION_COMPROBANTE) Then Row(CLS_ImportCFDBAL.XVALIDACION_COMPROBANTE) = valido
             If columnas.Contains(CLS_ImportCFDBAL.XADMIN_NOTE_TEXT) Then Row(CLS_ImportCFDBAL.XADMIN_NOTE_TEXT) = detalle
             If columnas.Contains(CLS_ImportCFDBAL.XIMPORTSTATUS_CFD) Then Row(CLS_ImportCFDBAL.XIMPORTSTATUS_CFD) = CInt(Estado)
+            If columnas.Contains(LoteClass.ColumnsName.colValidado) Then Row(LoteClass.ColumnsName.colValidado) = If(valido, 1, 0)
+            If columnas.Contains(LoteClass.ColumnsName.colRetStatus) Then
+                Row(LoteClass.ColumnsName.colRetStatus) = If(valido, ValidStatus, If(Estado = eImportStatusCFD.CANC, CancelAccepted, If(Estado = eImportStatusCFD.No_encontrado, NotFoundStatus, InvalidStatus)))
+            End If
+        End Sub
+
+        ''' <summary>
+        ''' Datos del comprobante en las columnas de la pantalla que los llevan.
+        ''' </summary>
+        Private Shared Sub SetData(ByVal Row As DataRow, ByVal Xml As String)
+            Dim doc As New XmlDocument()
+            Try
+                doc.LoadXml(If(Xml, String.Empty).Trim())
+            Catch ex As XmlException
+                Return
+            End Try
+            Dim root As XmlElement = doc.DocumentElement
+            Dim emisor As XmlElement = FirstElement(root, "Emisor")
+            Dim receptor As XmlElement = FirstElement(root, "Receptor")
+            Dim datos As New Dictionary(Of String, String) From {
+                {CLS_ImportCFDBAL.XPROVEEDOR_RFC, Attr(emisor, "Rfc")}, {CLS_ImportCFDBAL.XPROVEEDOR_NOMBRE, Attr(emisor, "Nombre")},
+                {CLS_ImportCFDBAL.XCLIENTE_RFC, Attr(receptor, "Rfc")}, {CLS_ImportCFDBAL.XCLIENTE_NOMBRE, Attr(receptor, "Nombre")},
+                {CLS_ImportCFDBAL.XTIPO_VERSION_CFD, Attr(root, "Version")}, {CLS_ImportCFDBAL.XTIPO_DOCUMENTO, Attr(root, "TipoDeComprobante")},
+                {CLS_ImportCFDBAL.XTIPO_COMPROBANTE, Attr(root, "TipoDeComprobante")}, {CLS_ImportCFDBAL.XIDENT_FOLIO, Attr(root, "Serie")},
+                {CLS_ImportCFDBAL.XFOLIO_COMPROBANTE, Attr(root, "Folio")}, {CLS_ImportCFDBAL.XFECHA_HORA_DOCUMENTO, Attr(root, "Fecha")},
+                {CLS_ImportCFDBAL.XPUNTO_EMISION, Attr(root, "LugarExpedicion")}, {CLS_ImportCFDBAL.XTIPO_MONEDA, Attr(root, "Moneda")},
+                {CLS_ImportCFDBAL.XTIPO_CAMBIO, Attr(root, "TipoCambio")}, {CLS_ImportCFDBAL.XCERTIFICADO_SELLO, Attr(root, "NoCertificado")},
+                {CLS_ImportCFDBAL.XTOTAL_IMPORTE_NETO, Attr(root, "SubTotal")}, {CLS_ImportCFDBAL.XTOTAL_COMPROBANTE, Attr(root, "Total")},
+                {CLS_ImportCFDBAL.XTOTAL_TASA_IVA, Attr(FirstElement(root, "Impuestos"), "TotalImpuestosTrasladados")},
+                {"UUID", Attr(FirstElement(root, "TimbreFiscalDigital"), "UUID")},
+                {LoteClass.ColumnsName.colFechaTimbrado, Attr(FirstElement(root, "TimbreFiscalDigital"), "FechaTimbrado")},
+                {LoteClass.ColumnsName.colNumCertSAT, Attr(FirstElement(root, "TimbreFiscalDigital"), "NoCertificadoSAT")},
+                {LoteClass.ColumnsName.colFormaPago, Attr(root, "FormaPago")}, {LoteClass.ColumnsName.colCondPago, Attr(root, "CondicionesDePago")},
+                {LoteClass.ColumnsName.colDescuento, Attr(root, "Descuento")}}
+            For Each dato As KeyValuePair(Of String, String) In datos
+                If Not Row.Table.Columns.Contains(dato.Key) OrElse String.IsNullOrEmpty(dato.Value) Then Continue For
+                Dim columna As DataColumn = Row.Table.Columns(dato.Key)
+                Try
+                    Row(columna) = Convert.ChangeType(dato.Value, columna.DataType, CultureInfo.InvariantCulture)
+                Catch ex As FormatException
+                End Try
+            Next
         End Sub
 
         Private Shared Function FirstElement(ByVal Root As XmlElement, ByVal LocalName As String) As XmlElement
@@ -263,6 +310,61 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.FacturakS
             If Element Is Nothing Then Return String.Empty
             Dim a As XmlAttribute = Element.Attributes.OfType(Of XmlAttribute)().FirstOrDefault(Function(x) String.Equals(x.LocalName, Name, StringComparison.OrdinalIgnoreCase))
             Return If(a Is Nothing, String.Empty, a.Value)
+        End Function
+
+#End Region
+
+#Region "Descarga"
+
+        ''' <summary>
+        ''' Los CFDI timbrados (registros del PAC) recibidos por el RFC con fecha de timbrado entre
+        ''' las dos fechas (días completos): un renglón cada uno con sus datos y su XML (CFDXML).
+        ''' </summary>
+        Public Function GetCFDIsXFechas(ByVal Rfc As String, ByVal FechaInicial As DateTime, ByVal FechaFinal As DateTime) As DataTable
+            Dim dt As New DataTable("CFDIs")
+            For Each name As String In {"FECHAEMISION", "NOMBRE", "RFCPROVEEDOR", "EMISORRFC", "SERIECOMPROBANTE", "FOLIOCOMPROBANTE", "EMISORDOMICILIO", "UUID", "FECHATIMBRADO", "CODIGO", "CFDXML"}
+                dt.Columns.Add(name, GetType(String))
+            Next
+            For Each name As String In {"TOTAL", "RETENCIONIVA", "RETENCIONISR", "RETENCIONIEPS"}
+                dt.Columns.Add(name, GetType(Decimal)).DefaultValue = 0D
+            Next
+            dt.Columns.Add("DESCARGAS", GetType(Integer)).DefaultValue = 0
+            If String.IsNullOrWhiteSpace(PACDirectory) OrElse Not Directory.Exists(PACDirectory) Then Return dt
+
+            For Each registro As String In Directory.GetFiles(PACDirectory, "*.txt")
+                Dim valores As Dictionary(Of String, String) = ReadPacRecord(Path.GetFileNameWithoutExtension(registro))
+                Dim timbrado As DateTime
+                If valores Is Nothing OrElse Not SameText(valores, "RfcReceptor", If(Rfc, String.Empty)) OrElse
+                   Not DateTime.TryParse(valores("FechaTimbrado"), CultureInfo.InvariantCulture, DateTimeStyles.None, timbrado) OrElse
+                   timbrado < FechaInicial.Date OrElse timbrado >= FechaFinal.Date.AddDays(1) Then Continue For
+                Dim rutaXml As String = Path.ChangeExtension(registro, ".xml")
+                If Not File.Exists(rutaXml) Then Continue For
+                Dim xml As String = File.ReadAllText(rutaXml)
+                Dim doc As New XmlDocument()
+                doc.LoadXml(xml)
+                Dim root As XmlElement = doc.DocumentElement
+                Dim emisor As XmlElement = FirstElement(root, "Emisor")
+                Dim row As DataRow = dt.NewRow()
+                row("FECHAEMISION") = Attr(root, "Fecha")
+                row("NOMBRE") = Attr(emisor, "Nombre")
+                row("RFCPROVEEDOR") = Attr(emisor, "Rfc")
+                row("EMISORRFC") = Attr(emisor, "Rfc")
+                row("SERIECOMPROBANTE") = Attr(root, "Serie")
+                row("FOLIOCOMPROBANTE") = Attr(root, "Folio")
+                row("CODIGO") = Attr(root, "Folio")
+                row("UUID") = valores("UUID")
+                row("FECHATIMBRADO") = valores("FechaTimbrado")
+                row("CFDXML") = xml
+                Dim total As Decimal
+                If Decimal.TryParse(Attr(root, "Total"), NumberStyles.Number, CultureInfo.InvariantCulture, total) Then row("TOTAL") = total
+                For Each retencion As XmlElement In root.GetElementsByTagName("*").OfType(Of XmlElement)().Where(Function(e) e.LocalName = "Retencion")
+                    Dim columna As String = If(Attr(retencion, "Impuesto") = "002", "RETENCIONIVA", If(Attr(retencion, "Impuesto") = "001", "RETENCIONISR", If(Attr(retencion, "Impuesto") = "003", "RETENCIONIEPS", Nothing)))
+                    Dim importe As Decimal
+                    If columna IsNot Nothing AndAlso Decimal.TryParse(Attr(retencion, "Importe"), NumberStyles.Number, CultureInfo.InvariantCulture, importe) Then row(columna) = CDec(row(columna)) + importe
+                Next
+                dt.Rows.Add(row)
+            Next
+            Return dt
         End Function
 
 #End Region

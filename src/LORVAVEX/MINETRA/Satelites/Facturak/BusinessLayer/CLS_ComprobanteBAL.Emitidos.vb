@@ -246,19 +246,21 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 #Region "Envío por correo"
 
         ''' <summary>
-        ''' Plantilla de impresión que una regla de impresión asigna al comprobante. Las reglas de
-        ''' impresión no se guardan en esta base de datos, así que ninguna aplica y el tipo de
-        ''' comprobante decide el formato.
+        ''' Plantilla de impresión que una regla de impresión asigna al comprobante; Nothing cuando
+        ''' ninguna aplica y el tipo de comprobante decide el formato.
         ''' </summary>
         Public Function GetComprobantePrintRule(ByVal ComprobanteInfo As CLS_ComprobanteInfo) As CLS_PrintTemplateInfo
-            Return Nothing
+            Dim SerieInfo As CLS_SerieInfo = New CLS_SerieBAL().GetSeriesBySerie(ComprobanteInfo.FolioSeries)
+            Return GetComprobantePrintRule(ComprobanteInfo, SerieInfo, GetReportDataSource(ComprobanteInfo, SerieInfo))
         End Function
 
         ''' <summary>
-        ''' Como GetComprobantePrintRule(ComprobanteInfo), con la serie y los datos del reporte.
+        ''' El formato de la primera regla de impresión (por prioridad y número) cuyos filtros
+        ''' coinciden todos con los datos del reporte: cada campo ⦅Tabla.Columna⦆ se lee del primer
+        ''' renglón de esa tabla; Nothing cuando ninguna aplica.
         ''' </summary>
         Public Function GetComprobantePrintRule(ByVal ComprobanteInfo As CLS_ComprobanteInfo, ByVal SerieInfo As CLS_SerieInfo, ByVal ReportData As DataSet) As CLS_PrintTemplateInfo
-            Return GetComprobantePrintRule(ComprobanteInfo)
+            Return New CLS_PrintRuleBAL().GetPrintTemplateFor(ReportData)
         End Function
 
         ''' <summary>
