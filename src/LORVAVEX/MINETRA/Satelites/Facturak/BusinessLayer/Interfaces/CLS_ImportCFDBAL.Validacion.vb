@@ -62,6 +62,11 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Interfaces
                 dt.Columns.Add(name, GetType(String))
             Next
             dt.Columns.Add(CFDConstants.ConstantChkMarks, GetType(Boolean)).DefaultValue = False
+            dt.Columns.Add(Helper_Constants.c_Field_PendienteAcuse, GetType(Integer)).DefaultValue = 0
+            dt.Columns.Add(Helper_Constants.c_Field_ClienteBool, GetType(Boolean)).DefaultValue = False
+            For Each name As String In {Helper_Constants.c_Field_ValidacionLRFC, Helper_Constants.c_Field_RegimenFiscal, Helper_Constants.c_Field_SelloCFDI, Helper_Constants.c_Field_SelloSAT}
+                dt.Columns.Add(name, GetType(String))
+            Next
             dt.Columns.Add(CFDConstants.ConstantFacturasObtenidasVuelta, GetType(Integer)).DefaultValue = 0
             For Each name As String In {CFDConstants.ConstantFechaMerge, CFDConstants.ConstantFileDateImported, CFDConstants.ConstantFormatoCBB, CFDConstants.ConstantListFilesAttach,
                                         CFDConstants.ConstantSoloConcentradoNomina, CFDConstants.ConstantGrpFlsTck}
