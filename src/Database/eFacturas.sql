@@ -1443,3 +1443,15 @@ CREATE TABLE EBOOK_DEPARTAMENTOS (
     Departamento text NOT NULL,
     CveCta       text NOT NULL DEFAULT ''
 );
+
+-- Archivos anexos a los registros (CLS_FileAttach): el reporte de un tipo de comprobante
+-- (xFEC530110) o la plantilla de un formato de impresión (xFEC710111), por grupo e Id del registro.
+CREATE TABLE EBOOK_FILEATTACH (
+    Id          serial PRIMARY KEY,
+    Grupo       text    NOT NULL,
+    IdSec       integer NOT NULL,
+    FileName    text    NOT NULL DEFAULT '',
+    FileData    bytea,
+    ContentType text    NOT NULL DEFAULT '',
+    UNIQUE (Grupo, IdSec)
+);
