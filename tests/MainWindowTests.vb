@@ -50,10 +50,16 @@ Public Class MainWindowTests
         Dim mine = NewSerie(2), other = NewSerie(2)
         Execute("INSERT INTO FACTURAK_USUARIO_SERIE (Usuario, Serie) VALUES (@u, @s)", "u", LORVAVEX.PROCNASA.GLOBAL.gUsuario.Login, "s", mine)
         Try
-            Using frm As New FC210010(), boxes = Answer(New List(Of String), DialogResult.OK)
+            Dim texts As New List(Of String)
+            Using frm As New FC210010(), boxes = Answer(texts, DialogResult.OK)
                 frm.Show()
                 Application.DoEvents()
                 Dim cboOperacion = CType(Control(frm, "cboOperacion"), ComboBox)
+                ' A type with no series of the user cannot be accepted.
+                cboOperacion.SelectedValue = 1
+                CType(Control(frm, "btnAceptar"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                Assert.AreNotEqual(DialogResult.OK, frm.DialogResult)
+                Assert.IsTrue(texts.Any(Function(t) t.Contains("Debe Seleccionar una serie")), String.Join("|", texts))
                 cboOperacion.SelectedValue = 2
                 Dim series = CType(CType(Control(frm, "cboSerie"), ComboBox).DataSource, DataTable).DefaultView
                 CollectionAssert.AreEqual({mine}, series.Cast(Of DataRowView).Select(Function(r) r("Serie")).ToArray())
