@@ -286,7 +286,7 @@ Partial Public Class xFEC1120010
     End Function
 
     Private Sub LoadAyudaDetail(o As Object)
-        Dim arrListResultado As List(Of CLS_TabEstInfo) = (New CLS_HELP).FindBy(New CLS_TabEstInfo With {.Description = "ADMC"})
+        Dim arrListResultado As List(Of CLS_TabEstInfo) = (New LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.CLS_HELP).FindBy(New CLS_TabEstInfo With {.Description = "ADMC"})
 
         If Not arrListResultado Is Nothing AndAlso arrListResultado.Count > 0 Then
             ' Only the first matching help definition is used. When none is found, nothing
