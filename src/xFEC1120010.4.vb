@@ -18,7 +18,7 @@ Partial Public Class xFEC1120010
     Private cpy As CLS_RecepcionPagos
     Private cpz As String
     Private cqa As LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Sinf.CLS_GeneralConfigInfo
-    Private cqb As LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.CLS_SucursalBAL
+    Private cqb As New LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.CLS_SucursalBAL
     Private cqd As List(Of CLS_SurcursalInfo)
     Private Sub xFEC1120010_Load(ByVal e As Object, ByVal g As System.EventArgs) Handles MyBase.Load
         Try
@@ -290,21 +290,21 @@ Partial Public Class xFEC1120010
                         Dim docto As New CLS_DoctoRelacionado
                         Dim row As DataRow = Me.GridView5.GetDataRow(i)
 
-                        docto.Id = row("IDPago")
+                        docto.Id = row("Id")
                         docto.IdDocumento = row("IDDocumento")
                         docto.Serie = row("Serie")
                         docto.Folio = row("Folio")
                         docto.MonedaDR = row("MonedaDR")
 
-                        ' EquivalenciaDR is first formatted to six decimals. For MXN rows the raw
+                        ' TipoCambioDR is first formatted to six decimals. For MXN rows the raw
                         ' value then overwrites that, so the order of these two blocks decides
                         ' which form is stored.
-                        If Not row("EquivalenciaDR") = String.Empty Then
-                            docto.TipoCambioDR = FormatNumber(Convert.ToDouble(row("EquivalenciaDR")), 6)
+                        If Not row("TipoCambioDR") = String.Empty Then
+                            docto.TipoCambioDR = FormatNumber(Convert.ToDouble(row("TipoCambioDR")), 6)
                         End If
 
                         If String.Compare(CStr(row("MonedaDR")), "MXN", True) = 0 Then
-                            docto.TipoCambioDR = row("EquivalenciaDR")
+                            docto.TipoCambioDR = row("TipoCambioDR")
                         End If
 
 

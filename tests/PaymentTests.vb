@@ -87,6 +87,114 @@ Public Class PaymentTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Generating a payment (cls_RecepcionPagos.GenerarPago): two stamped PPD invoices of one client go to
+    ''' the payment dialog (xFEC1120010) with their balances; paying both in full there, the payment is
+    ''' saved, stamped through the payment complement path and linked to its receipt.
+    ''' </summary>
+    <Test>
+    Public Sub PaymentForTwoInvoicesIsGeneratedAndStamped()
+        Dim invoices = PaymentSetup()
+        Try
+            Dim pago As LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.CLS_RecepcionPagos = New LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.CLS_RecepcionPagos()
+            Dim operacion As CLS_OperacionInfo = Nothing
+            Dim ok As Boolean
+            Dim texts As New List(Of String)
+            Using Answer(Sub(dialog) PayAll(dialog, 0, texts), texts)
+                ok = pago.GenerarPago(invoices, operacion, True)
+            End Using
+            Assert.IsTrue(ok, String.Join(" | ", texts))
+            Dim row = Scalar("SELECT ComprobanteId FROM FACTURAK_PAGOS WHERE RFC = @p ORDER BY Id DESC LIMIT 1", invoices(0).Receptor.Rfc)
+            Dim receipt = New CLS_ComprobanteBAL().GetComprobante(New CLS_ComprobanteInfo With {.Id = CInt(row), .ComprobanteBookId = CInt(Scalar("SELECT ComprobanteBookId FROM FACTURAK_PAGOS WHERE ComprobanteId = @p", row))})
+            Dim docs = XDocument.Parse(receipt.CFDXML).Descendants().Where(Function(e) e.Name.LocalName = "DoctoRelacionado").ToList()
+            CollectionAssert.AreEquivalent(invoices.Select(Function(o) o.UUID), docs.Select(Function(e) CStr(e.Attribute("IdDocumento"))))
+            Assert.IsTrue(docs.All(Function(e) CDec(e.Attribute("ImpSaldoInsoluto")) = 0))
+        Finally
+            PaymentTeardown()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The payment dialog refuses an amount above a document's balance: the message says so, the dialog
+    ''' stays open and no payment is generated.
+    ''' </summary>
+    <Test>
+    Public Sub AmountAboveBalanceIsRefused()
+        Dim invoices = PaymentSetup()
+        Try
+            Dim texts As New List(Of String)
+            Dim before = Scalar("SELECT COUNT(*) FROM FACTURAK_PAGOS WHERE @p = @p", 0)
+            Dim ok As Boolean
+            Using Answer(Sub(dialog) PayAll(dialog, 1, texts), texts)
+                ok = New LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.CLS_RecepcionPagos().GenerarPago(invoices, Nothing, True)
+            End Using
+            Assert.IsFalse(ok)
+            Assert.IsTrue(texts.Any(Function(t) t.Contains("menor al Actual Saldo")), String.Join(" | ", texts))
+            Assert.AreEqual(before, Scalar("SELECT COUNT(*) FROM FACTURAK_PAGOS WHERE @p = @p", 0))
+        Finally
+            PaymentTeardown()
+        End Try
+    End Sub
+
+    Private certificate As CLS_CertificadoInfo
+
+    ''' <summary>Two PPD invoices of one client, stamped, posted, the client in the accounting book.</summary>
+    Private Function PaymentSetup() As List(Of CLS_OperacionInfo)
+        Program.CargaConfiguracion()
+        LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.MOD_General.gSinfConnectionString = LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString
+        Dim certBAL As New CLS_CertificadoBAL()
+        certificate = certBAL.ProcessCertificatePrivateFile(New CLS_CertificadoInfo With {.CetificateFile = Path.Combine(DataDir, "csd.cer"), .KeyFile = Path.Combine(DataDir, "csd.key"), .Password = "12345678a"})
+        certBAL.Save(certificate)
+        Scalar("INSERT INTO SINF_GENERALCONFIG (CveCtaMayorClientes) SELECT @p WHERE NOT EXISTS (SELECT 1 FROM SINF_GENERALCONFIG)", "105")
+        If CLng(Scalar("SELECT COUNT(*) FROM FACTURAK_SERIES s JOIN FACTURAK_TIPOSCOMPROBANTE t ON t.Id = s.OperationType WHERE t.TipoCfd = @p", 4)) = 0 Then
+            Dim tipo = CInt(Scalar("INSERT INTO FACTURAK_TIPOSCOMPROBANTE (Descripcion, TipoCfd, TipoOperacion) VALUES ('Pago', @p, 4) RETURNING Id", 4))
+            Call New CLS_SerieBAL().Save(New CLS_SerieInfo With {.Serie = "P" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper(), .BookId = 1, .Rfc = "AAA010101AAA", .NextFolio = 1, .OperationType = tipo}, True)
+        End If
+        Scalar("INSERT INTO EBOOK_CLIENTES (RFC, NombreComercial, CveCtaContable) SELECT @p, 'PUBLICO EN GENERAL', '105-001' WHERE NOT EXISTS (SELECT 1 FROM EBOOK_CLIENTES WHERE RFC = @p)", "XAXX010101000")
+        Dim invoices As New List(Of CLS_OperacionInfo)
+        For i = 1 To 2
+            Dim c = StampedInvoice()
+            Dim serie = New CLS_SerieBAL().GetSeriesBySerie(c.FolioSeries)
+            Dim o = New CLS_OperacionBAL().GetOperacion(serie, c.OperationId)
+            o.UUID = c.UUID : o.FolioSerie = c.FolioSeries : o.FolioNumber = CInt(c.FolioNumber) : o.TotalImporte = 116D
+            o.TipoComprobante = New CLS_TipoComprobanteInfo With {.TipoCfd = TypeCFD.Facturas}
+            o.cxcFolioPoliza = "POL-" & i
+            invoices.Add(o)
+        Next
+        Return invoices
+    End Function
+
+    Private Sub PaymentTeardown()
+        Call New CLS_CertificadoBAL().Delete(certificate)
+    End Sub
+
+    ''' <summary>Once the dialog has loaded (it has read the client's account, cpx), pays each document its balance plus extra in the grid, then accepts.</summary>
+    Private Shared Sub PayAll(ByVal dialog As Form, ByVal extra As Decimal, ByVal texts As List(Of String))
+        Dim wait As New Timer With {.Interval = 100}
+        AddHandler wait.Tick, Sub()
+                                  If String.IsNullOrEmpty(Member(dialog, "cpx")) Then Return
+                                  wait.Dispose()
+                                  Try
+                                      ' typed into the Importe pagado cell of each document, as a user does
+                                      Dim grid As DataGridView = GetType(DevExpress.XtraGrid.GridControl).GetField("Grid", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Member(dialog, "GridControl1"))
+                                      Dim column = grid.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) c.DataPropertyName = "ImpPagado").Index
+                                      For i = 0 To grid.Rows.Count - 1
+                                          Dim saldo = CDec(CType(grid.Rows(i).DataBoundItem, DataRowView)("ImpSaldoAnt"))
+                                          grid.CurrentCell = grid.Rows(i).Cells(column)
+                                          grid.BeginEdit(True)
+                                          grid.EditingControl.Text = (saldo + extra).ToString(Globalization.CultureInfo.InvariantCulture)
+                                          grid.EndEdit()
+                                      Next
+                                      Member(dialog, "FormaDePagoTextEdit").Text = "03"
+                                      Member(dialog, "ValidarEditarCommandBarItem").PerformClick()
+                                  Catch ex As Exception
+                                      texts.Add(ex.ToString())
+                                  End Try
+                                  If dialog.DialogResult <> DialogResult.OK Then dialog.Close()
+                              End Sub
+        wait.Start()
+    End Sub
+
     ''' <summary>An operation of 100.00 plus 16% VAT issued at a branch, in a series of its own, stamped by the program.</summary>
     Private Shared Function StampedInvoice() As CLS_ComprobanteInfo
         Dim serie As New CLS_SerieInfo With {.Serie = "I" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper(), .BookId = 1, .Rfc = "AAA010101AAA", .NextFolio = 1}
@@ -128,7 +236,7 @@ Public Class PaymentTests
     ''' <summary>
     ''' Fills the first dialog that opens and answers Yes to each message box.
     ''' </summary>
-    Private Shared Function Answer(ByVal fill As Action(Of Form)) As Timer
+    Private Shared Function Answer(ByVal fill As Action(Of Form), Optional ByVal texts As List(Of String) = Nothing) As Timer
         Dim answered As New List(Of Form)
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
@@ -137,6 +245,7 @@ Public Class PaymentTests
                                    If TypeOf box Is LORVAVEX.MINETRA.WinForms.eBookGeneralRibbonForm AndAlso fill IsNot Nothing Then
                                        fill(box)
                                    Else
+                                       If texts IsNot Nothing Then texts.Add(box.Text & ": " & String.Join(" ", box.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) f.GetValue(box))))
                                        box.DialogResult = DialogResult.Yes
                                    End If
                                Next
