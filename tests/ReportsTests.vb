@@ -40,10 +40,10 @@ Public Class ReportsTests
     End Sub
 
     ''' <summary>An operation of 100.00 plus 16% VAT, in a series of its own, stamped by the program.</summary>
-    Private Shared Function StampedInvoice() As CLS_ComprobanteInfo
+    Private Shared Function StampedInvoice(Optional ByVal Rfc As String = "XAXX010101000") As CLS_ComprobanteInfo
         Dim serie As New CLS_SerieInfo With {.Serie = "R" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper(), .BookId = 1, .Rfc = "AAA010101AAA", .NextFolio = 1, .OperationType = tipoId}
         Call New CLS_SerieBAL().Save(serie, True)
-        Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "CLIENTE " & serie.Serie},
+        Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = Rfc, .RazonSocial = "CLIENTE " & serie.Serie},
                                               .FormaPago = "99", .MetodoPago = "PPD", .Moneda = "MXN", .UsoCFDI = "G03"}
         op.Detalle.Add(New CLS_OperacionDetalleInfo With {.ClaveProdServ = "84111506", .ClaveUnidad = "E48", .Descripcion = "Servicio",
                                                           .Cantidad = 2, .ValorUnitario = 50, .Importe = 100, .IvaPorciento = 16, .IvaImporte = 16})
@@ -153,6 +153,49 @@ Public Class ReportsTests
             Assert.AreEqual(1, rows.Count, rows.RowFilter & " " & String.Join(",", rows.Cast(Of DataRowView).Select(Function(r) r("Serie").ToString() & r("Estatus").ToString())))
             Assert.AreEqual(yaCancelada.UUID, rows(0)("Referencia"))
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' Two CFDI stamped for the company are listed in xFEC580010 by the download service for the
+    ''' day, and the two marked are downloaded from the store into the chosen folder, one XML each.
+    ''' </summary>
+    <Test>
+    Public Sub TwoListedInvoicesAreDownloadedToAFolder()
+        Dim cn = LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString
+        Dim rfc = New LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.DefaultBooks.CLS_CompaniaBAL().GetCompaniaInfo().Rfc
+        Dim companyId As Object = Nothing
+        If String.IsNullOrEmpty(rfc) Then
+            rfc = "LIS010101AA1"
+            companyId = SqlHelper.ExecuteScalar("INSERT INTO EBOOK_COMPANIA (Rfc, RazonSocial) VALUES ('LIS010101AA1', 'Listas') RETURNING Id", cn)
+        End If
+        Dim folder = Path.Combine(Path.GetTempPath(), "listas-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Try
+            Dim uuids = {StampedInvoice(rfc).UUID, StampedInvoice(rfc).UUID}
+            Using form As New xFEC580010(), chooser As New Timer With {.Interval = 100}
+                AddHandler chooser.Tick, Sub()
+                                             For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                                 Dim owner = box.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(box)
+                                                 If TypeOf owner Is FolderBrowserDialog Then CType(owner, FolderBrowserDialog).SelectedPath = folder
+                                                 box.DialogResult = If(owner Is Nothing, DialogResult.Yes, DialogResult.OK)
+                                             Next
+                                         End Sub
+                form.Show()
+                Application.DoEvents()
+                Member(Of DevExpress.XtraEditors.DateEdit)(form, "dtFechaInicial").EditValue = Date.Today
+                Member(Of DevExpress.XtraEditors.DateEdit)(form, "dtFechaFinal").EditValue = Date.Today
+                Member(Of DevExpress.XtraEditors.SimpleButton)(form, "SimpleButton1").PerformClick()
+                Assert.AreEqual(2, Mark(form, "checkMarksSelection", "GridView1", Function(r) uuids.Contains(CStr(r("UUID")))).SelectedCount)
+                chooser.Start()
+                Member(Of DevExpress.XtraBars.BarItem)(form, "BuscarBarButtonItem").PerformClick()
+            End Using
+            Dim files = Directory.GetFiles(folder, "*.xml")
+            Assert.AreEqual(2, files.Length)
+            Assert.AreEqual(2, files.Count(Function(f) uuids.Any(Function(u) File.ReadAllText(f).Contains(u))))
+        Finally
+            Directory.Delete(folder, True)
+            If companyId IsNot Nothing Then SqlHelper.ExecuteNonQuery("DELETE FROM EBOOK_COMPANIA WHERE Id = " & CInt(companyId), cn)
+        End Try
     End Sub
 
     ''' <summary>

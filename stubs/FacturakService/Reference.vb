@@ -322,10 +322,10 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.FacturakS
         ''' </summary>
         Public Function GetCFDIsXFechas(ByVal Rfc As String, ByVal FechaInicial As DateTime, ByVal FechaFinal As DateTime) As DataTable
             Dim dt As New DataTable("CFDIs")
-            For Each name As String In {"FECHAEMISION", "NOMBRE", "RFCPROVEEDOR", "EMISORRFC", "SERIECOMPROBANTE", "FOLIOCOMPROBANTE", "EMISORDOMICILIO", "UUID", "FECHATIMBRADO", "CODIGO", "CFDXML"}
+            For Each name As String In {"FECHAEMISION", "NOMBRE", "RFCPROVEEDOR", "EMISORRFC", "SERIECOMPROBANTE", "FOLIOCOMPROBANTE", "EMISORDOMICILIO", "UUID", "FECHATIMBRADO", "CODIGO", "CFDXML", "TOTAL"}
                 dt.Columns.Add(name, GetType(String))
             Next
-            For Each name As String In {"TOTAL", "RETENCIONIVA", "RETENCIONISR", "RETENCIONIEPS"}
+            For Each name As String In {"RETENCIONIVA", "RETENCIONISR", "RETENCIONIEPS"}
                 dt.Columns.Add(name, GetType(Decimal)).DefaultValue = 0D
             Next
             dt.Columns.Add("DESCARGAS", GetType(Integer)).DefaultValue = 0
@@ -355,8 +355,8 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.FacturakS
                 row("UUID") = valores("UUID")
                 row("FECHATIMBRADO") = valores("FechaTimbrado")
                 row("CFDXML") = xml
-                Dim total As Decimal
-                If Decimal.TryParse(Attr(root, "Total"), NumberStyles.Number, CultureInfo.InvariantCulture, total) Then row("TOTAL") = total
+                ' TOTAL is the text of the attribute: the screen joins it into the blob's name.
+                row("TOTAL") = Attr(root, "Total")
                 For Each retencion As XmlElement In root.GetElementsByTagName("*").OfType(Of XmlElement)().Where(Function(e) e.LocalName = "Retencion")
                     Dim columna As String = If(Attr(retencion, "Impuesto") = "002", "RETENCIONIVA", If(Attr(retencion, "Impuesto") = "001", "RETENCIONISR", If(Attr(retencion, "Impuesto") = "003", "RETENCIONIEPS", Nothing)))
                     Dim importe As Decimal

@@ -642,7 +642,25 @@ Namespace Global.DevExpress.XtraEditors
         Public Property ActiveGlowColor As Color
         Public Property ShowMdiChildCaptionInParentTitle As Boolean
         Public Property HtmlText As String
-        Public Property IconOptions As Object
+        Public ReadOnly Property IconOptions As New FormIconOptions(Me)
+    End Class
+
+    ''' <summary>The icon settings of a form: its Icon is the form's.</summary>
+    Public Class FormIconOptions
+        Private ReadOnly _form As Form
+
+        Public Sub New(form As Form)
+            _form = form
+        End Sub
+
+        Public Property Icon As Icon
+            Get
+                Return _form.Icon
+            End Get
+            Set(value As Icon)
+                If value IsNot Nothing Then _form.Icon = value
+            End Set
+        End Property
     End Class
 
     ''' <summary>The user controls of the suite: a UserControl with look-and-feel settings.</summary>
