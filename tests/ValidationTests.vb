@@ -36,10 +36,14 @@ Public Class ValidationTests
     End Sub
 
     ''' <summary>
-    ''' A CFDI sealed and stamped by the program; unless Keep, its issued copy leaves the database so
+    ''' A CFDI sealed and stamped by the program; with Forget its issued copy leaves the database so
     ''' that it arrives as a new received CFDI.
     ''' </summary>
     Private Shared Function Stamp(ByVal Forget As Boolean) As String
+        Return StampComprobante(Forget).CFDXML
+    End Function
+
+    Private Shared Function StampComprobante(ByVal Forget As Boolean) As CLS_ComprobanteInfo
         Dim serie As New CLS_SerieInfo With {.Serie = "V" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper(), .BookId = 1, .Rfc = "AAA010101AAA", .NextFolio = 1}
         Call New CLS_SerieBAL().Save(serie, True)
         Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "PUBLICO EN GENERAL"},
@@ -56,7 +60,7 @@ Public Class ValidationTests
                 cmd.ExecuteNonQuery()
             End Using
         End If
-        Return cfd.CFDXML
+        Return cfd
     End Function
 
     <SetUp>
@@ -278,6 +282,28 @@ Public Class ValidationTests
         Assert.IsNotNull(New CLS_ComprobanteBAL().GetComprobanteByUUID(Uuid(_valid)))
         Assert.IsNull(New CLS_ComprobanteBAL().GetComprobanteByUUID(Uuid(_wrongSeal)))
         Assert.IsTrue(File.Exists(Path.Combine(_processed, "Recibidos_valido.xml")))
+    End Sub
+
+    ''' <summary>
+    ''' The service's answer from the PAC's records: a CFDI cancelled there comes back CANC and one
+    ''' whose UUID the PAC never stamped No_encontrado, both not valid.
+    ''' </summary>
+    <Test>
+    Public Sub ServiceAnswersCancelledAndUnknownStamps()
+        Dim cancelled = StampComprobante(False)
+        Assert.AreEqual(1, New CLS_ComprobanteBAL().CancelaComprobante(cancelled, False))
+        Dim unknown = _valid.Replace(Uuid(_valid), Guid.NewGuid().ToString().ToUpper())
+        Directory.Delete(_input, True)
+        Directory.CreateDirectory(_input)
+        File.WriteAllText(Path.Combine(_input, "cancelado.xml"), cancelled.CFDXML)
+        File.WriteAllText(Path.Combine(_input, "desconocido.xml"), unknown)
+        Dim bal As New CLS_ImportCFDBAL(CLS_ComprobanteInfo.eCFDDirection.Recibidos, _processed)
+        bal.LoadFilesFromDirectory(_input)
+        Dim result = New CLS_FacturakServiceProxy().ValidateSATRequirementsWebService(CLS_ComprobanteInfo.eCFDDirection.Recibidos, _processed, FacturakService.eImportStatusCFD.OK, bal.ImportCFDXMLTable)
+        Dim status = Function(name As String) CType(result.Select(String.Format("XML_FILE_NAME = '{0}'", name))(0)("IMPORTSTATUS_CFD"), eImportStatusCFD)
+        Assert.AreEqual(eImportStatusCFD.CANC, status("cancelado.xml"))
+        Assert.AreEqual(eImportStatusCFD.No_encontrado, status("desconocido.xml"))
+        Assert.AreEqual(0, result.Select("IsValid = True").Length)
     End Sub
 
 End Class
