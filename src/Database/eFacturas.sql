@@ -1482,3 +1482,15 @@ ALTER TABLE Satelites_Facturak_Interface_Invoices
     ADD COLUMN DESCRIPCION_MSG text NOT NULL DEFAULT '', ADD COLUMN C_RESULTADO text NOT NULL DEFAULT '';
 CREATE TABLE Satelites_Facturak_Interface_Payments (LIKE Satelites_Facturak_Interface_Invoices INCLUDING DEFAULTS);
 ALTER TABLE Satelites_Facturak_Interface_Payments ALTER COLUMN ES_PAGO SET DEFAULT 1;
+
+-- Folios que el SAT tiene registrados (CLS_SerieBAL.FoliosAreValidForSAT, listado xFEC240310):
+-- RFC, serie, número y año de aprobación y rango de folios.
+CREATE TABLE FACTURAK_FOLIOSSAT (
+    Id             serial  PRIMARY KEY,
+    Rfc            text    NOT NULL,
+    Serie          text    NOT NULL DEFAULT '',
+    ApprovalNumber integer NOT NULL,
+    ApprovalYear   integer NOT NULL,
+    FirstFolio     bigint  NOT NULL,
+    LastFolio      bigint  NOT NULL
+);
