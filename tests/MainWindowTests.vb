@@ -167,6 +167,25 @@ Public Class MainWindowTests
         Assert.AreEqual({50D}, docs.Select(Function(d) d.Monto).ToArray())
     End Sub
 
+    ''' <summary>
+    ''' The other pending-operations screen (xFEC500011) lists the available pending operations by
+    ''' their "Id.".
+    ''' </summary>
+    <Test>
+    Public Sub SecondPendingScreenListsTheOperation()
+        Dim serie = New CLS_SerieBAL().GetSeriesBySerie(NewSerie(1))
+        Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XEXX010101000", .RazonSocial = "Pendiente"}}
+        Call New CLS_OperacionBAL().Save(serie, op)
+        Dim texts As New List(Of String)
+        Using frm As New xFEC500011(), boxes = Answer(texts, DialogResult.OK)
+            frm.Show()
+            Application.DoEvents()
+            Dim view = CType(CType(Control(frm, "ciDetalles"), DevExpress.XtraGrid.GridControl).DataSource, DataView)
+            Assert.IsNotNull(view, String.Join("|", texts))
+            Assert.IsTrue(view.Cast(Of DataRowView).Any(Function(r) CInt(r("Id.")) = op.Id AndAlso CStr(r("Serie")) = serie.Serie))
+        End Using
+    End Sub
+
 #Region "Ayudas"
 
     ''' <summary>An operation of the series and its issued comprobante (folio 7, the given UUID).</summary>

@@ -12,11 +12,11 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 #Region "Pendientes"
 
         ''' <summary>
-        ''' Columnas de la lista de pendientes, con los nombres que leen las pantallas: iOperationID y
-        ''' Folio (el Id de la operación), Serie, Estado (0 pendiente) y bGeneradoEnSatelite.
+        ''' Columnas de la lista de pendientes, con los nombres que leen las pantallas: iOperationID, Folio
+        ''' e "Id." (el Id de la operación), Serie, Estado (0 pendiente), StatusInternal (1 disponible) y bGeneradoEnSatelite.
         ''' </summary>
         Private Const PendientesSelect As String =
-            "SELECT o.Id AS iOperationID, o.Id AS Folio, o.Id, o.BookId, o.FolioSerie AS Serie, 0 AS Estado, 0 AS bGeneradoEnSatelite, " &
+            "SELECT o.Id AS iOperationID, o.Id AS Folio, o.Id, o.Id AS ""Id."", o.BookId, o.FolioSerie AS Serie, 0 AS Estado, 1 AS StatusInternal, 0 AS bGeneradoEnSatelite, " &
             "o.InvoiceDate AS FechaOperacion, o.ReceptorRfc AS RFC, o.ReceptorRazonSocial AS Cliente, o.NumeroOrden, " &
             "o.NumeroControl AS Referencia, o.Moneda, o.Subtotal, o.TotalIva, o.TotalImporte AS Total{0} " &
             "FROM FACTURAK_OPERACIONES o LEFT JOIN FACTURAK_SERIES s ON s.Serie = o.FolioSerie " &
