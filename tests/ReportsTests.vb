@@ -199,6 +199,24 @@ Public Class ReportsTests
     End Sub
 
     ''' <summary>
+    ''' xFEC510011 lists the month's stamped invoices not yet sent to the concentrator.
+    ''' </summary>
+    <Test>
+    Public Sub ConcentratorListsTheMonthsInvoicesNotSent()
+        Dim info = StampedInvoice()
+        Using form As New xFEC510011()
+            form.Show()
+            Application.DoEvents()
+            Member(Of DevExpress.XtraBars.BarEditItem)(form, "BarPeriodoControl").EditValue = info.InvoiceDate.Year
+            Member(Of DevExpress.XtraBars.BarEditItem)(form, "BarMesControl").EditValue = {"Enero", "Febrero", "Marzo", "Abril", "Mayo", "Junio", "Julio", "Agosto", "Septiembre", "Octubre", "Noviembre", "Diciembre"}(info.InvoiceDate.Month - 1)
+            Member(Of DevExpress.XtraBars.BarItem)(form, "Procesar").PerformClick()
+            Dim rows = CType(Find(Of DevExpress.XtraGrid.GridControl)(form, "GridControl1").DataSource, DataTable).Select("Id = " & info.Id)
+            Assert.AreEqual(1, rows.Length)
+            Assert.AreEqual(False, rows(0)("Enviado"))
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' The month's stamped invoices are listed in xFEC560010 and written to the monthly SAT report,
     ''' one line per invoice with its receptor, series, folio, amounts, status and effect.
     ''' </summary>

@@ -1494,3 +1494,11 @@ CREATE TABLE FACTURAK_FOLIOSSAT (
     FirstFolio     bigint  NOT NULL,
     LastFolio      bigint  NOT NULL
 );
+-- Envío de las cuentas por cobrar al concentrador (CLS_ConcentradorBAL, xFEC510011): su
+-- configuración por libro y, en cada comprobante, si ya se envió y cuándo.
+CREATE TABLE FACTURAK_CONCENTRADOR (
+    Libro          text    PRIMARY KEY,
+    idProyectoRaiz integer NOT NULL DEFAULT 0,
+    fechaProceso   timestamp
+);
+ALTER TABLE FACTURAK_COMPROBANTES ADD COLUMN EnviadoConcentrador boolean NOT NULL DEFAULT false, ADD COLUMN FechaEnvioConcentrador timestamp;

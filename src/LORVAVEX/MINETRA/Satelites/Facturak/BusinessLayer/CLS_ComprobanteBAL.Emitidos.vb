@@ -27,7 +27,9 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             "c.Email AS EmailReceptor, CAST(c.IsSent AS integer) AS EmailEnviados, c.SubTotal, c.Iva, c.Total, c.Moneda, c.Paridad AS TipoCambio, " &
             "CAST(c.IsCancelled AS integer) AS EsCancelado, CAST(c.isCancelledSAT AS integer) AS EsCanceladoSAT, " &
             "CAST(c.IsCancelledInGuardata AS integer) AS Cancelado_Guardata, c.EstatusSAT AS StatusSAT, c.OperationId, c.OperationBookId, " &
-            "c.Id AS ComprobanteId, c.ComprobanteBookId, c.OperationBookId AS Files, c.OperationId AS Semestre " &
+            "c.Id AS ComprobanteId, c.ComprobanteBookId, c.OperationBookId AS Files, c.OperationId AS Semestre, " &
+            "c.FolioSeries, c.ReceptorName AS RazonSocialReceptor, CAST(c.IsSent AS integer) AS wasSent, CAST(c.IsCancelled AS integer) AS wasCancelled, c.Id AS come_cdgo, " &
+            "CAST(EXISTS (SELECT 1 FROM FACTURAK_CLIENTES cl WHERE cl.Id = c.IDCliente AND cl.AddendaTypeCode <> '') AS integer) AS WithComplemento " &
             "FROM FACTURAK_COMPROBANTES c " &
             "WHERE EXTRACT(YEAR FROM c.InvoiceDate) = @Anio AND EXTRACT(MONTH FROM c.InvoiceDate) = @Mes"
 

@@ -50,6 +50,24 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 
 #End Region
 
+#Region "Concentrador"
+
+        ''' <summary>
+        ''' Comprobantes timbrados del mes aún no enviados al concentrador (xFEC510011), con su
+        ''' estado de timbrado, cancelación y envío.
+        ''' </summary>
+        Public Function GetComprobantesNoEnviadosConcentradorTable(ByVal Anio As Integer, ByVal Mes As Integer) As DataTable
+            Return QueryOn(ConnectionString,
+                "SELECT c.Id, c.ReceptorName AS ""TaxpayerId"", c.ReceptorRfc AS ""NumeroDeCtaEnTercero"", c.FolioSeries || c.FolioNumber AS ""Serie"", " &
+                "c.Moneda AS ""TasaDeConversion"", c.Moneda AS ""FormaDePago"", c.Moneda AS ""Forma_de_Pago"", c.Version AS ""CFDType"", c.UUID AS ""Uso_Factura"", " &
+                "CASE WHEN c.IsCancelled THEN 'Cancelada' ELSE 'Vigente' END AS ""Estatus_Proceso"", COALESCE(c.UUID, '') <> '' AS ""Timbrada"", " &
+                "c.EnviadoConcentrador AS ""Enviado"", c.EstatusSAT AS ""EstatusContabilidad"", c.InvoiceDate AS ""Fecha_de_Proceso"", c.FechaEnvioConcentrador AS ""FechaEnvio"" " &
+                "FROM FACTURAK_COMPROBANTES c WHERE COALESCE(c.UUID, '') <> '' AND NOT c.EnviadoConcentrador " &
+                "AND EXTRACT(YEAR FROM c.InvoiceDate) = @Anio AND EXTRACT(MONTH FROM c.InvoiceDate) = @Mes ORDER BY c.InvoiceDate, c.Id", "Anio", Anio, "Mes", Mes)
+        End Function
+
+#End Region
+
 #Region "Cancelados"
 
         ''' <summary>
