@@ -156,8 +156,10 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Complementos
         ''' documento relacionado.
         ''' </summary>
         Public Function GetRepSubPagosAnt(ByVal Year As String, ByVal Month As String) As DataTable
-            Return Table(RepSubPagosSelect & "WHERE p.FechaPago LIKE @Mes ORDER BY p.Id, d.Id",
-                         New NpgsqlParameter("Mes", String.Format("{0:0000}-{1:00}%", CInt(Year), CInt(Month))))
+            ' La fecha de pago se guarda como texto, con el mes de dos dígitos o de uno.
+            Return Table(RepSubPagosSelect & "WHERE p.FechaPago LIKE @Mes OR p.FechaPago LIKE @MesCorto ORDER BY p.Id, d.Id",
+                         New NpgsqlParameter("Mes", String.Format("{0:0000}-{1:00}-%", CInt(Year), CInt(Month))),
+                         New NpgsqlParameter("MesCorto", String.Format("{0:0000}-{1}-%", CInt(Year), CInt(Month))))
         End Function
 
         ''' <summary>
