@@ -1494,3 +1494,13 @@ CREATE TABLE FACTURAK_FOLIOSSAT (
     FirstFolio     bigint  NOT NULL,
     LastFolio      bigint  NOT NULL
 );
+
+-- Solicitudes de conversión de reportes al servicio Facturak (CLS_RequestTemplateBAL: xFEC530120, xFEC530130).
+CREATE TABLE FACTURAK_REQUESTTEMPLATES (
+    Id          serial  PRIMARY KEY,
+    idRequest   text    NOT NULL DEFAULT '',
+    name        text    NOT NULL DEFAULT '',
+    status      integer NOT NULL DEFAULT 0,
+    type        text    NOT NULL DEFAULT '',
+    idOperacion integer NOT NULL DEFAULT 0
+);

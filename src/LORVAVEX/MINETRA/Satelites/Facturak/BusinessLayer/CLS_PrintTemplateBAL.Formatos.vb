@@ -7,11 +7,13 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
     ''' </summary>
     Partial Public Class CLS_PrintTemplateBAL
 
-        Private Const SELECT_TEMPLATES As String = "SELECT Id, Id AS TemplateId, Id AS IdProtocol, Descripcion, Descripcion AS HEAD, Report, ReportName, ReportType FROM FACTURAK_PRINTTEMPLATES"
+        Private Const SELECT_TEMPLATES As String = "SELECT Id, Id AS TemplateId, Id AS IdProtocol, Descripcion, Descripcion AS HEAD, Report, ReportName, ReportType, " &
+                                               "Descripcion AS Nombre, Descripcion AS name, '' AS TipoComprobante1, '' AS TipoComprobante2, ReportName AS NombreReporte, ReportType AS rpt_desc, Report AS template FROM FACTURAK_PRINTTEMPLATES"
 
         ''' <summary>
         ''' Los formatos por Id: Id (también como TemplateId e IdProtocol), Descripcion (también como
-        ''' HEAD), Report, ReportName y ReportType.
+        ''' HEAD, Nombre y name), Report (también template), ReportName (también NombreReporte), ReportType (también
+        ''' rpt_desc) y TipoComprobante1/2 vacíos, como los listan xFEC830010 y xFEC530120.
         ''' </summary>
         Public Function GetPrintTemplatesTable() As DataTable
             Return Query(SELECT_TEMPLATES & " ORDER BY Id")
@@ -51,6 +53,16 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
                 Execute("UPDATE FACTURAK_PRINTTEMPLATES SET Descripcion = @Descripcion, Report = @Report, ReportName = @ReportName, ReportType = @ReportType WHERE Id = @Id", values)
             End If
             Return Template.Id
+        End Function
+
+        ''' <summary>
+        ''' Guarda el reporte del formato con su ReportName y ReportType; devuelve los renglones cambiados.
+        ''' </summary>
+        Public Function SaveReportLayout(ByVal Template As CLS_PrintTemplateInfo, ByVal Report As String) As Integer
+            If Template Is Nothing Then Throw New ArgumentNullException(NameOf(Template))
+            Template.Report = If(Report, String.Empty)
+            Return Execute("UPDATE FACTURAK_PRINTTEMPLATES SET Report = @Report, ReportName = @ReportName, ReportType = @ReportType WHERE Id = @Id",
+                           "Report", Template.Report, "ReportName", If(Template.ReportName, String.Empty), "ReportType", If(Template.ReportType, String.Empty), "Id", Template.Id)
         End Function
 
     End Class

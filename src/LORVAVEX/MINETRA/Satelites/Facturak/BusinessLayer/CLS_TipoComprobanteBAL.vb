@@ -42,10 +42,14 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         ''' Los tipos con su reporte, como los lista la pantalla de formatos (xFEC530011): Id como
         ''' ID_CATEGORIA, descripción como ID_SISTEMA, ReportType como REPORT_LAYOUT_DES, ReportName
         ''' como REPORT_LAYOUT_NAME y FEC_MOD (sin fecha de cambio guardada).
+        ''' Con las columnas que lista xFEC530120 (Id como texto, name, TipoComprobante, NombreReporte, rpt_desc,
+        ''' template, IdTipoComrobante, TipoComprobante1 la clave, rpt_file el reporte, idType, idOperacion).
         ''' </summary>
         Public Function GetTiposComprobanteWithReportTable() As DataTable
             Return Query("SELECT Id AS ID_CATEGORIA, Descripcion AS ID_SISTEMA, ReportType AS REPORT_LAYOUT_DES, ReportName AS REPORT_LAYOUT_NAME, " &
-                         "CAST(NULL AS timestamp) AS FEC_MOD, Report FROM FACTURAK_TIPOSCOMPROBANTE ORDER BY Id")
+                         "CAST(NULL AS timestamp) AS FEC_MOD, Report, " &
+                         "CAST(Id AS text) AS Id, Descripcion AS name, Descripcion AS TipoComprobante, ReportName AS NombreReporte, ReportType AS rpt_desc, Report AS template, " &
+                         "Id AS IdTipoComrobante, Clave AS TipoComprobante1, convert_to(Report, 'UTF8') AS rpt_file, Id AS idType, Id AS idOperacion FROM FACTURAK_TIPOSCOMPROBANTE ORDER BY Id")
         End Function
 
         ''' <summary>
