@@ -50,10 +50,16 @@ Public Class MainWindowTests
         Dim mine = NewSerie(2), other = NewSerie(2)
         Execute("INSERT INTO FACTURAK_USUARIO_SERIE (Usuario, Serie) VALUES (@u, @s)", "u", LORVAVEX.PROCNASA.GLOBAL.gUsuario.Login, "s", mine)
         Try
-            Using frm As New FC210010(), boxes = Answer(New List(Of String), DialogResult.OK)
+            Dim texts As New List(Of String)
+            Using frm As New FC210010(), boxes = Answer(texts, DialogResult.OK)
                 frm.Show()
                 Application.DoEvents()
                 Dim cboOperacion = CType(Control(frm, "cboOperacion"), ComboBox)
+                ' A type with no series of the user cannot be accepted.
+                cboOperacion.SelectedValue = 1
+                CType(Control(frm, "btnAceptar"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                Assert.AreNotEqual(DialogResult.OK, frm.DialogResult)
+                Assert.IsTrue(texts.Any(Function(t) t.Contains("Debe Seleccionar una serie")), String.Join("|", texts))
                 cboOperacion.SelectedValue = 2
                 Dim series = CType(CType(Control(frm, "cboSerie"), ComboBox).DataSource, DataTable).DefaultView
                 CollectionAssert.AreEqual({mine}, series.Cast(Of DataRowView).Select(Function(r) r("Serie")).ToArray())
@@ -159,6 +165,25 @@ Public Class MainWindowTests
         Assert.AreEqual(egreso.UUID, relacionada.UUIDCFDIRelacionado, String.Join("|", texts))
         Dim docs = New CLS_DocumentoRelacionBAL().GetDocumentoRelacionTable(serie.BookId, op.Id)
         Assert.AreEqual({50D}, docs.Select(Function(d) d.Monto).ToArray())
+    End Sub
+
+    ''' <summary>
+    ''' The other pending-operations screen (xFEC500011) lists the available pending operations by
+    ''' their "Id.".
+    ''' </summary>
+    <Test>
+    Public Sub SecondPendingScreenListsTheOperation()
+        Dim serie = New CLS_SerieBAL().GetSeriesBySerie(NewSerie(1))
+        Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XEXX010101000", .RazonSocial = "Pendiente"}}
+        Call New CLS_OperacionBAL().Save(serie, op)
+        Dim texts As New List(Of String)
+        Using frm As New xFEC500011(), boxes = Answer(texts, DialogResult.OK)
+            frm.Show()
+            Application.DoEvents()
+            Dim view = CType(CType(Control(frm, "ciDetalles"), DevExpress.XtraGrid.GridControl).DataSource, DataView)
+            Assert.IsNotNull(view, String.Join("|", texts))
+            Assert.IsTrue(view.Cast(Of DataRowView).Any(Function(r) CInt(r("Id.")) = op.Id AndAlso CStr(r("Serie")) = serie.Serie))
+        End Using
     End Sub
 
 #Region "Ayudas"
