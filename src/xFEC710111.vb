@@ -90,7 +90,7 @@ Public Class xFEC710111
                         f = New FileInfo(TxtUbicacion.Text.Trim())
                         If f.Exists Then
                             fs = New FileStream(f.FullName, FileMode.Open, FileAccess.Read)
-                            ReDim b(fs.Length)
+                            ReDim b(CInt(fs.Length) - 1)
 
                             fs.Read(b, 0, fs.Length)
                             ' 3145728 = 3 * 1024 * 1024 bytes.

@@ -1,10 +1,13 @@
+Imports System.Reflection
 Imports LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
+Imports LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
 Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 Imports LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms
 Imports LORVAVEX.PROCNASA.DataAccess
 
 ''' <summary>
-''' Print formats and rules (xFEC710010, xFEC830010, xFEC101010), folio balance (xFEC260010).
+''' Print formats and rules (xFEC710010, xFEC830010, xFEC710111, xFEC101010), series and their keys
+''' (xFEC240112, xFEC240410, xFEC240210, FC210010), folio balance (xFEC260010).
 ''' </summary>
 <TestFixture>
 Public Class SeriesTests
@@ -61,5 +64,126 @@ Public Class SeriesTests
         Assert.AreEqual(before.FolioConsumidos + 1, after.FolioConsumidos)
         Assert.AreEqual("Vigente", after.Folios.Rows(after.Folios.Rows.Count - 1)("Estatus"))
     End Sub
+
+    ''' <summary>
+    ''' A series saved in its dialog (xFEC240112) with its next folio is offered by the type and
+    ''' series dialog (FC210010) for its type; the same name again is refused with its message.
+    ''' </summary>
+    <Test>
+    Public Sub SeriesCreatedInItsDialogIsOfferedForIssuingAndARepeatedNameIsRefused()
+        Dim name = "S" & Guid.NewGuid().ToString("N").Substring(0, 7).ToUpper()
+        Dim texts As New List(Of String)
+        For i = 1 To 2
+            Using frm As New xFEC240112(), boxes = Answer(texts, DialogResult.OK)
+                frm.Show()
+                Application.DoEvents()
+                CType(Control(frm, "TextEdit2"), DevExpress.XtraEditors.TextEdit).Text = name
+                CType(Control(frm, "LookUpEdit1"), DevExpress.XtraEditors.LookUpEdit).EditValue = 2
+                CType(Control(frm, "SpinEdit2"), DevExpress.XtraEditors.SpinEdit).Value = 5
+                CType(Control(frm, "btnAgregar"), DevExpress.XtraBars.BarButtonItem).PerformClick()
+            End Using
+        Next
+        Assert.IsTrue(texts.Any(Function(t) t.Contains("La serie fué guardada correctamente")), String.Join("|", texts))
+        Assert.IsTrue(texts.Any(Function(t) t.Contains("La serie que ha introducido ya existe")), String.Join("|", texts))
+        Dim serie = New CLS_SerieBAL().GetSeriesBySerie(name)
+        Assert.IsNotNull(serie, String.Join("|", texts))
+        Assert.AreEqual(2, serie.OperationType)
+        Assert.AreEqual(5, serie.NextFolio)
+        Using frm As New FC210010(), boxes = Answer(texts, DialogResult.OK)
+            frm.Show()
+            Application.DoEvents()
+            CType(Control(frm, "cboOperacion"), ComboBox).SelectedValue = 2
+            Assert.IsNotNull(CType(Control(frm, "cboSerie"), ComboBox).DataSource, String.Join("|", texts))
+            Dim offered = CType(CType(Control(frm, "cboSerie"), ComboBox).DataSource, DataTable).DefaultView
+            CollectionAssert.Contains(offered.Cast(Of DataRowView).Select(Function(r) r("Serie")).ToArray(), name)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The key file that xFEC240410 writes for a series and its folio range loads in the series
+    ''' wizard (xFEC240210), which saves the series with its folios after asking, since the SAT has
+    ''' not registered them; a file whose folios no longer match its key is refused.
+    ''' </summary>
+    <Test>
+    Public Sub SeriesKeyFileLoadsInTheWizardWithItsFolioRange()
+        Dim name = "K" & Guid.NewGuid().ToString("N").Substring(0, 7).ToUpper()
+        Dim texts As New List(Of String)
+        Using frm As New xFEC240410(), boxes = Answer(texts, DialogResult.OK)
+            frm.Show()
+            Application.DoEvents()
+            Dim values As New Dictionary(Of String, String) From {{"txtRfc", "EKU9003173C9"}, {"txtSerie", name}, {"txtClaveAprobacion", "12345"}, {"spnAnyAprobacion", "2010"},
+                                                                  {"spnFolioInicial", "1"}, {"spnFolioFinal", "500"}, {"txtVersion", "2.0"}, {"txtDisplayCadenaEstado", "Activo"}}
+            For Each pair In values
+                CType(Control(frm, pair.Key), DevExpress.XtraEditors.TextEdit).Text = pair.Value
+            Next
+            CType(Control(frm, "cmdProcesar"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+        End Using
+        Dim file = Path.Combine(Application.StartupPath, "TempFiles", "EKU9003173C9_" & name & "_1_500.xml")
+        Assert.IsTrue(IO.File.Exists(file), String.Join("|", texts))
+        Using frm As New xFEC240210(), boxes = Answer(texts, DialogResult.Yes)
+            frm.Show()
+            Application.DoEvents()
+            Assert.IsTrue(CBool(Invoke(frm, "WizardPage1Form_LoadData", file)))
+            Dim serie = CType(frm.GetType().GetField("ser_LLAVESFOLIOS", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm), CLS_SerieInfo)
+            Assert.IsTrue(CBool(Invoke(frm, "WizardPage3Finish", serie)))
+            Assert.IsTrue(texts.Any(Function(t) t.Contains("no se encuentran registrados en el SAT")), String.Join("|", texts))
+            Dim folios = New CLS_SerieBAL().GetSeriesBySerie(name).Folios.Single()
+            Assert.AreEqual({12345L, 2010L, 1L, 500L}, {folios.ApprovalNumber, folios.ApprovalYear, folios.FirstFolio, folios.LastFolio})
+            IO.File.WriteAllText(file, IO.File.ReadAllText(file).Replace("<FolioFinal>500</FolioFinal>", "<FolioFinal>900</FolioFinal>"))
+            Assert.IsFalse(CBool(Invoke(frm, "WizardPage1Form_LoadData", file)))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' An Excel file loaded as the template of a print format (xFEC710111) is kept as its
+    ''' attachment, byte for byte, and makes it an Excel-template format; loading another file asks
+    ''' before replacing it.
+    ''' </summary>
+    <Test>
+    Public Sub ExcelTemplateIsAttachedToItsPrintFormatAndReplacedOnConfirmation()
+        Dim template As New CLS_PrintTemplateInfo With {.Descripcion = "Excel " & Guid.NewGuid().ToString("N")}
+        Dim xls = Path.Combine(Path.GetTempPath(), "fmt" & Guid.NewGuid().ToString("N").Substring(0, 8) & ".xlsx")
+        Dim texts As New List(Of String)
+        For Each content In {New Byte() {1, 2, 3}, New Byte() {4, 5}}
+            IO.File.WriteAllBytes(xls, content)
+            Using frm As New xFEC710111(template), boxes = Answer(texts, DialogResult.Yes)
+                frm.Show()
+                Application.DoEvents()
+                CType(Control(frm, "TxtUbicacion"), DevExpress.XtraEditors.ButtonEdit).Text = xls
+                CType(Control(frm, "btnCargar"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+            End Using
+        Next
+        Assert.AreEqual(1, texts.Where(Function(t) t.Contains("La Plantilla ya existe")).Count(), String.Join("|", texts))
+        Dim attachment = New CLS_FileAttach().GetFileAttach(CLS_PrintTemplateInfo.TypeName, template.Id, True)
+        CollectionAssert.AreEqual(New Byte() {4, 5}, attachment.FileData)
+        Dim saved = New CLS_PrintTemplateBAL().GetPrintTemplate(template.Id)
+        Assert.AreEqual(LORVAVEX.MINETRA.Satelites.Facturak.ExtensibleFramework.Service.EnuReportType.Excel.TemplateFile, saved.ReportType)
+        Assert.AreEqual(Path.GetFileName(xls), saved.ReportName)
+    End Sub
+
+#Region "Helpers"
+
+    ''' <summary>Answers every modal box with the given result and keeps its text.</summary>
+    Private Shared Function Answer(ByVal Texts As List(Of String), ByVal Result As DialogResult) As Timer
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                   Texts.Add(box.Text & ": " & String.Join(" ", box.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) f.GetValue(box))))
+                                   box.DialogResult = Result
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    Private Shared Function Control(ByVal form As Form, ByVal name As String) As Object
+        Return form.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(form)
+    End Function
+
+    Private Shared Function Invoke(ByVal form As Form, ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Return form.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, args)
+    End Function
+
+#End Region
 
 End Class
