@@ -9,7 +9,8 @@ Imports LORVAVEX.MINETRA.WinForms.Common
 ''' Reports and queries over the issued CFDI, on invoices stamped through the program (PAC
 ''' stand-in, test CSD under tests/Data): pending e-mail (xFEC510010), cancelled and pending-SAT
 ''' cancellations (xFEC550010, xFEC600010), the monthly SAT report (xFEC560010), folio statistics
-''' (Forms.xFEP140010), the date-range export (xFEC820110), the SQL interface (xFEC760010) and an
+''' (Forms.xFEP140010), the date-range export (xFEC820110), the SQL interface (xFEC760010), the mass XML
+''' download (xFEC580010), the concentrator list (xFEC510011), withholding CFDI (CLS_InvoicesRetencion) and an
 ''' invoice with its payments (xFER150010). Mail reaches the local SMTP server (smtp.sh).
 ''' </summary>
 <TestFixture>
@@ -214,6 +215,33 @@ Public Class ReportsTests
             Assert.AreEqual(1, rows.Length)
             Assert.AreEqual(False, rows(0)("Enviado"))
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' A withholding CFDI is stamped by the program (Commit), shown in the viewer with its stamp and
+    ''' cancelled at the SAT through CLS_InvoicesRetencion.
+    ''' </summary>
+    <Test>
+    Public Sub WithholdingIsStampedViewedAndCancelled()
+        Dim id = CInt(SqlHelper.ExecuteScalar("INSERT INTO FACTURAK_RETENCIONES (Serie, FolioInt, LugarExpRetenc, CveRetenc, RfcE, NomDenRazSocE, RegimenFiscalE, " &
+            "RfcR, NomDenRazSocR, DomicilioFiscalR, MesIni, MesFin, Ejercicio, MontoTotOperacion, MontoTotGrav, MontoTotRet) VALUES ('RET', 7, '06000', '14', " &
+            "'AAA010101AAA', 'EMISOR', '601', 'XAXX010101000', 'RECEPTOR', '06000', 1, 1, 2026, 1000, 1000, 100) RETURNING Id", LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString))
+        Dim retenciones As New CLS_InvoicesRetencion()
+
+        Dim texts = Answering(Sub() retenciones.Commit(id), DialogResult.OK)
+        Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+        StringAssert.StartsWith("Se ha creado el XML del CFDI", texts(0))
+        Dim r = New CLS_RetencionesBAL().GetRetencion(id).Retenciones
+        StringAssert.Contains("retenciones:Complemento", r.CFDXML)
+        Assert.AreEqual("Vigente", New CLS_ComprobanteBAL().EstatusAnteSAT(r.RfcE, r.RfcR, 1000, r.UUID))
+
+        texts = Answering(Sub() retenciones.ViewXML(id.ToString()), DialogResult.OK)
+        CollectionAssert.AreEqual({"Vista Previa del Comprobante"}, texts)
+
+        texts = Answering(Sub() retenciones.CancelarRetencion(id.ToString()), DialogResult.OK)
+        StringAssert.StartsWith("La Operación de Cancelación Fiscal ha concluido correctamente", texts.Single())
+        Assert.AreEqual("Cancelado", New CLS_ComprobanteBAL().EstatusAnteSAT(r.RfcE, r.RfcR, 1000, r.UUID))
+        Assert.IsTrue(New CLS_RetencionesBAL().GetRetencion(id).Retenciones.IsCancelledSAT)
     End Sub
 
     ''' <summary>

@@ -1513,3 +1513,32 @@ CREATE TABLE FACTURAK_CONCENTRADOR (
     fechaProceso   timestamp
 );
 ALTER TABLE FACTURAK_COMPROBANTES ADD COLUMN EnviadoConcentrador boolean NOT NULL DEFAULT false, ADD COLUMN FechaEnvioConcentrador timestamp;
+
+-- CFDI de retenciones e información de pagos 2.0 (CLS_RetencionesBAL, CLS_InvoicesRetencion): una
+-- columna por propiedad de RetencionesEntity.RetencionesData.
+CREATE TABLE FACTURAK_RETENCIONES (
+    Id                serial  PRIMARY KEY,
+    Serie             text    NOT NULL DEFAULT '',
+    FolioInt          integer NOT NULL DEFAULT 0,
+    FechaExp          timestamp NOT NULL DEFAULT now(),
+    LugarExpRetenc    text    NOT NULL DEFAULT '',
+    CveRetenc         text    NOT NULL DEFAULT '',
+    RfcE              text    NOT NULL DEFAULT '',
+    NomDenRazSocE     text    NOT NULL DEFAULT '',
+    RegimenFiscalE    text    NOT NULL DEFAULT '',
+    RfcR              text    NOT NULL DEFAULT '',
+    NomDenRazSocR     text    NOT NULL DEFAULT '',
+    DomicilioFiscalR  text    NOT NULL DEFAULT '',
+    MesIni            integer NOT NULL DEFAULT 1,
+    MesFin            integer NOT NULL DEFAULT 1,
+    Ejercicio         integer NOT NULL DEFAULT 0,
+    MontoTotOperacion numeric(18,6) NOT NULL DEFAULT 0,
+    MontoTotGrav      numeric(18,6) NOT NULL DEFAULT 0,
+    MontoTotExent     numeric(18,6) NOT NULL DEFAULT 0,
+    MontoTotRet       numeric(18,6) NOT NULL DEFAULT 0,
+    UUID              text    NOT NULL DEFAULT '',
+    CFDXML            text    NOT NULL DEFAULT '',
+    IsCancelled       boolean NOT NULL DEFAULT false,
+    IsCancelledSAT    boolean NOT NULL DEFAULT false,
+    AcuseCancelado    text    NOT NULL DEFAULT ''
+);

@@ -1,7 +1,9 @@
 ' Stand-in for the PAC (proveedor autorizado de certificación): the stamping, cancellation and
 ' status service of the CFDI, which is not here. Written from the program's callers
 ' (CLS_ComprobanteBAL.Cfdi.vb); it does the work itself on this machine:
-' - Timbrar checks the CFDI it receives (well-formed, a cfdi:Comprobante 3.3 or 4.0, not yet
+' - Timbrar checks the CFDI it receives (well-formed, a cfdi:Comprobante 3.3 or 4.0 or a
+'   retenciones:Retenciones 2.0 (withholdings: FechaExp, Emisor RfcE, Receptor/Nacional RfcR,
+'   Totales MontoTotOperacion), not yet
 '   stamped, sealed, the certificate inside it is the one NoCertificado names and belongs to the
 '   Emisor's RFC, the Sello verifies against that certificate over the original string) and refuses
 '   with the reason otherwise (PACException). It then adds the tfd:TimbreFiscalDigital 1.1
@@ -52,6 +54,7 @@ Namespace PAC
         Public Const RfcProvCertif As String = "PAC010101AA1"
         Public Const NoCertificadoSAT As String = "30001000000599000001"
         Private Const TfdNamespace As String = "http://www.sat.gob.mx/TimbreFiscalDigital"
+        Private Const RetencionesNamespace As String = "http://www.sat.gob.mx/esquemas/retencionpago/2"
         Private Const XsiNamespace As String = "http://www.w3.org/2001/XMLSchema-instance"
         Private Const FechaFormato As String = "yyyy-MM-ddTHH:mm:ss"
 
@@ -77,7 +80,9 @@ Namespace PAC
             End Try
             Dim root As XElement = doc.Root
             Dim cfdi As XNamespace = root.Name.Namespace
-            If root.Name.LocalName <> "Comprobante" OrElse (cfdi <> "http://www.sat.gob.mx/cfd/3" AndAlso cfdi <> "http://www.sat.gob.mx/cfd/4") Then
+            ' A CFDI of withholdings (Retenciones 2.0) names its date, RFCs and total otherwise.
+            Dim retencion As Boolean = root.Name.LocalName = "Retenciones" AndAlso cfdi = RetencionesNamespace
+            If Not retencion AndAlso (root.Name.LocalName <> "Comprobante" OrElse (cfdi <> "http://www.sat.gob.mx/cfd/3" AndAlso cfdi <> "http://www.sat.gob.mx/cfd/4")) Then
                 Throw New PACException("El XML no es un CFDI 3.3 o 4.0.")
             End If
             If root.Descendants().Any(Function(e) e.Name.LocalName = "TimbreFiscalDigital") Then
@@ -101,12 +106,12 @@ Namespace PAC
                 Throw New PACException("El NoCertificado no corresponde al certificado del CFDI.")
             End If
             Dim emisor As XElement = root.Element(cfdi + "Emisor")
-            Dim rfcEmisor As String = If(emisor Is Nothing, String.Empty, CStr(emisor.Attribute("Rfc")))
+            Dim rfcEmisor As String = If(emisor Is Nothing, String.Empty, CStr(emisor.Attribute(If(retencion, "RfcE", "Rfc"))))
             If Not cert.Subject.Contains(rfcEmisor) OrElse String.IsNullOrEmpty(rfcEmisor) Then
                 Throw New PACException("El certificado no corresponde al RFC del emisor.")
             End If
             Dim fecha As DateTime
-            If Not DateTime.TryParseExact(CStr(root.Attribute("Fecha")), FechaFormato, CultureInfo.InvariantCulture, DateTimeStyles.None, fecha) Then
+            If Not DateTime.TryParseExact(CStr(root.Attribute(If(retencion, "FechaExp", "Fecha"))), FechaFormato, CultureInfo.InvariantCulture, DateTimeStyles.None, fecha) Then
                 Throw New PACException("La Fecha del CFDI no es válida.")
             End If
             If fecha < cert.NotBefore OrElse fecha > cert.NotAfter Then
@@ -153,11 +158,17 @@ Namespace PAC
             complemento.Add(timbre)
 
             Dim receptor As XElement = root.Element(cfdi + "Receptor")
+            Dim rfcReceptor As String = If(receptor Is Nothing, String.Empty, CStr(receptor.Attribute("Rfc")))
+            Dim total As String = CStr(root.Attribute("Total"))
+            If retencion Then
+                Dim nacional As XElement = If(receptor Is Nothing, Nothing, receptor.Element(cfdi + "Nacional"))
+                rfcReceptor = If(nacional Is Nothing, String.Empty, CStr(nacional.Attribute("RfcR")))
+                total = CStr(root.Element(cfdi + "Totales")?.Attribute("MontoTotOperacion"))
+            End If
             Dim timbrado As String = ToXml(doc)
             File.WriteAllText(RutaXml(uuid), timbrado, New UTF8Encoding(False))
-            GuardarRegistro(New Registro With {.UUID = uuid, .Estado = "Vigente", .RfcEmisor = rfcEmisor,
-                                               .RfcReceptor = If(receptor Is Nothing, String.Empty, CStr(receptor.Attribute("Rfc"))),
-                                               .Total = CStr(root.Attribute("Total")), .FechaTimbrado = fechaTimbrado, .FechaCancelacion = String.Empty})
+            GuardarRegistro(New Registro With {.UUID = uuid, .Estado = "Vigente", .RfcEmisor = rfcEmisor, .RfcReceptor = rfcReceptor,
+                                               .Total = total, .FechaTimbrado = fechaTimbrado, .FechaCancelacion = String.Empty})
             Return timbrado
         End Function
 

@@ -33,7 +33,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Interfaces
         ''' Guarda la configuración del concentrador del libro.
         ''' </summary>
         Public Sub Update(ByVal Config As CLS_ConcentradorConfigInfo, ByVal Libro As String)
-            Query("INSERT INTO FACTURAK_CONCENTRADOR (Libro, idProyectoRaiz, fechaProceso) VALUES (@Libro, @Proyecto, @Fecha) " &
+            Execute("INSERT INTO FACTURAK_CONCENTRADOR (Libro, idProyectoRaiz, fechaProceso) VALUES (@Libro, @Proyecto, @Fecha) " &
                   "ON CONFLICT (Libro) DO UPDATE SET idProyectoRaiz = @Proyecto, fechaProceso = @Fecha",
                   "Libro", Libro, "Proyecto", Config.idProyectoRaiz, "Fecha", Config.fechaProceso)
         End Sub
