@@ -118,6 +118,25 @@ Public Class ReportsTests
     End Sub
 
     ''' <summary>
+    ''' The main window opens the pending e-mail list (xFEC510010) and the cancelled receivables
+    ''' (xFEC550010) as its child screens.
+    ''' </summary>
+    <Test>
+    Public Sub MainWindowOpensThePendingAndCancelledLists()
+        StampedInvoice()
+        Using main As New xFEC800010()
+            Answering(Sub()
+                          main.Show()
+                          Application.DoEvents()
+                      End Sub, DialogResult.OK)
+            For Each pair In {({"MuestraSeguridad", GetType(xFEC510010)}), ({"MuestraSeries", GetType(xFEC550010)})}
+                Answering(Sub() main.GetType().GetMethod(CStr(pair(0)), BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main, Nothing), DialogResult.OK)
+                Assert.IsTrue(main.MdiChildren.Any(Function(f) f.GetType() Is CType(pair(1), Type)), CStr(pair(0)))
+            Next
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Two invoices cancelled in the system and pending at the SAT are listed in xFEC600010 and
     ''' cancelled together at the SAT; one already cancelled at the SAT is not offered. xFEC550010
     ''' lists a cancelled invoice of its series.
