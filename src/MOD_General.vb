@@ -35,4 +35,29 @@ Public Module MOD_General
     ''' </summary>
     Public Const NOMBRE_MINETRA As String = "MINETRA"
 
+    ''' <summary>
+    ''' El sistema que abre el módulo: su nombre y el título de sus mensajes.
+    ''' </summary>
+    Public ReadOnly gEstuder As New Global.LORVAVEX.MINETRA.CoreFoundation.Estuder.EntityObjects.CLS_EstuderInfo With {.Name = NOMBRE_MINETRA, .Message = FE_TITLE_MESSAGE_BOX}
+
+    ''' <summary>
+    ''' Código del proyecto de las facturas (CFD) con que se activa CxC desde Recibonet.
+    ''' </summary>
+    Public Const CFD_CODE As String = "CFD"
+
+    ''' <summary>
+    ''' Comprobante CFDI con que trabaja la pantalla; Nothing mientras ninguna lo elige.
+    ''' </summary>
+    Public gCfdiComprobante As Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.CLS_ComprobanteInfo
+
+    ''' <summary>
+    ''' Conexión a la base de datos del libro (eBook) del proyecto del sistema con ese código;
+    ''' vacía cuando el proyecto no existe.
+    ''' </summary>
+    Public Function GetProjectConnectionString(ByVal ProjectCode As Integer) As String
+        Dim project As Global.LORVAVEX.MINETRA.CoreFoundation.CHK_NET.EntityObjects.CLS_ProjectInfo = New Global.LORVAVEX.MINETRA.CoreFoundation.Chk_Net.BusinessLayer.CLS_Project().GetProjectFromSys(ProjectCode)
+        If project Is Nothing Then Return String.Empty
+        Return Global.LORVAVEX.PROCNASA.DataAccess.SqlHelper.BuildSQLConnectionString(project.EbookServer, project.EbookUser, project.EbookPassword, project.EbookDatabase)
+    End Function
+
 End Module

@@ -143,6 +143,7 @@ Partial Public Class xFEC670011
                     If jtp Is Nothing Then
                         jtp = New CLS_GeneralConfigInfo
                     End If
+                    gGeneralConfigInfo = jtp
 
                     'Cargar los datos de los Projects, Templetes, Vistas, Libros, y metadatos
                     CLS_View.GetSimpleHelpTable()
@@ -272,7 +273,7 @@ Partial Public Class xFEC670011
                     jti.Text = jtp.CorreosPago
                     ' This keeps the production flag as it was loaded, before any edit on the
                     ' form.
-                    jtq = jtp.CFDIEnProduccion
+                    mbEnProduccionAntes = jtp.CFDIEnProduccion
                     ' In Recibonet mode with production stamping on, the reading start field
                     ' cannot be changed.
                     If IsRecibonet AndAlso jtp.CFDIEnProduccion Then

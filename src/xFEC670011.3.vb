@@ -22,7 +22,7 @@ Partial Public Class xFEC670011
     ''' bEnableEvents blocks re-entry while this runs, and the Finally block restores it on
     ''' every exit path, including Exit Sub and Return.
     ''' </summary>
-    Private Sub btnOK_Click(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles Me.Activated
+    Private Sub btnOK_Click(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnOK.ItemClick
         If bEnableEvents Then
             bEnableEvents = False
             Dim strLeyendaResultados As String = String.Empty
@@ -52,7 +52,7 @@ Partial Public Class xFEC670011
                             Dim bizCompania As New LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.DefaultBooks.CLS_CompaniaBAL
 
                             'Verficar la configuración de la empresa.
-                            Dim companiaInfo As LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.CLS_CompaniaInfo = bizCompania.GetCompaniaInfo
+                            Dim companiaInfo As LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.DefaultBooks.CLS_CompaniaInfo = bizCompania.GetCompaniaInfo
 
                             If companiaInfo Is Nothing Then
                                 MessageBox.Show("Es necesario que primero configure el proyecto desde eBook. Si no sabe como, pongase en contacto con soporte.",
@@ -154,7 +154,7 @@ Partial Public Class xFEC670011
                     ' only after activation completes. An exception in any later step still
                     ' ends in the outer Catch with the "cannot save" message, even though the
                     ' settings were already written.
-                    Dim GeneralConfigBAL As New CLS_GeneralConfigBAL
+                    Dim GeneralConfigBAL As New BusinessLayer.CLS_GeneralConfigBAL
                     GeneralConfigBAL.Save(DatosEmpresa)
 
                     'Carga el valor del tipo de la busqueda
@@ -223,7 +223,7 @@ Partial Public Class xFEC670011
         End If
     End Sub
 
-    Private Sub btnActualizarCatalogoSat_Click(sender As Object, e As EventArgs)
+    Private Sub btnActualizarCatalogoSat_Click(sender As Object, e As EventArgs) Handles btnActualizarCatalogoSat.Click
         If bEnableEvents Then
             bEnableEvents = False : Me.Cursor = Cursors.WaitCursor
             Try
@@ -256,7 +256,7 @@ Partial Public Class xFEC670011
         End If
     End Sub
 
-    Private Sub btnActualizarCatalogoHamptonFEEXML_Click(sender As Object, e As EventArgs)
+    Private Sub btnActualizarCatalogoHamptonFEEXML_Click(sender As Object, e As EventArgs) Handles btnActualizarCatalogoHamptonFEEXML.Click
         If bEnableEvents Then
             bEnableEvents = False : Me.Cursor = Cursors.WaitCursor
             Try
@@ -289,7 +289,7 @@ Partial Public Class xFEC670011
         End If
     End Sub
 
-    Private Sub btnOpenFolder_Click(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs)
+    Private Sub btnOpenFolder_Click(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles btnOpenFolder.ButtonClick
         If bEnableEvents Then
             bEnableEvents = False : Me.Cursor = Cursors.WaitCursor
             Try
@@ -309,7 +309,7 @@ Partial Public Class xFEC670011
         End If
     End Sub
 
-    Private Sub cmbCFDITipo_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cmbCFDITipo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbCFDITipo.SelectedIndexChanged
         ' Enables the catalogue button only for the CFDI types that
         ' btnActualizarCatalogoHamptonFEEXML_Click handles.
         If cmbCFDITipo.SelectedIndex = 3 Or cmbCFDITipo.SelectedIndex = 2 Or cmbCFDITipo.SelectedIndex = 6 Or cmbCFDITipo.SelectedIndex = 5 Then
@@ -321,7 +321,7 @@ Partial Public Class xFEC670011
 
 #End Region
 #Region "+++ Configuración +++"
-    Private Sub ButtonEdit1_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs)
+    Private Sub ButtonEdit1_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles ButtonEdit1.ButtonClick
         If bEnableEvents Then
             bEnableEvents = False
             Try
@@ -358,44 +358,43 @@ Partial Public Class xFEC670011
             gGeneralConfigInfo.CFDVersion = cmbCFDVersion.SelectedIndex
             gGeneralConfigInfo.ImportProcessPrefacturas = cmbAcctImportBusinessProcess.SelectedIndex
 
-            txtCuentaContableDeIva.DataBindings("Text").BindingManagerBase.EndCurrentEdit()
+            ValidarDataBindingControl(txtCuentaContableDeIva, "Text")
 
             gGeneralConfigInfo.PSECFDI = cmbCFDITipo.SelectedIndex
 
 
             gGeneralConfigInfo.PSECFDIconsultas = cmbCFDITipoConsulta.SelectedIndex
 
-            txtCFDIcertificadoSAT.DataBindings("Text").BindingManagerBase.EndCurrentEdit()
+            ValidarDataBindingControl(txtCFDIcertificadoSAT, "Text")
 
-            txtDiasAplicarPagos.DataBindings("Text").BindingManagerBase.EndCurrentEdit()
-            txtFeeUsuarioExtra.DataBindings("Text").BindingManagerBase.EndCurrentEdit()
-            txtFolioInicial.DataBindings("Text").BindingManagerBase.EndCurrentEdit()
-            txtCadenaOriginal.DataBindings("Text").BindingManagerBase.EndCurrentEdit()
-            txtEstilo.DataBindings("Text").BindingManagerBase.EndCurrentEdit()
+            ValidarDataBindingControl(txtDiasAplicarPagos, "Text")
+            ValidarDataBindingControl(txtFeeUsuarioExtra, "Text")
+            ValidarDataBindingControl(txtFolioInicial, "Text")
+            ValidarDataBindingControl(txtCadenaOriginal, "Text")
+            ValidarDataBindingControl(txtEstilo, "Text")
 
             ' The invoice series binding is committed only when the current year is 2012 or
             ' later.
             If Now().Year >= 2012 Then
-                txtSerieFacturas.DataBindings("Text").BindingManagerBase.EndCurrentEdit()
+                ValidarDataBindingControl(txtSerieFacturas, "Text")
             End If
 
-            txtCorreoCfdi.DataBindings("Text").BindingManagerBase.EndCurrentEdit()
-            txHab.DataBindings("Checked").BindingManagerBase.EndCurrentEdit()
-            txMailCopia.DataBindings("Text").BindingManagerBase.EndCurrentEdit()
-            spinNumberToGetReady.DataBindings("EditValue").BindingManagerBase.EndCurrentEdit()
+            ValidarDataBindingControl(txtCorreoCfdi, "Text")
+            ValidarDataBindingControl(txHab, "Checked")
+            ValidarDataBindingControl(txMailCopia, "Text")
+            ValidarDataBindingControl(spinNumberToGetReady, "EditValue")
 
 
-            nudDiasSinActividad.DataBindings("EditValue").BindingManagerBase.EndCurrentEdit()
-            nudCFDIMaxDescargas.DataBindings("EditValue").BindingManagerBase.EndCurrentEdit()
+            ValidarDataBindingControl(nudDiasSinActividad, "EditValue")
+            ValidarDataBindingControl(nudCFDIMaxDescargas, "EditValue")
 
-            ' The direct DataBindings(...) calls assume that the binding exists.
-            ' txtSucursalId, txtProximoFolio and cbxProyectos go through the checked helper,
-            ' so a missing binding is skipped instead of throwing.
+            ' Every binding goes through the checked helper, so a missing binding is skipped
+            ' instead of throwing.
             ValidarDataBindingControl(txtSucursalId, "EditValue")
-            ButtonEdit1.DataBindings("EditValue").BindingManagerBase.EndCurrentEdit()
+            ValidarDataBindingControl(ButtonEdit1, "EditValue")
 
-            txtCFDIcertificadoSAT1.DataBindings("Text").BindingManagerBase.EndCurrentEdit()
-            txtProjectCode.DataBindings("EditValue").BindingManagerBase.EndCurrentEdit()
+            ValidarDataBindingControl(txtCFDIcertificadoSAT1, "Text")
+            ValidarDataBindingControl(txtProjectCode, "EditValue")
 
             gGeneralConfigInfo.IsAutoSendAcuse = CFD_acuse.Checked
             gGeneralConfigInfo.SeEnviaAlGenerar = ckbEnviarAlGenerar.Checked
@@ -417,7 +416,7 @@ Partial Public Class xFEC670011
             ValidarDataBindingControl(txtProximoFolio, "Text")
             ValidarDataBindingControl(cbxProyectos, "EditValue")
 
-            txtFolioFinal.DataBindings("Text").BindingManagerBase.EndCurrentEdit()
+            ValidarDataBindingControl(txtFolioFinal, "Text")
 
             gGeneralConfigInfo.FeedBackProcess = cmbFeedBackProcessValNet.SelectedIndex
             gGeneralConfigInfo.SeriePAGDefault = txtSeriePAG.Text

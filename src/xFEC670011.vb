@@ -193,9 +193,11 @@ Partial Public Class xFEC670011
 #Region "Constructor"
     ''' <summary>
     ''' The constructor takes no arguments. It does not load any configuration itself; its only
-    ''' steps are setting the execute flag and then running the activation routine.
+    ''' steps are creating the controls, setting the execute flag and then running the activation routine.
     ''' </summary>
     Public Sub New()
+
+        InitializeComponent()
 
         ' This assignment has to stay ahead of the call below. xFEC670011_Activated runs
         ' synchronously, so it must already see the flag as True. Moving the assignment after the
@@ -203,7 +205,7 @@ Partial Public Class xFEC670011
         Me.blnExecuteIsActived = True
 
         'Run Activated event
-        xFEC670011_Activated()
+        xFEC670011_Activated(Me, EventArgs.Empty)
 
     End Sub
 

@@ -1443,3 +1443,42 @@ CREATE TABLE EBOOK_DEPARTAMENTOS (
     Departamento text NOT NULL,
     CveCta       text NOT NULL DEFAULT ''
 );
+-- Datos de la configuración general que liga xFEC670011 (CLS_GeneralConfigInfo).
+ALTER TABLE FACTURAK_GENERALCONFIG
+    ADD COLUMN ModoValNet                   text    NOT NULL DEFAULT '',
+    ADD COLUMN SerieOtrosDocDefault         text    NOT NULL DEFAULT '',
+    ADD COLUMN NuevoTimbField               text    NOT NULL DEFAULT '',
+    ADD COLUMN InputDevice                  text    NOT NULL DEFAULT '',
+    ADD COLUMN UrlManifiesto                text    NOT NULL DEFAULT '',
+    ADD COLUMN RevisaRegimenAlTimbrar       boolean NOT NULL DEFAULT false,
+    ADD COLUMN UtilizaComplementosPago      text    NOT NULL DEFAULT '',
+    ADD COLUMN UtilizaIngresosComplemento1  boolean NOT NULL DEFAULT false,
+    ADD COLUMN ActCatProdServ               boolean NOT NULL DEFAULT false,
+    ADD COLUMN DemoImport                   boolean NOT NULL DEFAULT false,
+    ADD COLUMN DemoRemit                    text    NOT NULL DEFAULT '',
+    ADD COLUMN DemoDest                     boolean NOT NULL DEFAULT false,
+    ADD COLUMN DemoImpuestos                boolean NOT NULL DEFAULT false,
+    ADD COLUMN RegFiscalMatriz              text    NOT NULL DEFAULT '',
+    ADD COLUMN UtilizaImpuestoCalculado     boolean NOT NULL DEFAULT false,
+    ADD COLUMN LimitaDecimales              boolean NOT NULL DEFAULT false,
+    ADD COLUMN LimiteDecimales              text    NOT NULL DEFAULT '',
+    ADD COLUMN ServidorBackup               text    NOT NULL DEFAULT '',
+    ADD COLUMN NumeroIntentosBackUp         text    NOT NULL DEFAULT '',
+    ADD COLUMN UsaServicioProveedor         boolean NOT NULL DEFAULT false,
+    ADD COLUMN ProveedorServicio            integer NOT NULL DEFAULT 0,
+    ADD COLUMN BookProveedorImp             integer NOT NULL DEFAULT 0,
+    ADD COLUMN BookProveedorConcepto        integer NOT NULL DEFAULT 0,
+    ADD COLUMN RevisayConfrimaEmisor        boolean NOT NULL DEFAULT false,
+    ADD COLUMN Configuracion29              text    NOT NULL DEFAULT '',
+    ADD COLUMN Configuracion30              text    NOT NULL DEFAULT '',
+    ADD COLUMN Configuracion31              text    NOT NULL DEFAULT '',
+    ADD COLUMN DefaultTplMail               text    NOT NULL DEFAULT '',
+    ADD COLUMN TplMailPersona               text    NOT NULL DEFAULT '',
+    ADD COLUMN Subject                      text    NOT NULL DEFAULT '';
+
+-- Opciones de las pantallas por el nombre de su control (CLS_Configurar_Formulario_BAL; el método de
+-- búsqueda de facturas recibidas que lee xFEC670011).
+CREATE TABLE FACTURAK_CONFIGURAR_FORMULARIO (
+    Control text PRIMARY KEY,
+    Valor   text NOT NULL DEFAULT ''
+);

@@ -11,9 +11,10 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
         End Sub
 
         ''' <summary>
-        ''' La vista del libro para elegirla: Id (la plantilla) y Num_Documento (el nombre del libro).
+        ''' La vista del libro para elegirla: Id (la plantilla) y Num_Documento (el nombre del libro);
+        ''' sin libro, ninguna.
         ''' </summary>
-        Public Shared Function GetSimpleHelpTable(ByVal BookId As Integer) As DataTable
+        Public Shared Function GetSimpleHelpTable(Optional ByVal BookId As Integer = 0) As DataTable
             Dim table As New DataTable()
             Using cn As New NpgsqlConnection(New CLS_Book().ConnectionString)
                 Using da As New NpgsqlDataAdapter("SELECT TemplateId AS Id, Name AS Num_Documento FROM " & CLS_Book.TableName & " WHERE Id = @Id", cn)

@@ -111,6 +111,13 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak
             Facturas_SELSALIN = 3
         End Enum
 
+        ''' <summary>
+        ''' Qué se hace con la respuesta de la validación de los comprobantes (FeedBackProcess).
+        ''' </summary>
+        Public Enum eFeedBackProcessValNet
+            Ninguno = 0
+        End Enum
+
         Public Enum eBaseDatosSINF
             eBaseMoneroElectronico = 0
         End Enum
@@ -204,6 +211,38 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak
         Public Property FacturasSunatGeneraPre As Integer
         Public Property SegundosConsultarNavisionCFDI As String = String.Empty
         Public Property CFDICadenasCimientoBd30 As String = String.Empty
+
+        ' Datos que la configuración de eFacturas (xFEC670011) liga por nombre.
+        Public Property ModoValNet As String = String.Empty
+        Public Property SerieOtrosDocDefault As String = String.Empty
+        Public Property NuevoTimbField As String = String.Empty
+        Public Property InputDevice As String = String.Empty
+        Public Property UrlManifiesto As String = String.Empty
+        Public Property RevisaRegimenAlTimbrar As Boolean
+        Public Property UtilizaComplementosPago As String = String.Empty
+        Public Property UtilizaIngresosComplemento1 As Boolean
+        Public Property ActCatProdServ As Boolean
+        Public Property DemoImport As Boolean
+        Public Property DemoRemit As String = String.Empty
+        Public Property DemoDest As Boolean
+        Public Property DemoImpuestos As Boolean
+        Public Property RegFiscalMatriz As String = String.Empty
+        Public Property UtilizaImpuestoCalculado As Boolean
+        Public Property LimitaDecimales As Boolean
+        Public Property LimiteDecimales As String = String.Empty
+        Public Property ServidorBackup As String = String.Empty
+        Public Property NumeroIntentosBackUp As String = String.Empty
+        Public Property UsaServicioProveedor As Boolean
+        Public Property ProveedorServicio As Integer
+        Public Property BookProveedorImp As Integer
+        Public Property BookProveedorConcepto As Integer
+        Public Property RevisayConfrimaEmisor As Boolean
+        Public Property Configuracion29 As String = String.Empty
+        Public Property Configuracion30 As String = String.Empty
+        Public Property Configuracion31 As String = String.Empty
+        Public Property DefaultTplMail As String = String.Empty
+        Public Property TplMailPersona As String = String.Empty
+        Public Property Subject As String = String.Empty
 
 #End Region
 
