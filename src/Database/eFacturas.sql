@@ -1482,3 +1482,73 @@ CREATE TABLE FACTURAK_CONFIGURAR_FORMULARIO (
     Control text PRIMARY KEY,
     Valor   text NOT NULL DEFAULT ''
 );
+
+-- Pólizas de los pagos y de su cancelación (CLS_RecepcionPagosBAL.GenerarPolizaPago*, que CLS_InvoicesPagos
+-- llama al cancelar un comprobante de pago): el folio de cada una.
+CREATE SEQUENCE facturak_polizas_pagos_folio_seq;
+CREATE TABLE FACTURAK_POLIZAS_PAGOS (
+    Id            serial PRIMARY KEY,
+    Folio         text NOT NULL DEFAULT ('PP' || lpad(nextval('facturak_polizas_pagos_folio_seq')::text, 6, '0')),
+    PagoId        integer NOT NULL DEFAULT 0,
+    ClienteId     integer NOT NULL DEFAULT 0,
+    Cancelacion   boolean NOT NULL DEFAULT false,
+    Importe       numeric(18, 2) NOT NULL DEFAULT 0,
+    FolioOriginal text,
+    Fecha         timestamp NOT NULL DEFAULT now()
+);
+
+-- Archivos anexos a los registros (CLS_FileAttach): el reporte de un tipo de comprobante
+-- (xFEC530110) o la plantilla de un formato de impresión (xFEC710111), por grupo e Id del registro.
+CREATE TABLE EBOOK_FILEATTACH (
+    Id          serial PRIMARY KEY,
+    Grupo       text    NOT NULL,
+    IdSec       integer NOT NULL,
+    FileName    text    NOT NULL DEFAULT '',
+    FileData    bytea,
+    ContentType text    NOT NULL DEFAULT '',
+    UNIQUE (Grupo, IdSec)
+);
+
+-- Listas y consultas (issue 15): tipo de addenda de los clientes especiales (CLS_AddendaTypeBAL) y
+-- los registros de la interfaz genérica SQL, facturas y cobros (CLS_InterfaseGenericSQLBAL, xFEC760010).
+ALTER TABLE FACTURAK_CLIENTES ADD COLUMN AddendaTypeCode text NOT NULL DEFAULT '';
+ALTER TABLE Satelites_Facturak_Interface_Invoices
+    ADD COLUMN CVE_INTERFAZ text NOT NULL DEFAULT '', ADD COLUMN C_CLIENTE text NOT NULL DEFAULT '',
+    ADD COLUMN ES_RFC text NOT NULL DEFAULT '', ADD COLUMN ES_PAGO integer NOT NULL DEFAULT 0,
+    ADD COLUMN F_FACTURA text NOT NULL DEFAULT '', ADD COLUMN FC_CREACION timestamp NOT NULL DEFAULT now(),
+    ADD COLUMN C_FACT_GENERADA integer NOT NULL DEFAULT 0, ADD COLUMN CERTIFICADO text NOT NULL DEFAULT '',
+    ADD COLUMN C_REDONDEO_IMPORTES numeric NOT NULL DEFAULT 0, ADD COLUMN TIPO_ESTATUS text NOT NULL DEFAULT '',
+    ADD COLUMN DESCRIPCION_MSG text NOT NULL DEFAULT '', ADD COLUMN C_RESULTADO text NOT NULL DEFAULT '';
+CREATE TABLE Satelites_Facturak_Interface_Payments (LIKE Satelites_Facturak_Interface_Invoices INCLUDING DEFAULTS);
+ALTER TABLE Satelites_Facturak_Interface_Payments ALTER COLUMN ES_PAGO SET DEFAULT 1;
+
+-- Folios que el SAT tiene registrados (CLS_SerieBAL.FoliosAreValidForSAT, listado xFEC240310):
+-- RFC, serie, número y año de aprobación y rango de folios.
+CREATE TABLE FACTURAK_FOLIOSSAT (
+    Id             serial  PRIMARY KEY,
+    Rfc            text    NOT NULL,
+    Serie          text    NOT NULL DEFAULT '',
+    ApprovalNumber integer NOT NULL,
+    ApprovalYear   integer NOT NULL,
+    FirstFolio     bigint  NOT NULL,
+    LastFolio      bigint  NOT NULL
+);
+
+-- Solicitudes de conversión de reportes al servicio Facturak (CLS_RequestTemplateBAL: xFEC530120, xFEC530130).
+CREATE TABLE FACTURAK_REQUESTTEMPLATES (
+    Id          serial  PRIMARY KEY,
+    idRequest   text    NOT NULL DEFAULT '',
+    name        text    NOT NULL DEFAULT '',
+    status      integer NOT NULL DEFAULT 0,
+    type        text    NOT NULL DEFAULT '',
+    idOperacion integer NOT NULL DEFAULT 0
+);
+
+-- Envío de las cuentas por cobrar al concentrador (CLS_ConcentradorBAL, xFEC510011): su
+-- configuración por libro y, en cada comprobante, si ya se envió y cuándo.
+CREATE TABLE FACTURAK_CONCENTRADOR (
+    Libro          text    PRIMARY KEY,
+    idProyectoRaiz integer NOT NULL DEFAULT 0,
+    fechaProceso   timestamp
+);
+ALTER TABLE FACTURAK_COMPROBANTES ADD COLUMN EnviadoConcentrador boolean NOT NULL DEFAULT false, ADD COLUMN FechaEnvioConcentrador timestamp;
