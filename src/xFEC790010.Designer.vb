@@ -76,6 +76,7 @@ Partial Class xFEC790010
         Me.GridColumn24 = New DevExpress.XtraGrid.Columns.GridColumn()
         Me.GridColumn25 = New DevExpress.XtraGrid.Columns.GridColumn()
         Me.RepositoryItemProgressBar2 = New DevExpress.XtraEditors.Repository.RepositoryItemProgressBar()
+        Me.RepositoryItemProgressBar1 = New DevExpress.XtraEditors.Repository.RepositoryItemProgressBar()
         Me.RepositoryItemTextEdit1 = New DevExpress.XtraEditors.Repository.RepositoryItemTextEdit()
         Me.GridView3 = New DevExpress.XtraGrid.Views.Grid.GridView()
         Me.GridColumn52 = New DevExpress.XtraGrid.Columns.GridColumn()
@@ -1233,4 +1234,93 @@ Partial Class xFEC790010
     End Sub
 
 #End Region
+
+    Friend WithEvents xWzard As DevExpress.XtraWizard.WizardControl
+    Friend WithEvents xWPgIntroduccion As DevExpress.XtraWizard.WelcomeWizardPage
+    Friend WithEvents xWPgDatosPrincipales As DevExpress.XtraWizard.WizardPage
+    Friend WithEvents xBoddHeader As LORVAVEX.MINETRA.WinForms.eBook.Controls.BookHeaderXtraUserControl
+    Friend WithEvents xWPgFin As DevExpress.XtraWizard.CompletionWizardPage
+    Friend WithEvents LinkLabel2 As System.Windows.Forms.LinkLabel
+    Friend WithEvents xWPgAgregarSerieSucursal As DevExpress.XtraWizard.WizardPage
+    Friend WithEvents ControlLayout As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents chkEmisorForzar As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cboEmisorSucursales As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents CtrlSerie_Relacion As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents xWPgSeriesBD As DevExpress.XtraWizard.WizardPage
+    Friend WithEvents btnRecargar As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents xCrtfcdsInfoGeneral As LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.Controls.xCertificados
+    Friend WithEvents BtnEditarFolios As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents xWPgAgregarCertificado As DevExpress.XtraWizard.WizardPage
+    Friend WithEvents xCrtfcdsNuevo As AgregarCertificados
+    Friend WithEvents xWPgAgregarSerie As DevExpress.XtraWizard.WizardPage
+    Friend WithEvents AgregarSerie_Folios1 As LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.Controls.AgregarSerie_Folios
+    Friend WithEvents xWPgEditarFolios As DevExpress.XtraWizard.WizardPage
+    Friend WithEvents btnGuardar_EditarSerie As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents xWPgEditarFoliosUsuario As DevExpress.XtraWizard.WizardPage
+    Friend WithEvents btnAceptar As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents xWPgVerFoliosUsuario As DevExpress.XtraWizard.WizardPage
+    Friend WithEvents xWPgVerFolios As DevExpress.XtraWizard.WizardPage
+    Friend WithEvents btnDescargar As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnCargar As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents GDV_Series As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridColumn23 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn24 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn25 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemProgressBar2 As DevExpress.XtraEditors.Repository.RepositoryItemProgressBar
+    Friend WithEvents GridColumn52 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn53 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn54 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn55 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents txtFactorFolios As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtFolio_I As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtSerie_I As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtUsoCFDI As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents chkUsarSeriesDefault As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cboSerie_I As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents GridView7 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents RepositoryItemComboBox2 As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents RepositoryItemButtonEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
+    Friend WithEvents GridColumn13 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents xfdArchivo As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents xfdPropiedadesCertificado As System.Windows.Forms.OpenFileDialog
+
+    ' Controles que usa el código de las piezas .2 y .3 y que ningún InitializeComponent crea: se
+    ' declaran y crean aquí tal cual.
+    Friend WithEvents wzFacturaTasaCero As New DevExpress.XtraWizard.WizardControl()
+    Friend WithEvents wpIntroduccion As New DevExpress.XtraWizard.WelcomeWizardPage()
+    Friend WithEvents wpConfiguracion As New DevExpress.XtraWizard.WizardPage()
+    Friend WithEvents wpNomina As New DevExpress.XtraWizard.WizardPage()
+    Friend WithEvents wpPAC As New DevExpress.XtraWizard.WizardPage()
+    Friend WithEvents wpPACCertificados As New DevExpress.XtraWizard.WizardPage()
+    Friend WithEvents wpRegistroCSD As New DevExpress.XtraWizard.WizardPage()
+    Friend WithEvents wpFinalizacion As New DevExpress.XtraWizard.WizardPage()
+    Friend WithEvents wpTerminado As New DevExpress.XtraWizard.CompletionWizardPage()
+    Friend WithEvents controlWizard As New LORVAVEX.MINETRA.WinForms.eBook.Controls.BookHeaderXtraUserControl()
+    Friend WithEvents m_ctrlGenerales As New LORVAVEX.MINETRA.WinForms.eBook.Controls.BookHeaderXtraUserControl()
+    Friend WithEvents CatalogoTimbresGeneralConfig1 As New LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.Controls.xCertificados()
+    Friend WithEvents ctrlCertificado As New LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.Controls.xCertificados()
+    Friend WithEvents EmisorPACGeneralConfig1 As New LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.Controls.xCertificados()
+    Friend WithEvents EmisorNominaLib1 As New LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.Controls.xFolios()
+    Friend WithEvents ctrlFoliosControl As New LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.Controls.xFolios()
+    Friend WithEvents ctrlSeries As New LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.Controls.AgregarSerie_Folios()
+    Friend WithEvents dtPasswordCSD1 As New LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.Controls.dtPasswordCSD()
+    Friend WithEvents ctrlArchivoCertificado As New LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.Controls.CTRL_ArchivoCertificado()
+    Friend WithEvents GeneralInitialConfig2 As New DevExpress.XtraEditors.XtraUserControl()
+    Friend WithEvents TemplatesDocuments1 As New DevExpress.XtraEditors.XtraUserControl()
+    Friend WithEvents cboCFDVersion As New DevExpress.XtraEditors.ComboBoxEdit()
+    Friend WithEvents cmbCFDVersion As New DevExpress.XtraEditors.ComboBoxEdit()
+    Friend WithEvents chkCFDIProduccion As New DevExpress.XtraEditors.CheckEdit()
+    Friend WithEvents chkCFDIEnProduccion As New DevExpress.XtraEditors.CheckEdit()
+    Friend WithEvents tbRegimenFiscal As New DevExpress.XtraEditors.TextEdit()
+    Friend WithEvents tbxRegimenFiscal As New DevExpress.XtraEditors.TextEdit()
+    Friend WithEvents tbxFoliosComprados As New DevExpress.XtraEditors.TextEdit()
+    Friend WithEvents tbxFoliosConsumidos As New DevExpress.XtraEditors.TextEdit()
+    Friend WithEvents tbxFoliosDisponibles As New DevExpress.XtraEditors.TextEdit()
+    Friend WithEvents xtraGrnDatosFiscales As New DevExpress.XtraEditors.GroupControl()
+    Friend WithEvents xtraGrnCertificado As New DevExpress.XtraEditors.GroupControl()
+    Friend WithEvents xtraGrnCertificado33 As New DevExpress.XtraEditors.GroupControl()
+    Friend WithEvents grpRegimenFis As New DevExpress.XtraEditors.GroupControl()
+    Friend WithEvents grpDatosFiscales33 As New DevExpress.XtraEditors.GroupControl()
+    Friend WithEvents grdFolios As New DevExpress.XtraGrid.GridControl()
+    Friend WithEvents colFechaFolio As New DevExpress.XtraGrid.Columns.GridColumn()
 End Class

@@ -69,7 +69,7 @@ Partial Public Class xFEC790010
     Private simpleButton3 As DevExpress.XtraEditors.SimpleButton
     Private xFolios1 As LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.Controls.xFolios
     Private agregarSerieFolios1 As LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.Controls.AgregarSerie_Folios
-    Private linkLabel1 As System.Windows.Forms.LinkLabel
+    Private linkLabel1 As DevExpress.XtraEditors.LabelControl
     Private labelControl1 As DevExpress.XtraEditors.LabelControl
     Private wizardPage7 As DevExpress.XtraWizard.WizardPage
     Private xFolios2 As LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.Controls.xFolios

@@ -8,6 +8,9 @@ Namespace Controls
 
         Public Property SerieInfo As CLS_SerieInfo
 
+        ''' <summary>La pestaña que muestra el control (xTabSeries: la de la serie).</summary>
+        Public Property SelectedPage As New DevExpress.XtraTab.XtraTabPage() With {.Name = "xTabSeries"}
+
     End Class
 
 End Namespace

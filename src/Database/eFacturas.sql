@@ -1504,3 +1504,14 @@ CREATE TABLE FACTURAK_REQUESTTEMPLATES (
     type        text    NOT NULL DEFAULT '',
     idOperacion integer NOT NULL DEFAULT 0
 );
+
+-- Catálogo de regímenes fiscales del SAT (Business.CLS_CFDIRegimenFiscalBAL, asistente xFEC790010).
+CREATE TABLE FACTURAK_CFDI_REGIMENFISCAL (
+    Clave       text PRIMARY KEY,
+    Descripcion text NOT NULL
+);
+INSERT INTO FACTURAK_CFDI_REGIMENFISCAL (Clave, Descripcion) VALUES
+    ('601', 'General de Ley Personas Morales'), ('603', 'Personas Morales con Fines no Lucrativos'),
+    ('605', 'Sueldos y Salarios e Ingresos Asimilados a Salarios'), ('606', 'Arrendamiento'),
+    ('612', 'Personas Físicas con Actividades Empresariales y Profesionales'),
+    ('621', 'Incorporación Fiscal'), ('626', 'Régimen Simplificado de Confianza');

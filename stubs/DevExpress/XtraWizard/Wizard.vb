@@ -443,6 +443,11 @@ Namespace Global.DevExpress.XtraWizard
             RaiseEvent SelectedPageChanged(Me, New WizardPageChangedEventArgs(prev, changing.Page, direction))
         End Sub
 
+        ''' <summary>Moves to the next page, as the Next button does.</summary>
+        Public Sub SetNextPage()
+            GoNext()
+        End Sub
+
         Private Sub GoNext()
             Dim target = Neighbour(Direction.Forward)
             If target Is Nothing Then
