@@ -1505,6 +1505,15 @@ CREATE TABLE FACTURAK_REQUESTTEMPLATES (
     idOperacion integer NOT NULL DEFAULT 0
 );
 
+-- Envío de las cuentas por cobrar al concentrador (CLS_ConcentradorBAL, xFEC510011): su
+-- configuración por libro y, en cada comprobante, si ya se envió y cuándo.
+CREATE TABLE FACTURAK_CONCENTRADOR (
+    Libro          text    PRIMARY KEY,
+    idProyectoRaiz integer NOT NULL DEFAULT 0,
+    fechaProceso   timestamp
+);
+ALTER TABLE FACTURAK_COMPROBANTES ADD COLUMN EnviadoConcentrador boolean NOT NULL DEFAULT false, ADD COLUMN FechaEnvioConcentrador timestamp;
+
 -- Catálogo de regímenes fiscales del SAT (Business.CLS_CFDIRegimenFiscalBAL, asistente xFEC790010).
 CREATE TABLE FACTURAK_CFDI_REGIMENFISCAL (
     Clave       text PRIMARY KEY,
