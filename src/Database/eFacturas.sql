@@ -1581,3 +1581,14 @@ CREATE TABLE FACTURAK_RETENCIONES (
     IsCancelledSAT    boolean NOT NULL DEFAULT false,
     AcuseCancelado    text    NOT NULL DEFAULT ''
 );
+
+-- Catálogo de regímenes fiscales del SAT (Business.CLS_CFDIRegimenFiscalBAL, asistente xFEC790010).
+CREATE TABLE FACTURAK_CFDI_REGIMENFISCAL (
+    Clave       text PRIMARY KEY,
+    Descripcion text NOT NULL
+);
+INSERT INTO FACTURAK_CFDI_REGIMENFISCAL (Clave, Descripcion) VALUES
+    ('601', 'General de Ley Personas Morales'), ('603', 'Personas Morales con Fines no Lucrativos'),
+    ('605', 'Sueldos y Salarios e Ingresos Asimilados a Salarios'), ('606', 'Arrendamiento'),
+    ('612', 'Personas Físicas con Actividades Empresariales y Profesionales'),
+    ('621', 'Incorporación Fiscal'), ('626', 'Régimen Simplificado de Confianza');
