@@ -264,6 +264,25 @@ Public Class ReportsTests
     End Sub
 
     ''' <summary>
+    ''' The complements administrator (xFEP110010) lists the month's invoices with their sent,
+    ''' cancelled and complement flags.
+    ''' </summary>
+    <Test>
+    Public Sub ComplementsAdministratorListsTheMonthsInvoices()
+        Dim info = StampedInvoice()
+        Using form As New xFEP110010()
+            form.Show()
+            Application.DoEvents()
+            Member(Of DevExpress.XtraEditors.SpinEdit)(form, "txtYear").EditValue = info.InvoiceDate.Year
+            Member(Of DevExpress.XtraEditors.ComboBoxEdit)(form, "cmbPeriodosMes").EditValue = {"enero", "febrero", "marzo", "abril", "mayo", "junio", "julio", "agosto", "septiembre", "octubre", "noviembre", "diciembre"}(info.InvoiceDate.Month - 1)
+            Member(Of DevExpress.XtraEditors.SimpleButton)(form, "btnCreate").PerformClick()
+            Dim rows = CType(Find(Of DevExpress.XtraGrid.GridControl)(form, "GridControl1").DataSource, DataView).Table.Select("Id = " & info.Id)
+            Assert.AreEqual(1, rows.Length)
+            Assert.AreEqual({0, 0, 0}, {rows(0)("wasSent"), rows(0)("wasCancelled"), rows(0)("WithComplemento")})
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' The month's stamped invoices are listed in xFEC560010 and written to the monthly SAT report,
     ''' one line per invoice with its receptor, series, folio, amounts, status and effect.
     ''' </summary>
