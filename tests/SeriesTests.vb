@@ -161,6 +161,26 @@ Public Class SeriesTests
         Assert.AreEqual(Path.GetFileName(xls), saved.ReportName)
     End Sub
 
+    ''' <summary>
+    ''' The print rule screen (xFEC830010) offers the print formats and refuses a rule with no name
+    ''' with its message, saving nothing.
+    ''' </summary>
+    <Test>
+    Public Sub PrintRuleWithoutNameIsRefusedWithItsMessage()
+        Dim formato = New CLS_PrintTemplateBAL().Save(New CLS_PrintTemplateInfo With {.Descripcion = "Regla " & Guid.NewGuid().ToString("N")})
+        Dim before = New CLS_PrintRuleBAL().GetPrintRulesTable().Rows.Count
+        Dim texts As New List(Of String)
+        Using frm As New xFEC830010(), boxes = Answer(texts, DialogResult.OK)
+            frm.Show()
+            Application.DoEvents()
+            Dim formatos = CType(CType(Control(frm, "TemplateNameLookUpEdit"), DevExpress.XtraEditors.LookUpEdit).Properties.DataSource, DataTable)
+            Assert.AreEqual(1, formatos.Select("TemplateId = " & formato).Length)
+            CType(Control(frm, "BarButton_Save"), DevExpress.XtraBars.BarButtonItem).PerformClick()
+        End Using
+        Assert.IsTrue(texts.Any(Function(x) x.Contains("El nombre de la regla dentro del sistema es requerido")), String.Join("|", texts))
+        Assert.AreEqual(before, New CLS_PrintRuleBAL().GetPrintRulesTable().Rows.Count)
+    End Sub
+
 #Region "Helpers"
 
     ''' <summary>Answers every modal box with the given result and keeps its text.</summary>
