@@ -18,6 +18,7 @@ Public Class ComplementTests
     <SetUp>
     Public Sub CaptureOperation()
         Program.CargaConfiguracion()
+        Program.IniciaSesion(String.Empty)
         Serie = New CLS_SerieInfo With {.Serie = "K" & Guid.NewGuid().ToString("N").Substring(0, 8), .BookId = 900000 + New Random().Next(99999), .OperationType = 1}
         Call New CLS_SerieBAL().Save(Serie, True)
         Operacion = New CLS_OperacionInfo()
@@ -205,6 +206,55 @@ Public Class ComplementTests
     End Sub
 
     <Test>
+    Public Sub AddendaTemplateIsSavedAppliedToTheOperationAndDeleted()
+        Dim rfc = "R" & Guid.NewGuid().ToString("N").Substring(0, 11).ToUpper()
+        Dim xml = Path.Combine(Path.GetTempPath(), rfc & ".xml")
+        IO.File.WriteAllText(xml, "<Addenda/>")
+        ' The addenda's own book, which choosing it on the template sets up.
+        Dim book = New LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.CLS_Book().VerifyBookStruct(Addendas.CLS_AddendaSorianaBAL.GetBookStructure(String.Empty), False)
+        Using list As New xFEC700010
+            list.Show()
+            Answer(Sub() Click(list, "butNew"),
+                   Sub(f)
+                       WaitFor(f, Function() Prop(f, "oBookDoc") IsNot Nothing)
+                       ' Each value is typed in its field and the cursor moves on, as the template's fields are read.
+                       For Each entry In {Tuple.Create("txtCliente", "Text", CObj(rfc)), Tuple.Create("txtRFC_Cliente", "Text", CObj("Tiendas")),
+                                          Tuple.Create("bteTipoComprobante", "Tag", CObj("1")), Tuple.Create("bteNombreCli", "EditValue", CObj(book)),
+                                          Tuple.Create("txtCliente", "Text", CObj(rfc))}
+                           Prop(f, entry.Item1).Focus()
+                           CallByName(Prop(f, entry.Item1), entry.Item2, CallType.Let, entry.Item3)
+                           Application.DoEvents()
+                       Next
+                       ' The XML file is required.
+                       Answer(Sub() Click(f, "FindBarButtonItem"), AddressOf Accept)
+                       Prop(f, "btnArchivoXml").Focus()
+                       Fill(f, "btnArchivoXml", xml)
+                       Prop(f, "txtCliente").Focus()
+                       Answer(Sub() Click(f, "FindBarButtonItem"), AddressOf Accept)
+                   End Sub)
+        End Using
+
+        Operacion.Receptor = New CLS_ClienteInfo With {.Rfc = rfc}
+        Operacion.TipoComprobante = New CLS_TipoComprobanteInfo With {.TipoOperacion = TipoOperacion.Ingreso}
+        Dim addenda = CLS_Addenda.SelectAddenda(rfc, "1", "PO-1")
+        Answer(Sub() Assert.AreEqual(DialogResult.OK, CLS_Addenda.PerformAddendaEditForm(Operacion, addenda)),
+               Sub(f)
+                   Prop(f, "BookDataset").HeaderTable.Rows(0)("NumeroOrden") = "PO-1"
+                   Click(f, "SaveBarButtonItem")
+               End Sub)
+        Dim document = New CLS_AddendaBAL().GetAddendaDocumentId(addenda.AddendaBookId, Operacion.Id, Serie.BookId)
+        Assert.AreEqual("PO-1", Scalar("SELECT NumeroOrden FROM FACTURAK_ADDENDA_FEC1000003 WHERE HDRId = " & document))
+
+        Using list As New xFEC700010
+            list.Show()
+            WaitFor(list, Function() Prop(list, "GridControl1").DataSource IsNot Nothing)
+            Prop(list, "GridView1").FocusedRowHandle = New CLS_AddendaBAL().GetAddendaTemplates().FindIndex(Function(a) a.Rfc = rfc)
+            Answer(Sub() Click(list, "butDelete"), AddressOf Yes, AddressOf Accept)
+        End Using
+        Assert.IsEmpty(New CLS_AddendaBAL().FindBy(New CLS_AddendaInfo With {.Rfc = rfc, .TipoComprobante = "1"}))
+    End Sub
+
+    <Test>
     Public Sub InternalValidationIsSavedToTheRulesFileAndReadBack()
         Dim file = Path.Combine(Environment.CurrentDirectory, xFEC1150010.ConfigFileName & ".xml")
         If IO.File.Exists(file) Then IO.File.Delete(file)
@@ -228,9 +278,16 @@ Public Class ComplementTests
     Private Shared Sub Answer(ByVal Action As Action, ByVal ParamArray Steps() As Action(Of Form))
         Dim pending As New Queue(Of Action(Of Form))(Steps)
         Dim seen As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
+        Dim started = Date.Now
         Using timer As New Timer With {.Interval = 50}
             AddHandler timer.Tick, Sub()
                                        If pending.Count = 0 Then Return
+                                       ' A dialog the steps do not expect is closed after a while, so the test fails instead of waiting.
+                                       If (Date.Now - started).TotalSeconds > 20 Then
+                                           For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(m) m.Modal AndAlso Not seen.Contains(m)).ToList()
+                                               f.DialogResult = DialogResult.Cancel
+                                           Next
+                                       End If
                                        Dim top = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not seen.Contains(f))
                                        If top Is Nothing Then Return
                                        seen.Add(top)
@@ -240,6 +297,19 @@ Public Class ComplementTests
             Action()
         End Using
         Assert.AreEqual(0, pending.Count, "a dialog the steps wait for did not open")
+    End Sub
+
+    ''' <summary>
+    ''' Waits for a screen that sets itself up when activated (as on a desktop) to be ready.
+    ''' </summary>
+    Private Shared Sub WaitFor(ByVal Screen As Form, ByVal Ready As Func(Of Boolean))
+        Dim started = Date.Now
+        While Not Ready() AndAlso (Date.Now - started).TotalSeconds < 10
+            Screen.Activate()
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+        Assert.IsTrue(Ready(), "the screen did not set itself up")
     End Sub
 
     Private Shared Sub Accept(ByVal Box As Form)

@@ -166,6 +166,8 @@ Namespace DevExpress.XtraGrid.Views.Base
             _unbound.Clear()
             _layoutLock += 1
             Try
+                ' Back to the first row first: the new source may have fewer rows than the old position.
+                If Binding.Count > 0 Then Binding.Position = 0
                 Binding.DataMember = ""
                 Binding.DataSource = dataSource
                 If dataSource IsNot Nothing AndAlso dataMember <> "" Then Binding.DataMember = dataMember
