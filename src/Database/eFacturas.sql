@@ -597,6 +597,51 @@ CREATE TABLE ESTUDER_CONFIGURATION (
 -- The program's mail goes through the local SMTP server that smtp.sh starts.
 INSERT INTO ESTUDER_CONFIGURATION (SmtpServer, SmtpPort, SmtpLogin) VALUES ('127.0.0.1', 2525, 'efacturas@localhost');
 
+-- Complemento de recepción de pagos de una operación: los libros de la cadena de pantallas
+-- xFEC1020010 → xFEC1030010, xFEC1040010 → xFEC1050010, xFEC1060010 → xFEC1070010,
+-- xFEC1080010 → xFEC1090010, xFEC1100010 → xFEC1110010 (CLS_RecepcionPagosBAL.BookName..BookName6).
+CREATE TABLE CFDI_DOCTO_ENCABEZADO_RP (
+    Id                serial PRIMARY KEY,
+    Operacion_Id      integer NOT NULL DEFAULT 0,
+    Operacion_Book_Id integer NOT NULL DEFAULT 0,
+    Version           varchar(10) NOT NULL DEFAULT ''
+);
+CREATE TABLE CFDI_DOCTO_COMPROBANTE_PAGOS (
+    Id               serial PRIMARY KEY,
+    Encabezado_RP_id integer NOT NULL DEFAULT 0
+);
+CREATE TABLE CFDI_DOCTO_PAGOS_RP (
+    Id                      serial PRIMARY KEY,
+    OperationID             integer NOT NULL DEFAULT 0,
+    ModelDocterceros        varchar(100),
+    NumeroDoc               varchar(50),
+    Porcentaje              numeric(18,6),
+    ClienteTipoDoc          varchar(100),
+    clienteRaSo             varchar(250),
+    idTipoDoc               varchar(50),
+    Pasaporte               varchar(50),
+    Rasocia                 varchar(250),
+    ClienteEmailFacturacion varchar(250)
+);
+CREATE TABLE CFDI_DOCTO_COMPLEMENTO_RP (
+    Id          serial PRIMARY KEY,
+    OperationID integer NOT NULL DEFAULT 0
+);
+CREATE TABLE CFDI_DOCTO_USUARIOS_RP (
+    Id                      serial PRIMARY KEY,
+    PayrollsTotal_PayrollID integer NOT NULL DEFAULT 0,
+    Usuario                 varchar(100),
+    Clave                   varchar(100)
+);
+CREATE TABLE CFDI_DOCTO_SUCURSALES_RP (
+    Id          serial PRIMARY KEY,
+    OperationID integer NOT NULL DEFAULT 0,
+    Domicilio   varchar(250),
+    Ciudad      varchar(100),
+    Estado      varchar(100),
+    Codigo      varchar(20)
+);
+
 -- E-mail templates and the sending rules that pick them (xFEC220012, xFEC250111, xFEC250011, xFEC840010, xFEC850010).
 CREATE TABLE FACTURAK_MAILTEMPLATES (
     Id                   serial PRIMARY KEY,
@@ -1059,6 +1104,49 @@ INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES
     ('CCECODIGOSPOSTALES', 'Códigos postales', 'FACTURAK_CCE_CODIGOSPOSTALES'),
     ('FEC700011', 'Plantillas de addenda', 'FACTURAK_ADDENDAS');
 
+-- Print formats (print templates), print rules with their field filters (the book ReglasImpresion: xFEC710010,
+-- xFEC830010, xFEC101010), the system's users (xFER130010) and the inboxes assigned to each user (Forms.xFER140010).
+CREATE TABLE FACTURAK_PRINTTEMPLATES (
+    Id          serial PRIMARY KEY,
+    Descripcion varchar(200) NOT NULL DEFAULT '',
+    Report      text NOT NULL DEFAULT '',
+    ReportName  varchar(200) NOT NULL DEFAULT '',
+    ReportType  varchar(100) NOT NULL DEFAULT ''
+);
+CREATE TABLE FACTURAK_PRINTRULES (
+    HDRId        serial PRIMARY KEY,
+    Nombre       varchar(200) NOT NULL DEFAULT '',
+    TemplateId   integer NOT NULL DEFAULT 0,
+    TemplateName varchar(200) NOT NULL DEFAULT '',
+    Copias       integer NOT NULL DEFAULT 1,
+    PrinterName  varchar(200) NOT NULL DEFAULT '',
+    Prioridad    integer NOT NULL DEFAULT 0
+);
+CREATE TABLE FACTURAK_PRINTRULES_FIELDS (
+    Id             serial PRIMARY KEY,
+    HDRId          integer NOT NULL REFERENCES FACTURAK_PRINTRULES (HDRId),
+    RuleFieldName  varchar(200) NOT NULL DEFAULT '',
+    RuleFieldValue varchar(500) NOT NULL DEFAULT ''
+);
+INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName, DetailTableName) VALUES ('ReglasImpresion', 'Reglas de impresión', 'FACTURAK_PRINTRULES', 'FACTURAK_PRINTRULES_FIELDS');
+CREATE TABLE ABCP_USUARIOS (
+    Id        serial PRIMARY KEY,
+    Login     varchar(100) NOT NULL UNIQUE,
+    Nombre    varchar(200) NOT NULL DEFAULT '',
+    Iniciales varchar(20) NOT NULL DEFAULT '',
+    Level     integer NOT NULL DEFAULT 0
+);
+INSERT INTO ABCP_USUARIOS (Login, Nombre, Iniciales, Level) VALUES ('admin', 'Administrador', 'ADM', 1);
+-- The electronic-document books the user administration (xFER130010) checks for.
+INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES ('DOC_ELECTRONICO', 'Documentos electrónicos', 'FACTURAK_COMPROBANTES'),
+    ('DOC_ELECTRONICO_CANCEL', 'Documentos electrónicos cancelados', 'FACTURAK_COMPROBANTES');
+CREATE TABLE FACTURAK_USUARIO_AGRUPACION (
+    Id               serial PRIMARY KEY,
+    IdUsuario        varchar(100) NOT NULL,
+    IdAgrupacion     integer NOT NULL DEFAULT 0,
+    NombreAgrupacion varchar(200) NOT NULL DEFAULT ''
+);
+
 -- Tipos de relación entre comprobantes (CLS_TipoRelacionBAL; xFEC590010, xFEC590111): Index e Id son
 -- su clave (la del SAT, c_TipoRelacion, o la interna), y Factura, Cobranza, NotaCredito y NotaDebito
 -- (1) los tipos de documento que la ofrecen.
@@ -1136,3 +1224,371 @@ CREATE TABLE FACTURAK_CFDI_CLAVEUNIDAD (
 );
 INSERT INTO FACTURAK_CFDI_CLAVEUNIDAD (Clave, Nombre) VALUES
     ('H87', 'Pieza'), ('E48', 'Unidad de servicio'), ('ACT', 'Actividad'), ('KGM', 'Kilogramo');
+
+-- Pares de archivos de encabezado y detalle recibidos en la carpeta de entrada (monitor xFEC650010,
+-- CLS_FileInfoBAL), en espera de procesarse.
+CREATE TABLE FACTURAK_FILEINFO (
+    Id             serial PRIMARY KEY,
+    FileName       text NOT NULL,
+    FileEncabezado text NOT NULL DEFAULT '',
+    FileDetalle    text NOT NULL DEFAULT '',
+    IsProcessed    boolean NOT NULL DEFAULT false,
+    OperationID    integer NOT NULL DEFAULT 0,
+    ComprobanteID  integer NOT NULL DEFAULT 0,
+    Fecha          timestamp NOT NULL DEFAULT now()
+);
+
+-- Nombre del remitente de los correos (CLS_EstuderConfigurationInfo.ClientName, xFER120010).
+ALTER TABLE ESTUDER_CONFIGURATION ADD COLUMN ClientName varchar(200) NOT NULL DEFAULT '';
+
+-- Configuración y licencia (issue 21): claves de acceso de los satélites que el servicio de
+-- licencias aceptó (Chk_Net.CLS_SatelliteBAL) y solicitudes de cambios (CHK_NET.CLS_CapturaCambioV33BAL).
+CREATE TABLE CHK_SATELLITES (
+    ProgramCode varchar(50) PRIMARY KEY,
+    SerialKey   varchar(200) NOT NULL DEFAULT ''
+);
+CREATE TABLE CAPTURA_CAMBIOS_V33 (
+    Id             serial PRIMARY KEY,
+    Fecha          timestamp NOT NULL DEFAULT now(),
+    RFC            varchar(13) NOT NULL DEFAULT '',
+    Nombre         text NOT NULL DEFAULT '',
+    NombreContacto text NOT NULL DEFAULT '',
+    Telefono       varchar(50) NOT NULL DEFAULT '',
+    Correo         varchar(200) NOT NULL DEFAULT '',
+    Distribuidor   text NOT NULL DEFAULT '',
+    IdLicencia     varchar(100) NOT NULL DEFAULT '',
+    Licencia       varchar(100) NOT NULL DEFAULT '',
+    IdProyecto     varchar(50) NOT NULL DEFAULT '',
+    Usuario        varchar(50) NOT NULL DEFAULT '',
+    Mensaje        text NOT NULL DEFAULT ''
+);
+-- Datos de la configuración general que liga xFEC670010 (CLS_GeneralConfigInfo).
+ALTER TABLE FACTURAK_GENERALCONFIG
+    ADD COLUMN FacturasSunatAgntRecInf       boolean NOT NULL DEFAULT false,
+    ADD COLUMN FacturasSunatCentro_Autoriza  boolean NOT NULL DEFAULT false,
+    ADD COLUMN Quien_Pide_Key                boolean NOT NULL DEFAULT false,
+    ADD COLUMN nombrepsc                     text    NOT NULL DEFAULT '',
+    ADD COLUMN urlXMLSellos                  text    NOT NULL DEFAULT '',
+    ADD COLUMN CFDICadOriginalNumDecimales30 text    NOT NULL DEFAULT '',
+    ADD COLUMN CFDICadenasCimientoEspacio30  text    NOT NULL DEFAULT '',
+    ADD COLUMN Imprime_footer_Global         integer NOT NULL DEFAULT 0,
+    ADD COLUMN Rutavalesprepago              boolean NOT NULL DEFAULT false,
+    ADD COLUMN ImprimeDetalleCFDI            boolean NOT NULL DEFAULT false,
+    ADD COLUMN cuenta_PSC                    boolean NOT NULL DEFAULT false,
+    ADD COLUMN FacturasSunatGeneraPre        integer NOT NULL DEFAULT 2,
+    ADD COLUMN SegundosConsultarNavisionCFDI text    NOT NULL DEFAULT '',
+    ADD COLUMN CFDICadenasCimientoBd30       text    NOT NULL DEFAULT '';
+-- Libros del asistente de sucursales (xFEC670012): el encabezado de la empresa y el de ventas de
+-- la sucursal, que toma sus datos del primero.
+CREATE TABLE EBOOK_ENCABEZADO (
+    HDRId            serial PRIMARY KEY,
+    SegmentoId       integer,
+    CompaniaId       integer,
+    Ejercicio        integer,
+    UsuarioId        integer,
+    ImportarId       integer,
+    TipoFlujoId      integer,
+    Periodo          integer,
+    FechaImportacion timestamp,
+    PolizaNumero     text,
+    PolizaId         integer,
+    Estatus          text
+);
+CREATE TABLE EBOOK_VENTAS (
+    HDRId            serial PRIMARY KEY,
+    SegmentoId       integer,
+    CompaniaId       integer,
+    Ejercicio        integer,
+    Archivo          text,
+    UsuarioId        integer,
+    ImportarId       integer,
+    TipoFlujoId      integer,
+    Periodo          integer,
+    FechaImportacion timestamp,
+    UUID             text,
+    PolizaNumero     text,
+    PolizaId         integer,
+    Estatus          text
+);
+INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES
+    ('Encabezado', 'Encabezado de la empresa', 'EBOOK_ENCABEZADO'),
+    ('Ventas', 'Ventas de la sucursal', 'EBOOK_VENTAS');
+
+-- Folio movements downloaded from or returned to the licence (xFEC270010; the balance xFEC260010 sums them).
+CREATE TABLE FACTURAK_FOLIOSCONTROL (
+    Id     serial PRIMARY KEY,
+    Folios integer NOT NULL,
+    Fecha  timestamp NOT NULL DEFAULT now()
+);
+
+-- Nombre comercial del receptor en la otra razón social, usuario y fecha en que se grabó (CLS_OperacionInfo).
+ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN NombreComercialOtraRazonSocial text, ADD COLUMN UserGrabador text, ADD COLUMN Fecha_Grabo timestamp;
+-- Clave de cada tipo de comprobante (FC factura, NC nota de crédito, PF prefactura) y si es de
+-- emitidos (0) o recibidos (1) (CLS_TipoComprobanteBAL.GetTipoComprobanteByClave/FindBy).
+ALTER TABLE FACTURAK_TIPOSCOMPROBANTE ADD COLUMN Clave text NOT NULL DEFAULT '', ADD COLUMN CFDDirection integer NOT NULL DEFAULT 0;
+UPDATE FACTURAK_TIPOSCOMPROBANTE SET Clave = CASE Descripcion WHEN 'Factura' THEN 'FC' WHEN 'Nota de crédito' THEN 'NC' ELSE 'PF' END;
+
+-- Tablas con que las pantallas de configuración (xFEC640010, xFEC640110) reconocen una base de
+-- datos del programa y su repositorio de facturas (CLS_InterfaseGenericSQLBAL las crea con este esquema).
+CREATE TABLE IF NOT EXISTS SISTEMA (
+    Id      serial PRIMARY KEY,
+    Version text NOT NULL DEFAULT ''
+);
+CREATE TABLE IF NOT EXISTS Facturak_Integracion (
+    Id serial PRIMARY KEY
+);
+CREATE TABLE IF NOT EXISTS Satelites_Facturak_Interface_Invoices (
+    Id serial PRIMARY KEY
+);
+
+-- Importación de CFDI recibidos (CLS_ImportCFDBAL): proveedores por RFC con su correo para los
+-- acuses, listas de RFC (por ejemplo las del SAT) en que se busca al emisor, y en el comprobante
+-- el resultado de su validación interna y las listas en que aparece su emisor.
+CREATE TABLE FACTURAK_PROVEEDORES (
+    Clave  serial PRIMARY KEY,
+    Rfc    varchar(13) NOT NULL,
+    Nombre text NOT NULL DEFAULT '',
+    Email  text NOT NULL DEFAULT ''
+);
+CREATE TABLE FACTURAK_LISTASRFC (
+    IdLista integer NOT NULL,
+    Rfc     varchar(13) NOT NULL,
+    PRIMARY KEY (IdLista, Rfc)
+);
+ALTER TABLE FACTURAK_COMPROBANTES ADD COLUMN ValidacionInterna text, ADD COLUMN ListasRFC text;
+-- Plantilla con que se notifica a los proveedores el resultado de sus CFDI (CLS_ImportCFD.SendResultsToSuppliers).
+INSERT INTO INTERFASEBETA_EMAILTEMPLATES (Name, Subject, Body) VALUES
+    ('VerificaNotificacionDeArchivos', 'Resultado de la validación de su CFDI @Serie@Folio',
+     '<p>@RazonSocial recibió sus comprobantes del @Fecha:</p>@GridResultList');
+-- Fixed (recurring) invoices: the books of their series (EFC840010, with the detail Carta_Porte), of their
+-- process (001-FACT-FIJ-PROC) and of the fixed credit and debit notes (FEC840111). Each document's number
+-- (Numero, Id, IdNumDocto, NumDocFacturaSinTalon) is its HDRId, filled when it is saved.
+CREATE FUNCTION FACTURAK_FACFIJAS_NUMERO() RETURNS trigger LANGUAGE plpgsql AS $$
+BEGIN
+    IF TG_TABLE_NAME = 'facturak_facfijas' THEN NEW.Numero := NEW.HDRId; NEW.Id := NEW.HDRId;
+    ELSIF TG_TABLE_NAME = 'facturak_facfijas_proc' THEN NEW.IdNumDocto := NEW.HDRId;
+    ELSE NEW.NumDocFacturaSinTalon := NEW.HDRId;
+    END IF;
+    RETURN NEW;
+END $$;
+CREATE TABLE FACTURAK_FACFIJAS (
+    HDRId             serial PRIMARY KEY,
+    Numero            integer,
+    Id                integer,
+    Career_Clave      text,
+    Encabezado        text,
+    Pie               text,
+    Carta_Intercambio text,
+    FechaCreacion     timestamp,
+    Tiempo_Vigencia   timestamp,
+    FechaBaja         timestamp,
+    Ultimo_Num_Docto  integer
+);
+CREATE TABLE FACTURAK_FACFIJAS_DET (
+    DETId       serial PRIMARY KEY,
+    HDRId       integer,
+    Carta_Porte text
+);
+CREATE TABLE FACTURAK_FACFIJAS_PROC (
+    HDRId            serial PRIMARY KEY,
+    IdNumDocto       integer,
+    IdDoc            integer,
+    IdVer            integer,
+    Folio            text,
+    Parametro        text,
+    Frecuencia       text,
+    FechaGeneracion  timestamp,
+    FechaEnvio       timestamp,
+    Cargos           numeric(18,6),
+    IMP              numeric(18,6),
+    LIVA             numeric(18,6),
+    Observaciones    text,
+    ObservacionesDoc text
+);
+CREATE TABLE FACTURAK_FACFIJAS_NOTAS (
+    HDRId                      serial PRIMARY KEY,
+    NumDocFacturaSinTalon      integer,
+    idPedidoAsociado           integer,
+    DescripcionTipoComprobante text,
+    CampoLetra                 text,
+    RFC                        text,
+    RazonSocial                text,
+    Folio                      text,
+    Descripcion                text,
+    Notas                      text,
+    Status                     text,
+    TipoMoneda                 text,
+    Cargo                      numeric(18,6),
+    Abono                      numeric(18,6),
+    Saldo                      numeric(18,6),
+    FechaFacturacion           timestamp,
+    VigenciaInicio             timestamp
+);
+CREATE TRIGGER FACTURAK_FACFIJAS_NUMERO BEFORE INSERT OR UPDATE ON FACTURAK_FACFIJAS FOR EACH ROW EXECUTE FUNCTION FACTURAK_FACFIJAS_NUMERO();
+CREATE TRIGGER FACTURAK_FACFIJAS_NUMERO BEFORE INSERT OR UPDATE ON FACTURAK_FACFIJAS_PROC FOR EACH ROW EXECUTE FUNCTION FACTURAK_FACFIJAS_NUMERO();
+CREATE TRIGGER FACTURAK_FACFIJAS_NUMERO BEFORE INSERT OR UPDATE ON FACTURAK_FACFIJAS_NOTAS FOR EACH ROW EXECUTE FUNCTION FACTURAK_FACFIJAS_NUMERO();
+INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName, DetailTableName) VALUES
+    ('EFC840010', 'Series de facturas fijas', 'FACTURAK_FACFIJAS', 'FACTURAK_FACFIJAS_DET'),
+    ('001-FACT-FIJ-PROC', 'Facturas fijas', 'FACTURAK_FACFIJAS_PROC', NULL),
+    ('FEC840111', 'Notas fijas', 'FACTURAK_FACFIJAS_NOTAS', NULL);
+
+-- Nombres que usa el SQL dado de xFEC500210 (borrar una operación de un libro cuyas tablas son las
+-- de las operaciones): BookScd del encabezado y BookId del detalle.
+ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN BookScd integer NOT NULL DEFAULT 0;
+ALTER TABLE FACTURAK_OPERACIONES_DETALLE ADD COLUMN BookId integer NOT NULL DEFAULT 0;
+
+-- Departamentos de la contabilidad y su cuenta (DefaultBooks.CLS_DepartamentoBAL, asistente xFEC114010).
+CREATE TABLE EBOOK_DEPARTAMENTOS (
+    Id           serial PRIMARY KEY,
+    Departamento text NOT NULL,
+    CveCta       text NOT NULL DEFAULT ''
+);
+-- Datos de la configuración general que liga xFEC670011 (CLS_GeneralConfigInfo).
+ALTER TABLE FACTURAK_GENERALCONFIG
+    ADD COLUMN ModoValNet                   text    NOT NULL DEFAULT '',
+    ADD COLUMN SerieOtrosDocDefault         text    NOT NULL DEFAULT '',
+    ADD COLUMN NuevoTimbField               text    NOT NULL DEFAULT '',
+    ADD COLUMN InputDevice                  text    NOT NULL DEFAULT '',
+    ADD COLUMN UrlManifiesto                text    NOT NULL DEFAULT '',
+    ADD COLUMN RevisaRegimenAlTimbrar       boolean NOT NULL DEFAULT false,
+    ADD COLUMN UtilizaComplementosPago      text    NOT NULL DEFAULT '',
+    ADD COLUMN UtilizaIngresosComplemento1  boolean NOT NULL DEFAULT false,
+    ADD COLUMN ActCatProdServ               boolean NOT NULL DEFAULT false,
+    ADD COLUMN DemoImport                   boolean NOT NULL DEFAULT false,
+    ADD COLUMN DemoRemit                    text    NOT NULL DEFAULT '',
+    ADD COLUMN DemoDest                     boolean NOT NULL DEFAULT false,
+    ADD COLUMN DemoImpuestos                boolean NOT NULL DEFAULT false,
+    ADD COLUMN RegFiscalMatriz              text    NOT NULL DEFAULT '',
+    ADD COLUMN UtilizaImpuestoCalculado     boolean NOT NULL DEFAULT false,
+    ADD COLUMN LimitaDecimales              boolean NOT NULL DEFAULT false,
+    ADD COLUMN LimiteDecimales              text    NOT NULL DEFAULT '',
+    ADD COLUMN ServidorBackup               text    NOT NULL DEFAULT '',
+    ADD COLUMN NumeroIntentosBackUp         text    NOT NULL DEFAULT '',
+    ADD COLUMN UsaServicioProveedor         boolean NOT NULL DEFAULT false,
+    ADD COLUMN ProveedorServicio            integer NOT NULL DEFAULT 0,
+    ADD COLUMN BookProveedorImp             integer NOT NULL DEFAULT 0,
+    ADD COLUMN BookProveedorConcepto        integer NOT NULL DEFAULT 0,
+    ADD COLUMN RevisayConfrimaEmisor        boolean NOT NULL DEFAULT false,
+    ADD COLUMN Configuracion29              text    NOT NULL DEFAULT '',
+    ADD COLUMN Configuracion30              text    NOT NULL DEFAULT '',
+    ADD COLUMN Configuracion31              text    NOT NULL DEFAULT '',
+    ADD COLUMN DefaultTplMail               text    NOT NULL DEFAULT '',
+    ADD COLUMN TplMailPersona               text    NOT NULL DEFAULT '',
+    ADD COLUMN Subject                      text    NOT NULL DEFAULT '';
+
+-- Opciones de las pantallas por el nombre de su control (CLS_Configurar_Formulario_BAL; el método de
+-- búsqueda de facturas recibidas que lee xFEC670011).
+CREATE TABLE FACTURAK_CONFIGURAR_FORMULARIO (
+    Control text PRIMARY KEY,
+    Valor   text NOT NULL DEFAULT ''
+);
+
+-- Pólizas de los pagos y de su cancelación (CLS_RecepcionPagosBAL.GenerarPolizaPago*, que CLS_InvoicesPagos
+-- llama al cancelar un comprobante de pago): el folio de cada una.
+CREATE SEQUENCE facturak_polizas_pagos_folio_seq;
+CREATE TABLE FACTURAK_POLIZAS_PAGOS (
+    Id            serial PRIMARY KEY,
+    Folio         text NOT NULL DEFAULT ('PP' || lpad(nextval('facturak_polizas_pagos_folio_seq')::text, 6, '0')),
+    PagoId        integer NOT NULL DEFAULT 0,
+    ClienteId     integer NOT NULL DEFAULT 0,
+    Cancelacion   boolean NOT NULL DEFAULT false,
+    Importe       numeric(18, 2) NOT NULL DEFAULT 0,
+    FolioOriginal text,
+    Fecha         timestamp NOT NULL DEFAULT now()
+);
+
+-- Archivos anexos a los registros (CLS_FileAttach): el reporte de un tipo de comprobante
+-- (xFEC530110) o la plantilla de un formato de impresión (xFEC710111), por grupo e Id del registro.
+CREATE TABLE EBOOK_FILEATTACH (
+    Id          serial PRIMARY KEY,
+    Grupo       text    NOT NULL,
+    IdSec       integer NOT NULL,
+    FileName    text    NOT NULL DEFAULT '',
+    FileData    bytea,
+    ContentType text    NOT NULL DEFAULT '',
+    UNIQUE (Grupo, IdSec)
+);
+
+-- Listas y consultas (issue 15): tipo de addenda de los clientes especiales (CLS_AddendaTypeBAL) y
+-- los registros de la interfaz genérica SQL, facturas y cobros (CLS_InterfaseGenericSQLBAL, xFEC760010).
+ALTER TABLE FACTURAK_CLIENTES ADD COLUMN AddendaTypeCode text NOT NULL DEFAULT '';
+ALTER TABLE Satelites_Facturak_Interface_Invoices
+    ADD COLUMN CVE_INTERFAZ text NOT NULL DEFAULT '', ADD COLUMN C_CLIENTE text NOT NULL DEFAULT '',
+    ADD COLUMN ES_RFC text NOT NULL DEFAULT '', ADD COLUMN ES_PAGO integer NOT NULL DEFAULT 0,
+    ADD COLUMN F_FACTURA text NOT NULL DEFAULT '', ADD COLUMN FC_CREACION timestamp NOT NULL DEFAULT now(),
+    ADD COLUMN C_FACT_GENERADA integer NOT NULL DEFAULT 0, ADD COLUMN CERTIFICADO text NOT NULL DEFAULT '',
+    ADD COLUMN C_REDONDEO_IMPORTES numeric NOT NULL DEFAULT 0, ADD COLUMN TIPO_ESTATUS text NOT NULL DEFAULT '',
+    ADD COLUMN DESCRIPCION_MSG text NOT NULL DEFAULT '', ADD COLUMN C_RESULTADO text NOT NULL DEFAULT '';
+CREATE TABLE Satelites_Facturak_Interface_Payments (LIKE Satelites_Facturak_Interface_Invoices INCLUDING DEFAULTS);
+ALTER TABLE Satelites_Facturak_Interface_Payments ALTER COLUMN ES_PAGO SET DEFAULT 1;
+
+-- Folios que el SAT tiene registrados (CLS_SerieBAL.FoliosAreValidForSAT, listado xFEC240310):
+-- RFC, serie, número y año de aprobación y rango de folios.
+CREATE TABLE FACTURAK_FOLIOSSAT (
+    Id             serial  PRIMARY KEY,
+    Rfc            text    NOT NULL,
+    Serie          text    NOT NULL DEFAULT '',
+    ApprovalNumber integer NOT NULL,
+    ApprovalYear   integer NOT NULL,
+    FirstFolio     bigint  NOT NULL,
+    LastFolio      bigint  NOT NULL
+);
+
+-- Solicitudes de conversión de reportes al servicio Facturak (CLS_RequestTemplateBAL: xFEC530120, xFEC530130).
+CREATE TABLE FACTURAK_REQUESTTEMPLATES (
+    Id          serial  PRIMARY KEY,
+    idRequest   text    NOT NULL DEFAULT '',
+    name        text    NOT NULL DEFAULT '',
+    status      integer NOT NULL DEFAULT 0,
+    type        text    NOT NULL DEFAULT '',
+    idOperacion integer NOT NULL DEFAULT 0
+);
+
+-- Envío de las cuentas por cobrar al concentrador (CLS_ConcentradorBAL, xFEC510011): su
+-- configuración por libro y, en cada comprobante, si ya se envió y cuándo.
+CREATE TABLE FACTURAK_CONCENTRADOR (
+    Libro          text    PRIMARY KEY,
+    idProyectoRaiz integer NOT NULL DEFAULT 0,
+    fechaProceso   timestamp
+);
+ALTER TABLE FACTURAK_COMPROBANTES ADD COLUMN EnviadoConcentrador boolean NOT NULL DEFAULT false, ADD COLUMN FechaEnvioConcentrador timestamp;
+
+-- CFDI de retenciones e información de pagos 2.0 (CLS_RetencionesBAL, CLS_InvoicesRetencion): una
+-- columna por propiedad de RetencionesEntity.RetencionesData.
+CREATE TABLE FACTURAK_RETENCIONES (
+    Id                serial  PRIMARY KEY,
+    Serie             text    NOT NULL DEFAULT '',
+    FolioInt          integer NOT NULL DEFAULT 0,
+    FechaExp          timestamp NOT NULL DEFAULT now(),
+    LugarExpRetenc    text    NOT NULL DEFAULT '',
+    CveRetenc         text    NOT NULL DEFAULT '',
+    RfcE              text    NOT NULL DEFAULT '',
+    NomDenRazSocE     text    NOT NULL DEFAULT '',
+    RegimenFiscalE    text    NOT NULL DEFAULT '',
+    RfcR              text    NOT NULL DEFAULT '',
+    NomDenRazSocR     text    NOT NULL DEFAULT '',
+    DomicilioFiscalR  text    NOT NULL DEFAULT '',
+    MesIni            integer NOT NULL DEFAULT 1,
+    MesFin            integer NOT NULL DEFAULT 1,
+    Ejercicio         integer NOT NULL DEFAULT 0,
+    MontoTotOperacion numeric(18,6) NOT NULL DEFAULT 0,
+    MontoTotGrav      numeric(18,6) NOT NULL DEFAULT 0,
+    MontoTotExent     numeric(18,6) NOT NULL DEFAULT 0,
+    MontoTotRet       numeric(18,6) NOT NULL DEFAULT 0,
+    UUID              text    NOT NULL DEFAULT '',
+    CFDXML            text    NOT NULL DEFAULT '',
+    IsCancelled       boolean NOT NULL DEFAULT false,
+    IsCancelledSAT    boolean NOT NULL DEFAULT false,
+    AcuseCancelado    text    NOT NULL DEFAULT ''
+);
+
+-- Catálogo de regímenes fiscales del SAT (Business.CLS_CFDIRegimenFiscalBAL, asistente xFEC790010).
+CREATE TABLE FACTURAK_CFDI_REGIMENFISCAL (
+    Clave       text PRIMARY KEY,
+    Descripcion text NOT NULL
+);
+INSERT INTO FACTURAK_CFDI_REGIMENFISCAL (Clave, Descripcion) VALUES
+    ('601', 'General de Ley Personas Morales'), ('603', 'Personas Morales con Fines no Lucrativos'),
+    ('605', 'Sueldos y Salarios e Ingresos Asimilados a Salarios'), ('606', 'Arrendamiento'),
+    ('612', 'Personas Físicas con Actividades Empresariales y Profesionales'),
+    ('621', 'Incorporación Fiscal'), ('626', 'Régimen Simplificado de Confianza');

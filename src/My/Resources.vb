@@ -303,6 +303,12 @@ Namespace My.Resources
             End Get
         End Property
 
+        Friend ReadOnly Property [Crear_Regla_de_Impresion_Drop_Field_value]() As String
+            Get
+                Return "Crear regla de impresión, agregar campo: "
+            End Get
+        End Property
+
         Friend ReadOnly Property [Crear_Regla_de_Impresion_Limpiar_Formulario_0]() As String
             Get
                 Return "Crear regla de impresión, limpiar formulario: {0}"
@@ -1055,7 +1061,7 @@ Namespace My.Resources
 
         Friend ReadOnly Property [ImpFltr002]() As String
             Get
-                Return "FilePath = '{0}'"
+                Return "XML_FILE_NAME = '{0}'"
             End Get
         End Property
 

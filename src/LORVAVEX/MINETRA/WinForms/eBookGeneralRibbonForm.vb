@@ -31,6 +31,13 @@ Namespace Global.LORVAVEX.MINETRA.WinForms
         ''' <summary>Descripción de la forma (información del programa).</summary>
         Public Property DescripcionFormulario As String = String.Empty
 
+        ''' <summary>Usuario de la sesión (GLOBAL.gUsuario).</summary>
+        Public ReadOnly Property User As PROCNASA.Classes.CLS_UsuarioInfo
+            Get
+                Return PROCNASA.GLOBAL.gUsuario
+            End Get
+        End Property
+
         ''' <summary>Programador que creó la forma.</summary>
         Public Property ProgramadorAutor As String = String.Empty
 
@@ -74,6 +81,13 @@ Namespace Global.LORVAVEX.MINETRA.WinForms
             ProgramMessageBarStaticItem.Caption = Message
             RibbonStatusBar.Refresh()
         End Sub
+
+        ''' <summary>
+        ''' Título con que se muestra la forma: su texto.
+        ''' </summary>
+        Public Function ShowFormName() As String
+            Return Me.Text
+        End Function
 #End Region
 
 #Region "Diseño"

@@ -133,6 +133,8 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private _prevFocused As Integer = Global.DevExpress.XtraGrid.GridControl.InvalidRowHandle
         Private _activeFilter As String = ""
         Private _findText As String = ""
+        ' The RowFilter of a DataView bound as the data source: the grid's filters narrow it further.
+        Private _viewFilter As String = ""
         Private _sortLock As Integer
 
         Public ReadOnly Property Columns As GridColumnCollection
@@ -169,6 +171,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                 ' Back to the first row first: the new source may have fewer rows than the old position.
                 If Binding.Count > 0 Then Binding.Position = 0
                 Binding.DataMember = ""
+                _viewFilter = If(TryCast(dataSource, DataView)?.RowFilter, "")
                 Binding.DataSource = dataSource
                 If dataSource IsNot Nothing AndAlso dataMember <> "" Then Binding.DataMember = dataMember
                 If Columns.Count = 0 AndAlso dataSource IsNot Nothing Then PopulateColumns()
@@ -724,6 +727,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private Sub ApplyFilter()
             If Binding.DataSource Is Nothing OrElse Not Binding.SupportsFiltering Then Return
             Dim parts As New List(Of String)
+            If _viewFilter <> "" Then parts.Add("(" & _viewFilter & ")")
             If _activeFilter <> "" Then parts.Add("(" & _activeFilter & ")")
             If _findText <> "" Then
                 Dim esc = _findText.Replace("'", "''").Replace("[", "[[]").Replace("*", "[*]").Replace("%", "[%]")

@@ -26,7 +26,10 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             "c.InvoiceDate AS Fecha, c.FechaTimbrado, c.Version, c.EmisorRFC, c.ReceptorRfc AS ReceptorRFC, c.ReceptorName AS ReceptorNombre, " &
             "c.Email AS EmailReceptor, CAST(c.IsSent AS integer) AS EmailEnviados, c.SubTotal, c.Iva, c.Total, c.Moneda, c.Paridad AS TipoCambio, " &
             "CAST(c.IsCancelled AS integer) AS EsCancelado, CAST(c.isCancelledSAT AS integer) AS EsCanceladoSAT, " &
-            "CAST(c.IsCancelledInGuardata AS integer) AS Cancelado_Guardata, c.EstatusSAT AS StatusSAT, c.OperationId, c.OperationBookId " &
+            "CAST(c.IsCancelledInGuardata AS integer) AS Cancelado_Guardata, c.EstatusSAT AS StatusSAT, c.OperationId, c.OperationBookId, " &
+            "c.Id AS ComprobanteId, c.ComprobanteBookId, c.OperationBookId AS Files, c.OperationId AS Semestre, " &
+            "c.FolioSeries, c.ReceptorName AS RazonSocialReceptor, CAST(c.IsSent AS integer) AS wasSent, CAST(c.IsCancelled AS integer) AS wasCancelled, c.Id AS come_cdgo, " &
+            "CAST(EXISTS (SELECT 1 FROM FACTURAK_CLIENTES cl WHERE cl.Id = c.IDCliente AND cl.AddendaTypeCode <> '') AS integer) AS WithComplemento " &
             "FROM FACTURAK_COMPROBANTES c " &
             "WHERE EXTRACT(YEAR FROM c.InvoiceDate) = @Anio AND EXTRACT(MONTH FROM c.InvoiceDate) = @Mes"
 
@@ -245,19 +248,21 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 #Region "Envío por correo"
 
         ''' <summary>
-        ''' Plantilla de impresión que una regla de impresión asigna al comprobante. Las reglas de
-        ''' impresión no se guardan en esta base de datos, así que ninguna aplica y el tipo de
-        ''' comprobante decide el formato.
+        ''' Plantilla de impresión que una regla de impresión asigna al comprobante; Nothing cuando
+        ''' ninguna aplica y el tipo de comprobante decide el formato.
         ''' </summary>
         Public Function GetComprobantePrintRule(ByVal ComprobanteInfo As CLS_ComprobanteInfo) As CLS_PrintTemplateInfo
-            Return Nothing
+            Dim SerieInfo As CLS_SerieInfo = New CLS_SerieBAL().GetSeriesBySerie(ComprobanteInfo.FolioSeries)
+            Return GetComprobantePrintRule(ComprobanteInfo, SerieInfo, GetReportDataSource(ComprobanteInfo, SerieInfo))
         End Function
 
         ''' <summary>
-        ''' Como GetComprobantePrintRule(ComprobanteInfo), con la serie y los datos del reporte.
+        ''' El formato de la primera regla de impresión (por prioridad y número) cuyos filtros
+        ''' coinciden todos con los datos del reporte: cada campo ⦅Tabla.Columna⦆ se lee del primer
+        ''' renglón de esa tabla; Nothing cuando ninguna aplica.
         ''' </summary>
         Public Function GetComprobantePrintRule(ByVal ComprobanteInfo As CLS_ComprobanteInfo, ByVal SerieInfo As CLS_SerieInfo, ByVal ReportData As DataSet) As CLS_PrintTemplateInfo
-            Return GetComprobantePrintRule(ComprobanteInfo)
+            Return New CLS_PrintRuleBAL().GetPrintTemplateFor(ReportData)
         End Function
 
         ''' <summary>
@@ -282,15 +287,17 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         End Function
 
         ''' <summary>
-        ''' Envía el comprobante al correo del receptor con el reporte de Crystal de la plantilla
-        ''' (PDF) y su XML, por el servidor de correo de la configuración del cliente.
+        ''' Envía el comprobante al correo del receptor con el reporte de Crystal de la plantilla (o del
+        ''' tipo de comprobante), en PDF, y su XML, por el servidor de correo de la configuración dada.
         ''' </summary>
         ''' <returns>1 cuando se envió.</returns>
         Public Function SendByMail(ByVal ComprobanteInfo As CLS_ComprobanteInfo, ByVal ClientConfig As CLS_EstuderConfigurationInfo, ByVal PrintTemplateInfo As CLS_PrintTemplateInfo) As Integer
             Dim pdf As String = OutputPath(ComprobanteInfo, ".pdf")
+            Dim published As String = If(PrintTemplateInfo IsNot Nothing, New CLS_PrintTemplateBAL().LookForRPTPublished(PrintTemplateInfo), LookForRPTPublished(ComprobanteInfo))
             Using RPT As New ReportDocument()
-                RPT.Load(PrintTemplateInfo.Report)
+                RPT.Load(Path.Combine(CLS_PrintTemplateBAL.TempFolder(), published.TrimStart("\"c)))
                 RPT.SetDataSource(GetReportDataSource(ComprobanteInfo, New CLS_SerieBAL().GetSeriesBySerie(ComprobanteInfo.FolioSeries)))
+                LoadQRCodeParameters(RPT, ComprobanteInfo)
                 RPT.ExportToDisk(ExportFormatType.PortableDocFormat, pdf)
             End Using
             Return SendFiles(ComprobanteInfo, ClientConfig, pdf)

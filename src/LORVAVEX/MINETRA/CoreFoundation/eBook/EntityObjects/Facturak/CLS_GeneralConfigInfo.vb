@@ -101,6 +101,23 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak
         ''' <summary>
         ''' Base de datos del sistema contable (SINF) que se busca para el proyecto.
         ''' </summary>
+        ''' <summary>
+        ''' Libro de prefacturas que abre la configuración general; de 0 sin huecos.
+        ''' </summary>
+        Public Enum eImportProcessPrefacturas
+            None = 0
+            Factura_Galbedex = 1
+            Facturas_GRUPO_RENMELOR = 2
+            Facturas_SELSALIN = 3
+        End Enum
+
+        ''' <summary>
+        ''' Qué se hace con la respuesta de la validación de los comprobantes (FeedBackProcess).
+        ''' </summary>
+        Public Enum eFeedBackProcessValNet
+            Ninguno = 0
+        End Enum
+
         Public Enum eBaseDatosSINF
             eBaseMoneroElectronico = 0
         End Enum
@@ -178,6 +195,54 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak
         Public Property DireccionMunicipio As Boolean
         Public Property DireccionPais As Boolean
         Public Property DireccionLocalidad As Boolean
+
+        ' Datos que la configuración general (xFEC670010) liga por nombre.
+        Public Property FacturasSunatAgntRecInf As Boolean
+        Public Property FacturasSunatCentro_Autoriza As Boolean
+        Public Property Quien_Pide_Key As Boolean
+        Public Property nombrepsc As String = String.Empty
+        Public Property urlXMLSellos As String = String.Empty
+        Public Property CFDICadOriginalNumDecimales30 As String = String.Empty
+        Public Property CFDICadenasCimientoEspacio30 As String = String.Empty
+        Public Property Imprime_footer_Global As Integer
+        Public Property Rutavalesprepago As Boolean
+        Public Property ImprimeDetalleCFDI As Boolean
+        Public Property cuenta_PSC As Boolean
+        Public Property FacturasSunatGeneraPre As Integer
+        Public Property SegundosConsultarNavisionCFDI As String = String.Empty
+        Public Property CFDICadenasCimientoBd30 As String = String.Empty
+
+        ' Datos que la configuración de eFacturas (xFEC670011) liga por nombre.
+        Public Property ModoValNet As String = String.Empty
+        Public Property SerieOtrosDocDefault As String = String.Empty
+        Public Property NuevoTimbField As String = String.Empty
+        Public Property InputDevice As String = String.Empty
+        Public Property UrlManifiesto As String = String.Empty
+        Public Property RevisaRegimenAlTimbrar As Boolean
+        Public Property UtilizaComplementosPago As String = String.Empty
+        Public Property UtilizaIngresosComplemento1 As Boolean
+        Public Property ActCatProdServ As Boolean
+        Public Property DemoImport As Boolean
+        Public Property DemoRemit As String = String.Empty
+        Public Property DemoDest As Boolean
+        Public Property DemoImpuestos As Boolean
+        Public Property RegFiscalMatriz As String = String.Empty
+        Public Property UtilizaImpuestoCalculado As Boolean
+        Public Property LimitaDecimales As Boolean
+        Public Property LimiteDecimales As String = String.Empty
+        Public Property ServidorBackup As String = String.Empty
+        Public Property NumeroIntentosBackUp As String = String.Empty
+        Public Property UsaServicioProveedor As Boolean
+        Public Property ProveedorServicio As Integer
+        Public Property BookProveedorImp As Integer
+        Public Property BookProveedorConcepto As Integer
+        Public Property RevisayConfrimaEmisor As Boolean
+        Public Property Configuracion29 As String = String.Empty
+        Public Property Configuracion30 As String = String.Empty
+        Public Property Configuracion31 As String = String.Empty
+        Public Property DefaultTplMail As String = String.Empty
+        Public Property TplMailPersona As String = String.Empty
+        Public Property Subject As String = String.Empty
 
 #End Region
 
