@@ -138,8 +138,9 @@ Partial Public Class xFEC500211_33
         Dim Subtotal As Double = 0
         Dim Imp As Double = 0
         Dim Descuento As Double
-        ' This assumes the grid is bound to a DataTable.
+        ' The grid is bound to a DataTable once the form has built it; before that there is nothing to total.
         Dim dt As DataTable = CType(gridConceptos.DataSource, DataTable)
+        If dt Is Nothing Then Return
 
         'PROGRAMAMOS RECORRER LOS DATOS DE LA TABLA PARA INICIALIZAR NUESTROS CALCULOS
         Dim ImporteDescuento As Double = 0
