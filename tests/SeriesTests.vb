@@ -181,6 +181,32 @@ Public Class SeriesTests
         Assert.AreEqual(before, New CLS_PrintRuleBAL().GetPrintRulesTable().Rows.Count)
     End Sub
 
+    ''' <summary>
+    ''' The RTF report chosen for a receipt type in xFEC530110 is kept as the type's attachment and
+    ''' becomes its report (RTF, with the file's name); replacing it asks first.
+    ''' </summary>
+    <Test>
+    Public Sub RtfReportOfAReceiptTypeIsAttachedAndReplacedOnConfirmation()
+        Dim id = CInt(SqlHelper.ExecuteScalar("INSERT INTO FACTURAK_TIPOSCOMPROBANTE (Descripcion) VALUES ('RTF " & Guid.NewGuid().ToString("N") & "') RETURNING Id",
+                                              LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString))
+        Dim rtf = Path.Combine(Path.GetTempPath(), "rep" & Guid.NewGuid().ToString("N").Substring(0, 8) & ".rtf")
+        Dim texts As New List(Of String)
+        For Each content In {"{\rtf1 uno}", "{\rtf1 dos}"}
+            IO.File.WriteAllText(rtf, content)
+            Using frm As New xFEC530110(New CLS_TipoComprobanteBAL().GetTipoComprobante(id)), boxes = Answer(texts, DialogResult.Yes)
+                frm.Show()
+                Application.DoEvents()
+                CType(Control(frm, "edtReporteRTF"), DevExpress.XtraEditors.ButtonEdit).Text = rtf
+                CType(Control(frm, "btnObtenerNvoArch"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+            End Using
+        Next
+        Assert.AreEqual(1, texts.Where(Function(t) t.Contains("Ya existe un archivo RTF")).Count(), String.Join("|", texts))
+        Dim attachment = New CLS_FileAttach().GetFileAttach(CLS_TipoComprobanteInfo.TypeName, id, True)
+        Assert.AreEqual("{\rtf1 dos}", Text.Encoding.UTF8.GetString(attachment.FileData))
+        Dim tipo = New CLS_TipoComprobanteBAL().GetTipoComprobante(id)
+        Assert.AreEqual({"RTF", Path.GetFileName(rtf)}, {tipo.ReportType, tipo.ReportName})
+    End Sub
+
 #Region "Helpers"
 
     ''' <summary>Answers every modal box with the given result and keeps its text.</summary>
