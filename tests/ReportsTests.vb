@@ -9,7 +9,8 @@ Imports LORVAVEX.MINETRA.WinForms.Common
 ''' Reports and queries over the issued CFDI, on invoices stamped through the program (PAC
 ''' stand-in, test CSD under tests/Data): pending e-mail (xFEC510010), cancelled and pending-SAT
 ''' cancellations (xFEC550010, xFEC600010), the monthly SAT report (xFEC560010), folio statistics
-''' (Forms.xFEP140010), the date-range export (xFEC820110), the SQL interface (xFEC760010) and an
+''' (Forms.xFEP140010), the date-range export (xFEC820110), the SQL interface (xFEC760010), the mass XML
+''' download (xFEC580010), the concentrator list (xFEC510011), withholding CFDI (CLS_InvoicesRetencion) and an
 ''' invoice with its payments (xFER150010). Mail reaches the local SMTP server (smtp.sh).
 ''' </summary>
 <TestFixture>
@@ -40,10 +41,10 @@ Public Class ReportsTests
     End Sub
 
     ''' <summary>An operation of 100.00 plus 16% VAT, in a series of its own, stamped by the program.</summary>
-    Private Shared Function StampedInvoice() As CLS_ComprobanteInfo
+    Private Shared Function StampedInvoice(Optional ByVal Rfc As String = "XAXX010101000") As CLS_ComprobanteInfo
         Dim serie As New CLS_SerieInfo With {.Serie = "R" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper(), .BookId = 1, .Rfc = "AAA010101AAA", .NextFolio = 1, .OperationType = tipoId}
         Call New CLS_SerieBAL().Save(serie, True)
-        Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "CLIENTE " & serie.Serie},
+        Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = Rfc, .RazonSocial = "CLIENTE " & serie.Serie},
                                               .FormaPago = "99", .MetodoPago = "PPD", .Moneda = "MXN", .UsoCFDI = "G03"}
         op.Detalle.Add(New CLS_OperacionDetalleInfo With {.ClaveProdServ = "84111506", .ClaveUnidad = "E48", .Descripcion = "Servicio",
                                                           .Cantidad = 2, .ValorUnitario = 50, .Importe = 100, .IvaPorciento = 16, .IvaImporte = 16})
@@ -117,6 +118,25 @@ Public Class ReportsTests
     End Sub
 
     ''' <summary>
+    ''' The main window opens the pending e-mail list (xFEC510010) and the cancelled receivables
+    ''' (xFEC550010) as its child screens.
+    ''' </summary>
+    <Test>
+    Public Sub MainWindowOpensThePendingAndCancelledLists()
+        StampedInvoice()
+        Using main As New xFEC800010()
+            Answering(Sub()
+                          main.Show()
+                          Application.DoEvents()
+                      End Sub, DialogResult.OK)
+            For Each pair In {({"MuestraSeguridad", GetType(xFEC510010)}), ({"MuestraSeries", GetType(xFEC550010)})}
+                Answering(Sub() main.GetType().GetMethod(CStr(pair(0)), BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main, Nothing), DialogResult.OK)
+                Assert.IsTrue(main.MdiChildren.Any(Function(f) f.GetType() Is CType(pair(1), Type)), CStr(pair(0)))
+            Next
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Two invoices cancelled in the system and pending at the SAT are listed in xFEC600010 and
     ''' cancelled together at the SAT; one already cancelled at the SAT is not offered. xFEC550010
     ''' lists a cancelled invoice of its series.
@@ -152,6 +172,113 @@ Public Class ReportsTests
             Dim rows = CType(Find(Of DevExpress.XtraGrid.GridControl)(form, "GridControl1").DataSource, DataView)
             Assert.AreEqual(1, rows.Count, rows.RowFilter & " " & String.Join(",", rows.Cast(Of DataRowView).Select(Function(r) r("Serie").ToString() & r("Estatus").ToString())))
             Assert.AreEqual(yaCancelada.UUID, rows(0)("Referencia"))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Two CFDI stamped for the company are listed in xFEC580010 by the download service for the
+    ''' day, and the two marked are downloaded from the store into the chosen folder, one XML each.
+    ''' </summary>
+    <Test>
+    Public Sub TwoListedInvoicesAreDownloadedToAFolder()
+        Dim cn = LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString
+        Dim rfc = New LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.DefaultBooks.CLS_CompaniaBAL().GetCompaniaInfo().Rfc
+        Dim companyId As Object = Nothing
+        If String.IsNullOrEmpty(rfc) Then
+            rfc = "LIS010101AA1"
+            companyId = SqlHelper.ExecuteScalar("INSERT INTO EBOOK_COMPANIA (Rfc, RazonSocial) VALUES ('LIS010101AA1', 'Listas') RETURNING Id", cn)
+        End If
+        Dim folder = Path.Combine(Path.GetTempPath(), "listas-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Try
+            Dim uuids = {StampedInvoice(rfc).UUID, StampedInvoice(rfc).UUID}
+            Using form As New xFEC580010(), chooser As New Timer With {.Interval = 100}
+                AddHandler chooser.Tick, Sub()
+                                             For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                                 Dim owner = box.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(box)
+                                                 If TypeOf owner Is FolderBrowserDialog Then CType(owner, FolderBrowserDialog).SelectedPath = folder
+                                                 box.DialogResult = If(owner Is Nothing, DialogResult.Yes, DialogResult.OK)
+                                             Next
+                                         End Sub
+                form.Show()
+                Application.DoEvents()
+                Member(Of DevExpress.XtraEditors.DateEdit)(form, "dtFechaInicial").EditValue = Date.Today
+                Member(Of DevExpress.XtraEditors.DateEdit)(form, "dtFechaFinal").EditValue = Date.Today
+                Member(Of DevExpress.XtraEditors.SimpleButton)(form, "SimpleButton1").PerformClick()
+                Assert.AreEqual(2, Mark(form, "checkMarksSelection", "GridView1", Function(r) uuids.Contains(CStr(r("UUID")))).SelectedCount)
+                chooser.Start()
+                Member(Of DevExpress.XtraBars.BarItem)(form, "BuscarBarButtonItem").PerformClick()
+            End Using
+            Dim files = Directory.GetFiles(folder, "*.xml")
+            Assert.AreEqual(2, files.Length)
+            Assert.AreEqual(2, files.Count(Function(f) uuids.Any(Function(u) File.ReadAllText(f).Contains(u))))
+        Finally
+            Directory.Delete(folder, True)
+            If companyId IsNot Nothing Then SqlHelper.ExecuteNonQuery("DELETE FROM EBOOK_COMPANIA WHERE Id = " & CInt(companyId), cn)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' xFEC510011 lists the month's stamped invoices not yet sent to the concentrator.
+    ''' </summary>
+    <Test>
+    Public Sub ConcentratorListsTheMonthsInvoicesNotSent()
+        Dim info = StampedInvoice()
+        Using form As New xFEC510011()
+            form.Show()
+            Application.DoEvents()
+            Member(Of DevExpress.XtraBars.BarEditItem)(form, "BarPeriodoControl").EditValue = info.InvoiceDate.Year
+            Member(Of DevExpress.XtraBars.BarEditItem)(form, "BarMesControl").EditValue = {"Enero", "Febrero", "Marzo", "Abril", "Mayo", "Junio", "Julio", "Agosto", "Septiembre", "Octubre", "Noviembre", "Diciembre"}(info.InvoiceDate.Month - 1)
+            Member(Of DevExpress.XtraBars.BarItem)(form, "Procesar").PerformClick()
+            Dim rows = CType(Find(Of DevExpress.XtraGrid.GridControl)(form, "GridControl1").DataSource, DataTable).Select("Id = " & info.Id)
+            Assert.AreEqual(1, rows.Length)
+            Assert.AreEqual(False, rows(0)("Enviado"))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' A withholding CFDI is stamped by the program (Commit), shown in the viewer with its stamp and
+    ''' cancelled at the SAT through CLS_InvoicesRetencion.
+    ''' </summary>
+    <Test>
+    Public Sub WithholdingIsStampedViewedAndCancelled()
+        Dim id = CInt(SqlHelper.ExecuteScalar("INSERT INTO FACTURAK_RETENCIONES (Serie, FolioInt, LugarExpRetenc, CveRetenc, RfcE, NomDenRazSocE, RegimenFiscalE, " &
+            "RfcR, NomDenRazSocR, DomicilioFiscalR, MesIni, MesFin, Ejercicio, MontoTotOperacion, MontoTotGrav, MontoTotRet) VALUES ('RET', 7, '06000', '14', " &
+            "'AAA010101AAA', 'EMISOR', '601', 'XAXX010101000', 'RECEPTOR', '06000', 1, 1, 2026, 1000, 1000, 100) RETURNING Id", LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString))
+        Dim retenciones As New CLS_InvoicesRetencion()
+
+        Dim texts = Answering(Sub() retenciones.Commit(id), DialogResult.OK)
+        Assert.AreEqual(1, texts.Count, String.Join("|", texts))
+        StringAssert.StartsWith("Se ha creado el XML del CFDI", texts(0))
+        Dim r = New CLS_RetencionesBAL().GetRetencion(id).Retenciones
+        StringAssert.Contains("retenciones:Complemento", r.CFDXML)
+        Assert.AreEqual("Vigente", New CLS_ComprobanteBAL().EstatusAnteSAT(r.RfcE, r.RfcR, 1000, r.UUID))
+
+        texts = Answering(Sub() retenciones.ViewXML(id.ToString()), DialogResult.OK)
+        CollectionAssert.AreEqual({"Vista Previa del Comprobante"}, texts)
+
+        texts = Answering(Sub() retenciones.CancelarRetencion(id.ToString()), DialogResult.OK)
+        StringAssert.StartsWith("La Operación de Cancelación Fiscal ha concluido correctamente", texts.Single())
+        Assert.AreEqual("Cancelado", New CLS_ComprobanteBAL().EstatusAnteSAT(r.RfcE, r.RfcR, 1000, r.UUID))
+        Assert.IsTrue(New CLS_RetencionesBAL().GetRetencion(id).Retenciones.IsCancelledSAT)
+    End Sub
+
+    ''' <summary>
+    ''' The complements administrator (xFEP110010) lists the month's invoices with their sent,
+    ''' cancelled and complement flags.
+    ''' </summary>
+    <Test>
+    Public Sub ComplementsAdministratorListsTheMonthsInvoices()
+        Dim info = StampedInvoice()
+        Using form As New xFEP110010()
+            form.Show()
+            Application.DoEvents()
+            Member(Of DevExpress.XtraEditors.SpinEdit)(form, "txtYear").EditValue = info.InvoiceDate.Year
+            Member(Of DevExpress.XtraEditors.ComboBoxEdit)(form, "cmbPeriodosMes").EditValue = {"enero", "febrero", "marzo", "abril", "mayo", "junio", "julio", "agosto", "septiembre", "octubre", "noviembre", "diciembre"}(info.InvoiceDate.Month - 1)
+            Member(Of DevExpress.XtraEditors.SimpleButton)(form, "btnCreate").PerformClick()
+            Dim rows = CType(Find(Of DevExpress.XtraGrid.GridControl)(form, "GridControl1").DataSource, DataView).Table.Select("Id = " & info.Id)
+            Assert.AreEqual(1, rows.Length)
+            Assert.AreEqual({0, 0, 0}, {rows(0)("wasSent"), rows(0)("wasCancelled"), rows(0)("WithComplemento")})
         End Using
     End Sub
 

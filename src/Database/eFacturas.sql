@@ -1443,6 +1443,45 @@ CREATE TABLE EBOOK_DEPARTAMENTOS (
     Departamento text NOT NULL,
     CveCta       text NOT NULL DEFAULT ''
 );
+-- Datos de la configuración general que liga xFEC670011 (CLS_GeneralConfigInfo).
+ALTER TABLE FACTURAK_GENERALCONFIG
+    ADD COLUMN ModoValNet                   text    NOT NULL DEFAULT '',
+    ADD COLUMN SerieOtrosDocDefault         text    NOT NULL DEFAULT '',
+    ADD COLUMN NuevoTimbField               text    NOT NULL DEFAULT '',
+    ADD COLUMN InputDevice                  text    NOT NULL DEFAULT '',
+    ADD COLUMN UrlManifiesto                text    NOT NULL DEFAULT '',
+    ADD COLUMN RevisaRegimenAlTimbrar       boolean NOT NULL DEFAULT false,
+    ADD COLUMN UtilizaComplementosPago      text    NOT NULL DEFAULT '',
+    ADD COLUMN UtilizaIngresosComplemento1  boolean NOT NULL DEFAULT false,
+    ADD COLUMN ActCatProdServ               boolean NOT NULL DEFAULT false,
+    ADD COLUMN DemoImport                   boolean NOT NULL DEFAULT false,
+    ADD COLUMN DemoRemit                    text    NOT NULL DEFAULT '',
+    ADD COLUMN DemoDest                     boolean NOT NULL DEFAULT false,
+    ADD COLUMN DemoImpuestos                boolean NOT NULL DEFAULT false,
+    ADD COLUMN RegFiscalMatriz              text    NOT NULL DEFAULT '',
+    ADD COLUMN UtilizaImpuestoCalculado     boolean NOT NULL DEFAULT false,
+    ADD COLUMN LimitaDecimales              boolean NOT NULL DEFAULT false,
+    ADD COLUMN LimiteDecimales              text    NOT NULL DEFAULT '',
+    ADD COLUMN ServidorBackup               text    NOT NULL DEFAULT '',
+    ADD COLUMN NumeroIntentosBackUp         text    NOT NULL DEFAULT '',
+    ADD COLUMN UsaServicioProveedor         boolean NOT NULL DEFAULT false,
+    ADD COLUMN ProveedorServicio            integer NOT NULL DEFAULT 0,
+    ADD COLUMN BookProveedorImp             integer NOT NULL DEFAULT 0,
+    ADD COLUMN BookProveedorConcepto        integer NOT NULL DEFAULT 0,
+    ADD COLUMN RevisayConfrimaEmisor        boolean NOT NULL DEFAULT false,
+    ADD COLUMN Configuracion29              text    NOT NULL DEFAULT '',
+    ADD COLUMN Configuracion30              text    NOT NULL DEFAULT '',
+    ADD COLUMN Configuracion31              text    NOT NULL DEFAULT '',
+    ADD COLUMN DefaultTplMail               text    NOT NULL DEFAULT '',
+    ADD COLUMN TplMailPersona               text    NOT NULL DEFAULT '',
+    ADD COLUMN Subject                      text    NOT NULL DEFAULT '';
+
+-- Opciones de las pantallas por el nombre de su control (CLS_Configurar_Formulario_BAL; el método de
+-- búsqueda de facturas recibidas que lee xFEC670011).
+CREATE TABLE FACTURAK_CONFIGURAR_FORMULARIO (
+    Control text PRIMARY KEY,
+    Valor   text NOT NULL DEFAULT ''
+);
 
 -- Pólizas de los pagos y de su cancelación (CLS_RecepcionPagosBAL.GenerarPolizaPago*, que CLS_InvoicesPagos
 -- llama al cancelar un comprobante de pago): el folio de cada una.
@@ -1494,6 +1533,65 @@ CREATE TABLE FACTURAK_FOLIOSSAT (
     FirstFolio     bigint  NOT NULL,
     LastFolio      bigint  NOT NULL
 );
+
+-- Solicitudes de conversión de reportes al servicio Facturak (CLS_RequestTemplateBAL: xFEC530120, xFEC530130).
+CREATE TABLE FACTURAK_REQUESTTEMPLATES (
+    Id          serial  PRIMARY KEY,
+    idRequest   text    NOT NULL DEFAULT '',
+    name        text    NOT NULL DEFAULT '',
+    status      integer NOT NULL DEFAULT 0,
+    type        text    NOT NULL DEFAULT '',
+    idOperacion integer NOT NULL DEFAULT 0
+);
+
+-- Envío de las cuentas por cobrar al concentrador (CLS_ConcentradorBAL, xFEC510011): su
+-- configuración por libro y, en cada comprobante, si ya se envió y cuándo.
+CREATE TABLE FACTURAK_CONCENTRADOR (
+    Libro          text    PRIMARY KEY,
+    idProyectoRaiz integer NOT NULL DEFAULT 0,
+    fechaProceso   timestamp
+);
+ALTER TABLE FACTURAK_COMPROBANTES ADD COLUMN EnviadoConcentrador boolean NOT NULL DEFAULT false, ADD COLUMN FechaEnvioConcentrador timestamp;
+
+-- CFDI de retenciones e información de pagos 2.0 (CLS_RetencionesBAL, CLS_InvoicesRetencion): una
+-- columna por propiedad de RetencionesEntity.RetencionesData.
+CREATE TABLE FACTURAK_RETENCIONES (
+    Id                serial  PRIMARY KEY,
+    Serie             text    NOT NULL DEFAULT '',
+    FolioInt          integer NOT NULL DEFAULT 0,
+    FechaExp          timestamp NOT NULL DEFAULT now(),
+    LugarExpRetenc    text    NOT NULL DEFAULT '',
+    CveRetenc         text    NOT NULL DEFAULT '',
+    RfcE              text    NOT NULL DEFAULT '',
+    NomDenRazSocE     text    NOT NULL DEFAULT '',
+    RegimenFiscalE    text    NOT NULL DEFAULT '',
+    RfcR              text    NOT NULL DEFAULT '',
+    NomDenRazSocR     text    NOT NULL DEFAULT '',
+    DomicilioFiscalR  text    NOT NULL DEFAULT '',
+    MesIni            integer NOT NULL DEFAULT 1,
+    MesFin            integer NOT NULL DEFAULT 1,
+    Ejercicio         integer NOT NULL DEFAULT 0,
+    MontoTotOperacion numeric(18,6) NOT NULL DEFAULT 0,
+    MontoTotGrav      numeric(18,6) NOT NULL DEFAULT 0,
+    MontoTotExent     numeric(18,6) NOT NULL DEFAULT 0,
+    MontoTotRet       numeric(18,6) NOT NULL DEFAULT 0,
+    UUID              text    NOT NULL DEFAULT '',
+    CFDXML            text    NOT NULL DEFAULT '',
+    IsCancelled       boolean NOT NULL DEFAULT false,
+    IsCancelledSAT    boolean NOT NULL DEFAULT false,
+    AcuseCancelado    text    NOT NULL DEFAULT ''
+);
+
+-- Catálogo de regímenes fiscales del SAT (Business.CLS_CFDIRegimenFiscalBAL, asistente xFEC790010).
+CREATE TABLE FACTURAK_CFDI_REGIMENFISCAL (
+    Clave       text PRIMARY KEY,
+    Descripcion text NOT NULL
+);
+INSERT INTO FACTURAK_CFDI_REGIMENFISCAL (Clave, Descripcion) VALUES
+    ('601', 'General de Ley Personas Morales'), ('603', 'Personas Morales con Fines no Lucrativos'),
+    ('605', 'Sueldos y Salarios e Ingresos Asimilados a Salarios'), ('606', 'Arrendamiento'),
+    ('612', 'Personas Físicas con Actividades Empresariales y Profesionales'),
+    ('621', 'Incorporación Fiscal'), ('626', 'Régimen Simplificado de Confianza');
 -- Diálogos de pago (cls_RecepcionPagos, xFEC1120010): bitácora del sistema (Estuder CLS_Bitacora),
 -- movimientos de las pólizas por documento (DefaultBooks.CLS_PolizaBAL, GenerarPolizaPago), la cuenta
 -- del cliente en moneda extranjera (Procesos.DorlaTix.CLS_ContabilizaBAL) y la ayuda de las cuentas de
