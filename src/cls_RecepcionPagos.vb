@@ -135,6 +135,7 @@ Public Class CLS_RecepcionPagos
                             DoctoRe.Folio = o.FolioNumber
                             DoctoRe.MonedaDR = o.Moneda
                             DoctoRe.TipoCambioDR = If(OperacionList(0).Moneda <> o.Moneda, o.Paridad, String.Empty)
+                            DoctoRe.TipoCambioFactura = o.Paridad
                             DoctoRe.MetodoDePagoDR = o.MetodoPago
                             ' An instalment of 0 or less is written as 1.
                             DoctoRe.NumParcialidad = If(NumParcialidad > 0, NumParcialidad, 1)
@@ -176,7 +177,7 @@ Public Class CLS_RecepcionPagos
                         Dim CuentaPago As String = _RecepcionPagosBAL.CuentaPago(IDP)
                         frmPagos.txtNumCtaCheAffBen.Text = CuentaPago.ToString()
                         frmPagos.txtNumCtaCheAffBen.Enabled = False
-                        frmPagos.dgvDoctosRelacionados.Columns("colImpPagado").OptionsColumn.AllowEdit = False
+                        frmPagos.dgvDoctosRelacionados.Columns.ColumnByName("colImpPagado").OptionsColumn.AllowEdit = False
 
                         frmPagos.txtClienteRazonSocial.Text = OperacionList(0).Receptor.RazonSocial
 
@@ -754,6 +755,7 @@ Public Class CLS_RecepcionPagos
                             DoctoRe.Folio = o.FolioNumber
                             DoctoRe.MonedaDR = o.Moneda
                             DoctoRe.TipoCambioDR = If(OperacionList(0).Moneda <> o.Moneda, o.Paridad, String.Empty)
+                            DoctoRe.TipoCambioFactura = o.Paridad
                             DoctoRe.MetodoDePagoDR = o.MetodoPago
                             DoctoRe.NumParcialidad = If(Parcialidad = 0, If(o.MetodoPago <> "PIP", "1", String.Empty), Parcialidad.ToString())
                             DoctoRe.ImpSaldoAnt = Math.Round(If(ImpSaldoAnt = 0, o.TotalImporte, ImpSaldoAnt), Decimales)
@@ -1926,6 +1928,7 @@ Public Class CLS_RecepcionPagos
                             DoctoRe.Folio = o.FolioNumber
                             DoctoRe.MonedaDR = o.Moneda
                             DoctoRe.TipoCambioDR = If(OperacionList(0).Moneda <> o.Moneda, o.Paridad, String.Empty)
+                            DoctoRe.TipoCambioFactura = o.Paridad
                             DoctoRe.MetodoDePagoDR = o.MetodoPago
 
                             ' The instalment is always 1 here, whatever earlier documents exist.
@@ -1972,7 +1975,7 @@ Public Class CLS_RecepcionPagos
                         Dim CuentaPago As String = _Complemento_RecepcionPagosBAL.CuentaPago(IDP)
                         frmPagos.txtCuentasPagosReal.Text = CuentaPago.ToString()
                         frmPagos.txtCuentasPagosReal.Enabled = False
-                        frmPagos.dgvDoctosRelacionados.Columns("colImpPagado").OptionsColumn.AllowEdit = False
+                        frmPagos.dgvDoctosRelacionados.Columns.ColumnByName("colImpPagado").OptionsColumn.AllowEdit = False
 
                         frmPagos.txtCodigoTrans2Name.Text = OperacionList(0).Receptor.RazonSocial
 

@@ -109,6 +109,17 @@ Public Class PaymentTests
             Dim docs = XDocument.Parse(receipt.CFDXML).Descendants().Where(Function(e) e.Name.LocalName = "DoctoRelacionado").ToList()
             CollectionAssert.AreEquivalent(invoices.Select(Function(o) o.UUID), docs.Select(Function(e) CStr(e.Attribute("IdDocumento"))))
             Assert.IsTrue(docs.All(Function(e) CDec(e.Attribute("ImpSaldoInsoluto")) = 0))
+
+            ' Stamping the payment again (TimbrarPago) makes a new receipt of the same folio for it.
+            Dim idp = CInt(Scalar("SELECT Id FROM FACTURAK_PAGOS WHERE ComprobanteId = @p", row))
+            texts.Clear()
+            Using Answer(Sub(dialog) PayAll(dialog, -1, texts), texts)
+                ok = pago.TimbrarPago(invoices, operacion, idp)
+            End Using
+            Assert.IsTrue(ok, String.Join(" | ", texts))
+            Dim again = New CLS_ComprobanteBAL().GetComprobante(New CLS_ComprobanteInfo With {.Id = CInt(Scalar("SELECT ComprobanteId FROM FACTURAK_PAGOS WHERE Id = @p", idp)), .ComprobanteBookId = receipt.ComprobanteBookId})
+            Assert.AreNotEqual(receipt.UUID, again.UUID)
+            Assert.AreEqual(receipt.FolioNumber, again.FolioNumber)
         Finally
             PaymentTeardown()
         End Try
@@ -168,7 +179,7 @@ Public Class PaymentTests
         Call New CLS_CertificadoBAL().Delete(certificate)
     End Sub
 
-    ''' <summary>Once the dialog has loaded (it has read the client's account, cpx), pays each document its balance plus extra in the grid, then accepts.</summary>
+    ''' <summary>Once the dialog has loaded (it has read the client's account, cpx), pays each document its balance plus extra in the grid (none when extra is negative), then accepts.</summary>
     Private Shared Sub PayAll(ByVal dialog As Form, ByVal extra As Decimal, ByVal texts As List(Of String))
         Dim wait As New Timer With {.Interval = 100}
         AddHandler wait.Tick, Sub()
@@ -178,7 +189,7 @@ Public Class PaymentTests
                                       ' typed into the Importe pagado cell of each document, as a user does
                                       Dim grid As DataGridView = GetType(DevExpress.XtraGrid.GridControl).GetField("Grid", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Member(dialog, "GridControl1"))
                                       Dim column = grid.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) c.DataPropertyName = "ImpPagado").Index
-                                      For i = 0 To grid.Rows.Count - 1
+                                      For i = 0 To If(extra < 0, -1, grid.Rows.Count - 1)
                                           Dim saldo = CDec(CType(grid.Rows(i).DataBoundItem, DataRowView)("ImpSaldoAnt"))
                                           grid.CurrentCell = grid.Rows(i).Cells(column)
                                           grid.BeginEdit(True)
