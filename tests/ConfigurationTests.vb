@@ -316,4 +316,68 @@ Public Class ConfigurationTests
         StringAssert.Contains("no es válida para IfrsCxC", String.Join(" | ", texts))
     End Sub
 
+    ''' <summary>
+    ''' Two values changed on the settings screen (xFEC670011), the import process and the payment
+    ''' mail addresses, are saved and are what the next start and the screen read back.
+    ''' </summary>
+    <Test>
+    Public Sub SettingsScreenSavesValuesReadAtNextStart()
+        Dim original = New FacturakBAL.CLS_GeneralConfigBAL().LoadGeneralConfiguracion()
+        Dim texts As New List(Of String)
+        Try
+            Using frm As New xFEC670011(), answer = ConfigurationTests.Answer(frm, DialogResult.OK, texts)
+                frm.Show()
+                Application.DoEvents()
+                CType(Control(frm, "cboModoinicioImport"), DevExpress.XtraEditors.ComboBoxEdit).SelectedIndex = CLS_GeneralConfigInfo.eImportProcessPrefacturas.Facturas_GRUPO_RENMELOR
+                CType(Control(frm, "jti"), Control).Text = "pagos@empresa.example"
+                CType(Control(frm, "btnOK"), DevExpress.XtraBars.BarItem).PerformClick()
+                Assert.AreEqual(DialogResult.OK, frm.DialogResult, String.Join(" | ", texts))
+            End Using
+            Program.CargaConfiguracion()
+            Assert.AreEqual(CInt(CLS_GeneralConfigInfo.eImportProcessPrefacturas.Facturas_GRUPO_RENMELOR), MOD_General.gGeneralConfig.ImportProcessPrefacturas)
+            Assert.AreEqual("pagos@empresa.example", MOD_General.gGeneralConfig.CorreosPago)
+            Using frm As New xFEC670011()
+                Assert.AreEqual("pagos@empresa.example", CType(Control(frm, "txtCorreosPago"), Control).Text)
+            End Using
+        Finally
+            Call New FacturakBAL.CLS_GeneralConfigBAL().Save(original)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The settings screen's licence validation (xFEC670011) asks for the access code of the project
+    ''' in the key dialog: the licence service refuses it and no key is registered.
+    ''' </summary>
+    <Test>
+    Public Sub SettingsScreenLicenceCodeIsRefused()
+        CLS_Project.FileName = Path.GetTempFileName()
+        Call New CLS_Project().SerializeProjects(New List(Of CLS_ProjectInfo) From {New CLS_ProjectInfo With {.Id = LORVAVEX.PROCNASA.GLOBAL.CONFIG.ProjectCode, .ConfigurationName = "Validación"}})
+        Dim texts As New List(Of String)
+        Dim key As LORVAVEX.MINETRA.WinForms.Chk_Net.Controls.ValidateSatelliteSerialKeyXtraUserControl = Nothing
+        Using frm As New xFEC670011(), t As New Timer With {.Interval = 100}
+            AddHandler t.Tick, Sub()
+                                   For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                       Dim dialog = TryCast(box, LORVAVEX.MINETRA.WinForms.Chk_Net.Forms.xCNC250010)
+                                       If dialog Is Nothing Then
+                                           Dim message = box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                                           texts.Add(If(message Is Nothing, box.Text, CStr(message.GetValue(box))))
+                                           box.DialogResult = DialogResult.OK
+                                       ElseIf key Is Nothing Then
+                                           key = dialog.ValidateSatelliteSerialKeyXtraUserControl1
+                                           key.SerialKey = "AAAA-BBBB-CCCC-DDDD"
+                                           dialog.BeginInvoke(New Action(Sub() Click(Control(key, "ValidateSimpleButton"))))
+                                       ElseIf texts.Count > 0 Then
+                                           dialog.DialogResult = DialogResult.OK
+                                       End If
+                                   Next
+                               End Sub
+            frm.Show()
+            t.Start()
+            GetType(xFEC670011).GetMethod("TieneCertificadosVigentes", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, Nothing)
+        End Using
+        Assert.IsFalse(key.IsValid)
+        StringAssert.Contains("no es válida", String.Join(" | ", texts))
+        Assert.IsFalse(texts.Any(Function(x) x.Contains(CLS_LicenseServiceProxy.RefusedMessage)), String.Join(" | ", texts))
+    End Sub
+
 End Class
