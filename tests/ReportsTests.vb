@@ -118,6 +118,25 @@ Public Class ReportsTests
     End Sub
 
     ''' <summary>
+    ''' The main window opens the pending e-mail list (xFEC510010) and the cancelled receivables
+    ''' (xFEC550010) as its child screens.
+    ''' </summary>
+    <Test>
+    Public Sub MainWindowOpensThePendingAndCancelledLists()
+        StampedInvoice()
+        Using main As New xFEC800010()
+            Answering(Sub()
+                          main.Show()
+                          Application.DoEvents()
+                      End Sub, DialogResult.OK)
+            For Each pair In {({"MuestraSeguridad", GetType(xFEC510010)}), ({"MuestraSeries", GetType(xFEC550010)})}
+                Answering(Sub() main.GetType().GetMethod(CStr(pair(0)), BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main, Nothing), DialogResult.OK)
+                Assert.IsTrue(main.MdiChildren.Any(Function(f) f.GetType() Is CType(pair(1), Type)), CStr(pair(0)))
+            Next
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Two invoices cancelled in the system and pending at the SAT are listed in xFEC600010 and
     ''' cancelled together at the SAT; one already cancelled at the SAT is not offered. xFEC550010
     ''' lists a cancelled invoice of its series.
@@ -242,6 +261,25 @@ Public Class ReportsTests
         StringAssert.StartsWith("La Operación de Cancelación Fiscal ha concluido correctamente", texts.Single())
         Assert.AreEqual("Cancelado", New CLS_ComprobanteBAL().EstatusAnteSAT(r.RfcE, r.RfcR, 1000, r.UUID))
         Assert.IsTrue(New CLS_RetencionesBAL().GetRetencion(id).Retenciones.IsCancelledSAT)
+    End Sub
+
+    ''' <summary>
+    ''' The complements administrator (xFEP110010) lists the month's invoices with their sent,
+    ''' cancelled and complement flags.
+    ''' </summary>
+    <Test>
+    Public Sub ComplementsAdministratorListsTheMonthsInvoices()
+        Dim info = StampedInvoice()
+        Using form As New xFEP110010()
+            form.Show()
+            Application.DoEvents()
+            Member(Of DevExpress.XtraEditors.SpinEdit)(form, "txtYear").EditValue = info.InvoiceDate.Year
+            Member(Of DevExpress.XtraEditors.ComboBoxEdit)(form, "cmbPeriodosMes").EditValue = {"enero", "febrero", "marzo", "abril", "mayo", "junio", "julio", "agosto", "septiembre", "octubre", "noviembre", "diciembre"}(info.InvoiceDate.Month - 1)
+            Member(Of DevExpress.XtraEditors.SimpleButton)(form, "btnCreate").PerformClick()
+            Dim rows = CType(Find(Of DevExpress.XtraGrid.GridControl)(form, "GridControl1").DataSource, DataView).Table.Select("Id = " & info.Id)
+            Assert.AreEqual(1, rows.Length)
+            Assert.AreEqual({0, 0, 0}, {rows(0)("wasSent"), rows(0)("wasCancelled"), rows(0)("WithComplemento")})
+        End Using
     End Sub
 
     ''' <summary>
