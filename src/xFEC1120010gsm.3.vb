@@ -121,7 +121,7 @@ Partial Public Class xFEC1120010gsm
 		End If
 	End Sub
 
-	Private Sub xFEC1120010_Load(byVal e As Object, byVal g As CancelEventArgs) Handles MyBase.Load
+	Private Sub xFEC1120010_Load(byVal e As Object, byVal g As EventArgs) Handles MyBase.Load
 	End Sub
 
 	''' <summary>

@@ -246,7 +246,7 @@ Partial Class xFEC1120010gsm
         Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lcbCtaOrdenante, .Text = "CtaOrdenante", .Location = New System.Drawing.Point(0, 26), .Size = New System.Drawing.Size(440, 26)})
         Me.lceNomBanco.Name = "lceNomBanco"
         Me.LayoutControl1.Controls.Add(Me.lceNomBanco)
-        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lceNomBanco, .Text = "lceNomBanco", .Location = New System.Drawing.Point(440, 26), .Size = New System.Drawing.Size(440, 26)})
+        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lceNomBanco, .Text = "NomBanco", .Location = New System.Drawing.Point(440, 26), .Size = New System.Drawing.Size(440, 26)})
         Me.cltozClientes.Name = "cltozClientes"
         Me.LayoutControl1.Controls.Add(Me.cltozClientes)
         Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.cltozClientes, .Text = "cltozClientes", .Location = New System.Drawing.Point(0, 52), .Size = New System.Drawing.Size(440, 26)})
@@ -261,49 +261,49 @@ Partial Class xFEC1120010gsm
         Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.txtReceptorNumRegIdTrib, .Text = "ReceptorNumRegIdTrib", .Location = New System.Drawing.Point(440, 78), .Size = New System.Drawing.Size(440, 26)})
         Me.lceCtaOrdenante.Name = "lceCtaOrdenante"
         Me.LayoutControl1.Controls.Add(Me.lceCtaOrdenante)
-        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lceCtaOrdenante, .Text = "lceCtaOrdenante", .Location = New System.Drawing.Point(0, 104), .Size = New System.Drawing.Size(440, 26)})
+        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lceCtaOrdenante, .Text = "CtaOrdenante", .Location = New System.Drawing.Point(0, 104), .Size = New System.Drawing.Size(440, 26)})
         Me.lceRfcCliente.Name = "lceRfcCliente"
         Me.LayoutControl1.Controls.Add(Me.lceRfcCliente)
-        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lceRfcCliente, .Text = "lceRfcCliente", .Location = New System.Drawing.Point(440, 104), .Size = New System.Drawing.Size(440, 26)})
+        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lceRfcCliente, .Text = "RfcCliente", .Location = New System.Drawing.Point(440, 104), .Size = New System.Drawing.Size(440, 26)})
         Me.lceFechaPago.Name = "lceFechaPago"
         Me.LayoutControl1.Controls.Add(Me.lceFechaPago)
-        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lceFechaPago, .Text = "lceFechaPago", .Location = New System.Drawing.Point(0, 130), .Size = New System.Drawing.Size(440, 26)})
+        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lceFechaPago, .Text = "FechaPago", .Location = New System.Drawing.Point(0, 130), .Size = New System.Drawing.Size(440, 26)})
         Me.lcbFormaPago.Name = "lcbFormaPago"
         Me.LayoutControl1.Controls.Add(Me.lcbFormaPago)
         Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lcbFormaPago, .Text = "FormaPago", .Location = New System.Drawing.Point(440, 130), .Size = New System.Drawing.Size(440, 26)})
         Me.lceTipoCambio.Name = "lceTipoCambio"
         Me.LayoutControl1.Controls.Add(Me.lceTipoCambio)
-        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lceTipoCambio, .Text = "lceTipoCambio", .Location = New System.Drawing.Point(0, 156), .Size = New System.Drawing.Size(440, 26)})
+        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lceTipoCambio, .Text = "TipoCambio", .Location = New System.Drawing.Point(0, 156), .Size = New System.Drawing.Size(440, 26)})
         Me.lceDocRelacionado.Name = "lceDocRelacionado"
         Me.LayoutControl1.Controls.Add(Me.lceDocRelacionado)
-        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lceDocRelacionado, .Text = "lceDocRelacionado", .Location = New System.Drawing.Point(440, 156), .Size = New System.Drawing.Size(440, 26)})
+        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lceDocRelacionado, .Text = "DocRelacionado", .Location = New System.Drawing.Point(440, 156), .Size = New System.Drawing.Size(440, 26)})
         Me.lceNumOperacion.Name = "lceNumOperacion"
         Me.LayoutControl1.Controls.Add(Me.lceNumOperacion)
-        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lceNumOperacion, .Text = "lceNumOperacion", .Location = New System.Drawing.Point(0, 182), .Size = New System.Drawing.Size(440, 26)})
+        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lceNumOperacion, .Text = "NumOperacion", .Location = New System.Drawing.Point(0, 182), .Size = New System.Drawing.Size(440, 26)})
         Me.leeRFCEmisorCtaOrdenante.Name = "leeRFCEmisorCtaOrdenante"
         Me.LayoutControl1.Controls.Add(Me.leeRFCEmisorCtaOrdenante)
         Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.leeRFCEmisorCtaOrdenante, .Text = "RFCEmisorCtaOrdenante", .Location = New System.Drawing.Point(440, 182), .Size = New System.Drawing.Size(440, 26)})
         Me.lceNomBancoOrdExt.Name = "lceNomBancoOrdExt"
         Me.LayoutControl1.Controls.Add(Me.lceNomBancoOrdExt)
-        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lceNomBancoOrdExt, .Text = "lceNomBancoOrdExt", .Location = New System.Drawing.Point(0, 208), .Size = New System.Drawing.Size(440, 26)})
+        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lceNomBancoOrdExt, .Text = "NomBancoOrdExt", .Location = New System.Drawing.Point(0, 208), .Size = New System.Drawing.Size(440, 26)})
         Me.lceRFCEmisorCtaBene.Name = "lceRFCEmisorCtaBene"
         Me.LayoutControl1.Controls.Add(Me.lceRFCEmisorCtaBene)
-        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lceRFCEmisorCtaBene, .Text = "lceRFCEmisorCtaBene", .Location = New System.Drawing.Point(440, 208), .Size = New System.Drawing.Size(440, 26)})
+        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lceRFCEmisorCtaBene, .Text = "RFCEmisorCtaBene", .Location = New System.Drawing.Point(440, 208), .Size = New System.Drawing.Size(440, 26)})
         Me.lceCtaBeneficiario.Name = "lceCtaBeneficiario"
         Me.LayoutControl1.Controls.Add(Me.lceCtaBeneficiario)
-        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lceCtaBeneficiario, .Text = "lceCtaBeneficiario", .Location = New System.Drawing.Point(0, 234), .Size = New System.Drawing.Size(440, 26)})
+        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lceCtaBeneficiario, .Text = "CtaBeneficiario", .Location = New System.Drawing.Point(0, 234), .Size = New System.Drawing.Size(440, 26)})
         Me.lceTipoCadenaPago.Name = "lceTipoCadenaPago"
         Me.LayoutControl1.Controls.Add(Me.lceTipoCadenaPago)
-        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lceTipoCadenaPago, .Text = "lceTipoCadenaPago", .Location = New System.Drawing.Point(440, 234), .Size = New System.Drawing.Size(440, 26)})
+        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lceTipoCadenaPago, .Text = "TipoCadenaPago", .Location = New System.Drawing.Point(440, 234), .Size = New System.Drawing.Size(440, 26)})
         Me.lceCertPago.Name = "lceCertPago"
         Me.LayoutControl1.Controls.Add(Me.lceCertPago)
-        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lceCertPago, .Text = "lceCertPago", .Location = New System.Drawing.Point(0, 260), .Size = New System.Drawing.Size(440, 26)})
+        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lceCertPago, .Text = "CertPago", .Location = New System.Drawing.Point(0, 260), .Size = New System.Drawing.Size(440, 26)})
         Me.lceSelloPago.Name = "lceSelloPago"
         Me.LayoutControl1.Controls.Add(Me.lceSelloPago)
-        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lceSelloPago, .Text = "lceSelloPago", .Location = New System.Drawing.Point(440, 260), .Size = New System.Drawing.Size(440, 26)})
+        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lceSelloPago, .Text = "SelloPago", .Location = New System.Drawing.Point(440, 260), .Size = New System.Drawing.Size(440, 26)})
         Me.lceSelloDigitalPago.Name = "lceSelloDigitalPago"
         Me.LayoutControl1.Controls.Add(Me.lceSelloDigitalPago)
-        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lceSelloDigitalPago, .Text = "lceSelloDigitalPago", .Location = New System.Drawing.Point(0, 286), .Size = New System.Drawing.Size(440, 26)})
+        Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.lceSelloDigitalPago, .Text = "SelloDigitalPago", .Location = New System.Drawing.Point(0, 286), .Size = New System.Drawing.Size(440, 26)})
         Me.txtMonedaP.Name = "txtMonedaP"
         Me.LayoutControl1.Controls.Add(Me.txtMonedaP)
         Me.LayoutControlGroup1.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.txtMonedaP, .Text = "MonedaP", .Location = New System.Drawing.Point(440, 286), .Size = New System.Drawing.Size(440, 26)})
