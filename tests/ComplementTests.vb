@@ -255,6 +255,21 @@ Public Class ComplementTests
     End Sub
 
     <Test>
+    Public Sub UsedVehicleComplementIsCapturedOnceForTheOperation()
+        Operacion.BookId = Serie.BookId
+        For Each brand In {"Nissan", "Ford"}
+            Dim b = brand
+            Answer(Sub() Assert.AreEqual(DialogResult.OK, CLS_VehiculosUsados.PerformComplementoVehiculoUsadoEditForm(Operacion, Nothing)),
+                   Sub(f)
+                       Prop(f, "BookDataset").HeaderTable.Rows(0)("Marca") = b
+                       Click(f, "SaveBarButtonItem")
+                   End Sub)
+        Next
+        Assert.AreEqual(New Object() {1L, "Ford"}, {Scalar("SELECT count(*) FROM FACTURAK_VEHICULOUSADO WHERE OperacionId = @Id AND BookId = @Book"),
+                                                   Scalar("SELECT Marca FROM FACTURAK_VEHICULOUSADO WHERE OperacionId = @Id")})
+    End Sub
+
+    <Test>
     Public Sub InternalValidationIsSavedToTheRulesFileAndReadBack()
         Dim file = Path.Combine(Environment.CurrentDirectory, xFEC1150010.ConfigFileName & ".xml")
         If IO.File.Exists(file) Then IO.File.Delete(file)

@@ -87,18 +87,26 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         ''' tiene.
         ''' </summary>
         Public Function GetAddendaDocumentId(ByVal AddendaBookId As Integer, ByVal OperationId As Integer, ByVal OperationBookId As Integer) As Integer
+            Dim documents As DataTable = GetAddendaDocumentIdTable(AddendaBookId, OperationId, OperationBookId)
+            If documents.Rows.Count = 0 Then Return 0
+            Return CInt(documents.Rows(0)(CLS_Book_Document.KeyColumn))
+        End Function
+
+        ''' <summary>
+        ''' Los documentos del libro de la addenda que llevan la operación, con todas sus columnas.
+        ''' </summary>
+        Public Function GetAddendaDocumentIdTable(ByVal AddendaBookId As Integer, ByVal OperationId As Integer, ByVal OperationBookId As Integer) As DataTable
             Dim book As CLS_BookInfo = New CLS_Book() With {.ConnectionString = ConnectionString}.GetBook(AddendaBookId)
             If book Is Nothing Then Throw New ArgumentException(String.Format("No existe el libro {0}.", AddendaBookId))
+            Dim table As New DataTable(book.HeaderTableName)
             Using cn As New NpgsqlConnection(ConnectionString)
-                cn.Open()
-                Using cmd As New NpgsqlCommand(String.Format("SELECT {0} FROM {1} WHERE ID::text = @Id AND BOOKID::text = @BookId ORDER BY {0} LIMIT 1", CLS_Book_Document.KeyColumn, book.HeaderTableName), cn)
-                    cmd.Parameters.AddWithValue("Id", OperationId.ToString())
-                    cmd.Parameters.AddWithValue("BookId", OperationBookId.ToString())
-                    Dim id As Object = cmd.ExecuteScalar()
-                    If id Is Nothing OrElse IsDBNull(id) Then Return 0
-                    Return CInt(id)
+                Using da As New NpgsqlDataAdapter(String.Format("SELECT * FROM {0} WHERE ID::text = @Id AND BOOKID::text = @BookId ORDER BY {1}", book.HeaderTableName, CLS_Book_Document.KeyColumn), cn)
+                    da.SelectCommand.Parameters.AddWithValue("Id", OperationId.ToString())
+                    da.SelectCommand.Parameters.AddWithValue("BookId", OperationBookId.ToString())
+                    da.Fill(table)
                 End Using
             End Using
+            Return table
         End Function
 
         ''' <summary>
