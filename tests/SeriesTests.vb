@@ -92,6 +92,13 @@ Public Class SeriesTests
         Using frm As New FC210010(), boxes = Answer(texts, DialogResult.OK)
             frm.Show()
             Application.DoEvents()
+            ' FC210010 loads its lists when activated.
+            frm.Activate()
+            Dim until = Now.AddSeconds(5)
+            While CType(Control(frm, "cboSerie"), ComboBox).DataSource Is Nothing AndAlso Now < until
+                Application.DoEvents()
+                Threading.Thread.Sleep(50)
+            End While
             CType(Control(frm, "cboOperacion"), ComboBox).SelectedValue = 2
             Assert.IsNotNull(CType(Control(frm, "cboSerie"), ComboBox).DataSource, String.Join("|", texts))
             Dim offered = CType(CType(Control(frm, "cboSerie"), ComboBox).DataSource, DataTable).DefaultView
