@@ -66,17 +66,36 @@ Public Class PaymentReceiptTests
         Return bal.GetComplementoByNumDoc(pago.Id)
     End Function
 
+    ''' <summary>Runs the action answering each message box it opens with Yes; returns how many it answered.</summary>
+    Private Shared Function Answering(ByVal Action As Action) As Integer
+        Dim count As Integer
+        Using answer As New Timer With {.Interval = 100}
+            AddHandler answer.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                            count += 1
+                                            box.DialogResult = DialogResult.Yes
+                                        Next
+                                    End Sub
+            answer.Start()
+            Action()
+        End Using
+        Return count
+    End Function
+
     ''' <summary>
-    ''' The stamped receipt of a payment is sent with its PDF and XML to the receiver's address at
-    ''' the local SMTP server; a payment that isn't stamped sends nothing.
+    ''' The stamped receipt of a payment is in the month's issued list and the month's payment report;
+    ''' sending it from the receipts' grid (CLS_InvoicesPagos.EvioPagoF) reaches the receiver's address
+    ''' at the local SMTP server with its PDF and XML; a payment that isn't stamped sends nothing.
     ''' </summary>
     <Test>
-    Public Sub StampedReceiptIsSentByMail()
+    Public Sub StampedReceiptIsListedAndSentByMail()
         Dim address = String.Format("pago-{0}@example.test", Guid.NewGuid().ToString("N"))
         Dim pago = StampedPayment(address)
         Dim bal As New CLS_RecepcionPagosBAL()
+        Assert.AreEqual(1, New CLS_ComprobanteBAL().GetComprobantesEmitidosTable(Now.Year, Now.Month).Select("Id = " & pago.ComprobanteId).Length)
+        Assert.AreEqual(1, bal.GetRepSubPagosAnt(CStr(Now.Year), CStr(Now.Month)).Select("Pago = " & pago.Id).Length)
 
-        Assert.AreEqual(1, bal.EnvioCorreoPago(pago.Id, String.Empty, False, False, True, String.Empty, String.Empty))
+        Answering(Sub() Call New CLS_InvoicesPagos().EvioPagoF(CStr(pago.Id)))
 
         Dim receipt = New CLS_ComprobanteBAL().GetComprobanteByBookIdNum_Doc(pago.ComprobanteId, pago.ComprobanteBookId)
         Dim mails = Directory.GetFiles(MailDir).Select(Function(f) File.ReadAllText(f)).Where(Function(t) t.Contains(address)).ToList()
@@ -88,6 +107,24 @@ Public Class PaymentReceiptTests
         Dim unstamped As New CLS_Pago With {.FechaPago = pago.FechaPago, .Monto = "1"}
         bal.Save(New List(Of CLS_Pago) From {unstamped})
         Assert.AreEqual(0, bal.EnvioCorreoPago(unstamped.Id, address, False, False, True, String.Empty, String.Empty))
+    End Sub
+
+    ''' <summary>
+    ''' Cancelling a receipt from the grid (CLS_InvoicesPagos.CancelarPago, no questions) cancels its
+    ''' CFDI at the PAC and it reads back cancelled; a payment that doesn't exist cancels nothing and
+    ''' says so.
+    ''' </summary>
+    <Test>
+    Public Sub ReceiptIsCancelled()
+        Dim pago = StampedPayment("cancel@example.test")
+        Dim invoices As New CLS_InvoicesPagos()
+
+        Answering(Sub() invoices.CancelarPago(CStr(pago.Id), False))
+
+        Dim receipt = New CLS_ComprobanteBAL().GetComprobanteByBookIdNum_Doc(pago.ComprobanteId, pago.ComprobanteBookId)
+        Assert.IsTrue(receipt.IsCancelled)
+        Assert.AreEqual("Cancelado", New CLS_ComprobanteBAL().EstatusAnteSAT(receipt.EmisorRFC, receipt.ReceptorRfc, receipt.Total, receipt.UUID))
+        Assert.AreEqual(1, Answering(Sub() invoices.CancelarPago("0", False)))
     End Sub
 
 End Class
