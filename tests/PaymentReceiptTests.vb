@@ -127,4 +127,30 @@ Public Class PaymentReceiptTests
         Assert.AreEqual(1, Answering(Sub() invoices.CancelarPago("0", False)))
     End Sub
 
+    ''' <summary>
+    ''' Deleting from the grid (CLS_InvoicesPagos.SuprimirPago, no questions) removes the payment with
+    ''' its documents; several ids at once are refused and delete nothing.
+    ''' </summary>
+    <Test>
+    Public Sub PaymentIsDeletedOneAtATime()
+        Dim bal As New CLS_RecepcionPagosBAL()
+        Dim pagos As New List(Of CLS_Pago)
+        For i = 1 To 2
+            Dim pago As New CLS_Pago With {.FechaPago = Now.ToString("yyyy-MM-ddTHH:mm:ss"), .Monto = "10"}
+            pago.Documentos.Add(New CLS_DoctoRelacionado With {.IdDocumento = Guid.NewGuid().ToString().ToUpper(), .ImpPagado = "10"})
+            pagos.Add(pago)
+        Next
+        bal.Save(pagos)
+        Dim invoices As New CLS_InvoicesPagos()
+
+        Assert.AreEqual(1, Answering(Sub() invoices.SuprimirPago(pagos(0).Id & "," & pagos(1).Id, False)))
+        Assert.IsNotNull(bal.GetComplementoByNumDoc(pagos(0).Id))
+
+        invoices.SuprimirPago(CStr(pagos(0).Id), False)
+
+        Assert.IsNull(bal.GetComplementoByNumDoc(pagos(0).Id))
+        Assert.IsEmpty(bal.GetDocumentsByUUID(pagos(0).Documentos(0).IdDocumento))
+        Assert.IsNotNull(bal.GetComplementoByNumDoc(pagos(1).Id))
+    End Sub
+
 End Class
