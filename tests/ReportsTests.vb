@@ -41,13 +41,13 @@ Public Class ReportsTests
     End Sub
 
     ''' <summary>An operation of 100.00 plus 16% VAT, in a series of its own, stamped by the program.</summary>
-    Private Shared Function StampedInvoice(Optional ByVal Rfc As String = "XAXX010101000") As CLS_ComprobanteInfo
+    Private Shared Function StampedInvoice(Optional ByVal Rfc As String = "XAXX010101000", Optional ByVal Cantidad As Integer = 2) As CLS_ComprobanteInfo
         Dim serie As New CLS_SerieInfo With {.Serie = "R" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper(), .BookId = 1, .Rfc = "AAA010101AAA", .NextFolio = 1, .OperationType = tipoId}
         Call New CLS_SerieBAL().Save(serie, True)
         Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = Rfc, .RazonSocial = "CLIENTE " & serie.Serie},
                                               .FormaPago = "99", .MetodoPago = "PPD", .Moneda = "MXN", .UsoCFDI = "G03"}
         op.Detalle.Add(New CLS_OperacionDetalleInfo With {.ClaveProdServ = "84111506", .ClaveUnidad = "E48", .Descripcion = "Servicio",
-                                                          .Cantidad = 2, .ValorUnitario = 50, .Importe = 100, .IvaPorciento = 16, .IvaImporte = 16})
+                                                          .Cantidad = Cantidad, .ValorUnitario = 50, .Importe = 50 * Cantidad, .IvaPorciento = 16, .IvaImporte = 8 * Cantidad})
         Dim bal As New CLS_OperacionBAL()
         Return bal.CreateCfdWithLorvavexLibrary2(bal.GetOperacion(serie, bal.Save(serie, op)))
     End Function
@@ -191,7 +191,8 @@ Public Class ReportsTests
         Dim folder = Path.Combine(Path.GetTempPath(), "listas-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
         Try
-            Dim uuids = {StampedInvoice(rfc).UUID, StampedInvoice(rfc).UUID}
+            ' Totals of their own: the store names each XML after its date and total.
+            Dim uuids = {StampedInvoice(rfc, 3).UUID, StampedInvoice(rfc, 5).UUID}
             Using form As New xFEC580010(), chooser As New Timer With {.Interval = 100}
                 AddHandler chooser.Tick, Sub()
                                              For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
