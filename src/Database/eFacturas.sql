@@ -1483,20 +1483,6 @@ CREATE TABLE FACTURAK_CONFIGURAR_FORMULARIO (
     Valor   text NOT NULL DEFAULT ''
 );
 
--- Pólizas de los pagos y de su cancelación (CLS_RecepcionPagosBAL.GenerarPolizaPago*, que CLS_InvoicesPagos
--- llama al cancelar un comprobante de pago): el folio de cada una.
-CREATE SEQUENCE facturak_polizas_pagos_folio_seq;
-CREATE TABLE FACTURAK_POLIZAS_PAGOS (
-    Id            serial PRIMARY KEY,
-    Folio         text NOT NULL DEFAULT ('PP' || lpad(nextval('facturak_polizas_pagos_folio_seq')::text, 6, '0')),
-    PagoId        integer NOT NULL DEFAULT 0,
-    ClienteId     integer NOT NULL DEFAULT 0,
-    Cancelacion   boolean NOT NULL DEFAULT false,
-    Importe       numeric(18, 2) NOT NULL DEFAULT 0,
-    FolioOriginal text,
-    Fecha         timestamp NOT NULL DEFAULT now()
-);
-
 -- Archivos anexos a los registros (CLS_FileAttach): el reporte de un tipo de comprobante
 -- (xFEC530110) o la plantilla de un formato de impresión (xFEC710111), por grupo e Id del registro.
 CREATE TABLE EBOOK_FILEATTACH (

@@ -195,40 +195,40 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Complementos
 #Region "Pólizas de pagos"
 
         ''' <summary>
-        ''' Registra la póliza de los pagos (la de su cancelación, con Cancelacion) del cliente dado
-        ''' por el total de los pagos; devuelve su folio.
+        ''' Registra la póliza de cada pago (la de su cancelación, con Cancelacion) en la cuenta del
+        ''' cliente, como GenerarPolizaPago; devuelve el folio de la última.
         ''' </summary>
         Public Function GenerarPolizaPagoMulti(ByVal Pagos As List(Of CLS_Pago), ByVal Cancelacion As Boolean, ByVal ClienteId As Integer, ByVal Facturas As DataTable) As String
-            Dim Total As Decimal = Pagos.Sum(Function(p) Decimal.Parse(If(String.IsNullOrWhiteSpace(p.Monto), "0", p.Monto), Globalization.CultureInfo.InvariantCulture))
-            Return SavePoliza(If(Pagos.Count = 0, 0, Pagos(0).Id), ClienteId, Cancelacion, Total, String.Empty)
+            Dim Folio As String = String.Empty
+            For Each Pago As CLS_Pago In Pagos
+                Folio = GenerarPolizaPago(Pago, Cancelacion, ClienteId, Facturas)
+            Next
+            Return Folio
         End Function
 
         ''' <summary>
-        ''' Registra la póliza de un pago (la de su cancelación, con Cancelacion); devuelve su folio.
+        ''' Registra la póliza de un pago (la de su cancelación, con Cancelacion) en la cuenta del
+        ''' cliente del RFC del pago; devuelve su folio.
         ''' </summary>
         Public Function GenerarPolizaPago_Aldevia(ByVal Pago As CLS_Pago, ByVal Cancelacion As Boolean) As String
-            Return GenerarPolizaPagoMulti(New List(Of CLS_Pago) From {Pago}, Cancelacion, 0, Nothing)
+            Return GenerarPolizaPago(Pago, Cancelacion, 0, Nothing)
         End Function
 
         ''' <summary>
-        ''' Registra la cancelación de la póliza con el folio dado; devuelve el folio de la
-        ''' cancelación.
+        ''' Cancela la póliza con el folio dado: una póliza nueva con sus movimientos, cargos y abonos
+        ''' invertidos; devuelve su folio.
         ''' </summary>
         Public Function GenerarPolizaPagoCancela_DorlaTix(ByVal FolioPoliza As String) As String
-            Return SavePoliza(0, 0, True, 0D, FolioPoliza)
-        End Function
-
-        Private Function SavePoliza(ByVal PagoId As Integer, ByVal ClienteId As Integer, ByVal Cancelacion As Boolean, ByVal Importe As Decimal, ByVal FolioOriginal As String) As String
-            Using cn As New NpgsqlConnection(ConnectionString)
+            Using cn As New NpgsqlConnection(PolizaConnectionString())
                 cn.Open()
-                Using cmd As New NpgsqlCommand("INSERT INTO FACTURAK_POLIZAS_PAGOS (PagoId, ClienteId, Cancelacion, Importe, FolioOriginal) " &
-                                               "VALUES (@PagoId, @ClienteId, @Cancelacion, @Importe, @FolioOriginal) RETURNING Folio", cn)
-                    cmd.Parameters.AddWithValue("PagoId", PagoId)
-                    cmd.Parameters.AddWithValue("ClienteId", ClienteId)
-                    cmd.Parameters.AddWithValue("Cancelacion", Cancelacion)
-                    cmd.Parameters.AddWithValue("Importe", Importe)
-                    cmd.Parameters.AddWithValue("FolioOriginal", If(FolioOriginal, String.Empty))
-                    Return CStr(cmd.ExecuteScalar())
+                Using cmd As New NpgsqlCommand("SELECT 'PAG-' || nextval('EBOOK_POLIZAS_FOLIO')", cn)
+                    Dim Folio As String = CStr(cmd.ExecuteScalar())
+                    cmd.CommandText = "INSERT INTO EBOOK_POLIZAS_MOVIMIENTOS (Poliza, Concepto, CveCta, Serie, Folio, Cargo, Abono) " &
+                                      "SELECT @Folio, 'Cancelación de la póliza ' || Poliza, CveCta, Serie, Folio, Abono, Cargo FROM EBOOK_POLIZAS_MOVIMIENTOS WHERE Poliza = @Poliza"
+                    cmd.Parameters.AddWithValue("Folio", Folio)
+                    cmd.Parameters.AddWithValue("Poliza", If(FolioPoliza, String.Empty))
+                    cmd.ExecuteNonQuery()
+                    Return Folio
                 End Using
             End Using
         End Function
