@@ -1606,3 +1606,10 @@ CREATE VIEW EBOOK_CUENTASPAGO AS
     SELECT CveCta AS IdCuentaBanco, Descripcion, CtaBeneficiario FROM EBOOK_CUENTASCONTABLES WHERE NivelSum = 8;
 INSERT INTO EBOOK_HELPS (Description, TableName, Field1, Field2, Field3, Header1, Header2, Header3)
     VALUES ('CuentasContables_Nivel8', 'EBOOK_CUENTASPAGO', 'IdCuentaBanco', 'Descripcion', 'CtaBeneficiario', 'Cuenta', 'Descripción', 'Cuenta beneficiaria');
+-- Subconjuntos (procesos) de eBook configurados por nombre y la pantalla que abre cada uno
+-- (CLS_SubSet.GetSubSetConfiguration, CLS_eBookElement.ExecuteSubSet).
+CREATE TABLE EBOOK_SUBSETS (
+    Id       serial PRIMARY KEY,
+    Name     text   NOT NULL,
+    FormName text
+);
