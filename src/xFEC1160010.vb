@@ -391,7 +391,7 @@ Public Class xFEC1160010
                             ' name>_yyyyMMddHHmmss.xlsx", keeping the original extension inside
                             ' the new name.
                             sourceFileName = IO.Path.Combine(workingFolder, String.Format("{0}_{1}.xlsx", IO.Path.GetFileName(fileName), Now.ToString("yyyyMMddHHmmss")))
-                            PROCNASA.BusinessLayer.CLS_Excel.Save2ExcelFile(mDataTable, sourceFileName)
+                            LORVAVEX.MINETRA.WinForms.Common.Classes.CLS_Excel.Save2ExcelFile(mDataTable, sourceFileName)
                         Catch : End Try
 
                     Catch ex As Exception
@@ -461,7 +461,7 @@ Public Class xFEC1160010
             mDataTable = New DataTable
 
             'Carga del archivo Excel en DataTable
-            Dim mdataset As DataSet = PROCNASA.BusinessLayer.CLS_Excel.GetExcelDataSet(newFileName)
+            Dim mdataset As DataSet = LORVAVEX.MINETRA.WinForms.Common.Classes.CLS_Excel.GetExcelDataSet(newFileName)
 
             ' If there are no sheets, mDataTable is left as an empty table rather than Nothing.
             ' RunAutomatic's Nothing check therefore passes, and ImportSuppliers fails later

@@ -1606,3 +1606,13 @@ CREATE VIEW EBOOK_CUENTASPAGO AS
     SELECT CveCta AS IdCuentaBanco, Descripcion, CtaBeneficiario FROM EBOOK_CUENTASCONTABLES WHERE NivelSum = 8;
 INSERT INTO EBOOK_HELPS (Description, TableName, Field1, Field2, Field3, Header1, Header2, Header3)
     VALUES ('CuentasContables_Nivel8', 'EBOOK_CUENTASPAGO', 'IdCuentaBanco', 'Descripcion', 'CtaBeneficiario', 'Cuenta', 'Descripción', 'Cuenta beneficiaria');
+
+-- Libro de proveedores que llena la carga de facturas de clientes desde Excel (CLS_SupplierBAL, xFEC1160010).
+CREATE TABLE EBOOK_PROVEEDORES (
+    RecID      serial PRIMARY KEY,
+    VatId      varchar(13) NOT NULL,
+    Name       text NOT NULL DEFAULT '',
+    Email      text NOT NULL DEFAULT '',
+    ValInterna text NOT NULL DEFAULT '',
+    Login      text NOT NULL DEFAULT ''
+);
