@@ -1616,3 +1616,11 @@ CREATE TABLE EBOOK_PROVEEDORES (
     ValInterna text NOT NULL DEFAULT '',
     Login      text NOT NULL DEFAULT ''
 );
+
+-- Subconjuntos (procesos) de eBook configurados por nombre y la pantalla que abre cada uno
+-- (CLS_SubSet.GetSubSetConfiguration, CLS_eBookElement.ExecuteSubSet).
+CREATE TABLE EBOOK_SUBSETS (
+    Id       serial PRIMARY KEY,
+    Name     text   NOT NULL,
+    FormName text
+);
