@@ -144,6 +144,26 @@ Partial Public Class xFEC540111
     Friend WithEvents BarButtonItem12 As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarButtonItem13 As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents DefaultLookAndFeel1 As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents grdFacturasEmitidas As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grvFacturasEmitidas As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents ViewInvoices As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents nscGeneralYear As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents sedFolio As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cboMesBusqueda As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents btnRefresh As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnCntbCancelar As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents grid As DevExpress.XtraGrid.GridControl
+    Friend WithEvents Grid_Grid1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents TextEdit1 As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents cbPeriodicidad As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents BtnRefreshFacts As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btn520_Send2Guardata As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btn520_PrintPDF As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btn520_ExportWord As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btn520_AcknowledgmentSAT22 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btn520_GenerateMultipleOperationsCreditNote As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btn520_Acknowledgements As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barExportarXMLAImpresiones As DevExpress.XtraBars.BarButtonItem
 
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
@@ -1169,6 +1189,92 @@ Partial Public Class xFEC540111
         '
         'xFEC540111
         '
+        '
+        'Controles de la pantalla de comprobantes emitidos
+        '
+        Me.grdFacturasEmitidas = New DevExpress.XtraGrid.GridControl()
+        Me.grvFacturasEmitidas = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.ViewInvoices = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.nscGeneralYear = New DevExpress.XtraEditors.SpinEdit()
+        Me.sedFolio = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cboMesBusqueda = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.btnRefresh = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnCntbCancelar = New DevExpress.XtraEditors.SimpleButton()
+        Me.grid = New DevExpress.XtraGrid.GridControl()
+        Me.Grid_Grid1 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.TextEdit1 = New DevExpress.XtraEditors.SpinEdit()
+        Me.cbPeriodicidad = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.BtnRefreshFacts = New DevExpress.XtraEditors.SimpleButton()
+        Me.btn520_Send2Guardata = New DevExpress.XtraBars.BarButtonItem()
+        Me.btn520_PrintPDF = New DevExpress.XtraBars.BarButtonItem()
+        Me.btn520_ExportWord = New DevExpress.XtraBars.BarButtonItem()
+        Me.btn520_AcknowledgmentSAT22 = New DevExpress.XtraBars.BarButtonItem()
+        Me.btn520_GenerateMultipleOperationsCreditNote = New DevExpress.XtraBars.BarButtonItem()
+        Me.btn520_Acknowledgements = New DevExpress.XtraBars.BarButtonItem()
+        Me.barExportarXMLAImpresiones = New DevExpress.XtraBars.BarButtonItem()
+        Me.barXML = New DevExpress.XtraBars.BarButtonItem()
+        Me.barPDF = New DevExpress.XtraBars.BarButtonItem()
+        Me.barExportarExcel = New DevExpress.XtraBars.BarButtonItem()
+        Me.grdFacturasEmitidas.MainView = Me.grvFacturasEmitidas
+        Me.grdFacturasEmitidas.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.grvFacturasEmitidas})
+        Me.grdFacturasEmitidas.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.grvFacturasEmitidas.GridControl = Me.grdFacturasEmitidas
+        Me.grid.MainView = Me.Grid_Grid1
+        Me.grid.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.Grid_Grid1})
+        Me.grid.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.grid.Size = New System.Drawing.Size(1360, 120)
+        Me.Grid_Grid1.GridControl = Me.grid
+        Me.nscGeneralYear.Location = New System.Drawing.Point(360, 2)
+        Me.nscGeneralYear.Size = New System.Drawing.Size(61, 20)
+        Me.sedFolio.Location = New System.Drawing.Point(430, 2)
+        Me.sedFolio.Size = New System.Drawing.Size(100, 20)
+        Me.btnRefresh.Location = New System.Drawing.Point(540, 1)
+        Me.btnRefresh.Size = New System.Drawing.Size(75, 23)
+        Me.btnRefresh.Text = "Cargar"
+        Me.cboMesBusqueda.Location = New System.Drawing.Point(625, 2)
+        Me.cboMesBusqueda.Size = New System.Drawing.Size(100, 20)
+        Me.btnCntbCancelar.Location = New System.Drawing.Point(735, 1)
+        Me.btnCntbCancelar.Size = New System.Drawing.Size(75, 23)
+        Me.btnCntbCancelar.Text = "Cancelar"
+        Me.TextEdit1.Location = New System.Drawing.Point(820, 2)
+        Me.TextEdit1.Size = New System.Drawing.Size(61, 20)
+        Me.cbPeriodicidad.Location = New System.Drawing.Point(890, 2)
+        Me.cbPeriodicidad.Size = New System.Drawing.Size(100, 20)
+        Me.BtnRefreshFacts.Location = New System.Drawing.Point(1000, 1)
+        Me.BtnRefreshFacts.Size = New System.Drawing.Size(75, 23)
+        Me.BtnRefreshFacts.Text = "Actualizar"
+        Me.FilterPanel.Controls.Add(Me.nscGeneralYear)
+        Me.FilterPanel.Controls.Add(Me.sedFolio)
+        Me.FilterPanel.Controls.Add(Me.btnRefresh)
+        Me.FilterPanel.Controls.Add(Me.cboMesBusqueda)
+        Me.FilterPanel.Controls.Add(Me.btnCntbCancelar)
+        Me.FilterPanel.Controls.Add(Me.TextEdit1)
+        Me.FilterPanel.Controls.Add(Me.cbPeriodicidad)
+        Me.FilterPanel.Controls.Add(Me.BtnRefreshFacts)
+        Me.ClientPanel.Controls.Add(Me.grid)
+        Me.ClientPanel.Controls.Add(Me.grdFacturasEmitidas)
+        Me.grdFacturasEmitidas.BringToFront()
+        Me.barXML.Caption = "XML"
+        Me.barPDF.Caption = "PDF"
+        Me.barExportarExcel.Caption = "Exportar a Excel"
+        Me.barExportarXMLAImpresiones.Caption = "Exportar XML a impresiones"
+        Me.btn520_PrintPDF.Caption = "Imprimir PDF"
+        Me.btn520_ExportWord.Caption = "Exportar a Word"
+        Me.btn520_Send2Guardata.Caption = "Enviar a Guardata"
+        Me.btn520_AcknowledgmentSAT22.Caption = "Acuse SAT"
+        Me.btn520_GenerateMultipleOperationsCreditNote.Caption = "Notas de crédito"
+        Me.btn520_Acknowledgements.Caption = "Acuses"
+        Me.RibbonControl.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.barXML, Me.barPDF, Me.barExportarExcel, Me.barExportarXMLAImpresiones, Me.btn520_PrintPDF, Me.btn520_ExportWord, Me.btn520_Send2Guardata, Me.btn520_AcknowledgmentSAT22, Me.btn520_GenerateMultipleOperationsCreditNote, Me.btn520_Acknowledgements})
+        Me.RibbonPageGroup1.ItemLinks.Add(Me.barXML)
+        Me.RibbonPageGroup1.ItemLinks.Add(Me.barPDF)
+        Me.RibbonPageGroup1.ItemLinks.Add(Me.barExportarExcel)
+        Me.RibbonPageGroup1.ItemLinks.Add(Me.barExportarXMLAImpresiones)
+        Me.RibbonPageGroup2.ItemLinks.Add(Me.btn520_PrintPDF)
+        Me.RibbonPageGroup2.ItemLinks.Add(Me.btn520_ExportWord)
+        Me.RibbonPageGroup2.ItemLinks.Add(Me.btn520_Send2Guardata)
+        Me.RibbonPageGroup2.ItemLinks.Add(Me.btn520_AcknowledgmentSAT22)
+        Me.RibbonPageGroup2.ItemLinks.Add(Me.btn520_GenerateMultipleOperationsCreditNote)
+        Me.RibbonPageGroup2.ItemLinks.Add(Me.btn520_Acknowledgements)
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.ClientSize = New System.Drawing.Size(1360, 579)
         Me.DescripcionFormulario = ""

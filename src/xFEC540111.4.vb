@@ -75,7 +75,7 @@ Partial Public Class xFEC540111
                     ' The shared configuration is loaded only if no other screen has loaded it
                     ' yet.
                     If gGeneralConfig Is Nothing Then
-                        gGeneralConfig = (New CLS_GeneralConfigBAL).LoadGeneralConfiguracion
+                        gGeneralConfig = (New LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.Facturak.CLS_GeneralConfigBAL).LoadGeneralConfiguracion
                     End If
 
                     InitializeControls()
@@ -368,7 +368,7 @@ Partial Public Class xFEC540111
                 End If
 
                 If gGeneralConfig Is Nothing Then
-                    gGeneralConfig = (New CLS_GeneralConfigBAL).LoadGeneralConfiguracion
+                    gGeneralConfig = (New LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.Facturak.CLS_GeneralConfigBAL).LoadGeneralConfiguracion
                 End If
 
                 Dim cls As New CHK_NET.EntityObjects.CLS_ProjectInfo
@@ -400,7 +400,7 @@ Partial Public Class xFEC540111
                     ' On CFDI 3.3 the source is the resolved project's EbookDatabase when its Id
                     ' is above 0, then the guardata project name, and only then the default query.
                     ' Other versions always use the default query.
-                    If gGeneralConfig.CFDVersion = CLS_GeneralConfigInfo.eCFDVersion.CFDI_33 Then
+                    If gGeneralConfig.CFDVersion = LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak.CLS_GeneralConfigInfo.eCFDVersion.CFDI_33 Then
                         If Not cls Is Nothing AndAlso cls.Id > 0 Then
                             dtFacturasEmitidas = mCLS_Comprobante.GetComprobantesEmitidosTable33(mYear, CInt(mMonth), cls.EbookDatabase)
                         ElseIf Not String.IsNullOrWhiteSpace(cfspProject) Then
@@ -414,7 +414,7 @@ Partial Public Class xFEC540111
 
                 Else
 
-                    If gGeneralConfig.CFDVersion = CLS_GeneralConfigInfo.eCFDVersion.CFDI_33 Then
+                    If gGeneralConfig.CFDVersion = LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak.CLS_GeneralConfigInfo.eCFDVersion.CFDI_33 Then
                         If Not cls Is Nothing AndAlso cls.Id > 0 Then
                             dtFacturasEmitidas = mCLS_Comprobante.GetComprobantesEmitidosWithOperationTable33(mYear, CInt(mMonth), mUUID, mComplemento, cls.EbookDatabase)
                         ElseIf Not String.IsNullOrWhiteSpace(cfspProject) Then

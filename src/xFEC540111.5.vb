@@ -111,7 +111,7 @@ Partial Public Class xFEC540111
                 ' The shared configuration is loaded only once. A second load attempt happens
                 ' only if an earlier one left it Nothing.
                 If MOD_General.gGeneralConfig Is Nothing Then
-                    MOD_General.gGeneralConfig = New CLS_GeneralConfigBAL().LoadGeneralConfiguracion()
+                    MOD_General.gGeneralConfig = New LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.Facturak.CLS_GeneralConfigBAL().LoadGeneralConfiguracion()
                 End If
                 If MOD_General.gGeneralConfig IsNot Nothing Then
                     'open connection with BD SINF
@@ -208,11 +208,11 @@ Partial Public Class xFEC540111
                     ' Any payment type not listed falls back to the same public-payment
                     ' generation as PagosPublico.
                     Select Case MOD_General.gGeneralConfig.TipoPagoClientes
-                        Case CLS_GeneralConfigInfo.eTipoClientePago.PagosPublico
+                        Case LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak.CLS_GeneralConfigInfo.eTipoClientePago.PagosPublico
                             pgGenerado = RecepcionPagos.GenerarPago(operationList, operationPaymentRefZero, False, 0, MOD_General.gGeneralConfig.SeEnviaAlGenerar, String.Empty)
-                        Case CLS_GeneralConfigInfo.eTipoClientePago.OASIS
+                        Case LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak.CLS_GeneralConfigInfo.eTipoClientePago.OASIS
                             pgGenerado = RecepcionPagos.GenerarPagoOASIS(operationList, operationPaymentRefZero, False, 0)
-                        Case CLS_GeneralConfigInfo.eTipoClientePago.HotelGenerico
+                        Case LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak.CLS_GeneralConfigInfo.eTipoClientePago.HotelGenerico
                             pgGenerado = RecepcionPagos.GenerarPagoHotelGenerico(operationList, operationPaymentRefZero, False, 0, False)
                         Case Else
                             pgGenerado = RecepcionPagos.GenerarPago(operationList, operationPaymentRefZero, False, 0, MOD_General.gGeneralConfig.SeEnviaAlGenerar, String.Empty)
@@ -405,7 +405,7 @@ Partial Public Class xFEC540111
     Private Sub LoadConfiguration()
         Try
             If MOD_General.gGeneralConfig IsNot Nothing AndAlso MOD_General.gGeneralConfig.Id > 0 Then
-                If MOD_General.gGeneralConfig.CFDVersion = CLS_GeneralConfigInfo.eCFDVersion.v22 Then
+                If MOD_General.gGeneralConfig.CFDVersion = LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak.CLS_GeneralConfigInfo.eCFDVersion.v22 Then
                     btn520_AcknowledgmentSAT22.Visible = False
 
                     btn520_GenerateMultipleOperationsCreditNote.Visible = False
@@ -485,7 +485,7 @@ Partial Public Class xFEC540111
     ''' </summary>
     Private Sub VerifyGuardataAcknowledgements()
         Try
-            Dim BOO As Book = New CLS_Book().GetBook("Facturak Recepción de Pagos")
+            Dim BOO As CLS_BookInfo = New CLS_Book().GetBook("Facturak Recepción de Pagos")
             If BOO Is Nothing Then
                 btn520_AcknowledgmentSAT22.Visible = False
 
@@ -508,7 +508,7 @@ Partial Public Class xFEC540111
         Dim _projectGuardata As CHK_NET.EntityObjects.CLS_ProjectInfo
 
 
-        Dim _GeneralConfigInfo As CLS_GeneralConfigInfo = New CLS_GeneralConfigBAL().LoadGeneralConfiguracion()
+        Dim _GeneralConfigInfo As LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak.CLS_GeneralConfigInfo = New LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.Facturak.CLS_GeneralConfigBAL().LoadGeneralConfiguracion()
 
         If _GeneralConfigInfo IsNot Nothing AndAlso _GeneralConfigInfo.IdGuardataProject > 0 AndAlso
        _GeneralConfigInfo.IsAutomaticSending2Guardata Then

@@ -187,7 +187,7 @@ Partial Public Class xFEC540111
                         ' cases the empty account is used for the balance lookup.
                         If Facturas(i).Moneda = "MXN" Then
                             If String.IsNullOrEmpty(NomCliente.CveCtaContable) Then
-                                If gGeneralConfig.CFDVersion = CLS_GeneralConfigInfo.eCFDVersion.v33 Then
+                                If gGeneralConfig.CFDVersion = LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak.CLS_GeneralConfigInfo.eCFDVersion.v33 Then
                                     Throw New Exception("El Cliente: " + NomCliente.RFC + " no tiene asignada la cuenta para ventas, favor de ir al modulo configurador , catalogo de centros de costo, dar un click en editar, en la pestaña cuentas x cobrar asignar la cuenta para ventas de la factura: " + Facturas(i).FolioSerie + Facturas(i).FolioNumber)
                                 End If
                             End If

@@ -257,7 +257,7 @@ Partial Public Class xFEC540111
 
 					If Not hsc Is Nothing AndAlso Not hsc.HeaderTable Is Nothing AndAlso hsc.HeaderTable.Rows.Count > 0 Then
 						'se hace el archivo nativo de excel con informacion para verificar errores
-						CLS_Excel.Save2ExcelFile(hsc.HeaderTable, archivoExcel)
+						LORVAVEX.MINETRA.WinForms.Common.Classes.CLS_Excel.Save2ExcelFile(hsc.HeaderTable, archivoExcel)
 					End If
 
 
