@@ -1,4 +1,4 @@
-Imports System.IO
+﻿Imports System.IO
 Imports DevExpress.XtraLayout
 Imports DevExpress.XtraEditors
 Imports DevExpress.Utils
@@ -37,7 +37,7 @@ Partial Public Class xFEC500210
 #End Region
 #Region "Metodos Privados"
 
-    Private Sub BarConsultar_ItemClick(ByVal e As Object, ByVal g As ItemClickEventArgs)
+    Private Sub BarConsultar_ItemClick(ByVal e As Object, ByVal g As ItemClickEventArgs) Handles BarConsultar.ItemClick
         Try
             Dim mSerieInfo As CLS_SerieInfo
             Dim mTipoDeComprobante As CLS_TipoComprobanteInfo
@@ -91,7 +91,7 @@ Partial Public Class xFEC500210
         End Try
     End Sub
 
-    Private Sub BarBuscar_ItemClick(ByVal e As Object, ByVal g As ItemClickEventArgs)
+    Private Sub BarBuscar_ItemClick(ByVal e As Object, ByVal g As ItemClickEventArgs) Handles BarBuscar.ItemClick
         Try
             Me.GridView.ShowFindPanel()
 
@@ -100,7 +100,7 @@ Partial Public Class xFEC500210
         End Try
     End Sub
 
-    Private Sub BarEliminar_ItemClick(ByVal e As Object, ByVal g As ItemClickEventArgs)
+    Private Sub BarEliminar_ItemClick(ByVal e As Object, ByVal g As ItemClickEventArgs) Handles BarEliminar.ItemClick
         Try
             Dim strScript As String
 
@@ -198,7 +198,7 @@ Partial Public Class xFEC500210
 
     End Sub
 
-    Private Sub BarImportarXLS_ItemClick(ByVal e As Object, ByVal g As ItemClickEventArgs)
+    Private Sub BarImportarXLS_ItemClick(ByVal e As Object, ByVal g As ItemClickEventArgs) Handles BarImportarXLS.ItemClick
         Try
             Dim syncInputDirectory As String
             Dim conter As Integer = 0
@@ -281,8 +281,7 @@ Partial Public Class xFEC500210
         End Try
     End Sub
 
-    Private Sub BarTimbrarIO_ItemClick(ByVal e As Object, ByVal g As ItemClickEventArgs)
-
+    Private Sub BarTimbrarIO_ItemClick(ByVal e As Object, ByVal g As ItemClickEventArgs) Handles BarTimbrarIO.ItemClick
         Try
 
 
@@ -511,7 +510,7 @@ Partial Public Class xFEC500210
             Windows.Forms.MessageBox.Show(String.Format("Error al realizar la sincronización : {0}", ex.Message))
         End Try
     End Sub
-    Private Sub BarImportarXML_ItemClick(ByVal e As Object, ByVal g As ItemClickEventArgs)
+    Private Sub BarImportarXML_ItemClick(ByVal e As Object, ByVal g As ItemClickEventArgs) Handles BarImportarXML.ItemClick
         Try
             ' Under import process 2 with interface type 4, the OnQ import replaces the XML
             ' import entirely. This also refreshes mGalbedexConfig, which the spreadsheet
@@ -583,12 +582,11 @@ Partial Public Class xFEC500210
         End Try
     End Sub
 
-    Private Sub BarCerrar_ItemClick(ByVal e As Object, ByVal g As ItemClickEventArgs)
+    Private Sub BarCerrar_ItemClick(ByVal e As Object, ByVal g As ItemClickEventArgs) Handles BarCerrar.ItemClick
         Me.Close()
 
     End Sub
-    Private Sub BarCancelarFactura_ItemClick(ByVal e As Object, ByVal g As ItemClickEventArgs)
-
+    Private Sub BarCancelarFactura_ItemClick(ByVal e As Object, ByVal g As ItemClickEventArgs) Handles BarCancelarFactura.ItemClick
         Dim mfrm As New xFEC510010
         ' When the screen has a parent, the cancellation screen opens as a non-modal MDI
         ' child; otherwise it opens modally. In both cases it gets the same series filter.

@@ -1,4 +1,4 @@
-Imports CHK_NETWinForms.xCHK220010
+﻿Imports CHK_NETWinForms.xCHK220010
 Imports DevExpress.XtraGrid.Views
 Imports LORVAVEX.CFDLib.Global
 Imports LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak
@@ -245,7 +245,7 @@ Partial Public Class xFEC500210
     ''' runs, but the list is still reloaded. The other loading buttons follow the same pattern with
     ''' their own subset names.
     ''' </summary>
-    Private Sub btnCargarConfiguracionesIn_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnCargarConfiguracionesIn_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnCargarConfiguracionesIn.ItemClick
         Dim Sub_Set As CLS_SubsetInfo = New CLS_SubSet().GetSubSetConfiguration("Cargar Configuraciones de Entrada (Policy)")
 
         If Not IsNothing(Sub_Set) Then
@@ -263,7 +263,7 @@ Partial Public Class xFEC500210
 
     End Sub
 
-    Private Sub btnLog_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnLog_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnLog.ItemClick
         Dim Sub_Set As CLS_SubsetInfo = New CLS_SubSet().GetSubSetConfiguration("Cargar Log de Facturación")
 
 
@@ -282,7 +282,7 @@ Partial Public Class xFEC500210
 
     End Sub
 
-    Private Sub btnXmlIn_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnXmlIn_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnXmlIn.ItemClick
         Dim Sub_Set As CLS_SubsetInfo = New CLS_SubSet().GetSubSetConfiguration("Cargar Facturas de Entrada (Policy)")
 
 
@@ -301,7 +301,7 @@ Partial Public Class xFEC500210
 
     End Sub
 
-    Private Sub btnXsl_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnXsl_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnXsl.ItemClick
         Dim Sub_Set As CLS_SubsetInfo = New CLS_SubSet().GetSubSetConfiguration("Cargar XSLT (Policy)")
 
         If Not IsNothing(Sub_Set) Then
@@ -319,9 +319,9 @@ Partial Public Class xFEC500210
 
     End Sub
 
-    Private Sub btnSeries_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
-
-        Dim form As New xFEC540011
+    Private Sub btnSeries_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSeries.ItemClick
+        Dim form As Object = NuevaPantalla("xFEC540011")
+        If form Is Nothing Then Exit Sub
         ' Inside a parent container the form opens as a non-modal MDI child of that parent, which
         ' must be a Form or CType throws; otherwise it opens as a modal dialog.
         If Not Me.Parent Is Nothing Then
@@ -335,7 +335,7 @@ Partial Public Class xFEC500210
 
     End Sub
 
-    Private Sub btnEditar_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnEditar_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnEditar.ItemClick
         ' Any exception in this handler ends it without a message.
         Try
             If GridSelMng.SelectedCount = 0 Then
@@ -412,7 +412,7 @@ Partial Public Class xFEC500210
         End Try
     End Sub
 
-    Private Sub btnEnvio_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnEnvio_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnEnvio.ItemClick
         Dim Det As CLS_OperacionDetalleInfo
         Dim OperacionNw As CLS_OperacionInfo
         Dim OperacionOrigen As CLS_OperacionInfo

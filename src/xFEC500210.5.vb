@@ -1,4 +1,4 @@
-Imports MinetraCore
+﻿Imports MinetraCore
 Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 Imports CFDLib.FiscalDataContractStructures
 Imports eFacturasCore
@@ -12,7 +12,7 @@ Partial Public Class xFEC500210
 
     Private GridCheckMarksSelection1 As LORVAVEX.MINETRA.WinForms.Common.GridCheckMarksSelection
 
-    Private Sub AbrirOperacion_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub AbrirOperacion_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles AbrirOperacion.ItemClick
         Try
             If Me.GridCheckMarksSelection1.SelectedCount = 0 Then
                 MessageBox.Show(ai.ez(-1451400229), ai.ez(-1451436966), MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -119,6 +119,7 @@ Partial Public Class xFEC500210
 
         'El Diseñador de Windows Forms requiere esta llamada.
         InitializeComponent()
+        fqs = oGeneralConfig
     End Sub
 
     'Descartar invalidaciones de formulario para limpiar la lista de componentes.

@@ -1606,3 +1606,10 @@ CREATE VIEW EBOOK_CUENTASPAGO AS
     SELECT CveCta AS IdCuentaBanco, Descripcion, CtaBeneficiario FROM EBOOK_CUENTASCONTABLES WHERE NivelSum = 8;
 INSERT INTO EBOOK_HELPS (Description, TableName, Field1, Field2, Field3, Header1, Header2, Header3)
     VALUES ('CuentasContables_Nivel8', 'EBOOK_CUENTASPAGO', 'IdCuentaBanco', 'Descripcion', 'CtaBeneficiario', 'Cuenta', 'Descripción', 'Cuenta beneficiaria');
+
+-- fact (xFEC500210): configuración de la importación de prefacturas XML (CLS_XMLNavisionBAL.LoadGeneralConfiguracion)
+CREATE TABLE FACTURAK_XMLNAVISION_CONFIG (
+    Id serial PRIMARY KEY,
+    DirectorioEntrada text NOT NULL DEFAULT ''
+);
+ALTER TABLE FACTURAK_HAMPTONONQ_CONFIG ADD COLUMN Serie text NOT NULL DEFAULT '';

@@ -1,4 +1,4 @@
-' Stand-in for the DevExpress WinForms suite (DevExpress.XtraBars bar items), written from the program's callers.
+﻿' Stand-in for the DevExpress WinForms suite (DevExpress.XtraBars bar items), written from the program's callers.
 ' Each bar item is shown as one Windows Forms tool strip item per link (on a bar, a ribbon group or a
 ' status bar); clicking a link raises ItemClick with the item.
 Imports System.ComponentModel
@@ -180,6 +180,7 @@ Namespace Global.DevExpress.XtraBars
             End Set
         End Property
         Public Property ImageIndexDisabled As Integer = -1
+        Public Property DisabledLargeImageIndex As Integer = -1
         Private Sub Changed()
             If Owner IsNot Nothing Then Owner.UpdateLinks()
         End Sub
