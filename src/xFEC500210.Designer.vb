@@ -245,6 +245,120 @@ Partial Public Class xFEC500210
     Me.NavBarGroupControlContainer2.SuspendLayout()
     Me.SuspendLayout()
     '
+    'Controles que el código de la forma usa: la rejilla gcListado/gvListado bajo los nombres de cada pieza,
+    'las barras de progreso y los botones de sus eventos
+    '
+    Me.GridControl = Me.gcListado
+    Me.GridControl1 = Me.gcListado
+    Me.GridView = Me.gvListado
+    Me.GridView1 = Me.gvListado
+    Me.GridViewOperations = Me.gvListado
+    Me.ProgressBarControl1 = New LORVAVEX.MINETRA.WinForms.XtraProgressControl()
+    Me.ProgressBarControl1.Name = "ProgressBarControl1"
+    Me.ProgressBarControl1.Size = New System.Drawing.Size(300, 60)
+    Me.ProgressBarControl1.Visible = False
+    Me.pnlGrid.Controls.Add(Me.ProgressBarControl1)
+    Me.ProgressBarControl = New LORVAVEX.MINETRA.WinForms.XtraProgressControl()
+    Me.ProgressBarControl.Name = "ProgressBarControl"
+    Me.ProgressBarControl.Size = New System.Drawing.Size(300, 60)
+    Me.ProgressBarControl.Visible = False
+    Me.pnlGrid.Controls.Add(Me.ProgressBarControl)
+    Me.ProgressPanel1 = New LORVAVEX.MINETRA.WinForms.XtraProgressControl()
+    Me.ProgressPanel1.Name = "ProgressPanel1"
+    Me.ProgressPanel1.Size = New System.Drawing.Size(300, 60)
+    Me.ProgressPanel1.Visible = False
+    Me.pnlGrid.Controls.Add(Me.ProgressPanel1)
+    Me.BarConsultar = New DevExpress.XtraBars.BarLargeButtonItem()
+    Me.BarConsultar.Caption = "Consultar"
+    Me.BarConsultar.Id = 100
+    Me.BarConsultar.Name = "BarConsultar"
+    Me.BarBuscar = New DevExpress.XtraBars.BarLargeButtonItem()
+    Me.BarBuscar.Caption = "Buscar"
+    Me.BarBuscar.Id = 101
+    Me.BarBuscar.Name = "BarBuscar"
+    Me.BarImportarXLS = New DevExpress.XtraBars.BarLargeButtonItem()
+    Me.BarImportarXLS.Caption = "Importar XLS"
+    Me.BarImportarXLS.Id = 102
+    Me.BarImportarXLS.Name = "BarImportarXLS"
+    Me.BarImportarXML = New DevExpress.XtraBars.BarLargeButtonItem()
+    Me.BarImportarXML.Caption = "Importar XML"
+    Me.BarImportarXML.Id = 103
+    Me.BarImportarXML.Name = "BarImportarXML"
+    Me.BarTimbrarIO = New DevExpress.XtraBars.BarLargeButtonItem()
+    Me.BarTimbrarIO.Caption = "Timbrar"
+    Me.BarTimbrarIO.Id = 104
+    Me.BarTimbrarIO.Name = "BarTimbrarIO"
+    Me.BarEliminar = New DevExpress.XtraBars.BarLargeButtonItem()
+    Me.BarEliminar.Caption = "Eliminar"
+    Me.BarEliminar.Id = 105
+    Me.BarEliminar.Name = "BarEliminar"
+    Me.BarCancelarFactura = New DevExpress.XtraBars.BarLargeButtonItem()
+    Me.BarCancelarFactura.Caption = "Cancelar Factura"
+    Me.BarCancelarFactura.Id = 106
+    Me.BarCancelarFactura.Name = "BarCancelarFactura"
+    Me.BarCerrar = New DevExpress.XtraBars.BarLargeButtonItem()
+    Me.BarCerrar.Caption = "Cerrar"
+    Me.BarCerrar.Id = 107
+    Me.BarCerrar.Name = "BarCerrar"
+    Me.btnEditar = New DevExpress.XtraBars.BarLargeButtonItem()
+    Me.btnEditar.Caption = "Editar"
+    Me.btnEditar.Id = 108
+    Me.btnEditar.Name = "btnEditar"
+    Me.AbrirOperacion = New DevExpress.XtraBars.BarLargeButtonItem()
+    Me.AbrirOperacion.Caption = "Abrir Operación"
+    Me.AbrirOperacion.Id = 109
+    Me.AbrirOperacion.Name = "AbrirOperacion"
+    Me.btnSeries = New DevExpress.XtraBars.BarLargeButtonItem()
+    Me.btnSeries.Caption = "Series"
+    Me.btnSeries.Id = 110
+    Me.btnSeries.Name = "btnSeries"
+    Me.btnEnvio = New DevExpress.XtraBars.BarLargeButtonItem()
+    Me.btnEnvio.Caption = "Envío"
+    Me.btnEnvio.Id = 111
+    Me.btnEnvio.Name = "btnEnvio"
+    Me.btnLog = New DevExpress.XtraBars.BarLargeButtonItem()
+    Me.btnLog.Caption = "Log"
+    Me.btnLog.Id = 112
+    Me.btnLog.Name = "btnLog"
+    Me.btnXmlIn = New DevExpress.XtraBars.BarLargeButtonItem()
+    Me.btnXmlIn.Caption = "XML de Entrada"
+    Me.btnXmlIn.Id = 113
+    Me.btnXmlIn.Name = "btnXmlIn"
+    Me.btnXsl = New DevExpress.XtraBars.BarLargeButtonItem()
+    Me.btnXsl.Caption = "XSL"
+    Me.btnXsl.Id = 114
+    Me.btnXsl.Name = "btnXsl"
+    Me.btnCargarConfiguracionesIn = New DevExpress.XtraBars.BarLargeButtonItem()
+    Me.btnCargarConfiguracionesIn.Caption = "Cargar Configuraciones"
+    Me.btnCargarConfiguracionesIn.Id = 115
+    Me.btnCargarConfiguracionesIn.Name = "btnCargarConfiguracionesIn"
+    Me.BarButtonItemImportarPac = New DevExpress.XtraBars.BarLargeButtonItem()
+    Me.BarButtonItemImportarPac.Caption = "Importar PAC"
+    Me.BarButtonItemImportarPac.Id = 116
+    Me.BarButtonItemImportarPac.Name = "BarButtonItemImportarPac"
+    Me.BarButtonItemImportarPac.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
+    Me.BarButtonItemImportarLayout = New DevExpress.XtraBars.BarLargeButtonItem()
+    Me.BarButtonItemImportarLayout.Caption = "Importar Layout"
+    Me.BarButtonItemImportarLayout.Id = 117
+    Me.BarButtonItemImportarLayout.Name = "BarButtonItemImportarLayout"
+    Me.BarButtonItemImportarLayout.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
+    Me.BarButtonItemCargasMasivas = New DevExpress.XtraBars.BarLargeButtonItem()
+    Me.BarButtonItemCargasMasivas.Caption = "Cargas Masivas"
+    Me.BarButtonItemCargasMasivas.Id = 118
+    Me.BarButtonItemCargasMasivas.Name = "BarButtonItemCargasMasivas"
+    Me.BarButtonItemCargasMasivas.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
+    Me.BarButtonItemVerInfoVersion = New DevExpress.XtraBars.BarLargeButtonItem()
+    Me.BarButtonItemVerInfoVersion.Caption = "Versión"
+    Me.BarButtonItemVerInfoVersion.Id = 119
+    Me.BarButtonItemVerInfoVersion.Name = "BarButtonItemVerInfoVersion"
+    Me.colTax = New DevExpress.XtraBars.BarLargeButtonItem()
+    Me.colTax.Caption = "Impuesto Retenido"
+    Me.colTax.Id = 120
+    Me.colTax.Name = "colTax"
+    Me.colTax.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
+    Me.BarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.BarConsultar, Me.BarBuscar, Me.BarImportarXLS, Me.BarImportarXML, Me.BarTimbrarIO, Me.BarEliminar, Me.BarCancelarFactura, Me.BarCerrar, Me.btnEditar, Me.AbrirOperacion, Me.btnSeries, Me.btnEnvio, Me.btnLog, Me.btnXmlIn, Me.btnXsl, Me.btnCargarConfiguracionesIn, Me.BarButtonItemImportarPac, Me.BarButtonItemImportarLayout, Me.BarButtonItemCargasMasivas, Me.BarButtonItemVerInfoVersion, Me.colTax})
+    Me.bar1.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.BarConsultar), New DevExpress.XtraBars.LinkPersistInfo(Me.BarBuscar), New DevExpress.XtraBars.LinkPersistInfo(Me.BarImportarXLS), New DevExpress.XtraBars.LinkPersistInfo(Me.BarImportarXML), New DevExpress.XtraBars.LinkPersistInfo(Me.BarTimbrarIO), New DevExpress.XtraBars.LinkPersistInfo(Me.BarEliminar), New DevExpress.XtraBars.LinkPersistInfo(Me.BarCancelarFactura), New DevExpress.XtraBars.LinkPersistInfo(Me.BarCerrar), New DevExpress.XtraBars.LinkPersistInfo(Me.btnEditar), New DevExpress.XtraBars.LinkPersistInfo(Me.AbrirOperacion), New DevExpress.XtraBars.LinkPersistInfo(Me.btnSeries), New DevExpress.XtraBars.LinkPersistInfo(Me.btnEnvio), New DevExpress.XtraBars.LinkPersistInfo(Me.btnLog), New DevExpress.XtraBars.LinkPersistInfo(Me.btnXmlIn), New DevExpress.XtraBars.LinkPersistInfo(Me.btnXsl), New DevExpress.XtraBars.LinkPersistInfo(Me.btnCargarConfiguracionesIn), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemImportarPac), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemImportarLayout), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemCargasMasivas), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemVerInfoVersion), New DevExpress.XtraBars.LinkPersistInfo(Me.colTax)})
+    '
     'BarLargeButtonItem9
     '
     BarLargeButtonItem9.Id = 26
@@ -1065,120 +1179,6 @@ Partial Public Class xFEC500210
     Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
     Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
     Me.ClientSize = New System.Drawing.Size(1101, 464)
-    '
-    'Controles que el código de la forma usa: la rejilla gcListado/gvListado bajo los nombres de cada pieza,
-    'las barras de progreso y los botones de sus eventos
-    '
-    Me.GridControl = Me.gcListado
-    Me.GridControl1 = Me.gcListado
-    Me.GridView = Me.gvListado
-    Me.GridView1 = Me.gvListado
-    Me.GridViewOperations = Me.gvListado
-    Me.ProgressBarControl1 = New LORVAVEX.MINETRA.WinForms.XtraProgressControl()
-    Me.ProgressBarControl1.Name = "ProgressBarControl1"
-    Me.ProgressBarControl1.Size = New System.Drawing.Size(300, 60)
-    Me.ProgressBarControl1.Visible = False
-    Me.pnlGrid.Controls.Add(Me.ProgressBarControl1)
-    Me.ProgressBarControl = New LORVAVEX.MINETRA.WinForms.XtraProgressControl()
-    Me.ProgressBarControl.Name = "ProgressBarControl"
-    Me.ProgressBarControl.Size = New System.Drawing.Size(300, 60)
-    Me.ProgressBarControl.Visible = False
-    Me.pnlGrid.Controls.Add(Me.ProgressBarControl)
-    Me.ProgressPanel1 = New LORVAVEX.MINETRA.WinForms.XtraProgressControl()
-    Me.ProgressPanel1.Name = "ProgressPanel1"
-    Me.ProgressPanel1.Size = New System.Drawing.Size(300, 60)
-    Me.ProgressPanel1.Visible = False
-    Me.pnlGrid.Controls.Add(Me.ProgressPanel1)
-    Me.BarConsultar = New DevExpress.XtraBars.BarLargeButtonItem()
-    Me.BarConsultar.Caption = "Consultar"
-    Me.BarConsultar.Id = 100
-    Me.BarConsultar.Name = "BarConsultar"
-    Me.BarBuscar = New DevExpress.XtraBars.BarLargeButtonItem()
-    Me.BarBuscar.Caption = "Buscar"
-    Me.BarBuscar.Id = 101
-    Me.BarBuscar.Name = "BarBuscar"
-    Me.BarImportarXLS = New DevExpress.XtraBars.BarLargeButtonItem()
-    Me.BarImportarXLS.Caption = "Importar XLS"
-    Me.BarImportarXLS.Id = 102
-    Me.BarImportarXLS.Name = "BarImportarXLS"
-    Me.BarImportarXML = New DevExpress.XtraBars.BarLargeButtonItem()
-    Me.BarImportarXML.Caption = "Importar XML"
-    Me.BarImportarXML.Id = 103
-    Me.BarImportarXML.Name = "BarImportarXML"
-    Me.BarTimbrarIO = New DevExpress.XtraBars.BarLargeButtonItem()
-    Me.BarTimbrarIO.Caption = "Timbrar"
-    Me.BarTimbrarIO.Id = 104
-    Me.BarTimbrarIO.Name = "BarTimbrarIO"
-    Me.BarEliminar = New DevExpress.XtraBars.BarLargeButtonItem()
-    Me.BarEliminar.Caption = "Eliminar"
-    Me.BarEliminar.Id = 105
-    Me.BarEliminar.Name = "BarEliminar"
-    Me.BarCancelarFactura = New DevExpress.XtraBars.BarLargeButtonItem()
-    Me.BarCancelarFactura.Caption = "Cancelar Factura"
-    Me.BarCancelarFactura.Id = 106
-    Me.BarCancelarFactura.Name = "BarCancelarFactura"
-    Me.BarCerrar = New DevExpress.XtraBars.BarLargeButtonItem()
-    Me.BarCerrar.Caption = "Cerrar"
-    Me.BarCerrar.Id = 107
-    Me.BarCerrar.Name = "BarCerrar"
-    Me.btnEditar = New DevExpress.XtraBars.BarLargeButtonItem()
-    Me.btnEditar.Caption = "Editar"
-    Me.btnEditar.Id = 108
-    Me.btnEditar.Name = "btnEditar"
-    Me.AbrirOperacion = New DevExpress.XtraBars.BarLargeButtonItem()
-    Me.AbrirOperacion.Caption = "Abrir Operación"
-    Me.AbrirOperacion.Id = 109
-    Me.AbrirOperacion.Name = "AbrirOperacion"
-    Me.btnSeries = New DevExpress.XtraBars.BarLargeButtonItem()
-    Me.btnSeries.Caption = "Series"
-    Me.btnSeries.Id = 110
-    Me.btnSeries.Name = "btnSeries"
-    Me.btnEnvio = New DevExpress.XtraBars.BarLargeButtonItem()
-    Me.btnEnvio.Caption = "Envío"
-    Me.btnEnvio.Id = 111
-    Me.btnEnvio.Name = "btnEnvio"
-    Me.btnLog = New DevExpress.XtraBars.BarLargeButtonItem()
-    Me.btnLog.Caption = "Log"
-    Me.btnLog.Id = 112
-    Me.btnLog.Name = "btnLog"
-    Me.btnXmlIn = New DevExpress.XtraBars.BarLargeButtonItem()
-    Me.btnXmlIn.Caption = "XML de Entrada"
-    Me.btnXmlIn.Id = 113
-    Me.btnXmlIn.Name = "btnXmlIn"
-    Me.btnXsl = New DevExpress.XtraBars.BarLargeButtonItem()
-    Me.btnXsl.Caption = "XSL"
-    Me.btnXsl.Id = 114
-    Me.btnXsl.Name = "btnXsl"
-    Me.btnCargarConfiguracionesIn = New DevExpress.XtraBars.BarLargeButtonItem()
-    Me.btnCargarConfiguracionesIn.Caption = "Cargar Configuraciones"
-    Me.btnCargarConfiguracionesIn.Id = 115
-    Me.btnCargarConfiguracionesIn.Name = "btnCargarConfiguracionesIn"
-    Me.BarButtonItemImportarPac = New DevExpress.XtraBars.BarLargeButtonItem()
-    Me.BarButtonItemImportarPac.Caption = "Importar PAC"
-    Me.BarButtonItemImportarPac.Id = 116
-    Me.BarButtonItemImportarPac.Name = "BarButtonItemImportarPac"
-    Me.BarButtonItemImportarPac.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
-    Me.BarButtonItemImportarLayout = New DevExpress.XtraBars.BarLargeButtonItem()
-    Me.BarButtonItemImportarLayout.Caption = "Importar Layout"
-    Me.BarButtonItemImportarLayout.Id = 117
-    Me.BarButtonItemImportarLayout.Name = "BarButtonItemImportarLayout"
-    Me.BarButtonItemImportarLayout.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
-    Me.BarButtonItemCargasMasivas = New DevExpress.XtraBars.BarLargeButtonItem()
-    Me.BarButtonItemCargasMasivas.Caption = "Cargas Masivas"
-    Me.BarButtonItemCargasMasivas.Id = 118
-    Me.BarButtonItemCargasMasivas.Name = "BarButtonItemCargasMasivas"
-    Me.BarButtonItemCargasMasivas.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
-    Me.BarButtonItemVerInfoVersion = New DevExpress.XtraBars.BarLargeButtonItem()
-    Me.BarButtonItemVerInfoVersion.Caption = "Versión"
-    Me.BarButtonItemVerInfoVersion.Id = 119
-    Me.BarButtonItemVerInfoVersion.Name = "BarButtonItemVerInfoVersion"
-    Me.colTax = New DevExpress.XtraBars.BarLargeButtonItem()
-    Me.colTax.Caption = "Impuesto Retenido"
-    Me.colTax.Id = 120
-    Me.colTax.Name = "colTax"
-    Me.colTax.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
-    Me.BarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.BarConsultar, Me.BarBuscar, Me.BarImportarXLS, Me.BarImportarXML, Me.BarTimbrarIO, Me.BarEliminar, Me.BarCancelarFactura, Me.BarCerrar, Me.btnEditar, Me.AbrirOperacion, Me.btnSeries, Me.btnEnvio, Me.btnLog, Me.btnXmlIn, Me.btnXsl, Me.btnCargarConfiguracionesIn, Me.BarButtonItemImportarPac, Me.BarButtonItemImportarLayout, Me.BarButtonItemCargasMasivas, Me.BarButtonItemVerInfoVersion, Me.colTax})
-    Me.bar1.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.BarConsultar), New DevExpress.XtraBars.LinkPersistInfo(Me.BarBuscar), New DevExpress.XtraBars.LinkPersistInfo(Me.BarImportarXLS), New DevExpress.XtraBars.LinkPersistInfo(Me.BarImportarXML), New DevExpress.XtraBars.LinkPersistInfo(Me.BarTimbrarIO), New DevExpress.XtraBars.LinkPersistInfo(Me.BarEliminar), New DevExpress.XtraBars.LinkPersistInfo(Me.BarCancelarFactura), New DevExpress.XtraBars.LinkPersistInfo(Me.BarCerrar), New DevExpress.XtraBars.LinkPersistInfo(Me.btnEditar), New DevExpress.XtraBars.LinkPersistInfo(Me.AbrirOperacion), New DevExpress.XtraBars.LinkPersistInfo(Me.btnSeries), New DevExpress.XtraBars.LinkPersistInfo(Me.btnEnvio), New DevExpress.XtraBars.LinkPersistInfo(Me.btnLog), New DevExpress.XtraBars.LinkPersistInfo(Me.btnXmlIn), New DevExpress.XtraBars.LinkPersistInfo(Me.btnXsl), New DevExpress.XtraBars.LinkPersistInfo(Me.btnCargarConfiguracionesIn), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemImportarPac), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemImportarLayout), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemCargasMasivas), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemVerInfoVersion), New DevExpress.XtraBars.LinkPersistInfo(Me.colTax)})
     Me.Controls.Add(Me.pnlGrid)
     Me.Controls.Add(Me.Panel1)
     Me.Controls.Add(Me.BarDockControlLeft)

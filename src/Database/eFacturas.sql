@@ -1613,3 +1613,5 @@ CREATE TABLE FACTURAK_XMLNAVISION_CONFIG (
     DirectorioEntrada text NOT NULL DEFAULT ''
 );
 ALTER TABLE FACTURAK_HAMPTONONQ_CONFIG ADD COLUMN Serie text NOT NULL DEFAULT '';
+-- fact (xFEC500210): el libro "Facturas" (ConstantesGral.bookFacturas) no está definido; su tabla de encabezados es la de las operaciones.
+CREATE VIEW Facturas AS SELECT * FROM FACTURAK_OPERACIONES;

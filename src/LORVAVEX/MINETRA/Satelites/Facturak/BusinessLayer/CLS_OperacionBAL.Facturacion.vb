@@ -1,4 +1,4 @@
-Imports LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
+﻿Imports LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
 Imports Npgsql
 
 Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
@@ -13,12 +13,14 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 
         ''' <summary>
         ''' Columnas de la lista de pendientes, con los nombres que leen las pantallas: iOperationID, Folio
-        ''' e "Id." (el Id de la operación), Serie, Estado (0 pendiente), StatusInternal (1 disponible) y bGeneradoEnSatelite.
+        ''' e "Id." (el Id de la operación), Serie, Estado (0 pendiente), StatusInternal (1 disponible) y bGeneradoEnSatelite;
+        ''' FacturaTerminado, OPERACIONID, Operacion, FolioSerie y CustomerRfc, que lee la facturación de clientes (xFEC500210).
         ''' </summary>
         Private Const PendientesSelect As String =
             "SELECT o.Id AS iOperationID, o.Id AS Folio, o.Id, o.Id AS ""Id."", o.BookId, o.FolioSerie AS Serie, 0 AS Estado, 1 AS StatusInternal, 0 AS bGeneradoEnSatelite, " &
             "o.InvoiceDate AS FechaOperacion, o.ReceptorRfc AS RFC, o.ReceptorRazonSocial AS Cliente, o.NumeroOrden, " &
-            "o.NumeroControl AS Referencia, o.Moneda, o.Subtotal, o.TotalIva, o.TotalImporte AS Total{0} " &
+            "o.NumeroControl AS Referencia, o.Moneda, o.Subtotal, o.TotalIva, o.TotalImporte AS Total, " &
+            "CASE WHEN o.IsGenerated THEN 1 ELSE 0 END AS FacturaTerminado, o.Id AS OPERACIONID, o.Id AS Operacion, o.FolioSerie, o.ReceptorRfc AS CustomerRfc{0} " &
             "FROM FACTURAK_OPERACIONES o LEFT JOIN FACTURAK_SERIES s ON s.Serie = o.FolioSerie " &
             "WHERE NOT o.IsGenerated AND NOT o.IsCancelled"
 
