@@ -1615,3 +1615,20 @@ CREATE TABLE FACTURAK_XMLNAVISION_CONFIG (
 ALTER TABLE FACTURAK_HAMPTONONQ_CONFIG ADD COLUMN Serie text NOT NULL DEFAULT '';
 -- fact (xFEC500210): el libro "Facturas" (ConstantesGral.bookFacturas) no está definido; su tabla de encabezados es la de las operaciones.
 CREATE VIEW Facturas AS SELECT * FROM FACTURAK_OPERACIONES;
+-- Libro de proveedores que llena la carga de facturas de clientes desde Excel (CLS_SupplierBAL, xFEC1160010).
+CREATE TABLE EBOOK_PROVEEDORES (
+    RecID      serial PRIMARY KEY,
+    VatId      varchar(13) NOT NULL,
+    Name       text NOT NULL DEFAULT '',
+    Email      text NOT NULL DEFAULT '',
+    ValInterna text NOT NULL DEFAULT '',
+    Login      text NOT NULL DEFAULT ''
+);
+
+-- Subconjuntos (procesos) de eBook configurados por nombre y la pantalla que abre cada uno
+-- (CLS_SubSet.GetSubSetConfiguration, CLS_eBookElement.ExecuteSubSet).
+CREATE TABLE EBOOK_SUBSETS (
+    Id       serial PRIMARY KEY,
+    Name     text   NOT NULL,
+    FormName text
+);
