@@ -40,7 +40,7 @@ Public Class FactTests
             Using frm As New xFEC500210()
                 frm.Show()
                 Application.DoEvents()
-                Dim grid = CType(GetType(xFEC500210).GetField("gcListado", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(frm), DevExpress.XtraGrid.GridControl)
+                Dim grid = CType(GetType(xFEC500210).GetProperty("gcListado", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(frm), DevExpress.XtraGrid.GridControl)
                 For Each row As DataRowView In CType(grid.DataSource, DataView)
                     If CStr(row("Serie")) = serie Then clientes.Add(CStr(row("Cliente")))
                 Next
