@@ -197,7 +197,7 @@ Partial Public Class xFEC540111
     ''' </summary>
     ''' <param name="sender">El datatable seleccionado</param>
     ''' <param name="e">Los datos se muestran en archivo xml</param>
-    Private Sub barXML_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub barXML_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barXML.ItemClick
 
         ' bEnableEvents blocks a second action from starting while this one runs. Finally restores
         ' it and the cursor even when the action throws.
@@ -238,7 +238,7 @@ Partial Public Class xFEC540111
     ''' </summary>
     ''' <param name="sender">El datatable seleccionado</param>
     ''' <param name="e">Los datos se muestran en archivo pdf</param>
-    Private Sub barPDF_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub barPDF_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barPDF.ItemClick
 
         If bEnableEvents Then
 
@@ -277,7 +277,7 @@ Partial Public Class xFEC540111
     ''' </summary>
     ''' <param name="sender">El datatable seleccionado</param>
     ''' <param name="e">Los datos se muestran en archivo excel</param>
-    Private Sub barExportarExcel_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub barExportarExcel_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barExportarExcel.ItemClick
 
         If bEnableEvents Then
 
@@ -316,7 +316,7 @@ Partial Public Class xFEC540111
     ''' </summary>
     ''' <param name="sender">Datos que se mostraran en el Grid</param>
     ''' <param name="e">Se buscan los archivos que coinciden con los filtros</param>
-    Private Sub btnCargar_Click(sender As Object, e As EventArgs)
+    Private Sub btnCargar_Click(sender As Object, e As EventArgs) Handles btnRefresh.Click
 
         If bEnableEvents Then
 

@@ -45,7 +45,7 @@ Partial Public Class xFEC540111
     ''' bEnableEvents blocks re-entry while files are generated. The Finally always restores the
     ''' flag, the cursor and the status message.
     ''' </summary>
-    Private Sub btn520_PrintPDF_ItemClick(e As System.Object, g As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btn520_PrintPDF_ItemClick(e As System.Object, g As DevExpress.XtraBars.ItemClickEventArgs) Handles btn520_PrintPDF.ItemClick
         If bEnableEvents Then
             bEnableEvents = False
             Cursor = Cursors.WaitCursor
@@ -70,7 +70,7 @@ Partial Public Class xFEC540111
     ''' <summary>
     ''' Unlike the PDF export, this keeps the grid selection after exporting.
     ''' </summary>
-    Private Sub btn520_ExportWord_ItemClick(e As System.Object, g As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btn520_ExportWord_ItemClick(e As System.Object, g As DevExpress.XtraBars.ItemClickEventArgs) Handles btn520_ExportWord.ItemClick
         If bEnableEvents Then
             bEnableEvents = False
             Cursor = Cursors.WaitCursor

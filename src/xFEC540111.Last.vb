@@ -92,7 +92,8 @@ Partial Public Class xFEC540111
         Next
         Dim repositorio As New RepositoryItemLookUpEdit() With {.DataSource = estatus, .ValueMember = "Id", .DisplayMember = "Estatus"}
         grdFacturasEmitidas.RepositoryItems.Add(repositorio)
-        EstatusCancelación.ColumnEdit = repositorio
+        Dim columna As DevExpress.XtraGrid.Columns.GridColumn = grvFacturasEmitidas.Columns.ColumnByFieldName("EstatusCancelacion")
+        If columna IsNot Nothing Then columna.ColumnEdit = repositorio
     End Sub
 
 #End Region
