@@ -1,4 +1,4 @@
-Imports DevExpress.XtraBars
+﻿Imports DevExpress.XtraBars
 Imports LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.InternalBooks
 Imports LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Catalogs
 Imports LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak
@@ -334,7 +334,7 @@ Partial Public Class xFEC500210
     ''' Evento para registrar una nueva operación
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub fqy(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub fqy(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles fpv.ItemClick
 
         ''' Se iguala al app cliente 20110427 - Criterio unico
         If ModGlobal.PerformMenuNuevaOperacionClick(Me.ViewOperation, Me.ViewSeries) = Windows.Forms.DialogResult.OK Then
@@ -386,7 +386,7 @@ Partial Public Class xFEC500210
     ''' Evento el proceso que gerera Prefacturas
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub fra(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub fra(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles fqk.ItemClick
 
         Try
 
@@ -701,7 +701,7 @@ Partial Public Class xFEC500210
     ''' Abre la edición de la addenda del comprobante en la selección.
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub frb(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub frb(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles fql.ItemClick
 
         ' fqm must be True for the edit to run. It is cleared while the edit is open so
         ' repeated clicks are ignored, and restored in Finally.
