@@ -1,4 +1,4 @@
-﻿Imports DevExpress.XtraBars
+Imports DevExpress.XtraBars
 Imports LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.InternalBooks
 Imports LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Catalogs
 Imports LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak

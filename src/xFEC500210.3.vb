@@ -1,4 +1,4 @@
-﻿Imports System.IO
+Imports System.IO
 Imports DevExpress.XtraLayout
 Imports DevExpress.XtraEditors
 Imports DevExpress.Utils
@@ -282,6 +282,7 @@ Partial Public Class xFEC500210
     End Sub
 
     Private Sub BarTimbrarIO_ItemClick(ByVal e As Object, ByVal g As ItemClickEventArgs) Handles BarTimbrarIO.ItemClick
+
         Try
 
 
@@ -587,6 +588,7 @@ Partial Public Class xFEC500210
 
     End Sub
     Private Sub BarCancelarFactura_ItemClick(ByVal e As Object, ByVal g As ItemClickEventArgs) Handles BarCancelarFactura.ItemClick
+
         Dim mfrm As New xFEC510010
         ' When the screen has a parent, the cancellation screen opens as a non-modal MDI
         ' child; otherwise it opens modally. In both cases it gets the same series filter.

@@ -1,4 +1,4 @@
-﻿Imports CHK_NETWinForms.xCHK220010
+Imports CHK_NETWinForms.xCHK220010
 Imports DevExpress.XtraGrid.Views
 Imports LORVAVEX.CFDLib.Global
 Imports LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak
@@ -320,6 +320,7 @@ Partial Public Class xFEC500210
     End Sub
 
     Private Sub btnSeries_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSeries.ItemClick
+
         Dim form As Object = NuevaPantalla("xFEC540011")
         If form Is Nothing Then Exit Sub
         ' Inside a parent container the form opens as a non-modal MDI child of that parent, which

@@ -1,4 +1,4 @@
-﻿Imports MinetraCore
+Imports MinetraCore
 Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 Imports CFDLib.FiscalDataContractStructures
 Imports eFacturasCore

@@ -1,4 +1,4 @@
-﻿#Region "Imports"
+#Region "Imports"
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraEditors.Controls
 Imports DevExpress.XtraGrid.Columns
