@@ -109,6 +109,8 @@ Partial Public Class xFEC540110
             GridView1.ShowFindPanel()
             '-Create an object to enbale SelectedRows feature
             oGridCheckMarksSelection = New GridCheckMarksSelection(GridView1)
+            hnj = oGridCheckMarksSelection
+            mfrmGridCheckMarksSellection = oGridCheckMarksSelection
 
             ' The shared configuration is loaded only if nothing has loaded it yet. SavePDFInDB is
             ' read from it further down.
@@ -116,8 +118,7 @@ Partial Public Class xFEC540110
                 gGeneralConfig = New CoreFoundation.eBook.BusinessLayer.Facturak.CLS_GeneralConfigBAL().LoadGeneralConfiguracion()
             End If
 
-            GridView2_RowStyle()
-            GridView1_RowStyle()
+            AddHandler GridView1.RowStyle, AddressOf GridView1_RowStyle
             GridColumn12_CustomUnboundColumnData()
             GridColumn15_CustomUnboundColumnData()
 
@@ -135,6 +136,8 @@ Partial Public Class xFEC540110
             ' Once this object exists, FormClosing saves the grid layout. If load stops before
             ' this line, it stays Nothing and no layout is saved.
             oCLS_Invoices = New CLS_Invoices
+            hnl = oCLS_Invoices
+            mblnGetPermissions = oCLS_Invoices
             oCLS_Invoices.RestoreDevexpressLayout(Me, GridView1)
             'Identificar si el menu es julio 08 del 2019
             Me.Text = IIf(bIsReciboNet, "Reporte de Recibos de Nómina Electrónicos", "Reporte de Facturas Electrónicas")
@@ -260,7 +263,7 @@ Partial Public Class xFEC540110
             ' Moving focus to the next control makes an editor that still holds an uncommitted
             ' value post it before the selected rows are read.
             Me.ProcessTabKey(True)
-            oCLS_Invoices.ReSendByEmail(oGridCheckMarksSelection, SplashScreenManager, False)
+            oCLS_Invoices.ReSendByEmail(oGridCheckMarksSelection, WaitingControl, False)
 
         Catch ex As Exception
             Windows.Forms.MessageBox.Show(String.Format("Se produjo un error al reenviar el correo. Descripción:{0}.", ex.Message))

@@ -21,7 +21,7 @@ Partial Public Class xFEC540110 'FC
 	Private hnj As GridCheckMarksSelection
 
 	Private hnl As CLS_Invoices
-	Private hnm As String
+	Private hnm As String = String.Empty
 	Private hnn As String
 	Private hnq As Boolean
 #End Region
@@ -331,7 +331,7 @@ Partial Public Class xFEC540110 'FC
 
 	End Sub
 
-	Private Sub btnConsultar_Click(sender As Object, e As EventArgs)
+	Private Sub btnConsultar_Click(sender As Object, e As EventArgs) Handles btnConsultar.Click
 		Dim dtComprobantes As DataTable
 		Dim yearValue As Integer
 		Dim monthValue As String
@@ -384,7 +384,7 @@ Partial Public Class xFEC540110 'FC
 
 				' The general configuration is reloaded on every query, so the other handlers
 				' use the values read by the last query.
-				MOD_General.gGeneralConfig = (New CLS_GeneralConfigBAL).LoadGeneralConfiguracion()
+				MOD_General.gGeneralConfig = (New CoreFoundation.eBook.BusinessLayer.Facturak.CLS_GeneralConfigBAL).LoadGeneralConfiguracion()
 				projectInfo = New CLS_ProjectInfo
 				connectionString = FindProjectSinfGuardata("SINF")
 				If String.IsNullOrWhiteSpace(connectionString) Then

@@ -215,7 +215,7 @@ Partial Public Class xFEC540110
                 ' The tax authority's query string carries re, rr, tt and id in that order, with
                 ' the total padded to ten integer digits and six decimals, so 1234.5 is sent as
                 ' 0000001234.500000.
-                Dim cadena As String = String.Format(("?re={0}" & "&rr={1}" & "&tt={2}" & "&id={3}"), ComprobanteInfo.EmisorRFC.ToString("", ""), ComprobanteInfo.ReceptorRFC, Convert.ToDecimal(ComprobanteInfo.Total).ToString("0000000000.000000"), ComprobanteInfo.UUID.ToString.Trim)
+                Dim cadena As String = String.Format(("?re={0}" & "&rr={1}" & "&tt={2}" & "&id={3}"), ComprobanteInfo.EmisorRFC.Trim(), ComprobanteInfo.ReceptorRFC, Convert.ToDecimal(ComprobanteInfo.Total).ToString("0000000000.000000"), ComprobanteInfo.UUID.ToString.Trim)
 
                 Dim acuse As ConsultaCFDI.Acuse = client.Consulta(cadena)
 

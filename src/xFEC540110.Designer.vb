@@ -125,6 +125,7 @@ Partial Class xFEC540110
         Me.LabelControl3 = New DevExpress.XtraEditors.LabelControl()
         Me.ButtonEdit1 = New DevExpress.XtraEditors.SpinEdit()
         Me.LabelControl8 = New DevExpress.XtraEditors.LabelControl()
+        Me.LabelControl9 = New DevExpress.XtraEditors.LabelControl()
         Me.SimpleButton1 = New DevExpress.XtraEditors.SimpleButton()
         Me.BarButtonItem2Imprimir = New DevExpress.XtraBars.BarButtonItem()
         Me.RibbonPage2 = New DevExpress.XtraBars.Ribbon.RibbonPage()
@@ -1159,6 +1160,62 @@ Partial Class xFEC540110
         '
         'xFEC540110
         '
+        '
+        'Controles que usa el código de la forma y que no creaba este diseño
+        '
+        Me.speAnio = New DevExpress.XtraEditors.SpinEdit()
+        Me.speAnio.Location = New System.Drawing.Point(360, 1)
+        Me.speAnio.Name = "speAnio"
+        Me.speAnio.Size = New System.Drawing.Size(70, 20)
+        Me.txtMes = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.txtMes.Location = New System.Drawing.Point(436, 1)
+        Me.txtMes.Name = "txtMes"
+        Me.txtMes.Size = New System.Drawing.Size(110, 20)
+        For mes As Integer = 1 To 12
+            Me.txtMes.Properties.Items.Add(MonthName(mes, False))
+        Next
+        Me.btnConsultar = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnConsultar.Location = New System.Drawing.Point(552, 1)
+        Me.btnConsultar.Name = "btnConsultar"
+        Me.btnConsultar.Size = New System.Drawing.Size(80, 22)
+        Me.btnConsultar.Text = "Consultar"
+        Me.PanelControl1.Controls.Add(Me.speAnio)
+        Me.PanelControl1.Controls.Add(Me.txtMes)
+        Me.PanelControl1.Controls.Add(Me.btnConsultar)
+        Me.EditorYear = Me.speAnio
+        Me.EditorMonth = Me.txtMes
+        Me.btnActualizar = Me.btnConsultar
+        Me.gcComprobantes = Me.GridControl1
+        Me.gvComprobantes = Me.GridView1
+        Me.bgvComprobantes = Me.GridView1
+        Me.grid_vw_cfdis_recibidos_detalle = Me.GridView2
+        Me.pbOperaciones = Me.WaitingControl
+        Me.ProgramTextsStaticItem = Me.WaitingControl
+        Me.SplashScreenManager = Me.SplashScreenManager1
+        Me.bbiVoid = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "Cancelar", .Name = "bbiVoid"}
+        Me.BtnExportarXMLYCBB = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "Exportar XML y CBB", .Name = "BtnExportarXMLYCBB"}
+        Me.btnShowAcuse = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "Acuse", .Name = "btnShowAcuse"}
+        Me.btnProduccionBeta = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "Producción", .Name = "btnProduccionBeta"}
+        Me.ButtonImportComp = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "Importar complemento", .Name = "ButtonImportComp"}
+        Me.btnRecuperar = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "Recuperar", .Name = "btnRecuperar"}
+        Me.btnEnviarFacturasFijas = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "Enviar a facturas fijas", .Name = "btnEnviarFacturasFijas"}
+        Me.btnActualizarPolizaPago = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "Recepción de pagos", .Name = "btnActualizarPolizaPago"}
+        Me.btnRelacionCfdis = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "Relación de CFDI", .Name = "btnRelacionCfdis"}
+        Me.btnGenerarCfdiPagos = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "CFDI de pagos", .Name = "btnGenerarCfdiPagos"}
+        Me.btnGenerarCfdiSustitucion = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "CFDI de sustitución", .Name = "btnGenerarCfdiSustitucion"}
+        Me.btnActualizarCfdi = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "Actualizar CFDI", .Name = "btnActualizarCfdi"}
+        Me.BarSubItem1 = New DevExpress.XtraBars.BarSubItem() With {.Caption = "Digitalizador", .Name = "BarSubItem1"}
+        Me.bbiAdjuntoXMLPasivo = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "Adjuntar XML pasivo", .Name = "bbiAdjuntoXMLPasivo"}
+        Me.btBookDefault = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "Libro general", .Name = "btBookDefault"}
+        Me.btProductivity = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "Productividad", .Name = "btProductivity"}
+        Me.btActualizaDesdeSAT = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "Actualizar desde el SAT", .Name = "btActualizaDesdeSAT"}
+        Me.RibbonPageGroupEmitidos = New DevExpress.XtraBars.Ribbon.RibbonPageGroup() With {.Text = "Emitidos", .Name = "RibbonPageGroupEmitidos"}
+        Me.RibbonControl.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.bbiVoid, Me.BtnExportarXMLYCBB, Me.btnShowAcuse, Me.btnProduccionBeta, Me.ButtonImportComp, Me.btnRecuperar, Me.btnEnviarFacturasFijas, Me.btnActualizarPolizaPago, Me.btnRelacionCfdis, Me.btnGenerarCfdiPagos, Me.btnGenerarCfdiSustitucion, Me.btnActualizarCfdi, Me.BarSubItem1, Me.bbiAdjuntoXMLPasivo, Me.btBookDefault, Me.btProductivity, Me.btActualizaDesdeSAT})
+        For Each item As DevExpress.XtraBars.BarItem In New DevExpress.XtraBars.BarItem() {Me.bbiVoid, Me.BtnExportarXMLYCBB, Me.btnShowAcuse, Me.btnProduccionBeta, Me.ButtonImportComp, Me.btnRecuperar, Me.btnEnviarFacturasFijas, Me.btnActualizarPolizaPago, Me.btnRelacionCfdis, Me.btnGenerarCfdiPagos, Me.btnGenerarCfdiSustitucion, Me.btnActualizarCfdi, Me.BarSubItem1, Me.btBookDefault, Me.btProductivity, Me.btActualizaDesdeSAT}
+            Me.RibbonPageGroupEmitidos.ItemLinks.Add(item)
+        Next
+        Me.BarSubItem1.LinksPersistInfo.Add(New DevExpress.XtraBars.LinkPersistInfo(Me.bbiAdjuntoXMLPasivo))
+        Me.RibbonPage2.Groups.Add(Me.RibbonPageGroupEmitidos)
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.ClientSize = New System.Drawing.Size(1360, 579)
         Me.Name = "xFEC540110"
@@ -1281,4 +1338,35 @@ Partial Class xFEC540110
     Friend WithEvents gncrptCFDsListado As CachedRpt_Fctrk_CFDsListado
     Friend WithEvents gncrptFctrk_ReporteRetenciones As CachedRpt_Fctrk_Retencion
     Friend WithEvents gncrptFctrk_ReporteRetencionesGlobal As CachedRpt_Fctrk_Retencion
+    Friend WithEvents LabelControl9 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents speAnio As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents txtMes As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents btnConsultar As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents EditorYear As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents EditorMonth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents btnActualizar As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents gcComprobantes As DevExpress.XtraGrid.GridControl
+    Friend WithEvents gvComprobantes As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents bgvComprobantes As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grid_vw_cfdis_recibidos_detalle As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents pbOperaciones As LORVAVEX.MINETRA.WinForms.XtraProgressControl
+    Friend WithEvents ProgramTextsStaticItem As LORVAVEX.MINETRA.WinForms.XtraProgressControl
+    Friend WithEvents bbiVoid As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BtnExportarXMLYCBB As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnShowAcuse As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnProduccionBeta As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ButtonImportComp As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnRecuperar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnEnviarFacturasFijas As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnActualizarPolizaPago As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnRelacionCfdis As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnGenerarCfdiPagos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnGenerarCfdiSustitucion As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnActualizarCfdi As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarSubItem1 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents bbiAdjuntoXMLPasivo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btBookDefault As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btProductivity As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btActualizaDesdeSAT As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroupEmitidos As DevExpress.XtraBars.Ribbon.RibbonPageGroup
 End Class

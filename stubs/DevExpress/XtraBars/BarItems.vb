@@ -257,6 +257,16 @@ Namespace Global.DevExpress.XtraBars
             End Set
         End Property
 
+        ''' <summary>Visibility as a Boolean: True is Always, False is Never.</summary>
+        Public Property Visible As Boolean
+            Get
+                Return fVisibility <> BarItemVisibility.Never
+            End Get
+            Set(value As Boolean)
+                Visibility = If(value, BarItemVisibility.Always, BarItemVisibility.Never)
+            End Set
+        End Property
+
         Public Property Hint As String
             Get
                 Return fHint

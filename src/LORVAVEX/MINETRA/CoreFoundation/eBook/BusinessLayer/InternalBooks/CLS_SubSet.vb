@@ -31,6 +31,13 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.InternalBoo
             Return GetSubSetConfiguration(Id.ToString())
         End Function
 
+        ''' <summary>
+        ''' La configuración del subconjunto de ese tipo (configurado con el nombre del tipo).
+        ''' </summary>
+        Public Function GetSubSetConfiguration(ByVal Type As SubSetType) As CLS_SubsetInfo
+            Return GetSubSetConfiguration(Type.ToString())
+        End Function
+
     End Class
 
 End Namespace
