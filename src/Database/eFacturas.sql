@@ -1607,6 +1607,14 @@ CREATE VIEW EBOOK_CUENTASPAGO AS
 INSERT INTO EBOOK_HELPS (Description, TableName, Field1, Field2, Field3, Header1, Header2, Header3)
     VALUES ('CuentasContables_Nivel8', 'EBOOK_CUENTASPAGO', 'IdCuentaBanco', 'Descripcion', 'CtaBeneficiario', 'Cuenta', 'Descripción', 'Cuenta beneficiaria');
 
+-- fact (xFEC500210): configuración de la importación de prefacturas XML (CLS_XMLNavisionBAL.LoadGeneralConfiguracion)
+CREATE TABLE FACTURAK_XMLNAVISION_CONFIG (
+    Id serial PRIMARY KEY,
+    DirectorioEntrada text NOT NULL DEFAULT ''
+);
+ALTER TABLE FACTURAK_HAMPTONONQ_CONFIG ADD COLUMN Serie text NOT NULL DEFAULT '';
+-- fact (xFEC500210): el libro "Facturas" (ConstantesGral.bookFacturas) no está definido; su tabla de encabezados es la de las operaciones.
+CREATE VIEW Facturas AS SELECT * FROM FACTURAK_OPERACIONES;
 -- Libro de proveedores que llena la carga de facturas de clientes desde Excel (CLS_SupplierBAL, xFEC1160010).
 CREATE TABLE EBOOK_PROVEEDORES (
     RecID      serial PRIMARY KEY,
