@@ -1606,3 +1606,7 @@ CREATE VIEW EBOOK_CUENTASPAGO AS
     SELECT CveCta AS IdCuentaBanco, Descripcion, CtaBeneficiario FROM EBOOK_CUENTASCONTABLES WHERE NivelSum = 8;
 INSERT INTO EBOOK_HELPS (Description, TableName, Field1, Field2, Field3, Header1, Header2, Header3)
     VALUES ('CuentasContables_Nivel8', 'EBOOK_CUENTASPAGO', 'IdCuentaBanco', 'Descripcion', 'CtaBeneficiario', 'Cuenta', 'Descripción', 'Cuenta beneficiaria');
+
+-- Contabilización automática (Procesos.CLS_ContabilizaBAL.ObtenInfoFACTURA): el libro
+-- ComprobantesEmitidos numera sus documentos con HDRId, el Id del comprobante.
+ALTER TABLE FACTURAK_COMPROBANTES ADD COLUMN HDRId integer GENERATED ALWAYS AS (Id) STORED;
