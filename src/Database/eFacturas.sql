@@ -1632,3 +1632,7 @@ CREATE TABLE EBOOK_SUBSETS (
     Name     text   NOT NULL,
     FormName text
 );
+
+-- Contabilización automática (Procesos.CLS_ContabilizaBAL.ObtenInfoFACTURA): el libro
+-- ComprobantesEmitidos numera sus documentos con HDRId, el Id del comprobante.
+ALTER TABLE FACTURAK_COMPROBANTES ADD COLUMN HDRId integer GENERATED ALWAYS AS (Id) STORED;
