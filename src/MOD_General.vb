@@ -21,6 +21,11 @@ Public Module MOD_General
     Public gSinfConnectionString As String = String.Empty
 
     ''' <summary>
+    ''' Conexión al archivo (Guardata) a la que se avisan los pagos timbrados; vacía hasta que una pantalla la busca.
+    ''' </summary>
+    Public gGuardataConnectionString As String = String.Empty
+
+    ''' <summary>
     ''' Configuración del importador de CFDI; la carga quien la usa (CLS_InterfaseBetaConfigBAL).
     ''' </summary>
     Public gInterfaseBetaConfig As Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects.Interfaces.CLS_InterfaseBetaConfigInfo

@@ -144,6 +144,13 @@ Partial Class xFEC1120010
     Friend WithEvents Cliente As DevExpress.XtraEditors.TextEdit
     Friend WithEvents CFDIComprobanteElectronico As DevExpress.XtraEditors.TextEdit
     Friend WithEvents MotivoCancelacion As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TextEdit11 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TextEdit8 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents CuentaBancariaOrdenanteTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TipoRelacionCFDIRelacionado As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents UUIDCFDIRelacionado As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents GridView2 As DevExpress.XtraGrid.Views.Grid.GridView
 
     Private Sub InitializeComponent()
         Me.rpgHome = New DevExpress.XtraBars.Ribbon.RibbonPage()
@@ -414,6 +421,17 @@ Partial Class xFEC1120010
         Me.Cliente.Name = "Cliente"
         Me.CFDIComprobanteElectronico.Name = "CFDIComprobanteElectronico"
         Me.MotivoCancelacion.Name = "MotivoCancelacion"
+        ' editors and bank-account grid the prepayment list (xFEC1140010) fills or hides: created, not shown
+        Me.TextEdit11 = New DevExpress.XtraEditors.TextEdit() With {.Name = "TextEdit11"}
+        Me.TextEdit8 = New DevExpress.XtraEditors.TextEdit() With {.Name = "TextEdit8"}
+        Me.TextBox2 = New System.Windows.Forms.TextBox() With {.Name = "TextBox2"}
+        Me.CuentaBancariaOrdenanteTextEdit = New DevExpress.XtraEditors.TextEdit() With {.Name = "CuentaBancariaOrdenanteTextEdit"}
+        Me.TipoRelacionCFDIRelacionado = New DevExpress.XtraEditors.TextEdit() With {.Name = "TipoRelacionCFDIRelacionado"}
+        Me.UUIDCFDIRelacionado = New DevExpress.XtraEditors.TextEdit() With {.Name = "UUIDCFDIRelacionado"}
+        Me.GridView2 = New DevExpress.XtraGrid.Views.Grid.GridView() With {.Name = "GridView2"}
+        For Each field As String In New String() {"ClaveBancoOrdenante", "RFCEmisorCuentaOrdenante", "CuentaOrdenante", "ClaveBancoBeneficiario", "RFCEmisorCuentaBeneficiario", "CuentaBeneficiario", "NumParcialidad"}
+            Me.GridView2.Columns.AddField(field)
+        Next
         Me.ClientPanel.Controls.Add(Me.lcDatosPago)
         '
         'events
