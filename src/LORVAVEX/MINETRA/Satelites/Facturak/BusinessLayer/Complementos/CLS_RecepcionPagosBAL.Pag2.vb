@@ -42,8 +42,8 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Complementos
         End Function
 
         ''' <summary>
-        ''' Borra los pagos sin generar (y sus documentos) de la operación OperacionId; BookId es el
-        ''' libro de su serie.
+        ''' Borra los pagos sin generar (y sus documentos) de la operación OperacionId. Van por la
+        ''' operación sola: quien borra un prepago borra antes su operación del libro BookId.
         ''' </summary>
         Public Function DeletePagosPagoPrepago(ByVal BookId As Integer, ByVal OperacionId As Integer) As Integer
             Using cn As New NpgsqlConnection(ConnectionString)
