@@ -474,14 +474,14 @@ Public Class xFEC1160010
             Try
                 For Each workshet As DataTable In mdataset.Tables
                     Try
-                        'Eliminar filas duplicadas
+                        'Eliminar filas vacías
                         Try
                             Dim mMacthString As String = String.Empty
                             For Each txtColumn As DataColumn In workshet.Columns
                                 If Not String.IsNullOrWhiteSpace(mMacthString) Then
-                                    mMacthString &= " OR "
+                                    mMacthString &= " AND "
                                 End If
-                                mMacthString &= String.Format("NOT ({0} IS NULL)", txtColumn.ColumnName)
+                                mMacthString &= String.Format("({0} IS NULL)", txtColumn.ColumnName)
                             Next
 
                             Dim matchRows As DataRow() = workshet.Select(mMacthString)
