@@ -931,11 +931,11 @@ Public Class xFEC610014
             ' The two bitácora entries bracket SaveAndFinishSesion. Only the start entry is
             ' written when it fails, and _FinishSession then stays False, so closing the form
             ' tries to finish again.
-            oBitacora.PushBitacora(99, CLS_BitacoraInfo.eType.INFORMACION, "ImportCfdNew(xFEC610014).Inicio el proceso de finalizacion")
+            oBitacora.PushBitacora(99, CoreFoundation.Estuder.EntityObjects.CLS_BitacoraInfo.eType.INFORMACION, "ImportCfdNew(xFEC610014).Inicio el proceso de finalizacion")
 
             SessionCFDImportBAL.SaveAndFinishSesion()
 
-            oBitacora.PushBitacora(99, CLS_BitacoraInfo.eType.INFORMACION, "ImportCfdNew(xFEC610014).Termino el proceso de finalizacion")
+            oBitacora.PushBitacora(99, CoreFoundation.Estuder.EntityObjects.CLS_BitacoraInfo.eType.INFORMACION, "ImportCfdNew(xFEC610014).Termino el proceso de finalizacion")
 
             Me._FinishSession = True
 

@@ -98,7 +98,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Interfaces
 
         ''' <summary>
         ''' Un renglón con el avance del proceso: MinValue, MaxValue y Step, o MaxProgress, Progress,
-        ''' ShowPorcentage y Message.
+        ''' ShowPorcentage y Message, y los registros procesados (RecordProcesados, ProcesadosCorrectos, ProcesadosIncorrectos).
         ''' </summary>
         Public ReadOnly Property ProgressTable As DataTable
             Get
@@ -111,7 +111,10 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Interfaces
                     _ProgressTable.Columns.Add("Progress", GetType(Integer))
                     _ProgressTable.Columns.Add("ShowPorcentage", GetType(Boolean))
                     _ProgressTable.Columns.Add("Message", GetType(String))
-                    _ProgressTable.Rows.Add(0, 100, 0, 100, 0, False, String.Empty)
+                    _ProgressTable.Columns.Add("RecordProcesados", GetType(Integer))
+                    _ProgressTable.Columns.Add("ProcesadosCorrectos", GetType(Integer))
+                    _ProgressTable.Columns.Add("ProcesadosIncorrectos", GetType(Integer))
+                    _ProgressTable.Rows.Add(0, 100, 0, 100, 0, False, String.Empty, 0, 0, 0)
                 End If
                 Return _ProgressTable
             End Get
