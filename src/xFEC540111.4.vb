@@ -75,7 +75,7 @@ Partial Public Class xFEC540111
                     ' The shared configuration is loaded only if no other screen has loaded it
                     ' yet.
                     If gGeneralConfig Is Nothing Then
-                        gGeneralConfig = (New CLS_GeneralConfigBAL).LoadGeneralConfiguracion
+                        gGeneralConfig = (New LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.Facturak.CLS_GeneralConfigBAL).LoadGeneralConfiguracion
                     End If
 
                     InitializeControls()
@@ -197,7 +197,7 @@ Partial Public Class xFEC540111
     ''' </summary>
     ''' <param name="sender">El datatable seleccionado</param>
     ''' <param name="e">Los datos se muestran en archivo xml</param>
-    Private Sub barXML_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub barXML_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barXML.ItemClick
 
         ' bEnableEvents blocks a second action from starting while this one runs. Finally restores
         ' it and the cursor even when the action throws.
@@ -238,7 +238,7 @@ Partial Public Class xFEC540111
     ''' </summary>
     ''' <param name="sender">El datatable seleccionado</param>
     ''' <param name="e">Los datos se muestran en archivo pdf</param>
-    Private Sub barPDF_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub barPDF_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barPDF.ItemClick
 
         If bEnableEvents Then
 
@@ -277,7 +277,7 @@ Partial Public Class xFEC540111
     ''' </summary>
     ''' <param name="sender">El datatable seleccionado</param>
     ''' <param name="e">Los datos se muestran en archivo excel</param>
-    Private Sub barExportarExcel_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub barExportarExcel_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barExportarExcel.ItemClick
 
         If bEnableEvents Then
 
@@ -316,7 +316,7 @@ Partial Public Class xFEC540111
     ''' </summary>
     ''' <param name="sender">Datos que se mostraran en el Grid</param>
     ''' <param name="e">Se buscan los archivos que coinciden con los filtros</param>
-    Private Sub btnCargar_Click(sender As Object, e As EventArgs)
+    Private Sub btnCargar_Click(sender As Object, e As EventArgs) Handles btnRefresh.Click
 
         If bEnableEvents Then
 
@@ -368,7 +368,7 @@ Partial Public Class xFEC540111
                 End If
 
                 If gGeneralConfig Is Nothing Then
-                    gGeneralConfig = (New CLS_GeneralConfigBAL).LoadGeneralConfiguracion
+                    gGeneralConfig = (New LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.Facturak.CLS_GeneralConfigBAL).LoadGeneralConfiguracion
                 End If
 
                 Dim cls As New CHK_NET.EntityObjects.CLS_ProjectInfo
@@ -400,7 +400,7 @@ Partial Public Class xFEC540111
                     ' On CFDI 3.3 the source is the resolved project's EbookDatabase when its Id
                     ' is above 0, then the guardata project name, and only then the default query.
                     ' Other versions always use the default query.
-                    If gGeneralConfig.CFDVersion = CLS_GeneralConfigInfo.eCFDVersion.CFDI_33 Then
+                    If gGeneralConfig.CFDVersion = LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak.CLS_GeneralConfigInfo.eCFDVersion.CFDI_33 Then
                         If Not cls Is Nothing AndAlso cls.Id > 0 Then
                             dtFacturasEmitidas = mCLS_Comprobante.GetComprobantesEmitidosTable33(mYear, CInt(mMonth), cls.EbookDatabase)
                         ElseIf Not String.IsNullOrWhiteSpace(cfspProject) Then
@@ -414,7 +414,7 @@ Partial Public Class xFEC540111
 
                 Else
 
-                    If gGeneralConfig.CFDVersion = CLS_GeneralConfigInfo.eCFDVersion.CFDI_33 Then
+                    If gGeneralConfig.CFDVersion = LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak.CLS_GeneralConfigInfo.eCFDVersion.CFDI_33 Then
                         If Not cls Is Nothing AndAlso cls.Id > 0 Then
                             dtFacturasEmitidas = mCLS_Comprobante.GetComprobantesEmitidosWithOperationTable33(mYear, CInt(mMonth), mUUID, mComplemento, cls.EbookDatabase)
                         ElseIf Not String.IsNullOrWhiteSpace(cfspProject) Then
