@@ -211,7 +211,7 @@ Partial Public Class xFEC540110
         End Try
     End Sub
 
-    Private Sub BarButtonItem_ExportXMLAndPDF_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub BarButtonItem_ExportXMLAndPDF_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem3.ItemClick
         If Not bEnableEvents Then Exit Sub
 
         bEnableEvents = False
