@@ -208,7 +208,7 @@ Partial Public Class xFEC500110
             End Try
         End If
     End Sub
-    Private Sub gridView1_RowStyle(sender As Object, e As RowStyleEventArgs) Handles Me.FormClosing, MyBase.Load
+    Private Sub gridView1_RowStyle(sender As Object, e As RowStyleEventArgs) Handles gridView1.RowStyle
         Dim view As GridView = DirectCast(sender, GridView)
         ' Negative handles are not data rows, so only real rows whose Seleccionar value is true
         ' get the salmon gradient.

@@ -5,7 +5,7 @@ Partial Class xFEC500110
     'Se puede modificar usando el Diseñador de Windows Forms.  
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponent() Handles Me.FormClosing, MyBase.Load
+    Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Dim superToolTip1 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip
         Dim toolTipTitleItem1 As DevExpress.Utils.ToolTipTitleItem = New DevExpress.Utils.ToolTipTitleItem
@@ -100,6 +100,30 @@ Partial Class xFEC500110
         Me.NavBarItem3 = New DevExpress.XtraNavBar.NavBarItem()
         Me.XtraProgressControl1 = New LORVAVEX.MINETRA.WinForms.XtraProgressControl()
         Me.SplashScreenManager1 = New DevExpress.XtraSplashScreen.SplashScreenManager(CType(Me, System.Windows.Forms.Form), GetType(WaitForm1), True, True)
+        Me.gOperacionesPendientes = New DevExpress.XtraGrid.GridControl()
+        Me.grdView = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.GridControl_Facturas = New DevExpress.XtraGrid.GridControl()
+        Me.GridView_Facturas = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.GridControl1 = New DevExpress.XtraGrid.GridControl()
+        Me.gridView1 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.colClave = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.colNumeoOperacion = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.buscarTextEdit = New DevExpress.XtraEditors.TextEdit()
+        Me.splashProgressBar = New LORVAVEX.MINETRA.WinForms.XtraProgressControl()
+        Me.GeneraPedidos_ProgressBar1 = New LORVAVEX.MINETRA.WinForms.XtraProgressControl()
+        Me.GroupDocProgressBar = New LORVAVEX.MINETRA.WinForms.XtraProgressControl()
+        Me.cbeCBEASeleccionar = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.RibbonGeneralPageGroup5 = New DevExpress.XtraBars.Ribbon.RibbonPageGroup()
+        Me.cmdNewB = New DevExpress.XtraBars.BarButtonItem()
+        Me.cmdVerFactura = New DevExpress.XtraBars.BarButtonItem()
+        Me.cmdImportarCSV = New DevExpress.XtraBars.BarButtonItem()
+        Me.cmdImportarXML = New DevExpress.XtraBars.BarButtonItem()
+        Me.cmdNewOrdenDeCompra = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnNotaCargo = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnNotaCredito = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnNCSinTimbre = New DevExpress.XtraBars.BarButtonItem()
+        Me.ceiFacSimpPub32remision = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnImportarXML = New DevExpress.XtraBars.BarButtonItem()
         CType(Me.RibbonControl, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ClientPanel, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.ClientPanel.SuspendLayout()
@@ -749,6 +773,127 @@ Partial Class xFEC500110
         Me.XtraProgressControl1.Value = 0
         Me.XtraProgressControl1.Visible = False
         '
+        'gOperacionesPendientes
+        '
+        Me.gOperacionesPendientes.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.gOperacionesPendientes.MainView = Me.grdView
+        Me.gOperacionesPendientes.MenuManager = Me.RibbonControl
+        Me.gOperacionesPendientes.Name = "gOperacionesPendientes"
+        Me.gOperacionesPendientes.TabIndex = 4
+        Me.gOperacionesPendientes.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.grdView})
+        Me.grdView.GridControl = Me.gOperacionesPendientes
+        Me.grdView.Name = "grdView"
+        '
+        'GridControl_Facturas
+        '
+        Me.GridControl_Facturas.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.GridControl_Facturas.MainView = Me.GridView_Facturas
+        Me.GridControl_Facturas.Name = "GridControl_Facturas"
+        Me.GridControl_Facturas.Size = New System.Drawing.Size(827, 120)
+        Me.GridControl_Facturas.TabIndex = 5
+        Me.GridControl_Facturas.Visible = False
+        Me.GridControl_Facturas.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView_Facturas})
+        Me.GridView_Facturas.GridControl = Me.GridControl_Facturas
+        Me.GridView_Facturas.Name = "GridView_Facturas"
+        '
+        'GridControl1
+        '
+        Me.GridControl1.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.GridControl1.MainView = Me.gridView1
+        Me.GridControl1.Name = "GridControl1"
+        Me.GridControl1.Size = New System.Drawing.Size(827, 120)
+        Me.GridControl1.TabIndex = 6
+        Me.GridControl1.Visible = False
+        Me.GridControl1.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.gridView1})
+        Me.gridView1.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.colClave, Me.colNumeoOperacion})
+        Me.gridView1.GridControl = Me.GridControl1
+        Me.gridView1.Name = "gridView1"
+        Me.colClave.Caption = "Clave"
+        Me.colClave.FieldName = "Clave"
+        Me.colClave.Name = "colClave"
+        Me.colClave.Visible = True
+        Me.colClave.VisibleIndex = 0
+        Me.colNumeoOperacion.Caption = "Número de Operación"
+        Me.colNumeoOperacion.FieldName = "NumeroOperacion"
+        Me.colNumeoOperacion.Name = "colNumeoOperacion"
+        Me.colNumeoOperacion.Visible = True
+        Me.colNumeoOperacion.VisibleIndex = 1
+        '
+        'buscarTextEdit
+        '
+        Me.buscarTextEdit.Name = "buscarTextEdit"
+        Me.buscarTextEdit.Size = New System.Drawing.Size(250, 20)
+        Me.buscarTextEdit.TabIndex = 7
+        Me.buscarTextEdit.Visible = False
+        '
+        'splashProgressBar, GeneraPedidos_ProgressBar1, GroupDocProgressBar
+        '
+        Me.splashProgressBar.Location = New System.Drawing.Point(316, 124)
+        Me.splashProgressBar.Name = "splashProgressBar"
+        Me.splashProgressBar.Size = New System.Drawing.Size(150, 150)
+        Me.splashProgressBar.Visible = False
+        Me.GeneraPedidos_ProgressBar1.Location = New System.Drawing.Point(316, 124)
+        Me.GeneraPedidos_ProgressBar1.Name = "GeneraPedidos_ProgressBar1"
+        Me.GeneraPedidos_ProgressBar1.Size = New System.Drawing.Size(150, 150)
+        Me.GeneraPedidos_ProgressBar1.Visible = False
+        Me.GroupDocProgressBar.Location = New System.Drawing.Point(316, 124)
+        Me.GroupDocProgressBar.Name = "GroupDocProgressBar"
+        Me.GroupDocProgressBar.Size = New System.Drawing.Size(150, 150)
+        Me.GroupDocProgressBar.Visible = False
+        '
+        'cbeCBEASeleccionar
+        '
+        Me.cbeCBEASeleccionar.Location = New System.Drawing.Point(74, 112)
+        Me.cbeCBEASeleccionar.Name = "cbeCBEASeleccionar"
+        Me.cbeCBEASeleccionar.Size = New System.Drawing.Size(143, 20)
+        Me.cbeCBEASeleccionar.TabIndex = 7
+        Me.ControlContainerFiltros.Controls.Add(Me.cbeCBEASeleccionar)
+        '
+        'RibbonGeneralPageGroup5
+        '
+        Me.cmdNewB.Caption = "Nueva Operación"
+        Me.cmdNewB.Name = "cmdNewB"
+        Me.cmdVerFactura.Caption = "Ver Factura"
+        Me.cmdVerFactura.Name = "cmdVerFactura"
+        Me.cmdImportarCSV.Caption = "Importar CSV"
+        Me.cmdImportarCSV.Name = "cmdImportarCSV"
+        Me.cmdImportarXML.Caption = "Importar XML"
+        Me.cmdImportarXML.Name = "cmdImportarXML"
+        Me.cmdNewOrdenDeCompra.Caption = "Nueva Orden de Compra"
+        Me.cmdNewOrdenDeCompra.Name = "cmdNewOrdenDeCompra"
+        Me.cmdNewOrdenDeCompra.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
+        Me.btnNotaCargo.Caption = "Nota de Cargo"
+        Me.btnNotaCargo.Name = "btnNotaCargo"
+        Me.btnNotaCredito.Caption = "Nota de Crédito"
+        Me.btnNotaCredito.Name = "btnNotaCredito"
+        Me.btnNCSinTimbre.Caption = "Borrar Notas sin Timbre"
+        Me.btnNCSinTimbre.Name = "btnNCSinTimbre"
+        Me.ceiFacSimpPub32remision.Caption = "Remisión"
+        Me.ceiFacSimpPub32remision.Name = "ceiFacSimpPub32remision"
+        Me.btnImportarXML.Caption = "Importar XML"
+        Me.btnImportarXML.Name = "btnImportarXML"
+        Me.RibbonControl.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.cmdNewB, Me.cmdVerFactura, Me.cmdImportarCSV, Me.cmdImportarXML, Me.cmdNewOrdenDeCompra, Me.btnNotaCargo, Me.btnNotaCredito, Me.btnNCSinTimbre, Me.ceiFacSimpPub32remision, Me.btnImportarXML})
+        Me.RibbonGeneralPageGroup5.ItemLinks.Add(Me.cmdNewB)
+        Me.RibbonGeneralPageGroup5.ItemLinks.Add(Me.cmdVerFactura)
+        Me.RibbonGeneralPageGroup5.ItemLinks.Add(Me.cmdImportarCSV)
+        Me.RibbonGeneralPageGroup5.ItemLinks.Add(Me.cmdImportarXML)
+        Me.RibbonGeneralPageGroup5.ItemLinks.Add(Me.cmdNewOrdenDeCompra)
+        Me.RibbonGeneralPageGroup5.ItemLinks.Add(Me.btnNotaCargo)
+        Me.RibbonGeneralPageGroup5.ItemLinks.Add(Me.btnNotaCredito)
+        Me.RibbonGeneralPageGroup5.ItemLinks.Add(Me.btnNCSinTimbre)
+        Me.RibbonGeneralPageGroup5.ItemLinks.Add(Me.ceiFacSimpPub32remision)
+        Me.RibbonGeneralPageGroup5.ItemLinks.Add(Me.btnImportarXML)
+        Me.RibbonGeneralPageGroup5.Name = "RibbonGeneralPageGroup5"
+        Me.RibbonGeneralPageGroup5.Text = "Documentos"
+        Me.RibbonGeneractorePage1.Groups.Add(Me.RibbonGeneralPageGroup5)
+        Me.ClientPanel.Controls.Add(Me.gOperacionesPendientes)
+        Me.ClientPanel.Controls.Add(Me.GridControl_Facturas)
+        Me.ClientPanel.Controls.Add(Me.GridControl1)
+        Me.ClientPanel.Controls.Add(Me.buscarTextEdit)
+        Me.ClientPanel.Controls.Add(Me.splashProgressBar)
+        Me.ClientPanel.Controls.Add(Me.GeneraPedidos_ProgressBar1)
+        Me.ClientPanel.Controls.Add(Me.GroupDocProgressBar)
+        '
         'xFEC500110
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -780,4 +925,79 @@ Partial Class xFEC500110
 
     End Sub
 
+    Friend WithEvents RibbonGeneractorePage1 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonGeneralPageGroup1 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents LLenaGridBarButtonItem As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiExportExcel As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents repoSeleccionaRuta As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiEnviaRecepcionRepetidos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonGeneralPageGroup2 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents GeneratorStandarBarSubItem As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents CFDStandarBarButtonItem As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ImportXMLBarButtonItem As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents VeriBanamexBarButton As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents VeriBancomerBarButton As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents VeriSantanderBarButton As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem3 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cfdAdendagen_binario As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents NavBarItem2 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents GeneratorLinkBarButtonItem As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents CartaLigaBarButtonItem1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents CartaLigaBarButtonItem2 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents LayoutBarButtonItem As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonGeneralPageGroup3 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents bbiValidacionRechazadas As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonGeneralPageGroup4 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents GeneratorCFDBarText As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents GeneratorCBBBarText As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents GeneratorBlueImpresosBarText As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiTimbrarDocumento As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiTimbrarDocumento2 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonImageCollection As DevExpress.Utils.ImageCollection
+    Friend WithEvents ClientFacturasGrid As DevExpress.XtraGrid.GridControl
+    Friend WithEvents ClientFacturasGridView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents colClienteId As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colCliente As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colRFC As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colFechaEntrega As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colFechaEmision As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colFechaVencimiento As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colmaestroOCD As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colMoneda As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colPedido As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colTotalFactura As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colTipoDeCambio As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colFacturaRelacionada As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colAdicional As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colEstatus As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colTotalMXN As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ControlContainerFiltros As DevExpress.XtraNavBar.NavBarGroupControlContainer
+    Friend WithEvents lblCodigoCliente As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblNombreCliente As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnBuscarCliente As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cbCorreos As DevExpress.XtraEditors.CheckedComboBoxEdit
+    Friend WithEvents lblContacto As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents CLBEstados As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents NavBarItem3 As DevExpress.XtraNavBar.NavBarItem
+
+    Friend WithEvents gridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents gOperacionesPendientes As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridControl_Facturas As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView_Facturas As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridControl1 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents colClave As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colNumeoOperacion As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents buscarTextEdit As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents splashProgressBar As LORVAVEX.MINETRA.WinForms.XtraProgressControl
+    Friend WithEvents GeneraPedidos_ProgressBar1 As LORVAVEX.MINETRA.WinForms.XtraProgressControl
+    Friend WithEvents GroupDocProgressBar As LORVAVEX.MINETRA.WinForms.XtraProgressControl
+    Friend WithEvents cbeCBEASeleccionar As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents RibbonGeneralPageGroup5 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnNotaCargo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnNotaCredito As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnNCSinTimbre As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ceiFacSimpPub32remision As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnImportarXML As DevExpress.XtraBars.BarButtonItem
 End Class
