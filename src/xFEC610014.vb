@@ -1593,9 +1593,9 @@ Public Class xFEC610014
             End If
 
             'Sincronización del data binding para los registros procesados
+            ' Each InitData call binds the three properties to the new session's ProgressTable.
+            Me.PivotGridControl1.DataBindings.Clear()
             Me.PivotGridControl1.DataBindings.Add("RecordProcesados", Me.SessionCFDImportBAL.ProgressTable, "RecordProcesados")
-            ' These bindings are added on every InitData call, and the three properties follow the
-            ' new session's ProgressTable.
             Me.PivotGridControl1.DataBindings.Add("RecordProcesadosCorrectos", Me.SessionCFDImportBAL.ProgressTable, "ProcesadosCorrectos")
             Me.PivotGridControl1.DataBindings.Add("ProcesadosIncorrectos", Me.SessionCFDImportBAL.ProgressTable, "ProcesadosIncorrectos")
 
