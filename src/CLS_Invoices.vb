@@ -1523,13 +1523,14 @@ Public Class CLS_Invoices
                             Dim ariCancelado As Boolean = False
 
 
-                            ' The search skips the seven characters of total=" and takes a
+                            ' The search skips the eight characters of " total=" (3.2's total,
+                            ' 3.3 and 4.0's Total; the space keeps SubTotal out) and takes a
                             ' 50-character window. The value ends at the next double quote.
-                            ' Example: total="1160.00" followed by more attributes gives
+                            ' Example: Total="1160.00" followed by more attributes gives
                             ' 1160.00. Substring throws if fewer than 50 characters follow the
                             ' match, and the Catch outside the loop then stops the whole
                             ' batch.
-                            Dim sTotal As String = VComprobanteInfo.CFDXML.Substring(VComprobanteInfo.CFDXML.IndexOf("total=") + 7, 50)
+                            Dim sTotal As String = VComprobanteInfo.CFDXML.Substring(VComprobanteInfo.CFDXML.IndexOf(" total=", StringComparison.OrdinalIgnoreCase) + 8, 50)
                             Dim dTotal As Decimal = CDec(sTotal.Substring(0, sTotal.IndexOf("""")))
 
                             StatusSAT = VariasComprBAL.EstatusAnteSAT(CStr(VComprobanteInfo.EmisorRFC), VComprobanteInfo.ReceptorRfc, CDbl(dTotal), VComprobanteInfo.UUID)
@@ -1555,7 +1556,7 @@ Public Class CLS_Invoices
 
 
                             If ariExiste = True Then
-                                If ariCancelado = False Then
+                                If ariCancelado = True Then
                                     ariCanceladosSAT += 1
                                     If VComprobanteInfo.isCancelledSAT = False Then
                                         VComprobanteInfo.CancelledOnSAT = Date.Now

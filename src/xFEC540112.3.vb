@@ -61,7 +61,7 @@ Partial Public Class xFEC540112
 
                     'Load General config
                     If gGeneralConfig Is Nothing Then
-                        gGeneralConfig = New CLS_GeneralConfigBAL().LoadGeneralConfiguracion
+                        gGeneralConfig = New LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.Facturak.CLS_GeneralConfigBAL().LoadGeneralConfiguracion
                     End If
 
                     SetRepositoryItemGridLookUpEdit4Empresas()
@@ -69,9 +69,9 @@ Partial Public Class xFEC540112
                     SetRepositoryItemCheckEditSend()
                     SetRepositoryItemCheckEditComPag()
 
-                    ' The year starts fixed. The month comes from today's date in Spanish and is
-                    ' title-cased, so month 3 shows as "Marzo".
-                    YearSpinEdit.Value = 2019
+                    ' The year and the month come from today's date; the month's name is in Spanish
+                    ' and title-cased, so month 3 shows as "Marzo".
+                    YearSpinEdit.Value = Year(Now)
                     Dim _DateTimeInfo As System.Globalization.DateTimeFormatInfo = (New System.Globalization.CultureInfo("es-ES", False)).DateTimeFormat
                     MonthComboBoxEdit.Text = Globalization.CultureInfo.CurrentCulture.TextInfo.ToTitleCase(
                         _DateTimeInfo.GetMonthName(Month(Now)))
@@ -109,7 +109,7 @@ Partial Public Class xFEC540112
     End Sub
 
 
-    Private Sub gView_RowStyle(sender As Object, e As DevExpress.XtraGrid.Views.Grid.RowStyleEventArgs)
+    Private Sub gView_RowStyle(sender As Object, e As DevExpress.XtraGrid.Views.Grid.RowStyleEventArgs) Handles gGrid.RowStyle
 
         Dim _View As DevExpress.XtraGrid.Views.Grid.GridView = CType(sender, DevExpress.XtraGrid.Views.Grid.GridView)
 
@@ -149,7 +149,7 @@ Partial Public Class xFEC540112
 
 #Region "Menú principal"
 
-    Private Sub ShowXMLBarButtonItem_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ShowXMLBarButtonItem_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles ShowXMLBarButtonItem.ItemClick
 
         ' This handler also uses the bEnableEvents guard, so a second click while the file is
         ' being generated is ignored.
@@ -172,7 +172,7 @@ Partial Public Class xFEC540112
 
     End Sub
 
-    Private Sub ShowPDFBarButtonItem_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ShowPDFBarButtonItem_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles ShowPDFBarButtonItem.ItemClick
 
         If bEnableEvents Then
             bEnableEvents = False
@@ -193,7 +193,7 @@ Partial Public Class xFEC540112
 
     End Sub
 
-    Private Sub ExportToExcelBarButtonItem_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ExportToExcelBarButtonItem_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles ExportToExcelBarButtonItem.ItemClick
 
         If bEnableEvents Then
             bEnableEvents = False
@@ -222,7 +222,7 @@ Partial Public Class xFEC540112
 
 #Region "Inicio de la proceso de importación"
 
-    Private Sub ShowInfoBarButtonItem_ItemClick(sender As System.Object, e As System.EventArgs)
+    Private Sub ShowInfoBarButtonItem_ItemClick(sender As System.Object, e As System.EventArgs) Handles SimpleButton3.Click
 
         If bEnableEvents Then
             bEnableEvents = False
@@ -258,7 +258,7 @@ Partial Public Class xFEC540112
                 End If
 
                 If gGeneralConfig Is Nothing Then
-                    gGeneralConfig = New CLS_GeneralConfigBAL().LoadGeneralConfiguracion
+                    gGeneralConfig = New LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.Facturak.CLS_GeneralConfigBAL().LoadGeneralConfiguracion
                 End If
 
                 Dim SINFEmpresaId As New CLS_ProjectInfo

@@ -182,7 +182,7 @@ Partial Public Class xFEC540112
 
                     SplashScreenManager1.SetWaitFormDescription("Generando Pago(s)...")
 
-                    Dim eRecepcionPagos As New Facturak.BusinessLayer.CLS_RecepcionPagos With {.SplashScreenManager1 = Me.SplashScreenManager1, .ProgramMessageBarStaticItem = Me.ProgramMessageBarStaticItem}
+                    Dim eRecepcionPagos As New CLS_RecepcionPagos With {.SplashScreenManager1 = Me.SplashScreenManager1, .ProgramMessageBarStaticItem = Me.ProgramMessageBarStaticItem}
                     ' lCDCs is built in selection order. The loop below indexes lCDCs and
                     ' gvEmisor.GetSelectedRow with the same serieID, so both must keep the
                     ' same order and count.

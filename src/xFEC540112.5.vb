@@ -97,7 +97,7 @@ Partial Public Class xFEC540112
     Private Sub CheckCFDI()
         Try
             If gGeneralConfig IsNot Nothing AndAlso gGeneralConfig.Id > 0 Then
-                If gGeneralConfig.CFDVersion = CLS_GeneralConfigInfo.eCFDVersion.CFD Then
+                If gGeneralConfig.CFDVersion = LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak.CLS_GeneralConfigInfo.eCFDVersion.CFD Then
                     bbiCfdi.Visible = False
                     bbiCfdiProcess.Visible = False
                 End If
@@ -181,11 +181,11 @@ Partial Public Class xFEC540112
         ' Both flags are reset first, so a skipped or failed run leaves them False.
         BajaSat = False
         Actualiza = False
-        Dim GeneralConfigInfo As CLS_GeneralConfigInfo = DirectCast(New BusinessLayer.CLS_GeneralConfigBAL, LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.Facturak.CLS_GeneralConfigBAL).LoadGeneralConfiguracion
+        Dim GeneralConfigInfo As LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak.CLS_GeneralConfigInfo = DirectCast(New BusinessLayer.CLS_GeneralConfigBAL, LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.Facturak.CLS_GeneralConfigBAL).LoadGeneralConfiguracion
         If GeneralConfigInfo IsNot Nothing AndAlso GeneralConfigInfo.IdGuardataProject > 0 AndAlso GeneralConfigInfo.IsAutomaticSending2Guardata Then
             Dim GuardataProjectInfo As New CLS_ProjectInfo
             Dim strConnection As String = Nothing
-            strConnection = FindProjectSinfGuardata(CLS_GeneralConfigInfo.eBaseDatosSINF.eBaseMoneroElectronico)
+            strConnection = FindProjectSinfGuardata(LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak.CLS_GeneralConfigInfo.eBaseDatosSINF.eBaseMoneroElectronico)
             ' The project's own connection is built only when the SINF lookup gives none.
             ' Project data is read from the local system first and from the license service
             ' only when that returns Nothing.

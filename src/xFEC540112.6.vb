@@ -66,7 +66,7 @@ Partial Class xFEC540112
                         ' The export and the save prompt both depend on the header table having
                         ' rows. With none, no file is written and Process.Start is skipped.
                         If Not _objBookDS Is Nothing AndAlso Not _objBookDS.HeaderTable Is Nothing AndAlso _objBookDS.HeaderTable.Rows.Count > 0 Then
-                            LORVAVEX.PROCNASA.BusinessLayer.CLS_Excel.Save2ExcelFile(_objBookDS.HeaderTable, strFileName)
+                            LORVAVEX.MINETRA.WinForms.Common.Classes.CLS_Excel.Save2ExcelFile(_objBookDS.HeaderTable, strFileName)
                         End If
                         ' The wait form closes before the workbook opens and the dialogs appear.
                         If SplashScreenManager.Default.IsSplashFormVisible Then

@@ -129,7 +129,7 @@ Partial Public Class xFEC540112
 
             ' Refreshing the list and showing the summary happen only when payment generation
             ' reports success.
-            If lstItems IsNot Nothing AndAlso lstItems.Count > 0 AndAlso PagoRecibido.GenerarPagoSOLBENO_copiaFrm(lstItems, objCuentaEncabezadoPoliza, False, 0) Then
+            If lstItems IsNot Nothing AndAlso lstItems.Count > 0 AndAlso PagoRecibido.GenerarPagoGSM_copiaFrm(lstItems, objCuentaEncabezadoPoliza, False, 0) Then
                 bEnableEvents = True 'asigno valor a bEnableEvents=true para poder ejecutar el botón que realiza el query
                 btnRefresh.PerformClick()
                 If Me.SplashScreenManager1.IsSplashFormVisible Then

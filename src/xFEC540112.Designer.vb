@@ -1043,6 +1043,45 @@ Partial Class xFEC540112
         '
         'xFEC540112
         '
+        '
+        'Controles que usa el código de la forma y que no creaba este diseño: la rejilla, el año, el
+        'mes, el botón de consulta y el de progreso bajo los nombres que leen las piezas
+        '
+        Me.GridControl1 = Me.GridControl2
+        Me.gGrid = Me.GridView2
+        Me.GridViewInformation = Me.GridView2
+        Me.gcCFDI = Me.GridControl2
+        Me.gvCFDI = Me.GridView2
+        Me.GridControl_M = Me.GridControl2
+        Me.XtraGrid_M = Me.GridView2
+        Me.YearSpinEdit = Me.spnEjercicio
+        Me.EditorFiltroPorAnio = Me.spnEjercicio
+        Me.MonthComboBoxEdit = Me.ComboBoxEdit1
+        Me.btnActualizar = Me.SimpleButton3
+        Me.barBtnActualizar = Me.SimpleButton3
+        Me.btnRefresh = Me.SimpleButton3
+        Me.SplashScreenManager2 = Me.xtraProgressControl
+        Me.cmbEmpresa = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.cmbEmpresa.Name = "cmbEmpresa"
+        Me.ShowXMLBarButtonItem = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "Ver XML", .Name = "ShowXMLBarButtonItem"}
+        Me.ShowPDFBarButtonItem = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "Ver PDF", .Name = "ShowPDFBarButtonItem"}
+        Me.ExportToExcelBarButtonItem = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "Exportar a Excel", .Name = "ExportToExcelBarButtonItem"}
+        Me.AcusedeRecibo = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "Acuse de recibo", .Name = "AcusedeRecibo"}
+        Me.bbiCobroFacturas = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "Cobro de facturas", .Name = "bbiCobroFacturas"}
+        Me.bbiValidaVigencias = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "Validar vigencias", .Name = "bbiValidaVigencias"}
+        Me.bbiPoliza = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "Póliza", .Name = "bbiPoliza"}
+        Me.bbiCfdi = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "CFDI", .Name = "bbiCfdi"}
+        Me.bbiCfdiProcess = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "Proceso CFDI", .Name = "bbiCfdiProcess"}
+        Me.bbiMessageGuardata = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "Guardata", .Name = "bbiMessageGuardata"}
+        Me.bbiMonederoEspecial = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "Monedero especial", .Name = "bbiMonederoEspecial"}
+        Me.bbiMonederoElectronico = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "Monedero electrónico", .Name = "bbiMonederoElectronico"}
+        Me.RibbonPageGroupEmitidos = New DevExpress.XtraBars.Ribbon.RibbonPageGroup() With {.Text = "Emitidos", .Name = "RibbonPageGroupEmitidos"}
+        Me.RibbonControl.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.ShowXMLBarButtonItem, Me.ShowPDFBarButtonItem, Me.ExportToExcelBarButtonItem, Me.AcusedeRecibo, Me.bbiCobroFacturas, Me.bbiValidaVigencias, Me.bbiPoliza, Me.bbiCfdi, Me.bbiCfdiProcess, Me.bbiMessageGuardata, Me.bbiMonederoEspecial, Me.bbiMonederoElectronico})
+        Me.RibbonPageGroupEmitidos.ItemLinks.Add(Me.ShowXMLBarButtonItem)
+        Me.RibbonPageGroupEmitidos.ItemLinks.Add(Me.ShowPDFBarButtonItem)
+        Me.RibbonPageGroupEmitidos.ItemLinks.Add(Me.ExportToExcelBarButtonItem)
+        Me.RibbonPageGroupEmitidos.ItemLinks.Add(Me.AcusedeRecibo)
+        Me.RibbonPage1.Groups.Add(Me.RibbonPageGroupEmitidos)
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.ClientSize = New System.Drawing.Size(1360, 579)
         Me.DescripcionFormulario = "acceso a Aplicación principal, Características: Aplicación de la facturación elec" &
@@ -1145,4 +1184,29 @@ Partial Class xFEC540112
     Friend WithEvents btnConvalidacionPagos As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnReportes As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents DefaultLookAndFeel1 As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents GridControl1 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents gGrid As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridViewInformation As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents gcCFDI As DevExpress.XtraGrid.GridControl
+    Friend WithEvents gvCFDI As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridControl_M As DevExpress.XtraGrid.GridControl
+    Friend WithEvents XtraGrid_M As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents YearSpinEdit As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents EditorFiltroPorAnio As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents MonthComboBoxEdit As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents btnActualizar As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents barBtnActualizar As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnRefresh As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents SplashScreenManager2 As LORVAVEX.MINETRA.WinForms.XtraProgressControl
+    Friend WithEvents cmbEmpresa As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents AcusedeRecibo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiCobroFacturas As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiValidaVigencias As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiPoliza As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiCfdi As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiCfdiProcess As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiMessageGuardata As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiMonederoEspecial As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bbiMonederoElectronico As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroupEmitidos As DevExpress.XtraBars.Ribbon.RibbonPageGroup
 End Class

@@ -1,0 +1,115 @@
+Imports System.Reflection
+Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
+Imports LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
+Imports LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms
+Imports LORVAVEX.MINETRA.WinForms.Common
+
+''' <summary>
+''' The issued-invoice screen xFEC540112, opened as the start opens it: it lists the month's invoices
+''' stamped through the program and validates a marked one against the SAT status stand-in.
+''' </summary>
+<TestFixture>
+Public Class Emit4Tests
+
+    Private Shared ReadOnly DataDir As String = Path.Combine(TestContext.CurrentContext.TestDirectory, "..", "..", "..", "Data")
+    Private cert As CLS_CertificadoInfo
+
+    <OneTimeSetUp>
+    Public Sub Connect()
+        Program.CargaConfiguracion()
+        Dim bal As New CLS_CertificadoBAL()
+        cert = bal.ProcessCertificatePrivateFile(New CLS_CertificadoInfo With {.CetificateFile = Path.Combine(DataDir, "csd.cer"), .KeyFile = Path.Combine(DataDir, "csd.key"), .Password = "12345678a"})
+        bal.Save(cert)
+    End Sub
+
+    <OneTimeTearDown>
+    Public Sub RemoveCertificate()
+        Call New CLS_CertificadoBAL().Delete(cert)
+    End Sub
+
+    Private Shared Function StampedInvoice() As CLS_ComprobanteInfo
+        Dim serie As New CLS_SerieInfo With {.Serie = "F" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper(), .BookId = 1, .Rfc = "AAA010101AAA", .NextFolio = 1}
+        Call New CLS_SerieBAL().Save(serie, True)
+        Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "PUBLICO EN GENERAL"},
+                                              .FormaPago = "01", .MetodoPago = "PUE", .Moneda = "MXN", .UsoCFDI = "S01"}
+        op.Detalle.Add(New CLS_OperacionDetalleInfo With {.ClaveProdServ = "84111506", .ClaveUnidad = "E48", .Descripcion = "Servicio",
+                                                          .Cantidad = 1, .ValorUnitario = 100, .Importe = 100, .IvaPorciento = 16, .IvaImporte = 16})
+        Dim bal As New CLS_OperacionBAL()
+        Return bal.CreateCfdWithLorvavexLibrary2(bal.GetOperacion(serie, bal.Save(serie, op)))
+    End Function
+
+    ''' <summary>Runs Action on the screen, shown, with its modal messages answered and collected in Texts.</summary>
+    Private Shared Sub OnScreen(ByVal Texts As List(Of String), ByVal Action As Action(Of Form))
+        Using frm = CType(Activator.CreateInstance(Program.BuscaPantalla("xFEC540112")), Form), answer As New Timer With {.Interval = 100}
+            AddHandler answer.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot frm AndAlso f.Modal).ToList()
+                                            Texts.Add(If(CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(box)), box.Text))
+                                            box.DialogResult = DialogResult.OK
+                                        Next
+                                    End Sub
+            answer.Start()
+            frm.Show()
+            Application.DoEvents()
+            Action(frm)
+        End Using
+    End Sub
+
+    ''' <summary>Clicks Consultar for the current month and year and returns the listed table.</summary>
+    Private Shared Function Consulta(ByVal frm As Form) As DataTable
+        CType(frm.Controls.Find("spnEjercicio", True).Single(), DevExpress.XtraEditors.SpinEdit).Value = Now.Year
+        CType(frm.Controls.Find("SimpleButton3", True).Single(), DevExpress.XtraEditors.SimpleButton).PerformClick()
+        Return CType(CType(frm.Controls.Find("GridControl2", True).Single(), DevExpress.XtraGrid.GridControl).DataSource, DataTable)
+    End Function
+
+    <Test>
+    Public Sub ScreenListsTheMonthsStampedInvoice()
+        Dim info = StampedInvoice()
+        Dim texts As New List(Of String)
+        OnScreen(texts, Sub(frm)
+                            Dim listed = Consulta(frm)
+                            Assert.IsNotNull(listed, String.Join("|", texts))
+                            Assert.AreEqual(1, listed.Select(String.Format("EMI_UUID = '{0}'", info.UUID)).Length, String.Join("|", texts))
+                        End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Validacion CFDI on a marked invoice asks the SAT stand-in with the CFDI's own Total: a valid one
+    ''' stays valid; once cancelled at the PAC (and still valid here) it is recorded cancelled. With
+    ''' none marked, it asks for one.
+    ''' </summary>
+    <Test>
+    Public Sub MarkedInvoiceIsValidatedAgainstTheSat()
+        Dim info = StampedInvoice()
+        Dim bal As New CLS_ComprobanteBAL()
+        Dim texts As New List(Of String)
+        OnScreen(texts, Sub(frm)
+                            Dim validar = CType(frm.GetType().GetProperty("btnValidacionCFDI", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm), DevExpress.XtraBars.BarButtonItem)
+                            Dim marca = Sub()
+                                            Dim listed = Consulta(frm)
+                                            Dim marks = CType(frm.GetType().GetField("ggridcheckmarksselection", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm), GridCheckMarksSelection)
+                                            marks.SelectRow(marks.View.GetRowHandle(listed.Rows.IndexOf(listed.Select("Id = " & info.Id).Single())), True)
+                                        End Sub
+                            Consulta(frm)
+                            validar.PerformClick()
+                            Assert.Contains("Debe seleccionar al menos un registro", texts)
+
+                            marca()
+                            validar.PerformClick()
+                            Dim read = bal.GetComprobanteByUUID(info.UUID)
+                            Assert.AreEqual("Vigente", read.EstatusSAT, String.Join("|", texts))
+                            Assert.IsFalse(read.isCancelledSAT)
+
+                            Assert.AreEqual(1, bal.CancelaComprobante(info, False))
+                            read.IsCancelled = False
+                            read.isCancelledSAT = False
+                            bal.SetComprobanteVigente(read)
+                            marca()
+                            validar.PerformClick()
+                            read = bal.GetComprobanteByUUID(info.UUID)
+                            Assert.AreEqual("Cancelado", read.EstatusSAT, String.Join("|", texts))
+                            Assert.IsTrue(read.IsCancelled)
+                            Assert.IsTrue(read.isCancelledSAT)
+                        End Sub)
+    End Sub
+
+End Class
