@@ -7,7 +7,7 @@ Public Module ModGlobal
 
     ''' <summary>
     ''' Nueva operación: elige tipo y serie (FC210010, con los tipos y series que se permiten) y
-    ''' captura el documento del libro de la operación. Devuelve el resultado de la captura, o
+    ''' captura el documento del libro de la operación, de esa serie. Devuelve el resultado de la captura, o
     ''' Cancel si no se eligió un libro.
     ''' </summary>
     Public Function PerformMenuNuevaOperacionClick(ByVal ViewOperation As String, ByVal ViewSeries As String) As DialogResult
@@ -15,6 +15,7 @@ Public Module ModGlobal
             If frm.ShowDialog() <> DialogResult.OK OrElse frm.OperationBook <= 0 Then Return DialogResult.Cancel
             Using frmDocumento As New LORVAVEX.MINETRA.WinForms.eBook.xEBC110014
                 frmDocumento.BookId = frm.OperationBook
+                frmDocumento.ParameterValues("@FolioSerie") = CType(frm.cboSerie.SelectedItem, DataRowView)("Serie")
                 frmDocumento.OnlyOneDocument = True
                 Return frmDocumento.ShowDialog()
             End Using

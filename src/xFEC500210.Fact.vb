@@ -4,7 +4,7 @@ Partial Public Class xFEC500210
 
     ''' <summary>
     ''' Inicializa los objetos de configuración que leen las piezas de la forma: la configuración
-    ''' general y la de la interfaz de hotel.
+    ''' general y la de la interfaz de hotel (también la de generar comprobantes, cuando la carga no la leyó).
     ''' </summary>
     Private Sub fqz()
         If fqt Is Nothing Then fqt = fqs.LoadGeneralConfiguracion()
@@ -14,6 +14,7 @@ Partial Public Class xFEC500210
         Me.mGalbedexConfig = New CLS_GalbedexOnQBAL().LoadGeneralConfiguracion()
         Me._HamptonOnQConfig = Me.mGalbedexConfig
         Me.oGalbedexOnQInfo = Me.mGalbedexConfig
+        If Me.fqu Is Nothing Then Me.fqu = Me.mGalbedexConfig
     End Sub
 
     ''' <summary>

@@ -57,6 +57,7 @@ Public Class xFEC800010
                 If frm.OperationBook > 0 Then
                     Dim frmPanel As New eBook.xEBC110014
                     frmPanel.BookId = frm.OperationBook
+                    frmPanel.ParameterValues("@FolioSerie") = CType(frm.cboSerie.SelectedItem, DataRowView)("Serie")
                     frmPanel.OnlyOneDocument = True
                     frmPanel.MdiParent = Me
                     frmPanel.Show()

@@ -1636,3 +1636,50 @@ CREATE TABLE EBOOK_SUBSETS (
 -- Contabilización automática (Procesos.CLS_ContabilizaBAL.ObtenInfoFACTURA): el libro
 -- ComprobantesEmitidos numera sus documentos con HDRId, el Id del comprobante.
 ALTER TABLE FACTURAK_COMPROBANTES ADD COLUMN HDRId integer GENERATED ALWAYS AS (Id) STORED;
+
+-- oper: el libro de operaciones de cada tipo de comprobante (FC210010 devuelve el Id del tipo como
+-- libro y la ventana principal captura en él con xEBC110014). El Id de cada tipo es el de su libro,
+-- cuyas tablas son las de las operaciones; las series sin libro guardan sus operaciones en el de su
+-- tipo. HDRId es el número del documento (el Id de la operación) y OperacionId/FolioFactura se
+-- llenan al guardar, para que el libro pueda insertar y cambiar sus renglones.
+UPDATE EBOOK_BOOKS SET Id = nextval(pg_get_serial_sequence('ebook_books', 'id')) WHERE Id IN (SELECT Id FROM FACTURAK_TIPOSCOMPROBANTE);
+ALTER TABLE FACTURAK_TIPOSCOMPROBANTE ALTER COLUMN Id SET DEFAULT nextval(pg_get_serial_sequence('ebook_books', 'id'));
+CREATE FUNCTION FACTURAK_TIPOSCOMPROBANTE_LIBRO() RETURNS trigger LANGUAGE plpgsql AS $$
+BEGIN
+    INSERT INTO EBOOK_BOOKS (Id, Name, Description, HeaderTableName, DetailTableName, TemplateId)
+    VALUES (NEW.Id, 'OPERACIONES_' || NEW.Id, NEW.Descripcion, 'FACTURAK_OPERACIONES', 'FACTURAK_OPERACIONES_DETALLE', 210010)
+    ON CONFLICT DO NOTHING;
+    RETURN NEW;
+END $$;
+CREATE TRIGGER FACTURAK_TIPOSCOMPROBANTE_LIBRO AFTER INSERT ON FACTURAK_TIPOSCOMPROBANTE FOR EACH ROW EXECUTE FUNCTION FACTURAK_TIPOSCOMPROBANTE_LIBRO();
+INSERT INTO EBOOK_BOOKS (Id, Name, Description, HeaderTableName, DetailTableName, TemplateId)
+    SELECT Id, 'OPERACIONES_' || Id, Descripcion, 'FACTURAK_OPERACIONES', 'FACTURAK_OPERACIONES_DETALLE', 210010 FROM FACTURAK_TIPOSCOMPROBANTE;
+INSERT INTO EBOOK_TEMPLATE_FIELDS (TemplateId, FieldName, Description, Position) VALUES
+    (210010, 'FolioSerie', 'Serie', 1), (210010, 'ReceptorId', 'Cliente', 2), (210010, 'UsoCFDI', 'Uso del CFDI', 3),
+    (210010, 'FormaPago', 'Forma de pago', 4), (210010, 'MetodoPago', 'Método de pago', 5), (210010, 'Moneda', 'Moneda', 6),
+    (210010, 'NumeroOrden', 'Orden de compra', 7), (210010, 'Observaciones1', 'Observaciones', 8);
+CREATE FUNCTION FACTURAK_SERIES_LIBRO() RETURNS trigger LANGUAGE plpgsql AS $$
+BEGIN
+    IF NEW.BookId = 0 THEN NEW.BookId := NEW.OperationType; END IF;
+    RETURN NEW;
+END $$;
+CREATE TRIGGER FACTURAK_SERIES_LIBRO BEFORE INSERT OR UPDATE ON FACTURAK_SERIES FOR EACH ROW EXECUTE FUNCTION FACTURAK_SERIES_LIBRO();
+ALTER TABLE FACTURAK_OPERACIONES ALTER COLUMN OperacionId DROP EXPRESSION, ALTER COLUMN FolioFactura DROP EXPRESSION, ADD COLUMN HDRId integer;
+ALTER TABLE FACTURAK_OPERACIONES_DETALLE ADD COLUMN HDRId integer;
+CREATE FUNCTION FACTURAK_OPERACIONES_DOCUMENTO() RETURNS trigger LANGUAGE plpgsql AS $$
+DECLARE s FACTURAK_SERIES%ROWTYPE;
+BEGIN
+    IF TG_TABLE_NAME = 'facturak_operaciones' THEN
+        IF TG_OP = 'INSERT' AND (NEW.BookId = 0 OR NEW.TipoComprobanteId = 0) THEN
+            SELECT * INTO s FROM FACTURAK_SERIES WHERE Serie = NEW.FolioSerie;
+            IF FOUND AND NEW.BookId = 0 THEN NEW.BookId := s.BookId; END IF;
+            IF FOUND AND NEW.TipoComprobanteId = 0 THEN NEW.TipoComprobanteId := s.OperationType; END IF;
+        END IF;
+        NEW.HDRId := NEW.Id; NEW.OperacionId := NEW.Id; NEW.FolioFactura := NEW.FolioNumber;
+    ELSIF COALESCE(NEW.HDRId, 0) > 0 THEN NEW.OperacionId := NEW.HDRId;
+    ELSE NEW.HDRId := NEW.OperacionId;
+    END IF;
+    RETURN NEW;
+END $$;
+CREATE TRIGGER FACTURAK_OPERACIONES_DOCUMENTO BEFORE INSERT OR UPDATE ON FACTURAK_OPERACIONES FOR EACH ROW EXECUTE FUNCTION FACTURAK_OPERACIONES_DOCUMENTO();
+CREATE TRIGGER FACTURAK_OPERACIONES_DOCUMENTO BEFORE INSERT OR UPDATE ON FACTURAK_OPERACIONES_DETALLE FOR EACH ROW EXECUTE FUNCTION FACTURAK_OPERACIONES_DOCUMENTO();

@@ -8,7 +8,7 @@ Namespace Global.LORVAVEX.MINETRA.WinForms.eBook
 
     ''' <summary>
     ''' Captura de un documento de libro: muestra el encabezado del documento con los campos de la
-    ''' plantilla del libro y lo guarda.
+    ''' plantilla del libro y, cuando el libro tiene detalle, sus renglones; lo guarda.
     ''' </summary>
     ''' <remarks>
     ''' Antes de mostrarla se asignan BookId y, para un documento existente, DocumentNumber (su
@@ -32,6 +32,12 @@ Namespace Global.LORVAVEX.MINETRA.WinForms.eBook
         Public Property Book As CLS_BookInfo
         Public Property BookDataset As CLS_BookDataset
         Public Property objDocumentUI As CLS_DocumentUI
+        ''' <summary>
+        ''' El documento (encabezado y detalle) cuando se captura uno solo de un libro con detalle.
+        ''' </summary>
+        Public Property Document As CLS_Book_Document
+
+        Protected DetailGrid As DataGridView
 
         Protected HeaderXtraUserControl As BookHeaderXtraUserControl
         Protected WithEvents SaveBarButtonItem As BarButtonItem
@@ -71,6 +77,12 @@ Namespace Global.LORVAVEX.MINETRA.WinForms.eBook
                     BookDataset.HeaderTable.Rows.Add(row)
                 End If
 
+                If OnlyOneDocument AndAlso Not String.IsNullOrEmpty(Book.DetailTableName) Then
+                    Document = New CLS_Book_Document(Book)
+                    Document.SetNumDocto(DocumentNumber)
+                    Document.dtEnc = BookDataset.HeaderTable
+                End If
+
                 CreateControls()
             Catch ex As Exception
                 MessageBox.Show(String.Format("Ocurrió un error al cargar el documento: {0}", ex.Message), Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -88,6 +100,10 @@ Namespace Global.LORVAVEX.MINETRA.WinForms.eBook
             HeaderXtraUserControl.ProgramMessageStaticBarItem = ProgramMessageBarStaticItem
             HeaderXtraUserControl.LoadControls()
             ClientPanel.Controls.Add(HeaderXtraUserControl)
+            If Document IsNot Nothing Then
+                DetailGrid = New DataGridView With {.Name = "DetailGrid", .Dock = DockStyle.Bottom, .Height = ClientPanel.Height \ 2, .DataSource = Document.dtDet}
+                ClientPanel.Controls.Add(DetailGrid)
+            End If
             objDocumentUI = HeaderXtraUserControl.objDocumentUI
             objDocumentUI.SetDocumentNumber(BookDataset.HeaderTable)
         End Sub
@@ -95,7 +111,13 @@ Namespace Global.LORVAVEX.MINETRA.WinForms.eBook
         Private Sub SaveBarButtonItem_ItemClick(ByVal sender As Object, ByVal e As ItemClickEventArgs) Handles SaveBarButtonItem.ItemClick
             If HeaderXtraUserControl Is Nothing OrElse Not HeaderXtraUserControl.DataIsValid() Then Return
             Try
-                HeaderXtraUserControl.Save()
+                If Document Is Nothing Then
+                    HeaderXtraUserControl.Save()
+                Else
+                    HeaderXtraUserControl.BookBindingSource.EndEdit()
+                    If DetailGrid IsNot Nothing Then DetailGrid.EndEdit()
+                    Document.Save()
+                End If
                 DialogResult = DialogResult.OK
                 Close()
             Catch ex As Exception

@@ -94,12 +94,7 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
             End Using
             ' Los renglones nuevos se numeran hacia abajo desde -1 hasta que la base les da su
             ' número, para que éste nunca choque con el de otro renglón nuevo.
-            For Each column As DataColumn In HeaderTable.Columns
-                If column.AutoIncrement Then
-                    column.AutoIncrementSeed = -1
-                    column.AutoIncrementStep = -1
-                End If
-            Next
+            CLS_Book_Document.PrepareNewRows(HeaderTable)
         End Sub
 
         ''' <summary>

@@ -82,7 +82,32 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
                     da.Fill(dt)
                 End Using
             End Using
+            PrepareNewRows(dt)
             Return dt
+        End Function
+
+        ''' <summary>
+        ''' Prepara la tabla para renglones nuevos: se numeran hacia abajo desde -1 hasta que la base
+        ''' les da su número, y las columnas que no admiten nulos empiezan en cero, falso o vacío.
+        ''' </summary>
+        Friend Shared Sub PrepareNewRows(ByVal Table As DataTable)
+            For Each column As DataColumn In Table.Columns
+                If column.AutoIncrement Then
+                    column.AutoIncrementSeed = -1
+                    column.AutoIncrementStep = -1
+                ElseIf Not column.AllowDBNull AndAlso IsDBNull(column.DefaultValue) Then
+                    If column.DataType Is GetType(String) Then
+                        column.DefaultValue = String.Empty
+                    ElseIf column.DataType Is GetType(Boolean) OrElse IsNumericType(column.DataType) Then
+                        column.DefaultValue = Convert.ChangeType(0, column.DataType)
+                    End If
+                End If
+            Next
+        End Sub
+
+        Private Shared Function IsNumericType(ByVal DataType As Type) As Boolean
+            Return DataType Is GetType(Integer) OrElse DataType Is GetType(Long) OrElse DataType Is GetType(Short) OrElse
+                   DataType Is GetType(Decimal) OrElse DataType Is GetType(Double) OrElse DataType Is GetType(Single)
         End Function
 
         ''' <summary>
