@@ -58,6 +58,7 @@ Partial Public Class xFEC540112
 
                     gGrid.ShowFindPanel()
                     ggridcheckmarksselection = New LORVAVEX.MINETRA.WinForms.Common.GridCheckMarksSelection(gGrid)
+                    gvEmisor = ggridcheckmarksselection
 
                     'Load General config
                     If gGeneralConfig Is Nothing Then
@@ -82,6 +83,7 @@ Partial Public Class xFEC540112
                     Next
 
                     gclsInvoices = New CLS_Invoices
+                    gInvoiceFunctions = gclsInvoices
                     ' The layout restored here is saved again when the form closes.
                     gclsInvoices.RestoreDevexpressLayout(Me, gGrid)
 

@@ -403,7 +403,7 @@ Partial Public Class xFEC540112
         GridViewInformation.ShowPrintPreview()
     End Sub
 
-    Private Sub barBtnCancelar_ItemClick(sender As System.Object, e As ItemClickEventArgs)
+    Private Sub barBtnCancelar_ItemClick(sender As System.Object, e As ItemClickEventArgs) Handles btnCancelarFactura.ItemClick
         '**********************************************************************************************************************                       
         Dim success As Boolean
 

@@ -1061,6 +1061,14 @@ Partial Class xFEC540112
         Me.barBtnActualizar = Me.SimpleButton3
         Me.btnRefresh = Me.SimpleButton3
         Me.SplashScreenManager2 = Me.xtraProgressControl
+        Me.GridColumn_UUID = New DevExpress.XtraGrid.Columns.GridColumn() With {.Caption = "UUID", .FieldName = "EMI_UUID", .Name = "GridColumn_UUID", .Visible = True, .Width = 250}
+        Me.GridColumnEMI_STATUS = New DevExpress.XtraGrid.Columns.GridColumn() With {.Caption = "Estatus", .FieldName = "EMI_STATUS", .Name = "GridColumnEMI_STATUS"}
+        Me.GridColumn_ESTATUS_CANCELACION = New DevExpress.XtraGrid.Columns.GridColumn() With {.Caption = "Estatus de cancelación", .FieldName = "EMI_STATUS4CONCEPTS", .Name = "GridColumn_ESTATUS_CANCELACION", .Visible = True, .Width = 140}
+        Me.GridColumnTIPO_CAMBIO = New DevExpress.XtraGrid.Columns.GridColumn() With {.Caption = "Tipo de cambio", .FieldName = "TipoCambio", .Name = "GridColumnTIPO_CAMBIO", .Visible = True}
+        Me.GridView2.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.GridColumn_UUID, Me.GridColumnEMI_STATUS, Me.GridColumn_ESTATUS_CANCELACION, Me.GridColumnTIPO_CAMBIO})
+        Me.GridColumn_UUID.VisibleIndex = 1
+        Me.GridColumn_ESTATUS_CANCELACION.VisibleIndex = 2
+        Me.GridColumnTIPO_CAMBIO.VisibleIndex = 3
         Me.cmbEmpresa = New DevExpress.XtraEditors.ComboBoxEdit()
         Me.cmbEmpresa.Name = "cmbEmpresa"
         Me.ShowXMLBarButtonItem = New DevExpress.XtraBars.BarButtonItem() With {.Caption = "Ver XML", .Name = "ShowXMLBarButtonItem"}

@@ -38,13 +38,13 @@ Public Class Emit4Tests
         Return bal.CreateCfdWithLorvavexLibrary2(bal.GetOperacion(serie, bal.Save(serie, op)))
     End Function
 
-    ''' <summary>Runs Action on the screen, shown, with its modal messages answered and collected in Texts.</summary>
+    ''' <summary>Runs Action on the screen, shown, with its modal messages answered (Yes) and collected in Texts.</summary>
     Private Shared Sub OnScreen(ByVal Texts As List(Of String), ByVal Action As Action(Of Form))
         Using frm = CType(Activator.CreateInstance(Program.BuscaPantalla("xFEC540112")), Form), answer As New Timer With {.Interval = 100}
             AddHandler answer.Tick, Sub()
                                         For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot frm AndAlso f.Modal).ToList()
                                             Texts.Add(If(CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(box)), box.Text))
-                                            box.DialogResult = DialogResult.OK
+                                            box.DialogResult = DialogResult.Yes
                                         Next
                                     End Sub
             answer.Start()
@@ -59,6 +59,17 @@ Public Class Emit4Tests
         CType(frm.Controls.Find("spnEjercicio", True).Single(), DevExpress.XtraEditors.SpinEdit).Value = Now.Year
         CType(frm.Controls.Find("SimpleButton3", True).Single(), DevExpress.XtraEditors.SimpleButton).PerformClick()
         Return CType(CType(frm.Controls.Find("GridControl2", True).Single(), DevExpress.XtraGrid.GridControl).DataSource, DataTable)
+    End Function
+
+    ''' <summary>Lists the month again and check-marks the invoice's row.</summary>
+    Private Shared Sub Marca(ByVal frm As Form, ByVal Invoice As CLS_ComprobanteInfo)
+        Dim listed = Consulta(frm)
+        Dim marks = CType(frm.GetType().GetField("ggridcheckmarksselection", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm), GridCheckMarksSelection)
+        marks.SelectRow(marks.View.GetRowHandle(listed.Rows.IndexOf(listed.Select("Id = " & Invoice.Id).Single())), True)
+    End Sub
+
+    Private Shared Function Boton(ByVal frm As Form, ByVal Name As String) As DevExpress.XtraBars.BarButtonItem
+        Return CType(frm.GetType().GetProperty(Name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm), DevExpress.XtraBars.BarButtonItem)
     End Function
 
     <Test>
@@ -83,17 +94,12 @@ Public Class Emit4Tests
         Dim bal As New CLS_ComprobanteBAL()
         Dim texts As New List(Of String)
         OnScreen(texts, Sub(frm)
-                            Dim validar = CType(frm.GetType().GetProperty("btnValidacionCFDI", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm), DevExpress.XtraBars.BarButtonItem)
-                            Dim marca = Sub()
-                                            Dim listed = Consulta(frm)
-                                            Dim marks = CType(frm.GetType().GetField("ggridcheckmarksselection", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm), GridCheckMarksSelection)
-                                            marks.SelectRow(marks.View.GetRowHandle(listed.Rows.IndexOf(listed.Select("Id = " & info.Id).Single())), True)
-                                        End Sub
+                            Dim validar = Boton(frm, "btnValidacionCFDI")
                             Consulta(frm)
                             validar.PerformClick()
                             Assert.Contains("Debe seleccionar al menos un registro", texts)
 
-                            marca()
+                            Marca(frm, info)
                             validar.PerformClick()
                             Dim read = bal.GetComprobanteByUUID(info.UUID)
                             Assert.AreEqual("Vigente", read.EstatusSAT, String.Join("|", texts))
@@ -103,12 +109,37 @@ Public Class Emit4Tests
                             read.IsCancelled = False
                             read.isCancelledSAT = False
                             bal.SetComprobanteVigente(read)
-                            marca()
+                            Marca(frm, info)
                             validar.PerformClick()
                             read = bal.GetComprobanteByUUID(info.UUID)
                             Assert.AreEqual("Cancelado", read.EstatusSAT, String.Join("|", texts))
                             Assert.IsTrue(read.IsCancelled)
                             Assert.IsTrue(read.isCancelledSAT)
+                        End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Cancelar Factura cancels the marked invoice at the PAC stand-in and says so; marked again it
+    ''' says it is already cancelled; with none marked, it says so.
+    ''' </summary>
+    <Test>
+    Public Sub MarkedInvoiceIsCancelled()
+        Dim info = StampedInvoice()
+        Dim texts As New List(Of String)
+        OnScreen(texts, Sub(frm)
+                            Dim cancelar = Boton(frm, "btnCancelarFactura")
+                            Consulta(frm)
+                            cancelar.PerformClick()
+                            Assert.Contains("No hay comprobantes seleccionados para cancelar.", texts)
+
+                            Marca(frm, info)
+                            cancelar.PerformClick()
+                            Assert.Contains(String.Format("El comprobante {0}-{1} ha sido cancelado satisfactoriamente.", info.FolioSeries, info.FolioNumber), texts, String.Join("|", texts))
+                            Assert.AreEqual("Cancelado", New CLS_ComprobanteBAL().EstatusAnteSAT(info.EmisorRFC, info.ReceptorRfc, 116, info.UUID))
+
+                            Marca(frm, info)
+                            cancelar.PerformClick()
+                            Assert.Contains(String.Format("El comprobante {0}-{1} ya se encuentra cancelado.", info.FolioSeries, info.FolioNumber), texts)
                         End Sub)
     End Sub
 

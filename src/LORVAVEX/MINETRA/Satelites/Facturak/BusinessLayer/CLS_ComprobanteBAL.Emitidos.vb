@@ -21,7 +21,8 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         ''' Columnas de la lista de emitidos, con los nombres que leen las acciones de la rejilla
         ''' (CLS_Invoices): Id, BookId, Serie, EmailReceptor, EmailEnviados, EsCancelado...
         ''' Las EMI_ las lee xFEC540112: el UUID, el estatus de cancelación, el tipo de relación de la
-        ''' operación y lo pagado (recibos de pago) y su saldo.
+        ''' operación y lo pagado (recibos de pago) y su saldo; y su cancelación el importe total, el saldo
+        ''' actual y el correo.
         ''' </summary>
         Private Const EmitidosSelect As String =
             "SELECT c.Id, c.ComprobanteBookId AS BookId, c.FolioSeries AS Serie, c.FolioNumber AS Folio, c.UUID, " &
@@ -34,7 +35,8 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             "CAST(EXISTS (SELECT 1 FROM FACTURAK_CLIENTES cl WHERE cl.Id = c.IDCliente AND cl.AddendaTypeCode <> '') AS integer) AS WithComplemento, " &
             "c.UUID AS EMI_UUID, c.EstatusCancelacion AS EMI_STATUS, " &
             "(SELECT o.TipoRelacionCFDIRelacionado FROM FACTURAK_OPERACIONES o WHERE o.Id = c.OperationId) AS EMI_CFDIRELS_CF_TIPORELACI_CAT, " &
-            "pg.Pagado AS EMI_DOCREL_IMPORTE_PAGADO, c.Total AS EMI_DOCREL_IMPORTE_SALDO_ANT, c.Total - pg.Pagado AS EMI_DOCREL_IMPORTE_SALDO_INS " &
+            "pg.Pagado AS EMI_DOCREL_IMPORTE_PAGADO, c.Total AS EMI_DOCREL_IMPORTE_SALDO_ANT, c.Total - pg.Pagado AS EMI_DOCREL_IMPORTE_SALDO_INS, " &
+            "c.Total AS ImporteTotal, c.Total - pg.Pagado AS SaldoActual, c.Email AS Correo " &
             "FROM FACTURAK_COMPROBANTES c CROSS JOIN LATERAL (SELECT COALESCE(SUM(CASE WHEN TRIM(d.ImpPagado) ~ '^-?[0-9]+([.][0-9]+)?$' THEN CAST(TRIM(d.ImpPagado) AS numeric) END), 0) AS Pagado " &
             "FROM FACTURAK_PAGOS_DOCTOS d WHERE UPPER(d.IdDocumento) = UPPER(c.UUID)) pg " &
             "WHERE EXTRACT(YEAR FROM c.InvoiceDate) = @Anio AND EXTRACT(MONTH FROM c.InvoiceDate) = @Mes"
