@@ -95,10 +95,10 @@ Partial Public Class xFEC610011
         Me.Close()
     End Sub
 
-    Private Sub xFEC610060_btnCargarXMLDirFolder_ButtonPressed(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs)
+    Private Sub xFEC610060_btnCargarXMLDirFolder_ButtonPressed(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles btnCargarXMLDirFolder.ButtonPressed
         Try
 
-            xFEC610060_btnCargarXMLDirFolder_ButtonClick(btnCargarXMLDirFolder, "Click")
+            xFEC610060_btnCargarXMLDirFolder_ButtonClick(btnCargarXMLDirFolder, e)
 
         Catch ex As Exception
 
@@ -107,7 +107,7 @@ Partial Public Class xFEC610011
         End Try
     End Sub
 
-    Private Sub xFEC610060_btnCargarXMLdirectory_Click(sender As Object, e As System.EventArgs)
+    Private Sub xFEC610060_btnCargarXMLdirectory_Click(sender As Object, e As System.EventArgs) Handles btnCargarXMLdirectory.Click
         Try
             Dim dlgFile As New OpenFileDialog
             dlgFile.Filter = "archivos XML (*.xml) | *.xml"
@@ -192,7 +192,7 @@ Partial Public Class xFEC610011
     ''' <summary>
     ''' This only switches to the grid of parsed documents. Parsing happens in ImportXML_Click.
     ''' </summary>
-    Private Sub ImportarXML_Click(sender As Object, e As System.EventArgs)
+    Private Sub ImportarXML_Click(sender As Object, e As System.EventArgs) Handles ImportarXML.Click
         If bEnableEvents Then
             bEnableEvents = False
             Me.Cursor = Cursors.WaitCursor
@@ -213,7 +213,7 @@ Partial Public Class xFEC610011
     ''' <summary>
     ''' Builds the parsed-document table from the files checked in the folder grid.
     ''' </summary>
-    Private Sub ImportXML_Click(sender As Object, e As EventArgs)
+    Private Sub ImportXML_Click(sender As Object, e As EventArgs) Handles ImportXML.Click
         If bEnableEvents Then
             bEnableEvents = False
             Me.Cursor = Cursors.WaitCursor

@@ -5,7 +5,7 @@ Partial Class xFEC610011
     'Se puede modificar usando el Diseñador de Windows Forms.  
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponent() Handles MyBase.Load
+    Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(xFEC610011))
         Dim SuperToolTip3 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
@@ -1019,7 +1019,180 @@ Partial Class xFEC610011
         CType(Me.EmptySpaceItem1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.layoutControlItem2, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
+        'Importación de XML: carpeta de archivos y comprobantes leídos (controles que usa el código)
+        Me.wxImportXML = Me.WizardControl1
+        Me.wpDirFolder = New DevExpress.XtraWizard.WizardPage()
+        Me.wpDirFolder.Text = "Archivos XML"
+        Me.wpDirFolder.DescriptionText = "Seleccione la carpeta o los archivos XML de los comprobantes recibidos."
+        Me.btnCargarXMLDirFolder = New DevExpress.XtraEditors.ButtonEdit()
+        Me.btnCargarXMLDirFolder.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
+        Me.btnCargarXMLDirFolder.Text = "Carpeta de archivos XML"
+        Me.btnCargarXMLDirFolder.Dock = System.Windows.Forms.DockStyle.Top
+        Me.btnCargarXMLdirectory = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnCargarXMLdirectory.Text = "Agregar archivo XML"
+        Me.btnCargarXMLdirectory.AutoSize = True
+        Me.ImportarXML = New DevExpress.XtraEditors.SimpleButton()
+        Me.ImportarXML.Text = "Importar XML"
+        Me.ImportarXML.AutoSize = True
+        Me.gridDirFolder = New DevExpress.XtraGrid.GridControl()
+        Me.gridViewDirFolder = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.gridColumnArchivoFile = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.gridColumnArchivoFile.Caption = "Archivo"
+        Me.gridColumnArchivoFile.FieldName = "XMLPath"
+        Me.gridColumnArchivoFile.Visible = True
+        Me.gridColumnArchivoFile.Width = 500
+        Me.gridColumnCFDTVersion = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.gridColumnCFDTVersion.Caption = "Versión"
+        Me.gridColumnCFDTVersion.FieldName = "Version"
+        Me.gridColumnCFDTVersion.Visible = True
+        Me.gridViewDirFolder.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.gridColumnArchivoFile, Me.gridColumnCFDTVersion})
+        Me.gridViewDirFolder.OptionsView.ShowGroupPanel = False
+        Me.gridViewDirFolder.GridControl = Me.gridDirFolder
+        Me.gridDirFolder.MainView = Me.gridViewDirFolder
+        Me.gridDirFolder.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.pnlDirFolder = New System.Windows.Forms.FlowLayoutPanel()
+        Me.pnlDirFolder.Dock = System.Windows.Forms.DockStyle.Top
+        Me.pnlDirFolder.AutoSize = True
+        Me.pnlDirFolder.Controls.Add(Me.btnCargarXMLdirectory)
+        Me.pnlDirFolder.Controls.Add(Me.ImportarXML)
+        Me.wpDirFolder.Controls.Add(Me.gridDirFolder)
+        Me.wpDirFolder.Controls.Add(Me.pnlDirFolder)
+        Me.wpDirFolder.Controls.Add(Me.btnCargarXMLDirFolder)
+        Me.wpDatabaseTables = New DevExpress.XtraWizard.WizardPage()
+        Me.wpDatabaseTables.Text = "Comprobantes"
+        Me.wpDatabaseTables.DescriptionText = "Comprobantes leídos de los archivos seleccionados."
+        Me.ImportXML = New DevExpress.XtraEditors.SimpleButton()
+        Me.ImportXML.Text = "Leer XML seleccionados"
+        Me.ImportXML.AutoSize = True
+        Me.btnSelectAll = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnSelectAll.Text = "Seleccionar todos"
+        Me.btnSelectAll.AutoSize = True
+        Me.btnDocs = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnDocs.Text = "Procesar"
+        Me.btnDocs.AutoSize = True
+        Me.gridDatabaseTables = New DevExpress.XtraGrid.GridControl()
+        Me.gridViewDatabaseTables = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.gridColumEmisorRFC = New DevExpress.XtraGrid.Columns.GridColumn() With {.Caption = "RFC Emisor", .FieldName = "EmisorRFC", .Visible = True}
+        Me.gridColumEmisorNombre = New DevExpress.XtraGrid.Columns.GridColumn() With {.Caption = "Emisor", .FieldName = "EmisorNombre", .Visible = True}
+        Me.gridColumReceptorRFC = New DevExpress.XtraGrid.Columns.GridColumn() With {.Caption = "RFC Receptor", .FieldName = "ReceptorRFC", .Visible = True}
+        Me.gridColumReceptorNombre = New DevExpress.XtraGrid.Columns.GridColumn() With {.Caption = "Receptor", .FieldName = "ReceptorNombre", .Visible = True}
+        Me.gridColumSerie = New DevExpress.XtraGrid.Columns.GridColumn() With {.Caption = "Serie", .FieldName = "Serie", .Visible = True}
+        Me.gridColumFolioCFDI = New DevExpress.XtraGrid.Columns.GridColumn() With {.Caption = "Folio", .FieldName = "Folio", .Visible = True}
+        Me.gridColumFecha = New DevExpress.XtraGrid.Columns.GridColumn() With {.Caption = "Fecha", .FieldName = "Fecha", .Visible = True}
+        Me.gridColumTotalCFD = New DevExpress.XtraGrid.Columns.GridColumn() With {.Caption = "Total", .FieldName = "TotalCFD", .Visible = True}
+        Me.gridColumImpuesto = New DevExpress.XtraGrid.Columns.GridColumn() With {.Caption = "Impuestos", .FieldName = "Impuesto", .Visible = True}
+        Me.gridColumnTotal = New DevExpress.XtraGrid.Columns.GridColumn() With {.Caption = "Comprobante", .FieldName = "Comprobante", .Visible = False}
+        Me.gridColumPathFileCFDArchivo = New DevExpress.XtraGrid.Columns.GridColumn() With {.Caption = "XML", .FieldName = "XML", .Visible = False}
+        Me.gridColumnArchivo = New DevExpress.XtraGrid.Columns.GridColumn() With {.Caption = "Archivo", .FieldName = "Archivo", .Visible = True}
+        Me.gridColumnIsInvoice = New DevExpress.XtraGrid.Columns.GridColumn() With {.Caption = "Factura", .FieldName = "IsInvoice", .Visible = False}
+        Me.gridColumnCFDTVersionTabla = New DevExpress.XtraGrid.Columns.GridColumn() With {.Caption = "Versión", .FieldName = "Version", .Visible = True}
+        Me.gridViewDatabaseTables.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.gridColumnCFDTVersionTabla, Me.gridColumEmisorRFC, Me.gridColumEmisorNombre, Me.gridColumReceptorRFC, Me.gridColumReceptorNombre, Me.gridColumSerie, Me.gridColumFolioCFDI, Me.gridColumFecha, Me.gridColumTotalCFD, Me.gridColumImpuesto, Me.gridColumnTotal, Me.gridColumPathFileCFDArchivo, Me.gridColumnArchivo, Me.gridColumnIsInvoice})
+        Me.gridViewDatabaseTables.OptionsView.ShowGroupPanel = False
+        Me.gridViewDatabaseTables.GridControl = Me.gridDatabaseTables
+        Me.gridDatabaseTables.MainView = Me.gridViewDatabaseTables
+        Me.gridDatabaseTables.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.pnlDatabaseTables = New System.Windows.Forms.FlowLayoutPanel()
+        Me.pnlDatabaseTables.Dock = System.Windows.Forms.DockStyle.Top
+        Me.pnlDatabaseTables.AutoSize = True
+        Me.pnlDatabaseTables.Controls.Add(Me.ImportXML)
+        Me.pnlDatabaseTables.Controls.Add(Me.btnSelectAll)
+        Me.pnlDatabaseTables.Controls.Add(Me.btnDocs)
+        Me.wpDatabaseTables.Controls.Add(Me.gridDatabaseTables)
+        Me.wpDatabaseTables.Controls.Add(Me.pnlDatabaseTables)
+        Me.WizardControl1.Controls.Add(Me.wpDirFolder)
+        Me.WizardControl1.Controls.Add(Me.wpDatabaseTables)
+        Me.WizardControl1.Pages.Insert(Me.WizardControl1.Pages.IndexOf(Me.WizardPage3), Me.wpDirFolder)
+        Me.WizardControl1.Pages.Insert(Me.WizardControl1.Pages.IndexOf(Me.WizardPage3), Me.wpDatabaseTables)
+        'Importación de conceptos desde Excel (controles que usa el código)
+        Me.cbeVendedor = New DevExpress.XtraGrid.GridControl()
+        Me.cbeRepresentante = New DevExpress.XtraGrid.GridControl()
+        Me.gvRepresentante = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.colSeleccionado = New DevExpress.XtraGrid.Columns.GridColumn() With {.Caption = "Seleccionado", .FieldName = "Seleccionado", .Visible = True}
+        Me.gvRepresentante.Columns.Add(Me.colSeleccionado)
+        Me.gvRepresentante.GridControl = Me.cbeRepresentante
+        Me.cbeRepresentante.MainView = Me.gvRepresentante
+        Me.dgcComprobantes = New DevExpress.XtraGrid.GridControl()
+        Me.gvComprobantes = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.gvComprobantes.GridControl = Me.dgcComprobantes
+        Me.dgcComprobantes.MainView = Me.gvComprobantes
+        Me.cboDireccionCFD = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.txtFilePlantilla = New DevExpress.XtraEditors.ButtonEdit()
 
     End Sub
+
+    Friend WithEvents EmptySpaceItem4 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents GridColumn28 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn29 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn30 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn31 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn37 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents LayoutControl4 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents Root2 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents Root3 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents Root4 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents WizardPage4 As DevExpress.XtraWizard.WizardPage
+    Friend WithEvents btnBuscarArchivos As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnCancelar As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnCancelar1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnFinalizar As DevExpress.XtraBars.BarLargeButtonItem
+    Friend WithEvents btnOK As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnOK1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmbCOGUID As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbConsecutivo As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents cmbSeries As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents grdListadoArchivos As DevExpress.XtraGrid.GridControl
+    Friend WithEvents gridConceptosAP As DevExpress.XtraGrid.GridControl
+    Friend WithEvents gridViewL As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents gridViwConceptoAP As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents item1 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents item2 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents item3 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents item4 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents item5 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents item6 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents item7 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents item8 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lblEmpresa As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents lblHerramienta As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents repChkPreCargo As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents repoChkCargo As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents txtRutaCOI As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents wxImportXML As DevExpress.XtraWizard.WizardControl
+    Friend WithEvents wpDirFolder As DevExpress.XtraWizard.WizardPage
+    Friend WithEvents btnCargarXMLDirFolder As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents btnCargarXMLdirectory As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents ImportarXML As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents gridDirFolder As DevExpress.XtraGrid.GridControl
+    Friend WithEvents gridViewDirFolder As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents gridColumnArchivoFile As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents gridColumnCFDTVersion As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents pnlDirFolder As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents wpDatabaseTables As DevExpress.XtraWizard.WizardPage
+    Friend WithEvents ImportXML As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents gridDatabaseTables As DevExpress.XtraGrid.GridControl
+    Friend WithEvents gridViewDatabaseTables As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents gridColumnCFDTVersionTabla As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents gridColumEmisorRFC As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents gridColumEmisorNombre As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents gridColumReceptorRFC As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents gridColumReceptorNombre As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents gridColumSerie As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents gridColumFolioCFDI As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents gridColumFecha As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents gridColumTotalCFD As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents gridColumImpuesto As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents gridColumnTotal As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents gridColumPathFileCFDArchivo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents gridColumnArchivo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents gridColumnIsInvoice As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents pnlDatabaseTables As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents cbeVendedor As DevExpress.XtraGrid.GridControl
+    Friend WithEvents cbeRepresentante As DevExpress.XtraGrid.GridControl
+    Friend WithEvents gvRepresentante As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents colSeleccionado As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents dgcComprobantes As DevExpress.XtraGrid.GridControl
+    Friend WithEvents gvComprobantes As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents cboDireccionCFD As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents txtFilePlantilla As DevExpress.XtraEditors.ButtonEdit
 
 End Class

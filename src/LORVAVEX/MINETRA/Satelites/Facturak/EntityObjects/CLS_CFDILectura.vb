@@ -3,9 +3,9 @@ Imports System.Xml
 Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
 
     ''' <summary>
-    ''' Lectura de un CFDI por los nombres locales de sus nodos y atributos (sin distinguir
-    ''' mayúsculas ni el espacio de nombres de su versión): forma y método de pago y los impuestos
-    ''' del comprobante.
+    ''' Lectura de un CFD o CFDI por los nombres locales de sus nodos y atributos (sin distinguir
+    ''' mayúsculas ni el espacio de nombres de su versión): serie, folio, fecha, importes, emisor,
+    ''' receptor, forma y método de pago y los impuestos del comprobante.
     ''' </summary>
     Public MustInherit Class CLS_CFDILectura
 
@@ -16,12 +16,23 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
             Dim root As XmlElement = Doc.DocumentElement
             cfdi.FormaDePagoXml = Attr(root, "FormaPago", "formaDePago")
             cfdi.MetodoDePagoXml = Attr(root, "MetodoPago", "metodoDePago")
-            Dim nodo As XmlElement = root.ChildNodes.OfType(Of XmlElement)().FirstOrDefault(Function(e) e.LocalName = "Impuestos")
+            cfdi.Serie = Attr(root, "Serie")
+            cfdi.Folio = Attr(root, "Folio")
+            cfdi.Fecha = Attr(root, "Fecha")
+            cfdi.SubTotal = Importe(Attr(root, "SubTotal"))
+            cfdi.Total = Importe(Attr(root, "Total"))
+            cfdi.Emisor = Persona(Hijo(root, "Emisor"))
+            cfdi.Receptor = Persona(Hijo(root, "Receptor"))
+            Dim nodo As XmlElement = Hijo(root, "Impuestos")
             If nodo IsNot Nothing Then
+                Dim traslados As New List(Of CLS_CFDIImpuesto)
+                Dim retenciones As New List(Of CLS_CFDIImpuesto)
                 For Each e As XmlElement In nodo.GetElementsByTagName("*").OfType(Of XmlElement)()
-                    If e.LocalName = "Traslado" Then cfdi.Impuestos.Traslados.Add(Attr(e, "Impuesto"))
-                    If e.LocalName = "Retencion" Then cfdi.Impuestos.Retenciones.Add(Attr(e, "Impuesto"))
+                    If e.LocalName = "Traslado" Then traslados.Add(New CLS_CFDIImpuesto With {.Impuesto = Attr(e, "Impuesto"), .Importe = Importe(Attr(e, "Importe"))})
+                    If e.LocalName = "Retencion" Then retenciones.Add(New CLS_CFDIImpuesto With {.Impuesto = Attr(e, "Impuesto"), .Importe = Importe(Attr(e, "Importe"))})
                 Next
+                cfdi.Impuestos.Traslados = traslados.ToArray()
+                cfdi.Impuestos.Retenciones = retenciones.ToArray()
             End If
             Return cfdi
         End Function
@@ -41,6 +52,29 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
         Friend Property FormaDePagoXml As String
         Friend Property MetodoDePagoXml As String
 
+        Public Property Serie As String
+        Public Property Folio As String
+        Public Property Fecha As String
+        Public Property SubTotal As Decimal
+        Public Property Total As Decimal
+        Public Property Emisor As New CLS_CFDIPersona()
+        Public Property Receptor As New CLS_CFDIPersona()
+
+        Private Shared Function Hijo(ByVal e As XmlElement, ByVal Name As String) As XmlElement
+            Return e.ChildNodes.OfType(Of XmlElement)().FirstOrDefault(Function(x) x.LocalName = Name)
+        End Function
+
+        Private Shared Function Persona(ByVal e As XmlElement) As CLS_CFDIPersona
+            If e Is Nothing Then Return New CLS_CFDIPersona()
+            Return New CLS_CFDIPersona With {.Rfc = Attr(e, "Rfc"), .Nombre = Attr(e, "Nombre")}
+        End Function
+
+        Private Shared Function Importe(ByVal Value As String) As Decimal
+            Dim d As Decimal
+            Decimal.TryParse(Value, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, d)
+            Return d
+        End Function
+
         Private Shared Function Attr(ByVal e As XmlElement, ByVal ParamArray Names() As String) As String
             Dim a As XmlAttribute = e.Attributes.OfType(Of XmlAttribute)().FirstOrDefault(Function(x) Names.Contains(x.LocalName, StringComparer.OrdinalIgnoreCase))
             Return If(a Is Nothing, String.Empty, a.Value)
@@ -48,10 +82,22 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
 
     End Class
 
-    ''' <summary>Impuestos del comprobante: el impuesto de cada traslado y de cada retención.</summary>
+    ''' <summary>Impuestos del comprobante: cada traslado y cada retención, con su impuesto e importe.</summary>
     Public Class CLS_CFDIImpuestos
-        Public ReadOnly Property Traslados As New List(Of String)
-        Public ReadOnly Property Retenciones As New List(Of String)
+        Public Property Traslados As CLS_CFDIImpuesto() = {}
+        Public Property Retenciones As CLS_CFDIImpuesto() = {}
+    End Class
+
+    ''' <summary>Un traslado o una retención: la clave del impuesto y su importe.</summary>
+    Public Class CLS_CFDIImpuesto
+        Public Property Impuesto As String
+        Public Property Importe As Decimal
+    End Class
+
+    ''' <summary>Emisor o receptor del comprobante.</summary>
+    Public Class CLS_CFDIPersona
+        Public Property Rfc As String = String.Empty
+        Public Property Nombre As String = String.Empty
     End Class
 
 End Namespace
@@ -107,6 +153,48 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects.cfdv3_2
         Public Shared Function Deserialize(ByVal Xml As String) As Comprobante
             Return Leer(Of Comprobante)(FromXml(Xml))
         End Function
+
+        Public Shared Function LoadFromFile(ByVal FileName As String) As Comprobante
+            Return Leer(Of Comprobante)(FromFile(FileName))
+        End Function
+
+    End Class
+
+End Namespace
+
+Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects.cfdv2
+
+    ''' <summary>CFD 2.0.</summary>
+    Public Class Comprobante
+        Inherits CLS_CFDILectura
+
+        Public Shared Function LoadFromFile(ByVal FileName As String) As Comprobante
+            Return Leer(Of Comprobante)(FromFile(FileName))
+        End Function
+
+    End Class
+
+End Namespace
+
+Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects.cfdv2_2
+
+    ''' <summary>CFD 2.2.</summary>
+    Public Class Comprobante
+        Inherits CLS_CFDILectura
+
+        Public Shared Function LoadFromFile(ByVal FileName As String) As Comprobante
+            Return Leer(Of Comprobante)(FromFile(FileName))
+        End Function
+
+    End Class
+
+End Namespace
+
+Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects.cfdv3
+
+    ''' <summary>CFDI 3.0.</summary>
+    Public Class Comprobante
+        Inherits CLS_CFDILectura
 
         Public Shared Function LoadFromFile(ByVal FileName As String) As Comprobante
             Return Leer(Of Comprobante)(FromFile(FileName))
