@@ -1640,8 +1640,10 @@ ALTER TABLE FACTURAK_COMPROBANTES ADD COLUMN HDRId integer GENERATED ALWAYS AS (
 -- oper: el libro de operaciones de cada tipo de comprobante (FC210010 devuelve el Id del tipo como
 -- libro y la ventana principal captura en él con xEBC110014). El Id de cada tipo es el de su libro,
 -- cuyas tablas son las de las operaciones; las series sin libro guardan sus operaciones en el de su
--- tipo. HDRId es el número del documento (el Id de la operación) y OperacionId/FolioFactura se
--- llenan al guardar, para que el libro pueda insertar y cambiar sus renglones.
+-- tipo. Cada serie sin libro recibe el suyo (las mismas tablas y plantilla), de modo que una operación
+-- copiada a ese libro (facturas y notas fijas) es de esa serie. HDRId es el número del documento (el
+-- Id de la operación) y OperacionId/FolioFactura se llenan al guardar, para que el libro pueda
+-- insertar y cambiar sus renglones.
 UPDATE EBOOK_BOOKS SET Id = nextval(pg_get_serial_sequence('ebook_books', 'id')) WHERE Id IN (SELECT Id FROM FACTURAK_TIPOSCOMPROBANTE);
 ALTER TABLE FACTURAK_TIPOSCOMPROBANTE ALTER COLUMN Id SET DEFAULT nextval(pg_get_serial_sequence('ebook_books', 'id'));
 CREATE FUNCTION FACTURAK_TIPOSCOMPROBANTE_LIBRO() RETURNS trigger LANGUAGE plpgsql AS $$
@@ -1660,7 +1662,11 @@ INSERT INTO EBOOK_TEMPLATE_FIELDS (TemplateId, FieldName, Description, Position)
     (210010, 'NumeroOrden', 'Orden de compra', 7), (210010, 'Observaciones1', 'Observaciones', 8);
 CREATE FUNCTION FACTURAK_SERIES_LIBRO() RETURNS trigger LANGUAGE plpgsql AS $$
 BEGIN
-    IF NEW.BookId = 0 THEN NEW.BookId := NEW.OperationType; END IF;
+    IF NEW.BookId = 0 THEN
+        INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName, DetailTableName, TemplateId)
+        VALUES ('OPERACIONES_' || NEW.Serie, 'Operaciones de la serie ' || NEW.Serie, 'FACTURAK_OPERACIONES', 'FACTURAK_OPERACIONES_DETALLE', 210010)
+        ON CONFLICT (Name) DO UPDATE SET Description = EXCLUDED.Description RETURNING Id INTO NEW.BookId;
+    END IF;
     RETURN NEW;
 END $$;
 CREATE TRIGGER FACTURAK_SERIES_LIBRO BEFORE INSERT OR UPDATE ON FACTURAK_SERIES FOR EACH ROW EXECUTE FUNCTION FACTURAK_SERIES_LIBRO();
@@ -1670,6 +1676,9 @@ CREATE FUNCTION FACTURAK_OPERACIONES_DOCUMENTO() RETURNS trigger LANGUAGE plpgsq
 DECLARE s FACTURAK_SERIES%ROWTYPE;
 BEGIN
     IF TG_TABLE_NAME = 'facturak_operaciones' THEN
+        IF TG_OP = 'INSERT' AND NEW.FolioSerie IS NULL THEN
+            NEW.FolioSerie := (SELECT Serie FROM FACTURAK_SERIES WHERE BookId = NEW.BookId AND NEW.BookId > 0 ORDER BY Id LIMIT 1);
+        END IF;
         IF TG_OP = 'INSERT' AND (NEW.BookId = 0 OR NEW.TipoComprobanteId = 0) THEN
             SELECT * INTO s FROM FACTURAK_SERIES WHERE Serie = NEW.FolioSerie;
             IF FOUND AND NEW.BookId = 0 THEN NEW.BookId := s.BookId; END IF;
@@ -1683,3 +1692,22 @@ BEGIN
 END $$;
 CREATE TRIGGER FACTURAK_OPERACIONES_DOCUMENTO BEFORE INSERT OR UPDATE ON FACTURAK_OPERACIONES FOR EACH ROW EXECUTE FUNCTION FACTURAK_OPERACIONES_DOCUMENTO();
 CREATE TRIGGER FACTURAK_OPERACIONES_DOCUMENTO BEFORE INSERT OR UPDATE ON FACTURAK_OPERACIONES_DETALLE FOR EACH ROW EXECUTE FUNCTION FACTURAK_OPERACIONES_DOCUMENTO();
+-- Las facturas fijas (001-FACT-FIJ-PROC) y las notas fijas (FEC840111) se capturan con la plantilla
+-- de las operaciones, con su receptor y sus conceptos, y se copian así a los libros de las series.
+ALTER TABLE FACTURAK_FACFIJAS_PROC ADD COLUMN ReceptorId integer NOT NULL DEFAULT 0, ADD COLUMN UsoCFDI text,
+    ADD COLUMN FormaPago text, ADD COLUMN MetodoPago text, ADD COLUMN Moneda text;
+ALTER TABLE FACTURAK_FACFIJAS_NOTAS ADD COLUMN ReceptorId integer NOT NULL DEFAULT 0, ADD COLUMN UsoCFDI text,
+    ADD COLUMN FormaPago text, ADD COLUMN MetodoPago text, ADD COLUMN Moneda text;
+CREATE TABLE FACTURAK_FACFIJAS_PROC_DET (
+    DETId serial PRIMARY KEY, HDRId integer, ClaveProdServ text, ClaveUnidad text, Descripcion text,
+    Cantidad numeric(18,6) NOT NULL DEFAULT 0, ValorUnitario numeric(18,6) NOT NULL DEFAULT 0, Importe numeric(18,6) NOT NULL DEFAULT 0,
+    IvaPorciento numeric(18,6) NOT NULL DEFAULT 0, IvaImporte numeric(18,6) NOT NULL DEFAULT 0
+);
+CREATE TABLE FACTURAK_FACFIJAS_NOTAS_DET (LIKE FACTURAK_FACFIJAS_PROC_DET INCLUDING ALL);
+UPDATE EBOOK_BOOKS SET TemplateId = 210010, DetailTableName = HeaderTableName || '_DET' WHERE Name IN ('001-FACT-FIJ-PROC', 'FEC840111');
+INSERT INTO EBOOK_TEMPLATE_FIELDS (TemplateId, FieldName, Description, Position) VALUES
+    (210010, 'Folio', 'Folio', 9), (210010, 'Frecuencia', 'Frecuencia', 10), (210010, 'FechaGeneracion', 'Fecha de generación', 11),
+    (210010, 'DescripcionTipoComprobante', 'Tipo de comprobante', 12), (210010, 'RFC', 'RFC', 13), (210010, 'RazonSocial', 'Razón social', 14),
+    (210010, 'Descripcion', 'Descripción', 15), (210010, 'Cargo', 'Cargo', 16), (210010, 'Abono', 'Abono', 17),
+    (210010, 'FechaFacturacion', 'Fecha de facturación', 18), (210010, 'VigenciaInicio', 'Inicio de vigencia', 19),
+    (210010, 'Cargos', 'Cargos', 20), (210010, 'Observaciones', 'Observaciones', 21);

@@ -138,7 +138,8 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
         Friend Shared Sub Write(ByVal Table As String, ByVal Data As DataTable, ByVal cn As NpgsqlConnection, ByVal tr As NpgsqlTransaction)
             Using da As New NpgsqlDataAdapter(String.Format("SELECT * FROM {0}", Table), cn)
                 da.SelectCommand.Transaction = tr
-                Using cb As New NpgsqlCommandBuilder(da)
+                ' Un renglón se cambia o borra por su llave, con los valores que tiene ahora.
+                Using cb As New NpgsqlCommandBuilder(da) With {.ConflictOption = ConflictOption.OverwriteChanges}
                     ' Copias de los comandos generados, para que el generador no los rehaga al guardar.
                     da.InsertCommand = CType(cb.GetInsertCommand(True).Clone(), NpgsqlCommand)
                     da.UpdateCommand = CType(cb.GetUpdateCommand(True).Clone(), NpgsqlCommand)
@@ -178,14 +179,17 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
 
         ''' <summary>
         ''' Copia el documento cargado (encabezado y detalle, con los valores que tiene ahora) como
-        ''' documento nuevo del libro dado, que usa la misma plantilla.
+        ''' documento nuevo del libro dado, que usa la misma plantilla; la columna BookId de la copia,
+        ''' cuando la tiene, es ese libro.
         ''' </summary>
         Public Sub CopyDocumentTo(ByVal BookId As Integer)
             Dim target As CLS_BookInfo = New CLS_Book() With {.ConnectionString = _connectionString}.GetBook(BookId)
             If target Is Nothing Then Throw New ArgumentException(String.Format("No existe el libro {0}.", BookId))
             Dim copy As New CLS_Book_Document(target, _connectionString)
             For Each row As DataRow In dtEnc.Rows
-                copy.dtEnc.Rows.Add(CopyRow(row, copy.dtEnc))
+                Dim copia As DataRow = CopyRow(row, copy.dtEnc)
+                If copy.dtEnc.Columns.Contains("BookId") Then copia("BookId") = target.Id
+                copy.dtEnc.Rows.Add(copia)
             Next
             If HasDetail AndAlso copy.HasDetail Then
                 For Each row As DataRow In dtDet.Rows
