@@ -5,6 +5,7 @@ cd "$(dirname "$0")"
 dotnet build src/LORVAVEXMINETRASatelitesFacturak.vbproj -nologo -v q >/dev/null
 bash smtp.sh
 bash stubs/PacRegistro/start.sh
+bash printer.sh
 export MONO_IOMAP=all
 if [ -n "${DISPLAY:-}" ]; then exec mono src/bin/Debug/net48/eFacturasWinForms.exe "$@"; fi
 # Its own Xvfb gets a small window manager, so that forms are activated as on a desktop.

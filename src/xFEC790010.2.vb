@@ -149,7 +149,7 @@ Partial Public Class xFEC790010
         End Try
     End Sub
 
-    Private Sub LinkLabel2_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel2_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
         If bEnableEvents Then
             bEnableEvents = False
             Cursor = Cursors.WaitCursor
@@ -408,9 +408,7 @@ Partial Public Class xFEC790010
             ' Replaces the object built above, so the PSECFDI default set there does not survive
             ' unless LoadGeneralConfiguracion sets it.
             GeneralConfigInfo = GeneralConfigBAL.LoadGeneralConfiguracion()
-            ' This only works while the eCFDVersion values run 0, 1, 2… in declaration order. The
-            ' combo items come from GetNames, so value 1 selects the second name.
-            Me.cboCFDVersion.SelectedIndex = GeneralConfigInfo.CFDVersion
+            Me.cboCFDVersion.EditValue = GeneralConfigInfo.CFDVersion.ToString()
             Me.chkCFDIProduccion.Checked = GeneralConfigInfo.CFDIEnProduccion
             Me.tbRegimenFiscal.Text = GeneralConfigInfo.RegimenFiscal
 

@@ -163,7 +163,7 @@ Partial Public Class xFEC790010
         cfdiRegimenFiscal.GetData()
     End Sub
 
-    Private Sub m_LoadControlStatus(sender As Object, e As EventArgs)
+    Private Sub m_LoadControlStatus(sender As Object, e As EventArgs) Handles xWPgAgregarSerie.PageCommit
 
         ' Here the combo's value is compared with the enum name, so the item text must read
         ' exactly "Version_3_3".

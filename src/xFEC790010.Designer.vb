@@ -11,7 +11,7 @@ Partial Class xFEC790010
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
-    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent() Handles MyBase.Load
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim SuperToolTip1 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
         Dim ToolTipTitleItem1 As DevExpress.Utils.ToolTipTitleItem = New DevExpress.Utils.ToolTipTitleItem()
@@ -1295,20 +1295,16 @@ Partial Class xFEC790010
     Friend WithEvents wpRegistroCSD As New DevExpress.XtraWizard.WizardPage()
     Friend WithEvents wpFinalizacion As New DevExpress.XtraWizard.WizardPage()
     Friend WithEvents wpTerminado As New DevExpress.XtraWizard.CompletionWizardPage()
-    Friend WithEvents controlWizard As New LORVAVEX.MINETRA.WinForms.eBook.Controls.BookHeaderXtraUserControl()
     Friend WithEvents m_ctrlGenerales As New LORVAVEX.MINETRA.WinForms.eBook.Controls.BookHeaderXtraUserControl()
     Friend WithEvents CatalogoTimbresGeneralConfig1 As New LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.Controls.xCertificados()
     Friend WithEvents ctrlCertificado As New LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.Controls.xCertificados()
     Friend WithEvents EmisorPACGeneralConfig1 As New LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.Controls.xCertificados()
     Friend WithEvents EmisorNominaLib1 As New LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.Controls.xFolios()
-    Friend WithEvents ctrlFoliosControl As New LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.Controls.xFolios()
-    Friend WithEvents ctrlSeries As New LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.Controls.AgregarSerie_Folios()
     Friend WithEvents dtPasswordCSD1 As New LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.Controls.dtPasswordCSD()
     Friend WithEvents ctrlArchivoCertificado As New LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.Controls.CTRL_ArchivoCertificado()
     Friend WithEvents GeneralInitialConfig2 As New DevExpress.XtraEditors.XtraUserControl()
     Friend WithEvents TemplatesDocuments1 As New DevExpress.XtraEditors.XtraUserControl()
     Friend WithEvents cboCFDVersion As New DevExpress.XtraEditors.ComboBoxEdit()
-    Friend WithEvents cmbCFDVersion As New DevExpress.XtraEditors.ComboBoxEdit()
     Friend WithEvents chkCFDIProduccion As New DevExpress.XtraEditors.CheckEdit()
     Friend WithEvents chkCFDIEnProduccion As New DevExpress.XtraEditors.CheckEdit()
     Friend WithEvents tbRegimenFiscal As New DevExpress.XtraEditors.TextEdit()
@@ -1323,4 +1319,28 @@ Partial Class xFEC790010
     Friend WithEvents grpDatosFiscales33 As New DevExpress.XtraEditors.GroupControl()
     Friend WithEvents grdFolios As New DevExpress.XtraGrid.GridControl()
     Friend WithEvents colFechaFolio As New DevExpress.XtraGrid.Columns.GridColumn()
+
+    ' Los nombres con que las piezas .2 y .3 leen controles que este InitializeComponent crea con otro
+    ' nombre: los datos de la empresa, la serie que se agrega, los folios de la página que le sigue y
+    ' la versión del comprobante.
+    Private ReadOnly Property controlWizard As BookHeaderXtraUserControl
+        Get
+            Return xBoddHeader
+        End Get
+    End Property
+    Private ReadOnly Property ctrlSeries As AgregarSerie_Folios
+        Get
+            Return AgregarSerie_Folios1
+        End Get
+    End Property
+    Private ReadOnly Property ctrlFoliosControl As xFolios
+        Get
+            Return xFolios2
+        End Get
+    End Property
+    Private ReadOnly Property cmbCFDVersion As DevExpress.XtraEditors.ComboBoxEdit
+        Get
+            Return cboCFDVersion
+        End Get
+    End Property
 End Class

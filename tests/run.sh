@@ -6,6 +6,7 @@ db="${EFACTURAS_TEST_DB:-efacturas_test}"
 bash src/Database/create-db.sh "$db"
 bash smtp.sh
 bash stubs/PacRegistro/start.sh
+bash printer.sh
 export PGDATABASE="$db"
 dotnet build eFacturasWinForms.slnx -nologo -v q
 sed -i -E "s/efacturas_test[A-Za-z0-9_]*/$db/" tests/bin/Debug/net48/eFacturasWinForms.Tests.dll.config

@@ -1636,3 +1636,7 @@ CREATE TABLE EBOOK_SUBSETS (
 -- Contabilización automática (Procesos.CLS_ContabilizaBAL.ObtenInfoFACTURA): el libro
 -- ComprobantesEmitidos numera sus documentos con HDRId, el Id del comprobante.
 ALTER TABLE FACTURAK_COMPROBANTES ADD COLUMN HDRId integer GENERATED ALWAYS AS (Id) STORED;
+
+-- Asistente de series (xFEC790010): el libro FAC092506 son los datos de la empresa, que su primera
+-- página muestra (el renglón de EBOOK_COMPANIA cuyo Id es el número de documento de la empresa).
+INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES ('FAC092506', 'Datos de la empresa', 'EBOOK_COMPANIA');
