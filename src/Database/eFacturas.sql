@@ -1637,6 +1637,10 @@ CREATE TABLE EBOOK_SUBSETS (
 -- ComprobantesEmitidos numera sus documentos con HDRId, el Id del comprobante.
 ALTER TABLE FACTURAK_COMPROBANTES ADD COLUMN HDRId integer GENERATED ALWAYS AS (Id) STORED;
 
+-- Asistente de series (xFEC790010): el libro FAC092506 son los datos de la empresa, que su primera
+-- página muestra (el renglón de EBOOK_COMPANIA cuyo Id es el número de documento de la empresa).
+INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES ('FAC092506', 'Datos de la empresa', 'EBOOK_COMPANIA');
+
 -- oper: el libro de operaciones de cada tipo de comprobante (FC210010 devuelve el Id del tipo como
 -- libro y la ventana principal captura en él con xEBC110014). El Id de cada tipo es el de su libro,
 -- cuyas tablas son las de las operaciones; las series sin libro guardan sus operaciones en el de su
