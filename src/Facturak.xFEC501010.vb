@@ -1084,7 +1084,7 @@ finish:
     Private Sub CreateHelpBooks()
         Dim objUtils As New cceUtils
         Dim booksNames As String
-        Dim ObjAll As New List(Of CoreFoundation.eBook.BusinessLayer.CLS_BookStructure)
+        Dim ObjAll As New List(Of CoreFoundation.eBook.EntityObjects.CLS_BookStructure)
 
         booksNames = CType("ccePais," & "cceCodigosPostales,cceColonias,cceMunicipio,cceLocalidades,cceEstado,ObjUso," & "cceFraccionArancelaria,ccePedimento,cceProductoServicio,cceRegimenFiscal," & "cceIncoterm" & ",cceMoneda,cceUnidadMedida", String)
 

@@ -23,7 +23,7 @@ Partial Public Class xFEC500110
 
     Public Property Pedido As Integer
 
-    Private Sub cmdNew_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub cmdNew_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles cmdNewB.ItemClick
         ' The selection is cleared and the grid reloaded so the new operation shows up and no
         ' stale rows stay checked.
         PerformMenuNuevaOperacionClick(ViewOperation, ViewSeries)
@@ -52,6 +52,7 @@ Partial Public Class xFEC500110
         ' The check-mark selector is created only after the grid has its data, and every handler
         ' on this form relies on it.
         M_GRD = New GridCheckMarksSelection(grdView)
+        mGridSelection = M_GRD : oMarksSelectionPendientes = M_GRD : gridOpera = M_GRD
         splashProgressBar.Visible = False
 
         grdView.ShowFindPanel()
@@ -72,7 +73,7 @@ Partial Public Class xFEC500110
         End If
     End Sub
 
-    Private Sub cmdViewPDF_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub cmdViewPDF_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles cmdVerFactura.ItemClick
         Try
 
             ' Exactly one row must be checked. When several are checked, the whole selection is
@@ -100,7 +101,7 @@ Partial Public Class xFEC500110
 
                     ' Credit notes open in a different form from other operation types. Both forms
                     ' get the serie's BookId and only this document number.
-                    If tipoDeComprobante.TipoOperacion = Enums.TipoOperacion.NotasDeCredito Then
+                    If tipoDeComprobante.TipoOperacion = TipoOperacion.NotasDeCredito Then
                         Dim f As New xFEC501011()
                         f.BookId = originSerieInfo.BookId
                         f.OnlyOneDocument = True
@@ -126,7 +127,7 @@ Partial Public Class xFEC500110
         End Try
     End Sub
 
-    Private Sub cmdPreview_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub cmdPreview_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles cmdPreview.ItemClick
         Try
 
             Dim classOP As New CLS_OperacionBAL
@@ -189,7 +190,7 @@ Partial Public Class xFEC500110
         End Try
     End Sub
 
-    Private Sub btnModificarOrdenDeCompra_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnModificarOrdenDeCompra_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnModificarOrdenDeCompra.ItemClick
         ' This guard blocks re-entry while the addendum editor is running. Finally resets it and
         ' the cursor, even on the Exit Sub paths inside Try.
         If bEnableEvents Then

@@ -34,7 +34,7 @@ Partial Public Class xFEC500110
     ''' open month and, when posting applies, the customer and product accounts. A failed check
     ''' skips that row, except for the account and payment checks, which end the batch.
     ''' </summary>
-    Private Sub Button_Generar_ItemClick(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub Button_Generar_ItemClick(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs) Handles NavBarItem1.ItemClick
         Dim i As Integer
         Dim mCliente As CLS_ClientInfo
         Dim mClienteBO As Client = New Client
@@ -541,19 +541,19 @@ Partial Public Class xFEC500110
         End Try
     End Sub
 
-    Private Sub ButtonExportarExcel_ItemClick(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ButtonExportarExcel_ItemClick(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs) Handles bbiExportExcel.ItemClick
         WinForms.Common.Classes.CLS_Excel.ExportAndOpenExcelFile(GridControl_Facturas)
     End Sub
 
-    Private Sub Button_VistaPrevia_ItemClick(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub Button_VistaPrevia_ItemClick(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs) Handles Button_VistaPrevia.ItemClick
         GridView_Facturas.ShowPrintPreview()
     End Sub
 
-    Private Sub Busqueda_ItemClick(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub Busqueda_ItemClick(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs) Handles Busqueda.ItemClick
         GridView_Facturas.ShowFindPanel()
     End Sub
 
-    Private Sub btn_Detalle_ItemClick(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btn_Detalle_ItemClick(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs) Handles btn_Detalle.ItemClick
         Try
             ' Detail needs exactly one checked row. Checking more than one shows a notice and
             ' clears the whole selection.

@@ -65,7 +65,7 @@ Partial Public Class xFEC500110
 #End Region
 
 #Region " Barbutton events "
-    Private Sub ProcedeComplementoVehiculoUsado_OnItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ProcedeComplementoVehiculoUsado_OnItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles ProcedeComplementoVehiculoUsado.ItemClick
         ' bEnableEvents is cleared for the whole run, so a second click while this handler or
         ' its edit form is active is ignored. The Finally block always restores it.
         If bEnableEvents Then
@@ -114,7 +114,7 @@ Partial Public Class xFEC500110
         End If
     End Sub
 
-    Private Sub ProcedeComplementoVentaVehiculos_OnItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ProcedeComplementoVentaVehiculos_OnItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles ProcedeComplementoVentaVehiculos.ItemClick
         If bEnableEvents Then
             bEnableEvents = False
             Cursor = Cursors.WaitCursor
@@ -156,7 +156,7 @@ Partial Public Class xFEC500110
     ''' This handler has no bEnableEvents guard and clears the selection only when more than one
     ''' row is marked. A successful run leaves the row marked.
     ''' </summary>
-    Private Sub ProcedeComplementoServiciosParciales_OnItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ProcedeComplementoServiciosParciales_OnItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles ProcedeComplementoServiciosParciales.ItemClick
         Try
             If oMarksSelectionPendientes.SelectedCount = 0 Then
                 MessageBox.Show(MSG_SinOperacionSeleccionada_Text, MSG_SinOperacionSeleccionada_Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -182,7 +182,7 @@ Partial Public Class xFEC500110
     End Sub
 
 
-    Private Sub CrearComprobantePagos_OnItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub CrearComprobantePagos_OnItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles CrearComprobantePagos.ItemClick
         Try
             If oMarksSelectionPendientes.SelectedCount = 0 Then
                 MessageBox.Show(MSG_SinOperacionSeleccionada_Text, MSG_SinOperacionSeleccionada_Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -212,7 +212,7 @@ Partial Public Class xFEC500110
     End Sub
 #End Region
 
-    Private Sub ProcedeComplementoINE_OnItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ProcedeComplementoINE_OnItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles ProcedeComplementoINE.ItemClick
         Try
             If oMarksSelectionPendientes.SelectedCount = 0 Then
                 MessageBox.Show(MSG_SinOperacionSeleccionada_Text, MSG_SinOperacionSeleccionada_Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -237,7 +237,7 @@ Partial Public Class xFEC500110
     End Sub
 
 
-    Private Sub CrearComprobanteEducativos_OnItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub CrearComprobanteEducativos_OnItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles CrearComprobanteEducativos.ItemClick
         Try
             If oMarksSelectionPendientes.SelectedCount = 0 Then
                 MessageBox.Show(MSG_SinOperacionSeleccionada_Text, MSG_SinOperacionSeleccionada_Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -270,7 +270,7 @@ Partial Public Class xFEC500110
     End Sub
 
 
-    Private Sub btnNotaCredito_OnItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnNotaCredito_OnItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnNotaCredito.ItemClick
         Try
             If oMarksSelectionPendientes.SelectedCount = 0 Then
                 MessageBox.Show(MSG_SinComprobantesSeleccionadosParaPasarSAT_Text, MSG_XtraForm_ValidateForm_Failed_Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -318,7 +318,7 @@ Partial Public Class xFEC500110
         End Try
     End Sub
 
-    Private Sub btnNCSinTimbre_OnItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnNCSinTimbre_OnItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnNCSinTimbre.ItemClick
         Try
             If oMarksSelectionPendientes.SelectedCount > 0 Then
                 ' Nothing is deleted unless the user answers Yes, and with no rows marked
@@ -356,7 +356,7 @@ Partial Public Class xFEC500110
         End Try
     End Sub
 
-    Private Sub btnNotaCargo_OnItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnNotaCargo_OnItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnNotaCargo.ItemClick
         Try
             If oMarksSelectionPendientes.SelectedCount = 0 Then
                 MessageBox.Show(MSG_SinComprobantesSeleccionadosParaPasarSAT_Text, MSG_XtraForm_ValidateForm_Failed_Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -410,7 +410,7 @@ Partial Public Class xFEC500110
     ''' Sending works like the credit note button: one marked row, credit notes refused, and the
     ''' series must have a BookId before xFEC590010 opens.
     ''' </summary>
-    Private Sub btnEnviarSAT_OnItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnEnviarSAT_OnItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnEnviarSAT.ItemClick
         Try
             If oMarksSelectionPendientes.SelectedCount = 0 Then
                 MessageBox.Show(MSG_SinComprobantesSeleccionadosParaPasarSAT_Text, MSG_XtraForm_ValidateForm_Failed_Title, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -520,7 +520,7 @@ Partial Public Class xFEC500110
             End If
             ' The folio warning is skipped entirely when the configured CFD version is CFDI
             ' 3.3. It runs for every other version.
-            If gGeneralConfig.CFDVersion <> CLS_GeneralConfigInfo.eCFDVersion.CFDI3_3 Then
+            If gGeneralConfig.CFDVersion <> LORVAVEX.MINETRA.CoreFoundation.eBook.EntityObjects.Facturak.CLS_GeneralConfigInfo.eCFDVersion.CFDI3_3 Then
                 Dim nFolioInicial As Integer
                 For Each oSerieInfo As CLS_SerieInfo In oSerieInfoCollection
                     Dim oSerieinfoParameter As CLS_SerieInfo = oSerieBAL.GetSerie(oSerieInfo.Id)

@@ -85,7 +85,7 @@ Partial Public Class xFEC500110
     Private Sub CreateBookDefault()
         Dim clsAssembly As New cceUtils()
         Dim Referencia As String = Library.Facturak.DEFAULT_REFERENCE_FACTURAS
-        Dim eBooks As New List(Of CLS_BookStructure)
+        Dim eBooks As New List(Of CoreFoundation.eBook.EntityObjects.CLS_BookStructure)
 
 
         Dim clsEFac As New CLS_eFacturacion()
@@ -182,7 +182,7 @@ Partial Public Class xFEC500110
 
     End Sub
 
-    Private Sub btnEmitirFacturasPre_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnEmitirFacturasPre_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnEmitirFacturasPre.ItemClick
         ' bEnableEvents blocks a second run while this one is busy. Finally restores it even when
         ' the send fails.
         If bEnableEvents Then
@@ -218,7 +218,7 @@ Partial Public Class xFEC500110
         End If
     End Sub
 
-    Private Sub btnAsignarDestino_ItemClick(sender As Object, e As ItemClickEventArgs)
+    Private Sub btnAsignarDestino_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnAsignarDestino.ItemClick
         ' Exactly one selected route is required. With more than one, the selection is cleared so
         ' the user starts over.
         If gridOpera.SelectedCount = 0 Then
@@ -241,7 +241,7 @@ Partial Public Class xFEC500110
 
     End Sub
 
-    Private Sub btnAsignarComplemento_ItemClick(sender As Object, e As ItemClickEventArgs)
+    Private Sub btnAsignarComplemento_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnAsignarComplemento.ItemClick
         ' Uses the same single-selection rule as assigning a destination, but opens the complement
         ' dialog.
         If gridOpera.SelectedCount = 0 Then
@@ -261,7 +261,7 @@ Partial Public Class xFEC500110
         End If
     End Sub
 
-    Private Sub btnIncorporarPedido_ItemClick(sender As Object, e As ItemClickEventArgs)
+    Private Sub btnIncorporarPedido_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnIncorporarPedido.ItemClick
         Try
             If gridOpera.SelectedCount = 0 Then
 

@@ -33,19 +33,84 @@ Partial Public Class xFEC500110
     Private Const MSG_OperacionTipoNoCorrecta_Text As String = "El tipo de la operación no es el correcto."
     Private Const MSG_SerieLlegoFolioFINAL_Title As String = "Folios por terminar"
     Private Const MSG_SerieLlegoFolioFINAL_Text As String = "A la serie {0} le quedan {1} folios."
+    ' Type of the receivables policy of an invoice sold on credit (CLS_ContabilizaBAL.ContabilizaFactura).
+    Private Const OPERACION_CREDITO As String = "CREDITO"
     Private Const MSG_GetValidationPending_Failed_Text As String = "Ocurrió un error al cargar las operaciones pendientes: {0}"
 #End Region
 
 #Region " Columns "
-    ' The pending-operations table names its id and its invoiced flag so.
+    ' The pending-operations table (CLS_OperacionBAL.GetOperacionesPendientesTable) names its id
+    ' and its invoiced flag so.
     Private Const TableIDName As String = "iOperationID"
-    Private Const TableFacturadoName As String = "Facturado"
+    Private Const TableFacturadoName As String = "FacturaTerminado"
+
+    ''' <summary>Columns of the pending-operations table that the route handlers read.</summary>
+    Private NotInheritable Class Field
+        Public Const FAC_operacion_id As String = "iOperationID"
+        Public Const FAC_serie As String = "Serie"
+    End Class
+#End Region
+
+#Region " Captions "
+    ''' <summary>The form's captions by key (BL.LC_Caption).</summary>
+    Private ReadOnly BL As New Captions()
+
+    Private NotInheritable Class Captions
+        Private ReadOnly textos As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase) From {
+            {"CAPTION_COMPROBANTE", "Comprobante"}}
+
+        ''' <summary>The caption of the key; a key with no caption is returned as it is.</summary>
+        Public Function LC_Caption(ByVal Key As String) As String
+            Dim texto As String = Nothing
+            Return If(textos.TryGetValue(If(Key, String.Empty), texto), texto, Key)
+        End Function
+    End Class
 #End Region
 
 #Region " Load "
     ''' <summary>Lists the pending operations in the grid (LoadData binds them to gOperacionesPendientes).</summary>
     Private Sub LoadOperacionPartidasGridView()
         LoadData()
+    End Sub
+
+    ''' <summary>The bar's buttons follow the signed-in user's permissions over Facturak.</summary>
+    Private Sub SetBarConfiguration()
+        GetPermisosUsuario()
+    End Sub
+
+    ''' <summary>
+    ''' The services the operations' actions use: the first open month (the SmartFolder period),
+    ''' the payments helper and the invoices class.
+    ''' </summary>
+    Private Sub LoadOperacionPartidasServicio()
+        LoadSmartFolder()
+        m_ActualMes = mnProjectMonth
+        m_ActualAño = mnProjectYear
+        m_RecepcionBO = New CLS_RecepcionPagos
+        clsOperacion = _ClsInvoices
+    End Sub
+
+    ''' <summary>Importing XML follows the user's XML import permission.</summary>
+    Private Sub SetImportarXMLEnabled()
+        cmdImportarXML.Enabled = btnImportarXML.Enabled
+    End Sub
+
+    ''' <summary>Repaints the marks (all or none) before a batch works through them.</summary>
+    Private Sub btn_TodosNinguno_click()
+        gOperacionesPendientes.Refresh()
+    End Sub
+
+    ''' <summary>After generating, the grid lists the operations still pending.</summary>
+    Private Sub FecharGridView()
+        LoadOperacionPartidasGridView()
+    End Sub
+
+    ''' <summary>Creates the postal-code help book of the foreign-trade complement.</summary>
+    Private Sub CreateBookCodigosPostales()
+        Dim codigos As New BookDeAyudas.cceCodigosPostales()
+        Call New BusinessLayer.AssemblyStructures.CLS_eFacturacion().VerifyStruct(
+            New List(Of CoreFoundation.eBook.EntityObjects.CLS_BookStructure) From {codigos.GetBookStructure(Library.Facturak.DEFAULT_REFERENCE_FACTURAS)}, Nothing)
+        codigos.FillHelpBook()
     End Sub
 #End Region
 

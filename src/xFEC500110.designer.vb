@@ -43,7 +43,7 @@ Partial Class xFEC500110
     Private LayoutControlItem24 As DevExpress.XtraGrid.Columns.GridColumn
     Private NavBarControl1 As DevExpress.XtraNavBar.NavBarControl
     Private NavBarGroup1 As DevExpress.XtraNavBar.NavBarGroup
-    Private NavBarItem1 As DevExpress.XtraBars.BarButtonItem
+    Private WithEvents NavBarItem1 As DevExpress.XtraBars.BarButtonItem
     Private NavBarGroupControlContainer1 As DevExpress.XtraNavBar.NavBarGroupControlContainer
     Private LabelControl2 As DevExpress.XtraEditors.LabelControl
     Private ComboBoxEdit1 As DevExpress.XtraEditors.ComboBoxEdit

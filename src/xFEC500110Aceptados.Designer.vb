@@ -894,6 +894,84 @@ Partial Class xFEC500110
         Me.ClientPanel.Controls.Add(Me.GeneraPedidos_ProgressBar1)
         Me.ClientPanel.Controls.Add(Me.GroupDocProgressBar)
         '
+        'RibbonGeneralPageGroup6, RibbonGeneralPageGroup7: the operations' actions and complements
+        '
+        Me.RibbonGeneralPageGroup6 = New DevExpress.XtraBars.Ribbon.RibbonPageGroup()
+        Me.cmdPreview = New DevExpress.XtraBars.BarButtonItem()
+        Me.cmdPreview.Caption = "Vista Previa"
+        Me.cmdPreview.Name = "cmdPreview"
+        Me.RibbonGeneralPageGroup6.ItemLinks.Add(Me.cmdPreview)
+        Me.btnModificarOrdenDeCompra = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnModificarOrdenDeCompra.Caption = "Orden de Compra (Addenda)"
+        Me.btnModificarOrdenDeCompra.Name = "btnModificarOrdenDeCompra"
+        Me.RibbonGeneralPageGroup6.ItemLinks.Add(Me.btnModificarOrdenDeCompra)
+        Me.Button_VistaPrevia = New DevExpress.XtraBars.BarButtonItem()
+        Me.Button_VistaPrevia.Caption = "Imprimir Lista"
+        Me.Button_VistaPrevia.Name = "Button_VistaPrevia"
+        Me.RibbonGeneralPageGroup6.ItemLinks.Add(Me.Button_VistaPrevia)
+        Me.Busqueda = New DevExpress.XtraBars.BarButtonItem()
+        Me.Busqueda.Caption = "Búsqueda"
+        Me.Busqueda.Name = "Busqueda"
+        Me.RibbonGeneralPageGroup6.ItemLinks.Add(Me.Busqueda)
+        Me.btn_Detalle = New DevExpress.XtraBars.BarButtonItem()
+        Me.btn_Detalle.Caption = "Detalle"
+        Me.btn_Detalle.Name = "btn_Detalle"
+        Me.RibbonGeneralPageGroup6.ItemLinks.Add(Me.btn_Detalle)
+        Me.btnEnviarSAT = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnEnviarSAT.Caption = "Enviar al SAT"
+        Me.btnEnviarSAT.Name = "btnEnviarSAT"
+        Me.RibbonGeneralPageGroup6.ItemLinks.Add(Me.btnEnviarSAT)
+        Me.btnEmitirFacturasPre = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnEmitirFacturasPre.Caption = "Emitir Prefactura"
+        Me.btnEmitirFacturasPre.Name = "btnEmitirFacturasPre"
+        Me.RibbonGeneralPageGroup6.ItemLinks.Add(Me.btnEmitirFacturasPre)
+        Me.btnAsignarDestino = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnAsignarDestino.Caption = "Asignar Destino"
+        Me.btnAsignarDestino.Name = "btnAsignarDestino"
+        Me.RibbonGeneralPageGroup6.ItemLinks.Add(Me.btnAsignarDestino)
+        Me.btnAsignarComplemento = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnAsignarComplemento.Caption = "Asignar Complemento"
+        Me.btnAsignarComplemento.Name = "btnAsignarComplemento"
+        Me.RibbonGeneralPageGroup6.ItemLinks.Add(Me.btnAsignarComplemento)
+        Me.btnIncorporarPedido = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnIncorporarPedido.Caption = "Incorporar al Pedido"
+        Me.btnIncorporarPedido.Name = "btnIncorporarPedido"
+        Me.RibbonGeneralPageGroup6.ItemLinks.Add(Me.btnIncorporarPedido)
+        Me.RibbonControl.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.cmdPreview, Me.btnModificarOrdenDeCompra, Me.Button_VistaPrevia, Me.Busqueda, Me.btn_Detalle, Me.btnEnviarSAT, Me.btnEmitirFacturasPre, Me.btnAsignarDestino, Me.btnAsignarComplemento, Me.btnIncorporarPedido})
+        Me.RibbonGeneralPageGroup6.Name = "RibbonGeneralPageGroup6"
+        Me.RibbonGeneralPageGroup6.Text = "Operación"
+        Me.RibbonGeneractorePage1.Groups.Add(Me.RibbonGeneralPageGroup6)
+        Me.RibbonGeneralPageGroup7 = New DevExpress.XtraBars.Ribbon.RibbonPageGroup()
+        Me.ProcedeComplementoVehiculoUsado = New DevExpress.XtraBars.BarButtonItem()
+        Me.ProcedeComplementoVehiculoUsado.Caption = "Vehículo Usado"
+        Me.ProcedeComplementoVehiculoUsado.Name = "ProcedeComplementoVehiculoUsado"
+        Me.RibbonGeneralPageGroup7.ItemLinks.Add(Me.ProcedeComplementoVehiculoUsado)
+        Me.ProcedeComplementoVentaVehiculos = New DevExpress.XtraBars.BarButtonItem()
+        Me.ProcedeComplementoVentaVehiculos.Caption = "Venta de Vehículos"
+        Me.ProcedeComplementoVentaVehiculos.Name = "ProcedeComplementoVentaVehiculos"
+        Me.RibbonGeneralPageGroup7.ItemLinks.Add(Me.ProcedeComplementoVentaVehiculos)
+        Me.ProcedeComplementoServiciosParciales = New DevExpress.XtraBars.BarButtonItem()
+        Me.ProcedeComplementoServiciosParciales.Caption = "Servicios Parciales"
+        Me.ProcedeComplementoServiciosParciales.Name = "ProcedeComplementoServiciosParciales"
+        Me.RibbonGeneralPageGroup7.ItemLinks.Add(Me.ProcedeComplementoServiciosParciales)
+        Me.CrearComprobantePagos = New DevExpress.XtraBars.BarButtonItem()
+        Me.CrearComprobantePagos.Caption = "Comercio Exterior"
+        Me.CrearComprobantePagos.Name = "CrearComprobantePagos"
+        Me.RibbonGeneralPageGroup7.ItemLinks.Add(Me.CrearComprobantePagos)
+        Me.ProcedeComplementoINE = New DevExpress.XtraBars.BarButtonItem()
+        Me.ProcedeComplementoINE.Caption = "INE"
+        Me.ProcedeComplementoINE.Name = "ProcedeComplementoINE"
+        Me.RibbonGeneralPageGroup7.ItemLinks.Add(Me.ProcedeComplementoINE)
+        Me.CrearComprobanteEducativos = New DevExpress.XtraBars.BarButtonItem()
+        Me.CrearComprobanteEducativos.Caption = "Educativos"
+        Me.CrearComprobanteEducativos.Name = "CrearComprobanteEducativos"
+        Me.RibbonGeneralPageGroup7.ItemLinks.Add(Me.CrearComprobanteEducativos)
+        Me.RibbonControl.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.ProcedeComplementoVehiculoUsado, Me.ProcedeComplementoVentaVehiculos, Me.ProcedeComplementoServiciosParciales, Me.CrearComprobantePagos, Me.ProcedeComplementoINE, Me.CrearComprobanteEducativos})
+        Me.RibbonGeneralPageGroup7.Name = "RibbonGeneralPageGroup7"
+        Me.RibbonGeneralPageGroup7.Text = "Complementos"
+        Me.RibbonGeneractorePage1.Groups.Add(Me.RibbonGeneralPageGroup7)
+        Me.ClientPanel.Controls.SetChildIndex(Me.gOperacionesPendientes, 0)
+        '
         'xFEC500110
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -1000,4 +1078,22 @@ Partial Class xFEC500110
     Friend WithEvents btnNCSinTimbre As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents ceiFacSimpPub32remision As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnImportarXML As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonGeneralPageGroup6 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonGeneralPageGroup7 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents cmdPreview As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnModificarOrdenDeCompra As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents Button_VistaPrevia As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents Busqueda As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btn_Detalle As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnEnviarSAT As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnEmitirFacturasPre As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnAsignarDestino As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnAsignarComplemento As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnIncorporarPedido As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ProcedeComplementoVehiculoUsado As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ProcedeComplementoVentaVehiculos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ProcedeComplementoServiciosParciales As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents CrearComprobantePagos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents ProcedeComplementoINE As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents CrearComprobanteEducativos As DevExpress.XtraBars.BarButtonItem
 End Class

@@ -1636,3 +1636,16 @@ CREATE TABLE EBOOK_SUBSETS (
 -- Contabilización automática (Procesos.CLS_ContabilizaBAL.ObtenInfoFACTURA): el libro
 -- ComprobantesEmitidos numera sus documentos con HDRId, el Id del comprobante.
 ALTER TABLE FACTURAK_COMPROBANTES ADD COLUMN HDRId integer GENERATED ALWAYS AS (Id) STORED;
+
+-- docs3 (xFEC500110, Facturak.xFEC501010): cuentas contables de los productos (CLS_ProductoBAL.cxc_ObtenProductosSinCuenta,
+-- DorlaTix CLS_ContabilizaBAL.ValidaProductosSin2cuentas), el pedido de la prefactura de cada operación
+-- (CLS_OperacionBAL.UpdatePedidoPreFactura) y la ayuda asignada a cada campo de los libros de comercio exterior (cceUtils.VerifyHelpInField).
+ALTER TABLE EBOOK_PRODUCTOS ADD COLUMN CveCtaContable text NOT NULL DEFAULT '';
+ALTER TABLE EBOOK_PRODUCTOS ADD COLUMN CveCtaContableIva text NOT NULL DEFAULT '';
+ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN Pedido integer NOT NULL DEFAULT 0;
+CREATE TABLE EBOOK_FIELDHELPS (
+    BookName  text    NOT NULL,
+    FieldName text    NOT NULL,
+    HelpId    integer NOT NULL,
+    PRIMARY KEY (BookName, FieldName)
+);

@@ -17,7 +17,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         ''' FacturaTerminado, OPERACIONID, Operacion, FolioSerie y CustomerRfc, que lee la facturación de clientes (xFEC500210).
         ''' </summary>
         Private Const PendientesSelect As String =
-            "SELECT o.Id AS iOperationID, o.Id AS Folio, o.Id, o.Id AS ""Id."", o.BookId, o.FolioSerie AS Serie, 0 AS Estado, 1 AS StatusInternal, 0 AS bGeneradoEnSatelite, " &
+            "SELECT o.Id AS iOperationID, o.Id AS Folio, o.Id AS DocumentNumber, o.Id, o.Id AS ""Id."", o.BookId, o.FolioSerie AS Serie, 0 AS Estado, 1 AS StatusInternal, 0 AS bGeneradoEnSatelite, " &
             "o.InvoiceDate AS FechaOperacion, o.ReceptorRfc AS RFC, o.ReceptorRazonSocial AS Cliente, o.NumeroOrden, " &
             "o.NumeroControl AS Referencia, o.Moneda, o.Subtotal, o.TotalIva, o.TotalImporte AS Total, " &
             "CASE WHEN o.IsGenerated THEN 1 ELSE 0 END AS FacturaTerminado, o.Id AS OPERACIONID, o.Id AS Operacion, o.FolioSerie, o.ReceptorRfc AS CustomerRfc{0} " &

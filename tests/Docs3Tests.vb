@@ -1,0 +1,147 @@
+Imports System.Reflection
+Imports LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.DefaultBooks
+Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
+Imports LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
+Imports LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms
+Imports Npgsql
+
+''' <summary>
+''' The fiscal documents screen (xFEC500110) that the main window opens, and the rules its
+''' generation rests on.
+''' </summary>
+<TestFixture>
+Public Class Docs3Tests
+
+    <OneTimeSetUp>
+    Public Sub Connect()
+        Program.CargaConfiguracion()
+        Program.IniciaSesion(String.Empty)
+    End Sub
+
+    ''' <summary>
+    ''' With a certificate in force and a series, the main window opens "Documentos Fiscales" as
+    ''' its child, listing the pending operations.
+    ''' </summary>
+    <Test>
+    Public Sub MainWindowOpensTheFiscalDocumentsListingThePendingOperation()
+        Dim serie = New CLS_SerieBAL().GetSeriesBySerie(NewSerie(1))
+        Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "Documentos"}, .TotalImporte = 232}
+        Call New CLS_OperacionBAL().Save(serie, op)
+        Dim cert = Execute("INSERT INTO FACTURAK_CERTIFICADOS (SerialNumber, ValidFrom, ValidTo) VALUES ('docs3', now() - interval '1 day', now() + interval '1 year') RETURNING Id")
+        Try
+            Dim texts As New List(Of String)
+            Using frm As Form = CType(Activator.CreateInstance(Program.BuscaPantalla(Program.PantallaPrincipal)), Form), boxes = Answer(texts, DialogResult.OK)
+                frm.WindowState = FormWindowState.Normal
+                frm.Show()
+                Application.DoEvents()
+                Dim docs = frm.MdiChildren.OfType(Of xFEC500110)().Single()
+                Dim rows = CType(CType(Control(docs, "gOperacionesPendientes"), DevExpress.XtraGrid.GridControl).DataSource, DataView).Cast(Of DataRowView)()
+                Dim mine = rows.Where(Function(r) CStr(r("Serie")) = serie.Serie).ToList()
+                CollectionAssert.AreEqual({op.Id}, mine.Select(Function(r) CInt(r("iOperationID"))).ToArray(), String.Join("|", texts))
+                Assert.AreEqual(232D, mine(0)("Total"))
+            End Using
+        Finally
+            Execute("DELETE FROM FACTURAK_CERTIFICADOS WHERE Id = @id", "id", cert)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Its credit-note button opens the credit note screen (xFEC590010) for the one marked
+    ''' operation; with none marked it asks for one, and a credit note operation is refused.
+    ''' </summary>
+    <Test>
+    Public Sub CreditNoteButtonOpensTheCreditNoteScreenForTheMarkedOperation()
+        Dim factura = New CLS_SerieBAL().GetSeriesBySerie(NewSerie(1))
+        Dim nota = New CLS_SerieBAL().GetSeriesBySerie(NewSerie(2))
+        Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "Nota"}, .TotalImporte = 10}
+        Call New CLS_OperacionBAL().Save(factura, op)
+        Dim opNota As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "Nota"}, .TotalImporte = 10}
+        Call New CLS_OperacionBAL().Save(nota, opNota)
+        Dim texts As New List(Of String)
+        Dim usuario = LORVAVEX.PROCNASA.GLOBAL.gUsuario, permisos = usuario.Permisos
+        ' The button follows the user's credit-note permission.
+        usuario.Permisos = Enumerable.Repeat(True, 32).ToArray()
+        Using frm As New xFEC500110(), boxes = Answer(texts, DialogResult.OK)
+            frm.Show()
+            Application.DoEvents()
+            usuario.Permisos = permisos
+            Dim boton = CType(Control(frm, "btnNotaCredito"), DevExpress.XtraBars.BarButtonItem)
+            boton.PerformClick()
+            Assert.IsTrue(texts.Any(Function(t) t.Contains("No hay comprobantes seleccionados")), String.Join("|", texts))
+            texts.Clear()
+            Mark(frm, opNota.Id)
+            boton.PerformClick()
+            Assert.IsTrue(texts.Any(Function(t) t.Contains("El tipo de la operación no es el correcto")), String.Join("|", texts))
+            texts.Clear()
+            Mark(frm, opNota.Id, False)
+            Mark(frm, op.Id)
+            boton.PerformClick()
+            Assert.IsTrue(texts.Any(Function(t) t.StartsWith("Cancelación")), String.Join("|", texts))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Posting checks of the generation: catalogue products with no account are listed, and the
+    ''' accounts a product lacks are named (none for a product not in the catalogue).
+    ''' </summary>
+    <Test>
+    Public Sub ProductsWithoutAccountsAreListedWithTheAccountsTheyLack()
+        Dim sin = "P" & Guid.NewGuid().ToString("N").Substring(0, 8), con = "P" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Execute("INSERT INTO EBOOK_PRODUCTOS (Code, CveCtaContableIva) VALUES (@c, '2100')", "c", sin)
+        Execute("INSERT INTO EBOOK_PRODUCTOS (Code, CveCtaContable, CveCtaContableIva) VALUES (@c, '4100', '2100')", "c", con)
+        Dim lista = CLS_ProductoBAL.cxc_ObtenProductosSinCuenta()
+        Assert.AreEqual(1, lista.Select("Identificacion = '" & sin & "'").Length)
+        Assert.AreEqual(0, lista.Select("Identificacion = '" & con & "'").Length)
+        Dim dorlaTix As New LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Procesos.DorlaTix.CLS_ContabilizaBAL()
+        Assert.AreEqual("CveCtaContable", dorlaTix.ValidaProductosSin2cuentas(sin))
+        Assert.AreEqual(String.Empty, dorlaTix.ValidaProductosSin2cuentas(con))
+        Assert.AreEqual(String.Empty, dorlaTix.ValidaProductosSin2cuentas("NOEXISTE" & sin))
+    End Sub
+
+#Region "Ayudas"
+
+    ''' <summary>Marks (or unmarks) the operation's row in the screen's pending grid.</summary>
+    Private Shared Sub Mark(ByVal frm As xFEC500110, ByVal OperationId As Integer, Optional ByVal Marcar As Boolean = True)
+        Dim view = CType(Control(frm, "grdView"), DevExpress.XtraGrid.Views.Grid.GridView)
+        Dim seleccion = CType(frm.GetType().GetField("M_GRD", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm), LORVAVEX.MINETRA.WinForms.Common.GridCheckMarksSelection)
+        For i = 0 To view.DataRowCount - 1
+            If CInt(CType(view.GetRow(i), DataRowView)("iOperationID")) = OperationId Then seleccion.SelectRow(i, Marcar)
+        Next
+    End Sub
+
+    Private Shared Function NewSerie(ByVal Tipo As Integer) As String
+        Dim serie As New CLS_SerieInfo With {.Serie = "D" & Guid.NewGuid().ToString("N").Substring(0, 8), .OperationType = Tipo, .BookId = 100 + Tipo, .FirstFolio = 1, .LastFolio = 1000, .NextFolio = 1}
+        Call New CLS_SerieBAL().Save(serie, True)
+        Return serie.Serie
+    End Function
+
+    ''' <summary>Answers every modal box (message or dialog) with the given result and keeps its text.</summary>
+    Private Shared Function Answer(ByVal Texts As List(Of String), ByVal Result As DialogResult) As Timer
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                   Texts.Add(box.Text & ": " & String.Join(" ", box.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) f.GetValue(box))))
+                                   box.DialogResult = Result
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    Private Shared Function Execute(ByVal SQL As String, ByVal ParamArray Parameters() As Object) As Object
+        Using cn As New NpgsqlConnection(LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString), cmd As New NpgsqlCommand(SQL, cn)
+            For i = 0 To Parameters.Length - 2 Step 2
+                cmd.Parameters.AddWithValue(CStr(Parameters(i)), Parameters(i + 1))
+            Next
+            cn.Open()
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    Private Shared Function Control(ByVal form As Form, ByVal name As String) As Object
+        Return form.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(form)
+    End Function
+
+#End Region
+
+End Class
