@@ -143,4 +143,22 @@ Public Class Emit4Tests
                         End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Ver PDF writes the marked invoice's PDF and Ver XML shows it in the XML viewer.
+    ''' </summary>
+    <Test>
+    Public Sub MarkedInvoiceIsShownAsXmlAndPdf()
+        Program.CargaConfiguracion()
+        Dim info = StampedInvoice()
+        Dim texts As New List(Of String)
+        OnScreen(texts, Sub(frm)
+                            Marca(frm, info)
+                            Boton(frm, "ShowPDFBarButtonItem").PerformClick()
+                            Dim temp = MOD_General.gSystemConfig.TempDirectory.Replace("\", "/") & "x"
+                            Assert.AreEqual(1, Directory.GetFiles(Path.GetDirectoryName(temp), String.Format("*{0}_{1}_{2:yyyy}-*.pdf", info.FolioSeries, info.FolioNumber, Now)).Length, String.Join("|", texts))
+                            Boton(frm, "ShowXMLBarButtonItem").PerformClick()
+                            Assert.Contains("Vista Previa del Comprobante", texts)
+                        End Sub)
+    End Sub
+
 End Class
