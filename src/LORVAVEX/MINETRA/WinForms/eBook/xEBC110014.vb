@@ -102,6 +102,10 @@ Namespace Global.LORVAVEX.MINETRA.WinForms.eBook
             ClientPanel.Controls.Add(HeaderXtraUserControl)
             If Document IsNot Nothing Then
                 DetailGrid = New DataGridView With {.Name = "DetailGrid", .Dock = DockStyle.Bottom, .Height = ClientPanel.Height \ 2, .DataSource = Document.dtDet}
+                ' El número de cada renglón y el del documento los da la base al guardar.
+                AddHandler DetailGrid.DataBindingComplete, Sub() DetailGrid.Columns.Cast(Of DataGridViewColumn)().
+                    Where(Function(c) Document.dtDet.Columns(c.DataPropertyName).AutoIncrement OrElse c.DataPropertyName.Equals(CLS_Book_Document.KeyColumn, StringComparison.OrdinalIgnoreCase)).
+                    ToList().ForEach(Sub(c) c.Visible = False)
                 ClientPanel.Controls.Add(DetailGrid)
             End If
             objDocumentUI = HeaderXtraUserControl.objDocumentUI
