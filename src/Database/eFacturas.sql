@@ -1637,6 +1637,10 @@ CREATE TABLE EBOOK_SUBSETS (
 -- ComprobantesEmitidos numera sus documentos con HDRId, el Id del comprobante.
 ALTER TABLE FACTURAK_COMPROBANTES ADD COLUMN HDRId integer GENERATED ALWAYS AS (Id) STORED;
 
+-- Asistente de series (xFEC790010): el libro FAC092506 son los datos de la empresa, que su primera
+-- página muestra (el renglón de EBOOK_COMPANIA cuyo Id es el número de documento de la empresa).
+INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES ('FAC092506', 'Datos de la empresa', 'EBOOK_COMPANIA');
+
 -- oper: el libro de operaciones de cada tipo de comprobante (FC210010 devuelve el Id del tipo como
 -- libro y la ventana principal captura en él con xEBC110014). El Id de cada tipo es el de su libro,
 -- cuyas tablas son las de las operaciones; las series sin libro guardan sus operaciones en el de su
@@ -1711,3 +1715,17 @@ INSERT INTO EBOOK_TEMPLATE_FIELDS (TemplateId, FieldName, Description, Position)
     (210010, 'Descripcion', 'Descripción', 15), (210010, 'Cargo', 'Cargo', 16), (210010, 'Abono', 'Abono', 17),
     (210010, 'FechaFacturacion', 'Fecha de facturación', 18), (210010, 'VigenciaInicio', 'Inicio de vigencia', 19),
     (210010, 'Cargos', 'Cargos', 20), (210010, 'Observaciones', 'Observaciones', 21);
+
+
+-- docs3 (xFEC500110, Facturak.xFEC501010): cuentas contables de los productos (CLS_ProductoBAL.cxc_ObtenProductosSinCuenta,
+-- DorlaTix CLS_ContabilizaBAL.ValidaProductosSin2cuentas), el pedido de la prefactura de cada operación
+-- (CLS_OperacionBAL.UpdatePedidoPreFactura) y la ayuda asignada a cada campo de los libros de comercio exterior (cceUtils.VerifyHelpInField).
+ALTER TABLE EBOOK_PRODUCTOS ADD COLUMN CveCtaContable text NOT NULL DEFAULT '';
+ALTER TABLE EBOOK_PRODUCTOS ADD COLUMN CveCtaContableIva text NOT NULL DEFAULT '';
+ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN Pedido integer NOT NULL DEFAULT 0;
+CREATE TABLE EBOOK_FIELDHELPS (
+    BookName  text    NOT NULL,
+    FieldName text    NOT NULL,
+    HelpId    integer NOT NULL,
+    PRIMARY KEY (BookName, FieldName)
+);
