@@ -2369,11 +2369,10 @@ Public Class CLS_RecepcionPagos
                                 Dim _Sucursal As New CLS_SurcursalInfo
                                 _Sucursal = frmPagos.S_SucursalInfo
 
-                                ' Extras joins the residence and NumRegIdTrib with the separator
-                                ' literal, and the caller must split on the same literal. Example:
-                                ' "R" and "N" give "R|#|#|#|#|#|#|N". An empty field still leaves
-                                ' the separator in place.
-                                Extras = frmPagos.txtReceptorResidenciaFiscal.Text + "|#|#|#|#|#|#|" + _
+                                ' Extras joins the residence and NumRegIdTrib with a comma, which
+                                ' the callers split on. Example: "R" and "N" give "R,N". An empty
+                                ' field still leaves the comma in place.
+                                Extras = frmPagos.txtReceptorResidenciaFiscal.Text + "," + _
                                         frmPagos.txtReceptorNumRegIdTrib.Text
 
                                 ' PM_SucursalInfo is ByRef, so the branch chosen in the dialog

@@ -19,10 +19,11 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 
         ''' <summary>
         ''' Columnas de la lista de emitidos, con los nombres que leen las acciones de la rejilla
-        ''' (CLS_Invoices): Id, BookId, Serie, EmailReceptor, EmailEnviados, EsCancelado...
+        ''' (CLS_Invoices): Id, BookId, Serie, EmailReceptor, EmailEnviados, EsCancelado...; el UUID también
+        ''' como IdDocumento, el documento relacionado que lee el complemento de pago (xFEC1130010).
         ''' </summary>
         Private Const EmitidosSelect As String =
-            "SELECT c.Id, c.ComprobanteBookId AS BookId, c.FolioSeries AS Serie, c.FolioNumber AS Folio, c.UUID, " &
+            "SELECT c.Id, c.ComprobanteBookId AS BookId, c.FolioSeries AS Serie, c.FolioNumber AS Folio, c.UUID, c.UUID AS IdDocumento, " &
             "c.InvoiceDate AS Fecha, c.FechaTimbrado, c.Version, c.EmisorRFC, c.ReceptorRfc AS ReceptorRFC, c.ReceptorName AS ReceptorNombre, " &
             "c.Email AS EmailReceptor, CAST(c.IsSent AS integer) AS EmailEnviados, c.SubTotal, c.Iva, c.Total, c.Moneda, c.Paridad AS TipoCambio, " &
             "CAST(c.IsCancelled AS integer) AS EsCancelado, CAST(c.isCancelledSAT AS integer) AS EsCanceladoSAT, " &
