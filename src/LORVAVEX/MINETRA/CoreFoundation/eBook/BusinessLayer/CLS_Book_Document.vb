@@ -82,7 +82,32 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
                     da.Fill(dt)
                 End Using
             End Using
+            PrepareNewRows(dt)
             Return dt
+        End Function
+
+        ''' <summary>
+        ''' Prepara la tabla para renglones nuevos: se numeran hacia abajo desde -1 hasta que la base
+        ''' les da su número, y las columnas que no admiten nulos empiezan en cero, falso o vacío.
+        ''' </summary>
+        Friend Shared Sub PrepareNewRows(ByVal Table As DataTable)
+            For Each column As DataColumn In Table.Columns
+                If column.AutoIncrement Then
+                    column.AutoIncrementSeed = -1
+                    column.AutoIncrementStep = -1
+                ElseIf Not column.AllowDBNull AndAlso IsDBNull(column.DefaultValue) Then
+                    If column.DataType Is GetType(String) Then
+                        column.DefaultValue = String.Empty
+                    ElseIf column.DataType Is GetType(Boolean) OrElse IsNumericType(column.DataType) Then
+                        column.DefaultValue = Convert.ChangeType(0, column.DataType)
+                    End If
+                End If
+            Next
+        End Sub
+
+        Private Shared Function IsNumericType(ByVal DataType As Type) As Boolean
+            Return DataType Is GetType(Integer) OrElse DataType Is GetType(Long) OrElse DataType Is GetType(Short) OrElse
+                   DataType Is GetType(Decimal) OrElse DataType Is GetType(Double) OrElse DataType Is GetType(Single)
         End Function
 
         ''' <summary>
@@ -113,7 +138,8 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
         Friend Shared Sub Write(ByVal Table As String, ByVal Data As DataTable, ByVal cn As NpgsqlConnection, ByVal tr As NpgsqlTransaction)
             Using da As New NpgsqlDataAdapter(String.Format("SELECT * FROM {0}", Table), cn)
                 da.SelectCommand.Transaction = tr
-                Using cb As New NpgsqlCommandBuilder(da)
+                ' Un renglón se cambia o borra por su llave, con los valores que tiene ahora.
+                Using cb As New NpgsqlCommandBuilder(da) With {.ConflictOption = ConflictOption.OverwriteChanges}
                     ' Copias de los comandos generados, para que el generador no los rehaga al guardar.
                     da.InsertCommand = CType(cb.GetInsertCommand(True).Clone(), NpgsqlCommand)
                     da.UpdateCommand = CType(cb.GetUpdateCommand(True).Clone(), NpgsqlCommand)
@@ -153,14 +179,17 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
 
         ''' <summary>
         ''' Copia el documento cargado (encabezado y detalle, con los valores que tiene ahora) como
-        ''' documento nuevo del libro dado, que usa la misma plantilla.
+        ''' documento nuevo del libro dado, que usa la misma plantilla; la columna BookId de la copia,
+        ''' cuando la tiene, es ese libro.
         ''' </summary>
         Public Sub CopyDocumentTo(ByVal BookId As Integer)
             Dim target As CLS_BookInfo = New CLS_Book() With {.ConnectionString = _connectionString}.GetBook(BookId)
             If target Is Nothing Then Throw New ArgumentException(String.Format("No existe el libro {0}.", BookId))
             Dim copy As New CLS_Book_Document(target, _connectionString)
             For Each row As DataRow In dtEnc.Rows
-                copy.dtEnc.Rows.Add(CopyRow(row, copy.dtEnc))
+                Dim copia As DataRow = CopyRow(row, copy.dtEnc)
+                If copy.dtEnc.Columns.Contains("BookId") Then copia("BookId") = target.Id
+                copy.dtEnc.Rows.Add(copia)
             Next
             If HasDetail AndAlso copy.HasDetail Then
                 For Each row As DataRow In dtDet.Rows
