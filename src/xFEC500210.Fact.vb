@@ -56,8 +56,11 @@ Partial Public Class xFEC500210
         ImprimirFactura()
     End Sub
 
+    ''' <summary>
+    ''' Importa las prefacturas OnQ: los XML de la carpeta de entrada de la interfaz de hotel (LeerArchivo).
+    ''' </summary>
     Private Sub ImportarPrefacturasOnQ()
-        Throw New NotSupportedException("La importación de prefacturas por layout (interfaz 4) no está disponible.")
+        LeerArchivo()
     End Sub
 
     ''' <summary>

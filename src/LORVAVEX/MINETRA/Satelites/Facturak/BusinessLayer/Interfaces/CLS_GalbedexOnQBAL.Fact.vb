@@ -30,10 +30,10 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Interfaces
     Partial Public Class CLS_XMLNavisionBAL
 
         ''' <summary>
-        ''' La configuración de la importación XML (el renglón de menor Id); sin renglón, una vacía.
+        ''' La configuración de la importación XML (el renglón de menor HDRId: el documento que editan las opciones de xFEC670010); sin renglón, una vacía.
         ''' </summary>
         Public Function LoadGeneralConfiguracion() As CLS_XMLNavisionInfo
-            Return If(ToList(Of CLS_XMLNavisionInfo)(Query("SELECT * FROM FACTURAK_XMLNAVISION_CONFIG ORDER BY Id LIMIT 1")).FirstOrDefault(), New CLS_XMLNavisionInfo())
+            Return If(ToList(Of CLS_XMLNavisionInfo)(Query("SELECT * FROM FACTURAK_XMLNAVISION_CONFIG ORDER BY HDRId LIMIT 1")).FirstOrDefault(), New CLS_XMLNavisionInfo())
         End Function
 
         Public Sub ImportXMLMGARZA(ByVal Archivo As System.IO.FileInfo, ByVal Configuracion As CLS_XMLNavisionInfo)

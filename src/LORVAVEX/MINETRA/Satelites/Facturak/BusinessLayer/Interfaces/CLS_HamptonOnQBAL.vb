@@ -10,10 +10,10 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Interfaces
     Public Class CLS_HamptonOnQBAL
 
         ''' <summary>
-        ''' La configuración de la interfaz (el renglón de menor Id); sin renglón, una con tasas 0.
+        ''' La configuración de la interfaz (el renglón de menor HDRId: el documento que editan las opciones de xFEC670010); sin renglón, una con tasas 0.
         ''' </summary>
         Public Function LoadGeneralConfiguracion() As CLS_HamptonOnQInfo
-            Return If(ToList(Of CLS_HamptonOnQInfo)(Query("SELECT * FROM FACTURAK_HAMPTONONQ_CONFIG ORDER BY Id LIMIT 1")).FirstOrDefault(), New CLS_HamptonOnQInfo())
+            Return If(ToList(Of CLS_HamptonOnQInfo)(Query("SELECT * FROM FACTURAK_HAMPTONONQ_CONFIG ORDER BY HDRId LIMIT 1")).FirstOrDefault(), New CLS_HamptonOnQInfo())
         End Function
 
         ''' <summary>

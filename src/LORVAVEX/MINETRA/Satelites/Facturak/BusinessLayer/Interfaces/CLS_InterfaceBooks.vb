@@ -95,7 +95,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Interfaces
         Private Const BookName As String = "Prefacturas OnQ"
 
         Public Shared Function GetBookStructure(ByVal Owner As String) As CLS_BookInfo
-            Return New CLS_BookInfo With {.Name = BookName, .Description = "Prefacturas OnQ", .HeaderTableName = "FACTURAK_PREFACTURAS_ONQ"}
+            Return New CLS_BookInfo With {.Name = BookName, .Description = "Prefacturas OnQ", .HeaderTableName = "FACTURAK_HAMPTONONQ_CONFIG"}
         End Function
 
         Public Function GetDocumentId() As Integer
@@ -109,7 +109,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Interfaces
         Private Const BookName As String = "Prefacturas XML Navision"
 
         Public Shared Function GetBookStructure(ByVal Owner As String) As CLS_BookInfo
-            Return New CLS_BookInfo With {.Name = BookName, .Description = "Prefacturas XML Navision", .HeaderTableName = "FACTURAK_PREFACTURAS_NAVISION"}
+            Return New CLS_BookInfo With {.Name = BookName, .Description = "Prefacturas XML Navision", .HeaderTableName = "FACTURAK_XMLNAVISION_CONFIG"}
         End Function
 
         Public Function GetDocumentId() As Integer
