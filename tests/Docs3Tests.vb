@@ -98,6 +98,33 @@ Public Class Docs3Tests
         Assert.AreEqual(String.Empty, dorlaTix.ValidaProductosSin2cuentas("NOEXISTE" & sin))
     End Sub
 
+    ''' <summary>
+    ''' The pending invoices screen (Facturak.xFEC501010) lists the pending operation of an
+    ''' invoice series; generating the marked one previews its invoice.
+    ''' </summary>
+    <Test>
+    Public Sub PendingInvoicesScreenListsTheOperationAndPreviewsIt()
+        Dim serie = New CLS_SerieBAL().GetSeriesBySerie(NewSerie(1))
+        Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "Vista"}, .TotalImporte = 116, .Moneda = "MXN", .Paridad = 1}
+        op.Detalle.Add(New CLS_OperacionDetalleInfo With {.Descripcion = "Servicio", .Cantidad = 1, .ValorUnitario = 100, .Importe = 100, .IvaImporte = 16})
+        Call New CLS_OperacionBAL().Save(serie, op)
+        Dim texts As New List(Of String)
+        Dim usuario = LORVAVEX.PROCNASA.GLOBAL.gUsuario, permisos = usuario.Permisos
+        usuario.Permisos = Enumerable.Repeat(True, 32).ToArray()
+        Using frm As New xFEC501010(), boxes = Answer(texts, DialogResult.OK)
+            frm.Show()
+            Application.DoEvents()
+            usuario.Permisos = permisos
+            Dim view = CType(Control(frm, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
+            Dim fila = Enumerable.Range(0, view.DataRowCount).Single(Function(i) CInt(CType(view.GetRow(i), DataRowView)("iOperationID")) = op.Id)
+            Dim seleccion = CType(frm.GetType().GetField("gridCheckMarksSelection", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm), LORVAVEX.MINETRA.WinForms.Common.GridCheckMarksSelection)
+            seleccion.SelectRow(fila, True)
+            CType(Control(frm, "btnGenerarComprobante"), DevExpress.XtraBars.BarButtonItem).PerformClick()
+        End Using
+        Assert.IsTrue(texts.Any(Function(t) t.StartsWith("XtraReportFactura")), String.Join("|", texts))
+        Assert.IsFalse(texts.Any(Function(t) t.Contains("error")), String.Join("|", texts))
+    End Sub
+
 #Region "Ayudas"
 
     ''' <summary>Marks (or unmarks) the operation's row in the screen's pending grid.</summary>
