@@ -4,8 +4,9 @@ Imports LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms
 Imports LORVAVEX.PROCNASA.DataAccess
 
 ''' <summary>
-''' The rest of the series and print rules issue: the series wizard (xFEC790010) and a print rule
-''' saved with a printer of this machine (xFEC830010, the CUPS PDF printer that tests/run.sh starts).
+''' The rest of the series and print rules issue: the series wizard (xFEC790010), the folio range
+''' check of the series key (xFEC240410) and a print rule saved with a printer of this machine
+''' (xFEC830010, the CUPS PDF printer that tests/run.sh starts).
 ''' </summary>
 <TestFixture>
 Public Class Series2Tests
@@ -91,6 +92,28 @@ Public Class Series2Tests
             Assert.IsNotNull(combo.DataSource, String.Join("|", texts))
             CollectionAssert.Contains(CType(combo.DataSource, DataTable).DefaultView.Cast(Of DataRowView).Select(Function(r) r("Serie")).ToArray(), name)
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' The series key screen (xFEC240410) refuses a folio range whose first folio is not below its
+    ''' last, with its message, and writes no key file.
+    ''' </summary>
+    <Test>
+    Public Sub SeriesKeyWithAnInvertedFolioRangeIsRefused()
+        Dim name = "R" & Guid.NewGuid().ToString("N").Substring(0, 7).ToUpper()
+        Dim texts As New List(Of String)
+        Using frm As New xFEC240410(), boxes = Answer(texts, DialogResult.OK)
+            frm.Show()
+            Application.DoEvents()
+            Dim values As New Dictionary(Of String, String) From {{"txtRfc", "EKU9003173C9"}, {"txtSerie", name}, {"txtClaveAprobacion", "1"}, {"spnAnyAprobacion", "2010"},
+                                                                  {"spnFolioInicial", "500"}, {"spnFolioFinal", "500"}, {"txtVersion", "2.0"}, {"txtDisplayCadenaEstado", "Activo"}}
+            For Each pair In values
+                CType(Control(frm, pair.Key), DevExpress.XtraEditors.TextEdit).Text = pair.Value
+            Next
+            CType(Control(frm, "cmdProcesar"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+        End Using
+        Assert.IsTrue(texts.Any(Function(t) t.Contains("El Folio Inicial debe ser Menor que el Folio Final")), String.Join("|", texts))
+        Assert.IsFalse(IO.File.Exists(Path.Combine(Application.StartupPath, "TempFiles", "EKU9003173C9_" & name & "_500_500.xml")))
     End Sub
 
 #Region "Helpers"

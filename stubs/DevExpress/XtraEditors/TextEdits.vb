@@ -318,6 +318,8 @@ Namespace Global.DevExpress.XtraEditors
         Protected Overrides Function CreateInnerControl() As Control
             Dim nud As New NumericUpDown() With {.Minimum = Decimal.MinValue, .Maximum = Decimal.MaxValue}
             AddHandler nud.ValueChanged, AddressOf Spin_ValueChanged
+            ' Typed digits count at once, as in the suite's editor (the NumericUpDown takes them only when it validates).
+            AddHandler nud.TextChanged, AddressOf Inner_TextChanged
             Return nud
         End Function
 
