@@ -20,11 +20,11 @@ Namespace Global.LORVAVEX.MINETRA.WinForms.eBook
         Public Sub New(ByVal FieldName As String, ByVal Caption As String)
             Me.FieldName = FieldName
             Name = FieldName
-            lblField = New LabelControl With {.Text = Caption, .Location = New Point(4, 6), .AutoSize = False, .Width = 150}
+            lblField = New LabelControl With {.Text = Caption, .Location = New Point(4, 6), .AutoSize = False, .Size = New Size(150, 20)}
             txtField = New TextEdit With {.Location = New Point(160, 3), .Width = 240, .Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right}
+            Size = New Size(410, 28)
             Controls.Add(lblField)
             Controls.Add(txtField)
-            Size = New Size(410, 28)
         End Sub
 
         ''' <summary>
