@@ -53,8 +53,14 @@ Public Class MainWindowTests
             Dim texts As New List(Of String)
             Using frm As New FC210010(), boxes = Answer(texts, DialogResult.OK)
                 frm.Show()
-                Application.DoEvents()
                 Dim cboOperacion = CType(Control(frm, "cboOperacion"), ComboBox)
+                ' FC210010 loads its lists when the window manager first activates it.
+                Dim started = Date.Now
+                While cboOperacion.DataSource Is Nothing AndAlso (Date.Now - started).TotalSeconds < 10
+                    frm.Activate()
+                    Application.DoEvents()
+                    Threading.Thread.Sleep(20)
+                End While
                 ' A type with no series of the user cannot be accepted.
                 cboOperacion.SelectedValue = 1
                 CType(Control(frm, "btnAceptar"), DevExpress.XtraEditors.SimpleButton).PerformClick()
