@@ -65,4 +65,15 @@ Public Module MOD_General
         Return Global.LORVAVEX.PROCNASA.DataAccess.SqlHelper.BuildSQLConnectionString(project.EbookServer, project.EbookUser, project.EbookPassword, project.EbookDatabase)
     End Function
 
+    ' Columnas de la lista de comprobantes emitidos que lee la refacturación de xFEC540011.
+    Public Const ECMP_ID As String = "Id"
+    Public Const IMPT01_START_ID As String = "BookId"
+    Public Const ORDESIVA As String = "Total"
+    Public Const EIMP01I As String = "Total"
+    Public Const EIMP02D As String = "ReceptorRFC"
+    Public Const EIMP01 As String = "Serie"
+    Public Const IMPT01_FLIO As String = "Folio"
+    Public Const AF016S As String = "EsPrepago"
+    Public Const AF016C As String = "EsCancelado"
+
 End Module

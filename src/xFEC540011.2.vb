@@ -168,6 +168,46 @@ Partial Public Class xFEC540011
         Me.btnMensajero = New DevExpress.XtraBars.BarButtonItem()
         Me.DefaultLookAndFeel1 = New DevExpress.LookAndFeel.DefaultLookAndFeel(Me.components)
         Me.SplashScreenManager1 = New SplashScreenManager(Me, GetType(WaitForm1), True, True)
+        Me.grdCFD = New DevExpress.XtraGrid.GridControl()
+        Me.grvCFD = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.colSerieAndFolio = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.colFolio = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.colUUID = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.colFecha = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.colReceptorRFC = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.colReceptorNombre = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.colTotal = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.colEmailReceptor = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.colEsCancelado = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.colEstatusDeCancelacion = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.LabelControlMes = New DevExpress.XtraEditors.LabelControl()
+        Me.txtFolio = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.RibbonPageGroupComprobantes = New DevExpress.XtraBars.Ribbon.RibbonPageGroup()
+        Me.btnShowData = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnGenaratePdfByStored = New DevExpress.XtraBars.BarButtonItem()
+        Me.mnuExportXML = New DevExpress.XtraBars.BarButtonItem()
+        Me.mnuExportPDF = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnCreditNote = New DevExpress.XtraBars.BarButtonItem()
+        Me.cmdListaPagos = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnConsultaEbook = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnFacturasRecibidas = New DevExpress.XtraBars.BarButtonItem()
+        Me.EXPORT_TO_DIGITALIZADOR = New DevExpress.XtraBars.BarButtonItem()
+        Me.NAVBARGROUP_DIGITALIZADOR = New DevExpress.XtraNavBar.NavBarGroup()
+        Me.PERMISO_CONSULTA_CFDI = New DevExpress.XtraBars.BarButtonItem()
+        Me.PERMISO_EFACTURA = New DevExpress.XtraBars.BarButtonItem()
+        Me.PERMISO_CANCELACION = New DevExpress.XtraBars.BarButtonItem()
+        Me.PERMISO_PRECONTABILIDAD = New DevExpress.XtraBars.BarButtonItem()
+        Me.PERMISO_IMPORTAR_FACTURAS = New DevExpress.XtraBars.BarButtonItem()
+        Me.PERMISO_EXPORTAR_FACTURAS = New DevExpress.XtraBars.BarButtonItem()
+        Me.PERMISO_CAMBIAR_MES = New DevExpress.XtraBars.BarButtonItem()
+        Me.PERMISO_GUIA_XML_SECUNDARIO = New DevExpress.XtraBars.BarButtonItem()
+        Me.PERMISO_ELIMINAR_FACTURAS = New DevExpress.XtraBars.BarButtonItem()
+        Me.PERMISO_CFDI_2_0 = New DevExpress.XtraBars.BarButtonItem()
+        Me.PERMISO_CFDI_2_0_POR_LOTES = New DevExpress.XtraBars.BarButtonItem()
+        Me.PERMISO_CFDI_RETENCIONES_2_0 = New DevExpress.XtraBars.BarButtonItem()
+        Me.PERMISO_ENVIO_A_GUARDATA = New DevExpress.XtraBars.BarButtonItem()
+        Me.PERMISO_EXPORTAR_FACTURAS_A_GUARDATA = New DevExpress.XtraBars.BarButtonItem()
+        Me.PERMISO_ENVIAR_A_GUARDATA = New DevExpress.XtraBars.BarButtonItem()
         CType(Me.RibbonControl, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ClientPanel, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.ClientPanel.SuspendLayout()
@@ -1205,6 +1245,101 @@ Partial Public Class xFEC540011
         Me.btnMensajero.Id = 28
         Me.btnMensajero.ImageOptions.LargeImageIndex = 26
         Me.btnMensajero.Name = "btnMensajero"
+        '
+        'grdCFD: la lista de comprobantes emitidos del mes (RetrieveData)
+        '
+        Me.grdCFD.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.grdCFD.MainView = Me.grvCFD
+        Me.grdCFD.Name = "grdCFD"
+        Me.grdCFD.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.grvCFD})
+        Me.grvCFD.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.colSerieAndFolio, Me.colFolio, Me.colUUID, Me.colFecha, Me.colReceptorRFC, Me.colReceptorNombre, Me.colTotal, Me.colEmailReceptor, Me.colEsCancelado, Me.colEstatusDeCancelacion})
+        Me.grvCFD.GridControl = Me.grdCFD
+        Me.grvCFD.Name = "grvCFD"
+        Me.colSerieAndFolio.Caption = "Serie"
+        Me.colSerieAndFolio.FieldName = "Serie"
+        Me.colFolio.Caption = "Folio"
+        Me.colFolio.FieldName = "Folio"
+        Me.colUUID.Caption = "UUID"
+        Me.colUUID.FieldName = "UUID"
+        Me.colFecha.Caption = "Fecha"
+        Me.colFecha.FieldName = "Fecha"
+        Me.colReceptorRFC.Caption = "RFC Receptor"
+        Me.colReceptorRFC.FieldName = "ReceptorRFC"
+        Me.colReceptorNombre.Caption = "Receptor"
+        Me.colReceptorNombre.FieldName = "ReceptorNombre"
+        Me.colTotal.Caption = "Total"
+        Me.colTotal.FieldName = "Total"
+        Me.colEmailReceptor.Caption = "Correo"
+        Me.colEmailReceptor.FieldName = "EmailReceptor"
+        Me.colEsCancelado.Caption = "Cancelado"
+        Me.colEsCancelado.FieldName = "EsCancelado"
+        Me.colEstatusDeCancelacion.Caption = "Estatus de cancelación"
+        Me.colEstatusDeCancelacion.FieldName = "EstatusDeCancelacion"
+        For Each Columna As DevExpress.XtraGrid.Columns.GridColumn In Me.grvCFD.Columns
+            Columna.Name = "col" & Columna.FieldName
+            Columna.OptionsColumn.AllowEdit = False
+            Columna.Visible = True
+        Next
+        Me.GridControl4.Visible = False
+        Me.ClientPanel.Controls.Add(Me.grdCFD)
+        Me.grdCFD.BringToFront()
+        '
+        'LabelControlMes, txtFolio: el mes de la lista
+        '
+        Me.LabelControlMes.Location = New System.Drawing.Point(360, 6)
+        Me.LabelControlMes.Name = "LabelControlMes"
+        Me.LabelControlMes.Text = "Mes"
+        Me.txtFolio.Location = New System.Drawing.Point(390, 2)
+        Me.txtFolio.Name = "txtFolio"
+        Me.txtFolio.Size = New System.Drawing.Size(100, 20)
+        Me.PanelControl1.Controls.Add(Me.LabelControlMes)
+        Me.PanelControl1.Controls.Add(Me.txtFolio)
+        '
+        'RibbonPageGroupComprobantes: las acciones sobre los comprobantes marcados
+        '
+        Me.btnShowData.Caption = "Ver XML"
+        Me.btnShowData.Name = "btnShowData"
+        Me.btnGenaratePdfByStored.Caption = "Ver PDF"
+        Me.btnGenaratePdfByStored.Name = "btnGenaratePdfByStored"
+        Me.mnuExportXML.Caption = "Exportar XML"
+        Me.mnuExportXML.Name = "mnuExportXML"
+        Me.mnuExportPDF.Caption = "Exportar PDF"
+        Me.mnuExportPDF.Name = "mnuExportPDF"
+        Me.btnCreditNote.Caption = "Nota de Crédito"
+        Me.btnCreditNote.Name = "btnCreditNote"
+        Me.btnCreditNote.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
+        Me.cmdListaPagos.Caption = "Consulta de Pagos"
+        Me.cmdListaPagos.Name = "cmdListaPagos"
+        Me.RibbonControl.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.btnShowData, Me.btnGenaratePdfByStored, Me.mnuExportXML, Me.mnuExportPDF, Me.btnCreditNote, Me.cmdListaPagos})
+        Me.RibbonPageGroupComprobantes.ItemLinks.Add(Me.btnShowData)
+        Me.RibbonPageGroupComprobantes.ItemLinks.Add(Me.btnGenaratePdfByStored)
+        Me.RibbonPageGroupComprobantes.ItemLinks.Add(Me.mnuExportXML)
+        Me.RibbonPageGroupComprobantes.ItemLinks.Add(Me.mnuExportPDF)
+        Me.RibbonPageGroupComprobantes.ItemLinks.Add(Me.btnCreditNote)
+        Me.RibbonPageGroupComprobantes.ItemLinks.Add(Me.cmdListaPagos)
+        Me.RibbonPageGroupComprobantes.Name = "RibbonPageGroupComprobantes"
+        Me.RibbonPageGroupComprobantes.Text = "Comprobantes"
+        Me.RibbonPage1.Groups.Add(Me.RibbonPageGroupComprobantes)
+        '
+        'Los mismos controles bajo los otros nombres que leen las piezas de la forma
+        '
+        Me.gdGrid = Me.grvCFD
+        Me.gvFacturas = Me.grvCFD
+        Me.Grid = Me.grdCFD
+        Me.txtmonth = Me.txtFolio
+        Me.teMes = Me.txtFolio
+        Me.spnComprobanteBook = Me.tbrNumCertificado
+        Me.yearCreated = Me.tbrNumCertificado
+        Me.tePeriodo = Me.tbrNumCertificado
+        Me.cmdUpdateCFDGrid = Me.btnBuscarPorFiltro
+        Me.BtnSearch = Me.btnBuscarPorFiltro
+        Me.bRefresh = Me.btnBuscarPorFiltro
+        Me.btnActualizar = Me.btnBuscarPorFiltro
+        Me.btnActualiza = Me.btnBuscarPorFiltro
+        Me.btnCancelar = Me.btnBuscarPorFiltro
+        Me.grdLookUpEditBook = Me.ProgressControl1
+        Me.gcOperaciones = Me.ProgressControl1
+        Me.WaitForm1 = Me.SplashScreenManager1
         '
         'xFEC540011
         '

@@ -246,7 +246,7 @@ Partial Public Class xFEC540011
                 ' Moving focus off the grid closes any open cell editor, so a check mark still
                 ' being edited is posted before the selection is read.
                 Me.ProcessTabKey(True)
-                ClsInvoices.ReSendByEmail(check, SplashScreenManager1)
+                ClsInvoices.ReSendByEmail(check, ProgressControl1)
             Catch ex As Exception
                 MessageBox.Show(String.Format("Error: {0}", ex.Message))
             Finally

@@ -61,10 +61,10 @@ Partial Public Class xFEC540011
           Exit Sub
         End If
 
-        ' Columns 3 and 4 supply the Id and ComprobanteBookId used to load the stored invoice. A
+        ' Columns Id and BookId supply the Id and ComprobanteBookId used to load the stored invoice. A
         ' non-numeric cell throws into the outer handler.
-        Dim sSerie As Integer = TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item(3)
-        Dim sFolio As Integer = TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item(4)
+        Dim sSerie As Integer = TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("Id")
+        Dim sFolio As Integer = TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("BookId")
 
         'En caso de venta de pagos checar si el pago ya esta timbrado si es asi pedirle que lo cancele primero
         Dim oComprobanteInfo As New CLS_ComprobanteInfo
@@ -77,12 +77,12 @@ Partial Public Class xFEC540011
         ' Linked payments matter only when both the configuration and the stored invoice are
         ' version 4.0.
         If gGeneralConfig.CFDVersion = CLS_GeneralConfigInfo.eCFDVersion.ver40 And oComprobanteInfo.Version = "4.0" Then
-          ' Linked payment receipts are looked up by the UUID in column 2 only when columns 8 and
-          ' 58 differ.
-          If CDec(TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item(8).ToString()) <> CDec(IIf(Not TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item(58) = vbEmpty, TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item(58).ToString(), 0)) Then
+          ' Linked payment receipts are looked up by the UUID column only when the Total and
+          ' Saldo columns differ.
+          If CDec(TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("Total").ToString()) <> CDec(IIf(Not TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("Saldo") = vbEmpty, TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("Saldo").ToString(), 0)) Then
             Dim oComprobante As New CLS_RecepcionPagosBAL
             Dim dtPagos As DataTable
-            dtPagos = oComprobante.GetComprobantesByUUID(TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item(2).ToString())
+            dtPagos = oComprobante.GetComprobantesByUUID(TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("UUID").ToString())
             If dtPagos IsNot Nothing Then
               If dtPagos.Rows.Count > 0 Then
                 ' Only the first payment row returned is examined here. The service variant below
@@ -116,7 +116,7 @@ Partial Public Class xFEC540011
         SetProgramMessage("Proceso de Cancelación")
 
         'Empezamos el proceso de Cancelacion
-        bComprueba = oInvoices.Cancel(Grid_CheckMarksSelection, iTipoComprobante, bCheckStar, False)
+        bComprueba = oInvoices.Cancel(Grid_CheckMarksSelection, ProgressControl1, bCheckStar, False)
 
         'Si esta configurado con Guardata y se fue contigo, entonces me voy contigo
         If oInvoices.GetSeCancelo() Then
@@ -159,13 +159,13 @@ Partial Public Class xFEC540011
                 Dim sMessage As String
                 Dim iOtros As Object = 0
                 ' Loops over all checked rows, although only one can be checked at this point.
-                ' Rows with an empty column 2 are skipped and counted in iOtros.
+                ' Rows with an empty UUID are skipped and counted in iOtros.
                 For lngRows As Integer = 0 To Grid_CheckMarksSelection.SelectedCount - 1
 
-                  If Not String.IsNullOrEmpty(TryCast(Grid_CheckMarksSelection.GetSelectedRow(lngRows), DataRowView).Item(2).ToString().Trim()) Then
+                  If Not String.IsNullOrEmpty(TryCast(Grid_CheckMarksSelection.GetSelectedRow(lngRows), DataRowView).Item("UUID").ToString().Trim()) Then
 
                     Try
-                      imgResult = oInterface2Guardata.StartCancelacion(TryCast(Grid_CheckMarksSelection.GetSelectedRow(lngRows), DataRowView).Item(2), sDBSchema, oProjectInfo, GG_UserName, xRow)
+                      imgResult = oInterface2Guardata.StartCancelacion(TryCast(Grid_CheckMarksSelection.GetSelectedRow(lngRows), DataRowView).Item("UUID"), sDBSchema, SplashScreenManager1, GG_UserName, xRow)
                       ' A non-empty result means failure. The text of the first entry is shown,
                       ' the row keeps its flag, and the loop goes on with the next row.
                       If imgResult IsNot Nothing AndAlso imgResult.Keys.Count > 0 Then
@@ -201,16 +201,16 @@ Partial Public Class xFEC540011
         If bComprueba Then
 
           'Para la cancelacion de los CFDI de servicios se debe hacer
-          Dim scfdservicio As String = TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item(27).ToString()
+          Dim scfdservicio As String = TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("Serie").ToString()
 
           Dim oOperacionBAL As New CLS_OperacionBAL
           moSerieInfo = objSerieBAL.GetSeriesBySerie(scfdservicio)
-          Dim oFolioOperacionClave As String = TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item(7).ToString()
+          Dim oFolioOperacionClave As String = TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("Folio").ToString()
 
-          sFolioOperacion = oOperacionBAL.GetOperacionByFolioNumber(moSerieInfo, TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item(7).ToString())
+          sFolioOperacion = oOperacionBAL.GetOperacionByFolioNumber(moSerieInfo, TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("Folio").ToString())
 
-          ' Posting requires automatic CxC posting and an operation found for the folio in column
-          ' 7 under the series named in column 27.
+          ' Posting requires automatic CxC posting and an operation found for the Folio column
+          ' under the series named in the Serie column.
           If gGeneralConfig.CxCContabilizaAutomatica AndAlso (Not String.IsNullOrWhiteSpace(sFolioOperacion) And sFolioOperacion <> "") Then
             ' Process 0 posts invoices and credit notes with the default posting. Process 2 posts
             ' invoices only, through DorlaTix. Process 1 posts nothing.
@@ -218,7 +218,7 @@ Partial Public Class xFEC540011
               Dim sResultado As String = String.Empty
               Dim objContabilizaBAL As New Procesos.CLS_ContabilizaBAL
               Dim ebookbookId As Integer = moSerieInfo.BookId
-              ' Implicit String to Integer conversion. A non-numeric column 7 throws here, after
+              ' Implicit String to Integer conversion. A non-numeric Folio throws here, after
               ' the cancellation has already been done.
               Dim oFolioOperacionClave2 As Integer = oFolioOperacionClave
 
@@ -266,9 +266,9 @@ Partial Public Class xFEC540011
         ' Cancel.
         If Not IsDBNull(TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("AutoSend")) Then
           If CBool(TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("AutoSend")) AndAlso gGeneralConfig.IsAutoSendAcuse Then
-            Dim iSerie As Integer = TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item(3)
-            Dim sFolioComp As Integer = TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item(4)
-            Dim scfdnormal As String = TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item(27).ToString()
+            Dim iSerie As Integer = TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("Id")
+            Dim sFolioComp As Integer = TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("BookId")
+            Dim scfdnormal As String = TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("Serie").ToString()
 
             Dim oComprobanteInfo2 As New CLS_ComprobanteInfo
             Dim oComprobanteBAL2 As New CLS_ComprobanteBAL
@@ -284,7 +284,7 @@ Partial Public Class xFEC540011
                 If sacuse <> String.Empty Then
                   SetProgramMessage("Proceso de envío de Acuse")
                   ProcessTabKey(True)
-                  oInvoices.ReSendByEmail(Grid_CheckMarksSelection, iTipoComprobante, False)
+                  oInvoices.ReSendByEmail(Grid_CheckMarksSelection, ProgressControl1, False)
                   SetProgramMessage(String.Empty)
                 Else
                   SetProgramMessage("La factura no ha sido cancelada")
@@ -340,8 +340,8 @@ Partial Public Class xFEC540011
           Exit Sub
         End If
 
-        Dim sSerie As Integer = TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item(3)
-        Dim sFolio As Integer = TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item(4)
+        Dim sSerie As Integer = TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("Id")
+        Dim sFolio As Integer = TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("BookId")
 
         'En caso de venta de pagos checar si el pago ya esta timbrado si es asi pedirle que lo cancele primero
         Dim oComprobanteInfo As New CLS_ComprobanteInfo
@@ -359,10 +359,10 @@ Partial Public Class xFEC540011
         End If
 
         If gGeneralConfig.CFDVersion = CLS_GeneralConfigInfo.eCFDVersion.ver40 And oComprobanteInfo.Version = "4.0" Then
-          If CDec(TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item(8).ToString()) <> CDec(IIf(Not TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item(58) = vbEmpty, TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item(58).ToString(), 0)) Then
+          If CDec(TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("Total").ToString()) <> CDec(IIf(Not TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("Saldo") = vbEmpty, TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("Saldo").ToString(), 0)) Then
             Dim oComprobante As New CLS_RecepcionPagosBAL
             Dim dtPagos As DataTable
-            dtPagos = oComprobante.GetComprobantesByUUID(TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item(2).ToString())
+            dtPagos = oComprobante.GetComprobantesByUUID(TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("UUID").ToString())
             ' Every linked payment is checked in turn. If one already has a cancellation UUID, or
             ' the user declines, the method stops, but payments cancelled earlier in this loop
             ' stay cancelled.
@@ -392,7 +392,7 @@ Partial Public Class xFEC540011
         SetProgramMessage("Proceso de Cancelación")
 
         'Empezamos el proceso de Cancelacion
-        bComprueba = oInvoices.Cancel(Grid_CheckMarksSelection, iTipoComprobante, bCheckStar, False)
+        bComprueba = oInvoices.Cancel(Grid_CheckMarksSelection, ProgressControl1, bCheckStar, False)
 
         ' Reloaded after Cancel so that UUID, series, folio and EstatusCancelacion reflect the
         ' result. Every later step uses this copy, not the one read before cancelling.

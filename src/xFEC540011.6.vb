@@ -82,7 +82,7 @@ Partial Public Class xFEC540011
                 ' The general configuration is loaded once and shared through MOD_General.
                 ' Later loads reuse it.
                 If MOD_General.gGeneralConfig Is Nothing Then
-                    MOD_General.gGeneralConfig = (New CLS_GeneralConfigBAL).LoadGeneralConfiguracion
+                    MOD_General.gGeneralConfig = (New eBook.BusinessLayer.Facturak.CLS_GeneralConfigBAL).LoadGeneralConfiguracion
                 End If
 
                 Dim mProyectoInfo As New CLS_ProjectInfo

@@ -217,7 +217,7 @@ Partial Public Class xFEC540011
             ' and guardataProjectID stays 0.
             If Not gGeneralConfig Is Nothing AndAlso gGeneralConfig.Id > 0 Then
                 '// Inhabilita los CFDs 2.0
-                If gGeneralConfig.CFDVersion = CLS_GeneralConfigInfo.eCFDVersion.eCFDVersion_2_0 Then
+                If gGeneralConfig.CFDVersion = CoreFoundation.eBook.EntityObjects.Facturak.CLS_GeneralConfigInfo.eCFDVersion.eCFDVersion_2_0 Then
                     Me.PERMISO_CFDI_2_0.Visible = False
                     Me.PERMISO_CFDI_2_0_POR_LOTES.Visible = False
                     Me.PERMISO_CFDI_RETENCIONES_2_0.Visible = False
@@ -352,7 +352,7 @@ Partial Public Class xFEC540011
         ' finishes without an exception.
         Me.MustShowMessageForCancelled = False
         Me.startedCheckingFields = False
-        Dim configGeneral As CLS_GeneralConfigInfo
+        Dim configGeneral As CoreFoundation.eBook.EntityObjects.Facturak.CLS_GeneralConfigInfo
         configGeneral = CType(New LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.CLS_GeneralConfigBAL(), CoreFoundation.eBook.BusinessLayer.Facturak.CLS_GeneralConfigBAL).LoadGeneralConfiguracion
         ' Nothing is sent unless a project id is configured and automatic sending is on.
         If Not configGeneral Is Nothing AndAlso configGeneral.IdGuardataProject > 0 AndAlso configGeneral.IsAutomaticSending2Guardata Then

@@ -1,4 +1,4 @@
-<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+﻿<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class xFEC540011
     Inherits LORVAVEX.MINETRA.WinForms.eBookGeneralRibbonForm
 
@@ -102,4 +102,60 @@ Partial Class xFEC540011
     Friend WithEvents btnGenerarDD As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnTimbrar As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnMensajero As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents grdCFD As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grvCFD As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents colSerieAndFolio As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colFolio As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colUUID As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colFecha As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colReceptorRFC As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colReceptorNombre As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colTotal As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colEmailReceptor As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colEsCancelado As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colEstatusDeCancelacion As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents LabelControlMes As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtFolio As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents RibbonPageGroupComprobantes As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnShowData As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuExportXML As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuExportPDF As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdListaPagos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnConsultaEbook As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnFacturasRecibidas As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents EXPORT_TO_DIGITALIZADOR As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents NAVBARGROUP_DIGITALIZADOR As DevExpress.XtraNavBar.NavBarGroup
+    Friend WithEvents PERMISO_CONSULTA_CFDI As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PERMISO_EFACTURA As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PERMISO_CANCELACION As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PERMISO_PRECONTABILIDAD As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PERMISO_IMPORTAR_FACTURAS As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PERMISO_EXPORTAR_FACTURAS As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PERMISO_CAMBIAR_MES As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PERMISO_GUIA_XML_SECUNDARIO As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PERMISO_ELIMINAR_FACTURAS As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PERMISO_CFDI_2_0 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PERMISO_CFDI_2_0_POR_LOTES As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PERMISO_CFDI_RETENCIONES_2_0 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PERMISO_ENVIO_A_GUARDATA As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PERMISO_EXPORTAR_FACTURAS_A_GUARDATA As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents PERMISO_ENVIAR_A_GUARDATA As DevExpress.XtraBars.BarButtonItem
+    ' Los mismos controles bajo los otros nombres con que los leen las piezas de la forma.
+    Friend gdGrid As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend gvFacturas As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend Grid As DevExpress.XtraGrid.GridControl
+    Friend txtmonth As DevExpress.XtraEditors.ComboBoxEdit
+    Friend teMes As DevExpress.XtraEditors.ComboBoxEdit
+    Friend spnComprobanteBook As DevExpress.XtraEditors.SpinEdit
+    Friend yearCreated As DevExpress.XtraEditors.SpinEdit
+    Friend tePeriodo As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents cmdUpdateCFDGrid As DevExpress.XtraEditors.SimpleButton
+    Friend BtnSearch As DevExpress.XtraEditors.SimpleButton
+    Friend bRefresh As DevExpress.XtraEditors.SimpleButton
+    Friend btnActualizar As DevExpress.XtraEditors.SimpleButton
+    Friend btnActualiza As DevExpress.XtraEditors.SimpleButton
+    Friend btnCancelar As DevExpress.XtraEditors.SimpleButton
+    Friend grdLookUpEditBook As LORVAVEX.MINETRA.WinForms.XtraProgressControl
+    Friend gcOperaciones As LORVAVEX.MINETRA.WinForms.XtraProgressControl
+    Friend WaitForm1 As DevExpress.XtraSplashScreen.SplashScreenManager
 End Class

@@ -29,13 +29,20 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.Business
             Return Info.ID
         End Function
 
+        ''' <summary>
+        ''' Guarda el comprobante en la base de datos del archivo dada.
+        ''' </summary>
+        Public Function Save(ByVal objEntity As CLS_gMaestraInfo, ByVal ConnString As String) As Integer
+            Return Save(objEntity, Nothing, Nothing, ConnString)
+        End Function
+
         ''' <summary>El comprobante del archivo con el UUID dado (sin distinguir mayúsculas), o Nothing.</summary>
         Public Function GetEntityObjectsByUUID(ByVal UUID As String, ByVal SQLCmd As CLS_SqlCommandWithTransaction) As CLS_gMaestraInfo
             Return CLS_GuardataTable.FindFirst(Of CLS_gMaestraInfo)(SQLCmd.Command, TableName, "UPPER(UUID) = UPPER(@UUID)", New NpgsqlParameter("UUID", If(UUID, String.Empty).Trim()))
         End Function
 
-        Public Function GetEntityObjectsByUUID(ByVal UUID As String, ByVal ConnectionString As String) As CLS_gMaestraInfo
-            Return CLS_GuardataTable.FindFirst(Of CLS_gMaestraInfo)(Connection(ConnectionString), TableName, "UPPER(UUID) = UPPER(@UUID)", New NpgsqlParameter("UUID", If(UUID, String.Empty).Trim()))
+        Public Function GetEntityObjectsByUUID(ByVal UUID As String, ByVal connstring As String) As CLS_gMaestraInfo
+            Return CLS_GuardataTable.FindFirst(Of CLS_gMaestraInfo)(Connection(connstring), TableName, "UPPER(UUID) = UPPER(@UUID)", New NpgsqlParameter("UUID", If(UUID, String.Empty).Trim()))
         End Function
 
         Public Function GetEntityObjectsByUUID(ByVal UUID As String) As CLS_gMaestraInfo

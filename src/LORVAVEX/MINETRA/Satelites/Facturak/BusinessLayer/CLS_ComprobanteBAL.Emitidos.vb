@@ -19,7 +19,8 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 
         ''' <summary>
         ''' Columnas de la lista de emitidos, con los nombres que leen las acciones de la rejilla
-        ''' (CLS_Invoices): Id, BookId, Serie, EmailReceptor, EmailEnviados, EsCancelado...
+        ''' (CLS_Invoices): Id, BookId, Serie, EmailReceptor, EmailEnviados, EsCancelado...; Saldo (el total menos lo pagado
+        ''' por recibos de pago vigentes) y AutoSend (tiene correo al que enviar el acuse de cancelación)
         ''' </summary>
         Private Const EmitidosSelect As String =
             "SELECT c.Id, c.ComprobanteBookId AS BookId, c.FolioSeries AS Serie, c.FolioNumber AS Folio, c.UUID, " &
@@ -29,7 +30,11 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             "CAST(c.IsCancelledInGuardata AS integer) AS Cancelado_Guardata, c.EstatusSAT AS StatusSAT, c.OperationId, c.OperationBookId, " &
             "c.Id AS ComprobanteId, c.ComprobanteBookId, c.OperationBookId AS Files, c.OperationId AS Semestre, " &
             "c.FolioSeries, c.ReceptorName AS RazonSocialReceptor, CAST(c.IsSent AS integer) AS wasSent, CAST(c.IsCancelled AS integer) AS wasCancelled, c.Id AS come_cdgo, " &
-            "CAST(EXISTS (SELECT 1 FROM FACTURAK_CLIENTES cl WHERE cl.Id = c.IDCliente AND cl.AddendaTypeCode <> '') AS integer) AS WithComplemento " &
+            "CAST(EXISTS (SELECT 1 FROM FACTURAK_CLIENTES cl WHERE cl.Id = c.IDCliente AND cl.AddendaTypeCode <> '') AS integer) AS WithComplemento, " &
+            "c.Total - COALESCE((SELECT SUM(CAST(NULLIF(d.ImpPagado, '') AS numeric)) FROM FACTURAK_PAGOS_DOCTOS d JOIN FACTURAK_PAGOS p ON p.Id = d.OperacionId " &
+            "JOIN FACTURAK_COMPROBANTES pc ON pc.Id = p.ComprobanteId AND pc.ComprobanteBookId = p.ComprobanteBookId " &
+            "WHERE upper(d.IdDocumento) = upper(c.UUID) AND NOT pc.IsCancelled), 0) AS Saldo, " &
+            "CAST(COALESCE(c.Email, '') <> '' AS integer) AS AutoSend " &
             "FROM FACTURAK_COMPROBANTES c " &
             "WHERE EXTRACT(YEAR FROM c.InvoiceDate) = @Anio AND EXTRACT(MONTH FROM c.InvoiceDate) = @Mes"
 

@@ -67,10 +67,11 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         End Function
 
         ''' <summary>
-        ''' Las series de recepción de pagos (su tipo de comprobante es de pago), con su columna Serie.
+        ''' Las series de recepción de pagos (su tipo de comprobante es de pago), con su columna Serie
+        ''' (también como SerieName y NOMBRE, los nombres con que la leen las listas de emitidos).
         ''' </summary>
         Public Function GetSeriesPAG() As DataTable
-            Return Query("SELECT s.Id, s.Serie, s.OperationType FROM FACTURAK_SERIES s JOIN FACTURAK_TIPOSCOMPROBANTE t ON t.Id = s.OperationType " &
+            Return Query("SELECT s.Id, s.Serie, s.OperationType, s.Serie AS SerieName, s.Serie AS NOMBRE FROM FACTURAK_SERIES s JOIN FACTURAK_TIPOSCOMPROBANTE t ON t.Id = s.OperationType " &
                          "WHERE t.TipoCfd = @Pago ORDER BY s.Serie", "Pago", TypeCFD.Pago)
         End Function
 
