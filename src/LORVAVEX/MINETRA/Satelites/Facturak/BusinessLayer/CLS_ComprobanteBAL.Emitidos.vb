@@ -19,8 +19,11 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 
         ''' <summary>
         ''' Columnas de la lista de emitidos, con los nombres que leen las acciones de la rejilla
-        ''' (CLS_Invoices): Id, BookId, Serie, EmailReceptor, EmailEnviados, EsCancelado...; Saldo (el total menos lo pagado
-        ''' por recibos de pago vigentes) y AutoSend (tiene correo al que enviar el acuse de cancelación)
+        ''' (CLS_Invoices): Id, BookId, Serie, EmailReceptor, EmailEnviados, EsCancelado...
+        ''' Las EMI_ las lee xFEC540112: el UUID, el estatus de cancelación, el tipo de relación de la
+        ''' operación y lo pagado (recibos de pago) y su saldo.
+        ''' Saldo (el total menos lo pagado) y AutoSend (tiene correo al que enviar el acuse de cancelación)
+        ''' los lee la cancelación de xFEC540011.
         ''' </summary>
         Private Const EmitidosSelect As String =
             "SELECT c.Id, c.ComprobanteBookId AS BookId, c.FolioSeries AS Serie, c.FolioNumber AS Folio, c.UUID, " &
@@ -31,11 +34,12 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             "c.Id AS ComprobanteId, c.ComprobanteBookId, c.OperationBookId AS Files, c.OperationId AS Semestre, " &
             "c.FolioSeries, c.ReceptorName AS RazonSocialReceptor, CAST(c.IsSent AS integer) AS wasSent, CAST(c.IsCancelled AS integer) AS wasCancelled, c.Id AS come_cdgo, " &
             "CAST(EXISTS (SELECT 1 FROM FACTURAK_CLIENTES cl WHERE cl.Id = c.IDCliente AND cl.AddendaTypeCode <> '') AS integer) AS WithComplemento, " &
-            "c.Total - COALESCE((SELECT SUM(CAST(NULLIF(d.ImpPagado, '') AS numeric)) FROM FACTURAK_PAGOS_DOCTOS d JOIN FACTURAK_PAGOS p ON p.Id = d.OperacionId " &
-            "JOIN FACTURAK_COMPROBANTES pc ON pc.Id = p.ComprobanteId AND pc.ComprobanteBookId = p.ComprobanteBookId " &
-            "WHERE upper(d.IdDocumento) = upper(c.UUID) AND NOT pc.IsCancelled), 0) AS Saldo, " &
-            "CAST(COALESCE(c.Email, '') <> '' AS integer) AS AutoSend " &
-            "FROM FACTURAK_COMPROBANTES c " &
+            "c.UUID AS EMI_UUID, c.EstatusCancelacion AS EMI_STATUS, " &
+            "(SELECT o.TipoRelacionCFDIRelacionado FROM FACTURAK_OPERACIONES o WHERE o.Id = c.OperationId) AS EMI_CFDIRELS_CF_TIPORELACI_CAT, " &
+            "pg.Pagado AS EMI_DOCREL_IMPORTE_PAGADO, c.Total AS EMI_DOCREL_IMPORTE_SALDO_ANT, c.Total - pg.Pagado AS EMI_DOCREL_IMPORTE_SALDO_INS, " &
+            "c.Total - pg.Pagado AS Saldo, CAST(COALESCE(c.Email, '') <> '' AS integer) AS AutoSend " &
+            "FROM FACTURAK_COMPROBANTES c CROSS JOIN LATERAL (SELECT COALESCE(SUM(CASE WHEN TRIM(d.ImpPagado) ~ '^-?[0-9]+([.][0-9]+)?$' THEN CAST(TRIM(d.ImpPagado) AS numeric) END), 0) AS Pagado " &
+            "FROM FACTURAK_PAGOS_DOCTOS d WHERE UPPER(d.IdDocumento) = UPPER(c.UUID)) pg " &
             "WHERE EXTRACT(YEAR FROM c.InvoiceDate) = @Anio AND EXTRACT(MONTH FROM c.InvoiceDate) = @Mes"
 
         ''' <summary>
