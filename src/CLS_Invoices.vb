@@ -921,7 +921,7 @@ Public Class CLS_Invoices
                                 xmlDoc.LoadXml(ComprobanteInfo.CFDXML.Trim)
                                 Dim Fn As String = String.Empty
 
-                                Fn = String.Format("{0}", ComprobanteBAL.GetComprobanteOutputFileName(ComprobanteInfo))
+                                Fn = String.Format("{0}.xml", ComprobanteBAL.GetComprobanteOutputFileName(ComprobanteInfo))
                                 If (Not System.IO.File.Exists(SelectedPath & Fn)) Then
                                     ' The file is written by re-serializing the parsed
                                     ' document, not by copying CFDXML. PreserveWhitespace is
@@ -1090,7 +1090,7 @@ Public Class CLS_Invoices
                                         Dim ComprobantePDF() As Byte = ffaBal.GetFileData(ComprobanteInfo.OperationBookId, "eFacturasPDF", ComprobanteInfo.OperationId, "PDFViewPort")
                                         If ComprobantePDF Is Nothing Then Continue For
 
-                                        Dim pdfFileName As String = $"{ComprobanteBAL.GetComprobanteOutputFileName(ComprobanteInfo)}"
+                                        Dim pdfFileName As String = $"{ComprobanteBAL.GetComprobanteOutputFileName(ComprobanteInfo)}.pdf"
 
                                         PROCNASA.BusinessLayer.CLS_FileAccess.WriteFile($"{SelectedPath}{pdfFileName}", ComprobantePDF)
                                         Continue For
@@ -1124,12 +1124,12 @@ Public Class CLS_Invoices
                                     Dim QRParametersBAL As New CLS_ComprobanteBAL
                                     QRParametersBAL.LoadQRCodeParameters(ExReport, ComprobanteInfo)
 
-                                    Fn = String.Format("{0}", ComprobanteBAL.GetComprobanteOutputFileName(ComprobanteInfo))
+                                    Fn = String.Format("{0}.pdf", ComprobanteBAL.GetComprobanteOutputFileName(ComprobanteInfo))
 
                                     diskOpts = New CrystalDecisions.Shared.DiskFileDestinationOptions
-                                    ' No extension is added here. The file name is whatever
-                                    ' GetComprobanteOutputFileName returns, the same call that
-                                    ' names the files in ExportXML.
+                                    ' The file name is the one GetComprobanteOutputFileName
+                                    ' returns with .pdf, as ExportXML names its files with .xml,
+                                    ' so both exports can share a folder.
                                     diskOpts.DiskFileName = String.Format("{0}{1}", SelectedPath, Fn)
                                     ExReport.ExportOptions.ExportDestinationType = CrystalDecisions.Shared.ExportDestinationType.DiskFile
                                     ExReport.ExportOptions.ExportFormatType = CrystalDecisions.Shared.ExportFormatType.WordForWindows

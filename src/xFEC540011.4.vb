@@ -186,7 +186,7 @@ Partial Public Class xFEC540011
         End If
     End Sub
 
-    Private Sub btnPrint_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnPrint_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnImprimir.ItemClick
         If MyBase.bEnableEvents Then
             MyBase.bEnableEvents = False
             Me.Cursor = Cursors.WaitCursor
@@ -203,7 +203,7 @@ Partial Public Class xFEC540011
         End If
     End Sub
 
-    Private Sub btnShowData_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnShowData_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnShowData.ItemClick
         If MyBase.bEnableEvents Then
             MyBase.bEnableEvents = False
             Me.Cursor = Cursors.WaitCursor
@@ -237,7 +237,7 @@ Partial Public Class xFEC540011
         End If
     End Sub
 
-    Private Sub btnReSendByEail_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnReSendByEail_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnEnviarEmail.ItemClick
         If MyBase.bEnableEvents Then
             MyBase.bEnableEvents = False
             Me.Cursor = Cursors.WaitCursor

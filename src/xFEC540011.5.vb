@@ -29,7 +29,7 @@ Partial Public Class xFEC540011
   ''' cancellation itself, then archive sync, accounting and the acknowledgement e-mail. Exit Sub
   ''' inside the Try still runs Finally, so every exit re-enables events and refreshes the grid.
   ''' </summary>
-  Private Sub bCancelInvoice_ItemClick(ByVal e As Object, ByVal g As DevExpress.XtraBars.ItemClickEventArgs)
+  Private Sub bCancelInvoice_ItemClick(ByVal e As Object, ByVal g As DevExpress.XtraBars.ItemClickEventArgs) Handles btnCancelarConfirmar.ItemClick
 
     If bEnableEvents Then
 
@@ -556,7 +556,7 @@ Partial Public Class xFEC540011
   ''' Exports the grid as shown and opens the file. It uses the same event guard as the cancel
   ''' handlers but needs no refresh.
   ''' </summary>
-  Private Sub bExportExcel_ItemClick(ByVal e As Object, ByVal g As DevExpress.XtraBars.ItemClickEventArgs)
+  Private Sub bExportExcel_ItemClick(ByVal e As Object, ByVal g As DevExpress.XtraBars.ItemClickEventArgs) Handles btnExportarDatosGrid.ItemClick
 
     If bEnableEvents Then
 

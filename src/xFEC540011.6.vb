@@ -44,7 +44,7 @@ Partial Public Class xFEC540011
     ''' the top level into a child table linked by UUID, and credit-note amounts are shown
     ''' negated.
     ''' </summary>
-    Private Sub RetrieveData(e As Object, g As EventArgs)
+    Private Sub RetrieveData(e As Object, g As EventArgs) Handles cmdUpdateCFDGrid.Click, BarButtonItem1.ItemClick
 
         ' bEnableEvents blocks a second load or action while one runs. The Finally block turns
         ' it back on, including after the early Returns below.
@@ -271,7 +271,7 @@ Partial Public Class xFEC540011
 
     End Sub
 
-    Private Sub mnuCopy_Click(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub mnuCopy_Click(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs) Handles btnClonarDoc.ItemClick
 
         If bEnableEvents Then
 
@@ -318,7 +318,7 @@ Partial Public Class xFEC540011
 
     End Sub
 
-    Private Sub mnuExportXML_Click(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub mnuExportXML_Click(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuExportXML.ItemClick
 
         If bEnableEvents Then
 
@@ -340,7 +340,7 @@ Partial Public Class xFEC540011
 
     End Sub
 
-    Private Sub mnuExportPDF_Click(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub mnuExportPDF_Click(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuExportPDF.ItemClick
 
         If bEnableEvents Then
 

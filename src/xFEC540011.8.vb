@@ -583,7 +583,7 @@ El total de comprobantes seleccionados fué de {c}.{cancellationResult}{vbCrLf}{
     End Sub
 
 #End Region
-    Private Sub btnConsultaEbook_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnConsultaEbook_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnConsultaEbook.ItemClick
         Dim bookInfo As CoreFoundation.eBook.EntityObjects.InternalBooks.CLS_SubsetInfo = (New CoreFoundation.eBook.BusinessLayer.InternalBooks.CLS_SubSet).GetSubSetConfiguration("Facturas Emitidas(Pagos)")
         ' When the "Facturas Emitidas(Pagos)" subset is not configured, the click does
         ' nothing.

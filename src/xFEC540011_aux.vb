@@ -397,7 +397,7 @@ Partial Public Class xFEC540011
 
     End Sub
 
-    Private Sub cmdListaPagos_ItemClick(ByVal e As Object, ByVal g As ItemClickEventArgs)
+    Private Sub cmdListaPagos_ItemClick(ByVal e As Object, ByVal g As ItemClickEventArgs) Handles cmdListaPagos.ItemClick
 
         If bEnableEvents = True Then
             bEnableEvents = False
@@ -422,10 +422,11 @@ Partial Public Class xFEC540011
                     splsWait.CloseWaitForm()
                 End If
 
-                ' The review screen runs as a separate instance of this executable. It receives
+                ' The review screen runs as a separate instance of this executable, named by its
+                ' folder and file so that no shell has to find it. It receives
                 ' the current login, the password and module 0 in one comma-separated argument of
                 ' the form USR=…,PWD=…,MDL=0.
-                Process.Start(My.Application.Info.AssemblyName, String.Format("USR={0},PWD={1},MDL={2}", gUsuario.Login, gUsuario.Password, 0))
+                Process.Start(IO.Path.Combine(My.Application.Info.DirectoryPath, My.Application.Info.AssemblyName & ".exe"), String.Format("USR={0},PWD={1},MDL={2}", gUsuario.Login, gUsuario.Password, 0))
 
             Catch ex As Exception
                 MessageBox.Show($"Error: {ex.Message}", "MasterEsp - FacturaK", MessageBoxButtons.OK, MessageBoxIcon.Warning)
