@@ -78,8 +78,8 @@ Partial Public Class xFEC540011
         ' version 4.0.
         If gGeneralConfig.CFDVersion = CLS_GeneralConfigInfo.eCFDVersion.ver40 And oComprobanteInfo.Version = "4.0" Then
           ' Linked payment receipts are looked up by the UUID column only when the Total and
-          ' Saldo columns differ.
-          If CDec(TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("Total").ToString()) <> CDec(IIf(Not TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("Saldo") = vbEmpty, TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("Saldo").ToString(), 0)) Then
+          ' SaldoActual columns differ.
+          If CDec(TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("Total").ToString()) <> CDec(IIf(Not TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("SaldoActual") = vbEmpty, TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("SaldoActual").ToString(), 0)) Then
             Dim oComprobante As New CLS_RecepcionPagosBAL
             Dim dtPagos As DataTable
             dtPagos = oComprobante.GetComprobantesByUUID(TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("UUID").ToString())
@@ -359,7 +359,7 @@ Partial Public Class xFEC540011
         End If
 
         If gGeneralConfig.CFDVersion = CLS_GeneralConfigInfo.eCFDVersion.ver40 And oComprobanteInfo.Version = "4.0" Then
-          If CDec(TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("Total").ToString()) <> CDec(IIf(Not TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("Saldo") = vbEmpty, TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("Saldo").ToString(), 0)) Then
+          If CDec(TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("Total").ToString()) <> CDec(IIf(Not TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("SaldoActual") = vbEmpty, TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("SaldoActual").ToString(), 0)) Then
             Dim oComprobante As New CLS_RecepcionPagosBAL
             Dim dtPagos As DataTable
             dtPagos = oComprobante.GetComprobantesByUUID(TryCast(Grid_CheckMarksSelection.GetSelectedRow(0), DataRowView).Item("UUID").ToString())
