@@ -57,6 +57,38 @@ Public Class Pag3Tests
     End Sub
 
     ''' <summary>
+    ''' Removing a payment entry: a later entry that pays the same invoice is rebased as if the removed
+    ''' payment never happened (its instalment drops by one and its balances grow by the removed amount).
+    ''' </summary>
+    <Test>
+    Public Sub RemovedEntryRebasesTheLaterOne()
+        Dim cert = Setup()
+        Try
+            Dim texts As New List(Of String)
+            Using form As New xFEC1130010(), boxes = Answer(texts, "50")
+                Dim uuid = Invoice(True)
+                AddToNewEntry(form, {uuid})
+                Member(form, "SimpleButton1").PerformClick()
+                Member(form, "GridViewDocRel").SelectRow(1, True)
+                Dim invoices As DataTable = Member(form, "GridControl2").DataSource
+                Member(form, "GridViewPago").SelectRow(invoices.Rows.IndexOf(invoices.Select("IdDocumento = '" & uuid & "'").Single()), True)
+                Member(form, "SimpleButton2").PerformClick()
+                Dim pagos As IList = Member(form, "PagosList")
+                Assert.AreEqual(2, pagos.Count, String.Join(" | ", texts))
+                Assert.AreEqual("2", CStr(pagos(1).Documentos(0).NumParcialidad))
+
+                Member(form, "GridViewDocRel").SelectRow(0, True)
+                Member(form, "SimpleButton3").PerformClick()
+                Assert.AreEqual(1, pagos.Count, String.Join(" | ", texts))
+                Dim doc = pagos(0).Documentos(0)
+                Assert.AreEqual({1D, 116D, 50D}, {CDec(doc.NumParcialidad), CDec(doc.ImpSaldoAnt), CDec(doc.ImpSaldoInsoluto)})
+            End Using
+        Finally
+            Call New CLS_CertificadoBAL().Delete(cert)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Lists the month's invoices, adds a payment entry and adds the invoices with these UUIDs to it
     ''' (the payment dialog, when it opens, is filled by Answer).
     ''' </summary>
@@ -116,10 +148,12 @@ Public Class Pag3Tests
     End Function
 
     ''' <summary>
-    ''' Fills the payment dialog (xFEC1120010) once it has loaded: each document paid in full, form of
-    ''' payment 03, accepted; every other modal box is answered Yes and its text kept.
+    ''' Fills the payment dialog (xFEC1120010) once it has loaded: each document paid the next of the
+    ''' amounts given, else in full; form of payment 03, accepted. Every other modal box is answered OK
+    ''' (Yes where it asks) and its text kept.
     ''' </summary>
-    Private Shared Function Answer(ByVal texts As List(Of String)) As Timer
+    Private Shared Function Answer(ByVal texts As List(Of String), ByVal ParamArray amounts As String()) As Timer
+        Dim pays As New Queue(Of String)(amounts)
         Dim answered As New List(Of Form)
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
@@ -132,7 +166,7 @@ Public Class Pag3Tests
                                        For Each r As DataGridViewRow In grid.Rows
                                            grid.CurrentCell = r.Cells(column)
                                            grid.BeginEdit(True)
-                                           grid.EditingControl.Text = CStr(CType(r.DataBoundItem, DataRowView)("ImpSaldoAnt"))
+                                           grid.EditingControl.Text = If(pays.Count > 0, pays.Dequeue(), CStr(CType(r.DataBoundItem, DataRowView)("ImpSaldoAnt")))
                                            grid.EndEdit()
                                        Next
                                        Member(box, "FormaDePagoTextEdit").Text = "03"
@@ -141,7 +175,8 @@ Public Class Pag3Tests
                                    Else
                                        answered.Add(box)
                                        texts.Add(box.Text & ": " & String.Join(" ", box.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) f.GetValue(box))))
-                                       box.DialogResult = DialogResult.Yes
+                                       Dim buttons = box.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).FirstOrDefault(Function(f) f.FieldType Is GetType(MessageBoxButtons))
+                                       box.DialogResult = If(buttons IsNot Nothing AndAlso CType(buttons.GetValue(box), MessageBoxButtons) = MessageBoxButtons.OKCancel, DialogResult.OK, DialogResult.Yes)
                                    End If
                                Next
                            End Sub
