@@ -34,7 +34,7 @@ Partial Public Class xFEC1130012
     ''' Regenerates the multi-invoice payment for the focused row and compares it with the previous
     ''' one. It then updates balances, list membership and later installments.
     ''' </summary>
-    Private Sub ConfiguraPago(sender As Object, e As ItemClickEventArgs) Handles MyBase.Load
+    Private Sub ConfiguraPago(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Dim Incremento As Double
         Dim mPago As New CLS_Pago

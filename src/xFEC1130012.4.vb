@@ -123,7 +123,7 @@ Partial Public Class xFEC1130012
                         End If
 
                         If String.IsNullOrEmpty(Me.OperacionList(0).NumRegIdTrib) Then
-                            Me.OperacionList(0).NumRegIdTrib = If(SplPagoI(1) IsNot Nothing, SplPagoI(1), String.Empty)
+                            Me.OperacionList(0).NumRegIdTrib = If(SplPagoI.Length > 1, SplPagoI(1), String.Empty)
                         End If
 
                         Dim _SurcursalInfoAUX As New CLS_SurcursalInfo
@@ -225,7 +225,7 @@ Partial Public Class xFEC1130012
         End Try
     End Sub
 
-    Private Sub xFEC1130012_Load(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles MyBase.Load
+    Private Sub xFEC1130012_Load(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles IdSucursalTextEdit.ButtonClick
         Try
             Me.CargarControles(sender)
         Catch ex As Exception
@@ -422,7 +422,7 @@ Partial Public Class xFEC1130012
 
     ''' <summary>
     ''' Only Control senders are handled. The sender's Text is read as a branch id, then replaced
-    ''' with its Tag. A non-numeric, non-empty Text makes CInt throw, and the Load handlers report
+    ''' with its Tag. A non-numeric, non-empty Text makes CInt throw, and the branch button handler reports
     ''' that error.
     ''' </summary>
     Private Sub CargarControles(Sender As Object)

@@ -63,4 +63,128 @@ Partial Class xFEC1130012
     Friend WithEvents LayoutControlItem14 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents EmptySpaceItem3 As DevExpress.XtraLayout.EmptySpaceItem
     Friend WithEvents txtPath As DevExpress.XtraEditors.ButtonEdit
+
+    Friend WithEvents ReviewAndGenerateButtonItem As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPagePagos As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroupPagos As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents LayoutControlPagos As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents LayoutControlGroupPagos As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents EmisorRFCText As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents ReceptorRFCText As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents ReceptorRazonSocialText As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents ReceptorNombreComercialText As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents IdSucursalTextEdit As DevExpress.XtraEditors.ButtonEdit
+    Friend WithEvents lytMultiplesSucursales As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtNombreCentro As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents PagoGridControl As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView3 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grdComplemento As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdvComplemento As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents SplashScreenManager1 As DevExpress.XtraSplashScreen.SplashScreenManager
+    Friend WithEvents SplashScreenManager As DevExpress.XtraSplashScreen.SplashScreenManager
+
+    Private Sub InitializeComponent()
+        Me.ReviewAndGenerateButtonItem = New DevExpress.XtraBars.BarButtonItem()
+        Me.RibbonPagePagos = New DevExpress.XtraBars.Ribbon.RibbonPage()
+        Me.RibbonPageGroupPagos = New DevExpress.XtraBars.Ribbon.RibbonPageGroup()
+        Me.LayoutControlPagos = New DevExpress.XtraLayout.LayoutControl()
+        Me.LayoutControlGroupPagos = New DevExpress.XtraLayout.LayoutControlGroup()
+        Me.EmisorRFCText = New DevExpress.XtraEditors.TextEdit()
+        Me.ReceptorRFCText = New DevExpress.XtraEditors.TextEdit()
+        Me.ReceptorRazonSocialText = New DevExpress.XtraEditors.TextEdit()
+        Me.ReceptorNombreComercialText = New DevExpress.XtraEditors.TextEdit()
+        Me.IdSucursalTextEdit = New DevExpress.XtraEditors.ButtonEdit()
+        Me.txtNombreCentro = New DevExpress.XtraEditors.TextEdit()
+        Me.PagoGridControl = New DevExpress.XtraGrid.GridControl()
+        Me.GridView3 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.grdComplemento = New DevExpress.XtraGrid.GridControl()
+        Me.grdvComplemento = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.GridControl1 = New DevExpress.XtraGrid.GridControl()
+        Me.GridView1 = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.SplashScreenManager1 = New DevExpress.XtraSplashScreen.SplashScreenManager(Me, GetType(WaitForm1), True, True)
+        Me.SplashScreenManager = Me.SplashScreenManager1
+        Me.SuspendLayout()
+        '
+        'Ribbon
+        '
+        Me.ReviewAndGenerateButtonItem.Caption = "Revisar y generar"
+        Me.ReviewAndGenerateButtonItem.Name = "ReviewAndGenerateButtonItem"
+        Me.RibbonControl.Items.Add(Me.ReviewAndGenerateButtonItem)
+        Me.RibbonPageGroupPagos.Name = "RibbonPageGroupPagos"
+        Me.RibbonPageGroupPagos.Text = "Complemento de pago"
+        Me.RibbonPageGroupPagos.ItemLinks.Add(Me.ReviewAndGenerateButtonItem)
+        Me.RibbonPagePagos.Name = "RibbonPagePagos"
+        Me.RibbonPagePagos.Text = "Pagos"
+        Me.RibbonPagePagos.Groups.Add(Me.RibbonPageGroupPagos)
+        Me.RibbonControl.Pages.Add(Me.RibbonPagePagos)
+        '
+        'Layout
+        '
+        Me.LayoutControlPagos.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.LayoutControlPagos.Name = "LayoutControlPagos"
+        Me.LayoutControlPagos.Root = Me.LayoutControlGroupPagos
+        Me.LayoutControlGroupPagos.Name = "LayoutControlGroupPagos"
+        Me.LayoutControlGroupPagos.GroupBordersVisible = False
+        Me.EmisorRFCText.Name = "EmisorRFCText"
+        Me.LayoutControlPagos.Controls.Add(Me.EmisorRFCText)
+        Me.LayoutControlGroupPagos.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.EmisorRFCText, .Text = "RFC emisor", .Location = New System.Drawing.Point(0, 0), .Size = New System.Drawing.Size(440, 26)})
+        Me.ReceptorRFCText.Name = "ReceptorRFCText"
+        Me.LayoutControlPagos.Controls.Add(Me.ReceptorRFCText)
+        Me.LayoutControlGroupPagos.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.ReceptorRFCText, .Text = "RFC receptor", .Location = New System.Drawing.Point(440, 0), .Size = New System.Drawing.Size(440, 26)})
+        Me.ReceptorRazonSocialText.Name = "ReceptorRazonSocialText"
+        Me.LayoutControlPagos.Controls.Add(Me.ReceptorRazonSocialText)
+        Me.LayoutControlGroupPagos.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.ReceptorRazonSocialText, .Text = "Razón social", .Location = New System.Drawing.Point(0, 26), .Size = New System.Drawing.Size(440, 26)})
+        Me.ReceptorNombreComercialText.Name = "ReceptorNombreComercialText"
+        Me.LayoutControlPagos.Controls.Add(Me.ReceptorNombreComercialText)
+        Me.LayoutControlGroupPagos.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.ReceptorNombreComercialText, .Text = "Nombre comercial", .Location = New System.Drawing.Point(440, 26), .Size = New System.Drawing.Size(440, 26)})
+        Me.IdSucursalTextEdit.Name = "IdSucursalTextEdit"
+        Me.LayoutControlPagos.Controls.Add(Me.IdSucursalTextEdit)
+        Me.lytMultiplesSucursales = New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.IdSucursalTextEdit, .Text = "Sucursal", .Location = New System.Drawing.Point(0, 52), .Size = New System.Drawing.Size(440, 26)}
+        Me.LayoutControlGroupPagos.Items.Add(Me.lytMultiplesSucursales)
+        Me.txtNombreCentro.Name = "txtNombreCentro"
+        Me.LayoutControlPagos.Controls.Add(Me.txtNombreCentro)
+        Me.LayoutControlGroupPagos.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.txtNombreCentro, .Text = "Centro", .Location = New System.Drawing.Point(440, 52), .Size = New System.Drawing.Size(440, 26)})
+        '
+        'PagoGridControl: los pagos
+        '
+        Me.PagoGridControl.Name = "PagoGridControl"
+        Me.PagoGridControl.MainView = Me.GridView3
+        Me.PagoGridControl.ViewCollection.Add(Me.GridView3)
+        Me.GridView3.GridControl = Me.PagoGridControl
+        Me.GridView3.Name = "GridView3"
+        Me.LayoutControlPagos.Controls.Add(Me.PagoGridControl)
+        Me.LayoutControlGroupPagos.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.PagoGridControl, .Text = "Pagos", .TextVisible = False, .Location = New System.Drawing.Point(0, 78), .Size = New System.Drawing.Size(880, 200)})
+        '
+        'grdComplemento: los documentos relacionados
+        '
+        Me.grdComplemento.Name = "grdComplemento"
+        Me.grdComplemento.MainView = Me.grdvComplemento
+        Me.grdComplemento.ViewCollection.Add(Me.grdvComplemento)
+        Me.grdvComplemento.GridControl = Me.grdComplemento
+        Me.grdvComplemento.Name = "grdvComplemento"
+        Me.LayoutControlPagos.Controls.Add(Me.grdComplemento)
+        Me.LayoutControlGroupPagos.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.grdComplemento, .Text = "Documentos relacionados", .TextVisible = False, .Location = New System.Drawing.Point(0, 278), .Size = New System.Drawing.Size(880, 200)})
+        '
+        'GridControl1
+        '
+        Me.GridControl1.Name = "GridControl1"
+        Me.GridControl1.MainView = Me.GridView1
+        Me.GridControl1.ViewCollection.Add(Me.GridView1)
+        Me.GridView1.GridControl = Me.GridControl1
+        Me.GridView1.Name = "GridView1"
+        Me.LayoutControlPagos.Controls.Add(Me.GridControl1)
+        Me.LayoutControlGroupPagos.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.GridControl1, .Text = "Pagos completos", .TextVisible = False, .Location = New System.Drawing.Point(0, 478), .Size = New System.Drawing.Size(880, 120)})
+        Me.ClientPanel.Controls.Add(Me.LayoutControlPagos)
+        '
+        'events
+        '
+        AddHandler Me.ReviewAndGenerateButtonItem.ItemClick, AddressOf Me.ReviewAndGenerateButtonItem_ItemClick
+        '
+        'xFEC1130012
+        '
+        Me.ClientSize = New System.Drawing.Size(900, 700)
+        Me.Name = "xFEC1130012"
+        Me.Text = "Complemento de pago"
+        Me.ResumeLayout(False)
+    End Sub
 End Class

@@ -1,0 +1,71 @@
+Imports System.Reflection
+Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
+Imports LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
+Imports LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects.Complementos
+Imports LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms
+Imports Npgsql
+
+''' <summary>
+''' The multi-payment complement screen xFEC1130012, opened as the issued-invoice list opens it: with
+''' the first payment of two stamped PPD invoices (PaymentTests' setup).
+''' </summary>
+<TestFixture>
+Public Class Pag4Tests
+
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
+
+    ''' <summary>
+    ''' Revisar y generar: the receipt is stamped with both invoices as related documents, and the
+    ''' payment is saved and linked to it.
+    ''' </summary>
+    <Test>
+    Public Sub ReceiptOfTheInitialPaymentIsStampedAndSaved()
+        Dim setup As New PaymentTests()
+        Dim invoices = CType(GetType(PaymentTests).GetMethod("PaymentSetup", Flags).Invoke(setup, Nothing), List(Of CLS_OperacionInfo))
+        Try
+            Dim pago As New CLS_Pago With {.FechaPago = Now.ToString("yyyy-MM-ddTHH:mm:ss"), .FormaDePagoP = "03", .MonedaP = "MXN", .Monto = "232", .RFC = "XAXX010101000"}
+            For Each o In invoices
+                pago.Documentos.Add(New CLS_DoctoRelacionado With {.IdDocumento = o.UUID, .Serie = o.FolioSerie, .Folio = o.FolioNumber.ToString(), .MonedaDR = "MXN",
+                                                                   .MetodoDePagoDR = "PPD", .NumParcialidad = "1", .ImpSaldoAnt = "116", .ImpPagado = "116", .ImpSaldoInsoluto = "0"})
+            Next
+            Dim texts As New List(Of String)
+            Using frm As New xFEC1130012 With {.PagoInfoExtra = New List(Of String) From {"|#|#|#|#|#|#|"}, .InitialPag = pago, .OperacionList = invoices, .Auto_OperacionList = invoices},
+                  boxes = Answer(texts)
+                frm.Show()
+                Application.DoEvents()
+                CType(frm.GetType().GetProperty("ReviewAndGenerateButtonItem", Flags).GetValue(frm), DevExpress.XtraBars.BarButtonItem).PerformClick()
+            End Using
+            Assert.Greater(pago.Id, 0, String.Join(" | ", texts))
+            Dim receipt As CLS_ComprobanteInfo
+            Using cn As New NpgsqlConnection(LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString),
+                  cmd As New NpgsqlCommand("SELECT ComprobanteId, ComprobanteBookId FROM FACTURAK_PAGOS WHERE Id = @p", cn)
+                cmd.Parameters.AddWithValue("p", pago.Id)
+                cn.Open()
+                Using r = cmd.ExecuteReader()
+                    r.Read()
+                    receipt = New CLS_ComprobanteBAL().GetComprobante(New CLS_ComprobanteInfo With {.Id = r.GetInt32(0), .ComprobanteBookId = r.GetInt32(1)})
+                End Using
+            End Using
+            Dim xml = XDocument.Parse(receipt.CFDXML)
+            Assert.IsTrue(xml.Descendants().Any(Function(e) e.Name.LocalName = "TimbreFiscalDigital"))
+            CollectionAssert.AreEquivalent(invoices.Select(Function(o) o.UUID),
+                                           xml.Descendants().Where(Function(e) e.Name.LocalName = "DoctoRelacionado").Select(Function(e) CStr(e.Attribute("IdDocumento"))))
+        Finally
+            GetType(PaymentTests).GetMethod("PaymentTeardown", Flags).Invoke(setup, Nothing)
+        End Try
+    End Sub
+
+    ''' <summary>Answers Yes to each message box, keeping its text.</summary>
+    Private Shared Function Answer(ByVal texts As List(Of String)) As Timer
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible).ToList()
+                                   texts.Add(String.Join(" ", box.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) f.GetValue(box))))
+                                   box.DialogResult = DialogResult.Yes
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+End Class
