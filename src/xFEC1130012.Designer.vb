@@ -97,8 +97,6 @@ Partial Class xFEC1130012
         Me.txtNombreCentro = New DevExpress.XtraEditors.TextEdit()
         Me.PagoGridControl = New DevExpress.XtraGrid.GridControl()
         Me.GridView3 = New DevExpress.XtraGrid.Views.Grid.GridView()
-        Me.grdComplemento = New DevExpress.XtraGrid.GridControl()
-        Me.grdvComplemento = New DevExpress.XtraGrid.Views.Grid.GridView()
         Me.GridControl1 = New DevExpress.XtraGrid.GridControl()
         Me.GridView1 = New DevExpress.XtraGrid.Views.Grid.GridView()
         Me.SplashScreenManager1 = New DevExpress.XtraSplashScreen.SplashScreenManager(Me, GetType(WaitForm1), True, True)
@@ -145,25 +143,17 @@ Partial Class xFEC1130012
         Me.LayoutControlPagos.Controls.Add(Me.txtNombreCentro)
         Me.LayoutControlGroupPagos.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.txtNombreCentro, .Text = "Centro", .Location = New System.Drawing.Point(440, 52), .Size = New System.Drawing.Size(440, 26)})
         '
-        'PagoGridControl: los pagos
+        'PagoGridControl (grdComplemento): los pagos
         '
         Me.PagoGridControl.Name = "PagoGridControl"
         Me.PagoGridControl.MainView = Me.GridView3
         Me.PagoGridControl.ViewCollection.Add(Me.GridView3)
         Me.GridView3.GridControl = Me.PagoGridControl
         Me.GridView3.Name = "GridView3"
+        Me.grdComplemento = Me.PagoGridControl
+        Me.grdvComplemento = Me.GridView3
         Me.LayoutControlPagos.Controls.Add(Me.PagoGridControl)
         Me.LayoutControlGroupPagos.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.PagoGridControl, .Text = "Pagos", .TextVisible = False, .Location = New System.Drawing.Point(0, 78), .Size = New System.Drawing.Size(880, 200)})
-        '
-        'grdComplemento: los documentos relacionados
-        '
-        Me.grdComplemento.Name = "grdComplemento"
-        Me.grdComplemento.MainView = Me.grdvComplemento
-        Me.grdComplemento.ViewCollection.Add(Me.grdvComplemento)
-        Me.grdvComplemento.GridControl = Me.grdComplemento
-        Me.grdvComplemento.Name = "grdvComplemento"
-        Me.LayoutControlPagos.Controls.Add(Me.grdComplemento)
-        Me.LayoutControlGroupPagos.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.grdComplemento, .Text = "Documentos relacionados", .TextVisible = False, .Location = New System.Drawing.Point(0, 278), .Size = New System.Drawing.Size(880, 200)})
         '
         'GridControl1
         '
@@ -173,7 +163,7 @@ Partial Class xFEC1130012
         Me.GridView1.GridControl = Me.GridControl1
         Me.GridView1.Name = "GridView1"
         Me.LayoutControlPagos.Controls.Add(Me.GridControl1)
-        Me.LayoutControlGroupPagos.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.GridControl1, .Text = "Pagos completos", .TextVisible = False, .Location = New System.Drawing.Point(0, 478), .Size = New System.Drawing.Size(880, 120)})
+        Me.LayoutControlGroupPagos.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.GridControl1, .Text = "Pagos completos", .TextVisible = False, .Location = New System.Drawing.Point(0, 278), .Size = New System.Drawing.Size(880, 120)})
         Me.ClientPanel.Controls.Add(Me.LayoutControlPagos)
         '
         'events
