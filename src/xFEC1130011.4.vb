@@ -42,10 +42,10 @@ Partial Public Class xFEC1130011
 
 #Region "GUARDADO Y CARGA EN EBOOK"
        ''' <summary>
-       ''' This runs on the form's Load event, so sender is the form itself. Errors are shown in a
+       ''' This runs on the branch edit's button click, so sender is that edit. Errors are shown in a
        ''' message box and do not propagate.
        ''' </summary>
-       Private Sub Sucursal_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles MyBase.Load
+       Private Sub Sucursal_ButtonClick(sender As Object, e As ButtonPressedEventArgs) Handles SucursalAddressTextEdit.ButtonClick
            Try
                SucursalNoEditable(sender)
            Catch ex As Exception
@@ -296,10 +296,10 @@ Partial Public Class xFEC1130011
                    For Each Doc As CLS_DoctoRelacionado In PagList(RP).Documentos
                        If OperList(R).UUID = Doc.IdDocumento Then
                            ' The paid amount is multiplied by Paridad only when the operation's
-                           ' Moneda is "MXN"; any other currency subtracts ImpPagado as it is.
+                           ' Moneda is "USD"; any other currency subtracts ImpPagado as it is.
                            ' Example: Paridad 20 and ImpPagado 100 take 2000 off TotalImporte; in
                            ' another currency they take 100.
-                           OperList(R).TotalImporte = OperList(R).TotalImporte - If(OperList(R).Moneda = "MXN", CDbl(Doc.ImpPagado) * CDbl(OperList(R).Paridad), CDbl(Doc.ImpPagado))
+                           OperList(R).TotalImporte = OperList(R).TotalImporte - If(OperList(R).Moneda = "USD", CDbl(Doc.ImpPagado) * CDbl(OperList(R).Paridad), CDbl(Doc.ImpPagado))
                            If OperList(R).TotalImporte <= 0 Then
                                looperList.Add(OperList(R))
                            End If

@@ -13,11 +13,49 @@ Imports eFacturasCore
 Partial Public Class xFEC1130011
     Inherits LORVAVEX.MINETRA.WinForms.eBookGeneralRibbonForm
 
+    Friend WithEvents MView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents MGrid As DevExpress.XtraGrid.GridControl
+    Friend WithEvents MGridView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents BarButton1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButton2 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButton3 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonCancela As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents Button1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents Button2 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents Button4 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents Button5 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents Button6 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents Panel1 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents surface As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents LayoutControlItem12 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem20 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem21 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup3 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents MListFacturas As DevExpress.XtraSplashScreen.SplashScreenManager
+    Friend WithEvents GroupControl3 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents txtTexto As DevExpress.XtraEditors.ButtonEdit
+
+    Friend WithEvents SucursalAddressLayoutControlItem As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlPagos As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents LayoutControlGroupPagos As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents PagoGridControl As DevExpress.XtraGrid.GridControl
+    Friend WithEvents DEB1300351Grid As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents treComplementos As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridControl2 As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grd02_View As DevExpress.XtraGrid.GridControl
+    Friend WithEvents gvComplementos As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grd01_View As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents PopupContainerEdit1 As DevExpress.XtraEditors.PopupContainerEdit
+    Friend WithEvents AgregaPagoBASSEButton As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btn_Cancel As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents ImportarFacturasPPDButton As DevExpress.XtraBars.BarButtonItem
+
     'NOTA: el Diseñador de Windows Forms requiere el siguiente procedimiento
     'Se puede modificar usando el Diseñador de Windows Forms.  
     'No lo modifique con el editor de código.
     <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponent() Handles MyBase.Load
+    Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Dim GridLevelNode1 As DevExpress.XtraGrid.GridLevelNode = New DevExpress.XtraGrid.GridLevelNode()
         Dim SuperToolTip1 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip()
@@ -893,6 +931,61 @@ Partial Public Class xFEC1130011
         CType(Me.txtTexto.Properties, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.LayoutControlGroup3, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.LayoutControlItem20, System.ComponentModel.ISupportInitialize).EndInit()
+        '
+        'Los pagos del complemento: la sucursal, la rejilla de pagos (PagoGridControl, también
+        'treComplementos/GridControl2/grd02_View; su vista DEB1300351Grid, también
+        'gvComplementos/GridView2/grd01_View) y sus botones
+        '
+        Me.SplashScreenManager1 = Me.MListFacturas
+        Me.ImportarFacturasPPDButton = New DevExpress.XtraBars.BarButtonItem()
+        Me.ImportarFacturasPPDButton.Caption = "Generar complemento"
+        Me.ImportarFacturasPPDButton.Name = "ImportarFacturasPPDButton"
+        Me.RibbonControl.Items.Add(Me.ImportarFacturasPPDButton)
+        Me.RibbonPageGroup2.ItemLinks.Add(Me.ImportarFacturasPPDButton)
+        Me.LayoutControlPagos = New DevExpress.XtraLayout.LayoutControl()
+        Me.LayoutControlGroupPagos = New DevExpress.XtraLayout.LayoutControlGroup()
+        Me.SucursalAddressTextEdit = New DevExpress.XtraEditors.ButtonEdit()
+        Me.PopupContainerEdit1 = New DevExpress.XtraEditors.PopupContainerEdit()
+        Me.PagoGridControl = New DevExpress.XtraGrid.GridControl()
+        Me.DEB1300351Grid = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.AgregaPagoBASSEButton = New DevExpress.XtraEditors.SimpleButton()
+        Me.btn_Cancel = New DevExpress.XtraEditors.SimpleButton()
+        Me.LayoutControlPagos.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.LayoutControlPagos.Name = "LayoutControlPagos"
+        Me.LayoutControlPagos.Size = New System.Drawing.Size(1061, 190)
+        Me.LayoutControlPagos.Root = Me.LayoutControlGroupPagos
+        Me.LayoutControlGroupPagos.Name = "LayoutControlGroupPagos"
+        Me.LayoutControlGroupPagos.GroupBordersVisible = False
+        Me.SucursalAddressTextEdit.Name = "SucursalAddressTextEdit"
+        Me.LayoutControlPagos.Controls.Add(Me.SucursalAddressTextEdit)
+        Me.SucursalAddressLayoutControlItem = New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.SucursalAddressTextEdit, .Text = "Sucursal", .Location = New System.Drawing.Point(0, 0), .Size = New System.Drawing.Size(700, 26)}
+        Me.LayoutControlGroupPagos.Items.Add(Me.SucursalAddressLayoutControlItem)
+        Me.AgregaPagoBASSEButton.Name = "AgregaPagoBASSEButton"
+        Me.AgregaPagoBASSEButton.Text = "Agregar pago"
+        Me.LayoutControlPagos.Controls.Add(Me.AgregaPagoBASSEButton)
+        Me.LayoutControlGroupPagos.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.AgregaPagoBASSEButton, .TextVisible = False, .Location = New System.Drawing.Point(700, 0), .Size = New System.Drawing.Size(160, 26)})
+        Me.btn_Cancel.Name = "btn_Cancel"
+        Me.btn_Cancel.Text = "Cerrar"
+        Me.btn_Cancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.LayoutControlPagos.Controls.Add(Me.btn_Cancel)
+        Me.LayoutControlGroupPagos.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.btn_Cancel, .TextVisible = False, .Location = New System.Drawing.Point(860, 0), .Size = New System.Drawing.Size(160, 26)})
+        Me.PopupContainerEdit1.Name = "PopupContainerEdit1"
+        Me.PagoGridControl.Name = "PagoGridControl"
+        Me.PagoGridControl.MainView = Me.DEB1300351Grid
+        Me.PagoGridControl.ViewCollection.Add(Me.DEB1300351Grid)
+        Me.DEB1300351Grid.GridControl = Me.PagoGridControl
+        Me.DEB1300351Grid.Name = "DEB1300351Grid"
+        Me.LayoutControlPagos.Controls.Add(Me.PagoGridControl)
+        Me.LayoutControlGroupPagos.Items.Add(New DevExpress.XtraLayout.LayoutControlItem() With {.Control = Me.PagoGridControl, .Text = "Pagos", .TextVisible = False, .Location = New System.Drawing.Point(0, 26), .Size = New System.Drawing.Size(1020, 150)})
+        Me.treComplementos = Me.PagoGridControl
+        Me.GridControl2 = Me.PagoGridControl
+        Me.grd02_View = Me.PagoGridControl
+        Me.gvComplementos = Me.DEB1300351Grid
+        Me.GridView2 = Me.DEB1300351Grid
+        Me.grd01_View = Me.DEB1300351Grid
+        Me.ClientPanel.Controls.Add(Me.LayoutControlPagos)
+        AddHandler Me.ImportarFacturasPPDButton.ItemClick, AddressOf Me.ImportarFacturasPPDButton_Click
+        AddHandler Me.AgregaPagoBASSEButton.Click, AddressOf Me.GuardarBASSEButton_Click
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

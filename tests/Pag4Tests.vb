@@ -15,11 +15,30 @@ Public Class Pag4Tests
     Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
 
     ''' <summary>
-    ''' Revisar y generar: the receipt is stamped with both invoices as related documents, and the
-    ''' payment is saved and linked to it.
+    ''' xFEC1130012, Revisar y generar: the receipt is stamped with both invoices as related documents,
+    ''' and the payment is saved and linked to it.
     ''' </summary>
     <Test>
-    Public Sub ReceiptOfTheInitialPaymentIsStampedAndSaved()
+    Public Sub MultiPaymentReceiptIsStampedAndSaved()
+        ReceiptIsStampedAndSaved(Function(pago, invoices) New xFEC1130012 With {.PagoInfoExtra = New List(Of String) From {"|#|#|#|#|#|#|"}, .InitialPag = pago, .OperacionList = invoices, .Auto_OperacionList = invoices},
+                                 "ReviewAndGenerateButtonItem")
+    End Sub
+
+    ''' <summary>
+    ''' xFEC1130011, the complement of imported PPD invoices: generating it stamps the receipt of its
+    ''' payment and saves the payment linked to it.
+    ''' </summary>
+    <Test>
+    Public Sub ImportedInvoicesComplementIsStampedAndSaved()
+        ReceiptIsStampedAndSaved(Function(pago, invoices) New xFEC1130011 With {.PagoInfoExtra = New List(Of String) From {","}, .InitialPag = pago, .OperacionList = invoices, .Auto_OperacionList = invoices},
+                                 "ImportarFacturasPPDButton")
+    End Sub
+
+    ''' <summary>
+    ''' Opens the screen with the first payment of two stamped PPD invoices (as the issued-invoice list
+    ''' opens it), clicks the button and checks the payment's stamped receipt.
+    ''' </summary>
+    Private Shared Sub ReceiptIsStampedAndSaved(ByVal screen As Func(Of CLS_Pago, List(Of CLS_OperacionInfo), Form), ByVal button As String)
         Dim setup As New PaymentTests()
         Dim invoices = CType(GetType(PaymentTests).GetMethod("PaymentSetup", Flags).Invoke(setup, Nothing), List(Of CLS_OperacionInfo))
         Try
@@ -29,11 +48,10 @@ Public Class Pag4Tests
                                                                    .MetodoDePagoDR = "PPD", .NumParcialidad = "1", .ImpSaldoAnt = "116", .ImpPagado = "116", .ImpSaldoInsoluto = "0"})
             Next
             Dim texts As New List(Of String)
-            Using frm As New xFEC1130012 With {.PagoInfoExtra = New List(Of String) From {"|#|#|#|#|#|#|"}, .InitialPag = pago, .OperacionList = invoices, .Auto_OperacionList = invoices},
-                  boxes = Answer(texts)
+            Using frm = screen(pago, invoices), boxes = Answer(texts)
                 frm.Show()
                 Application.DoEvents()
-                CType(frm.GetType().GetProperty("ReviewAndGenerateButtonItem", Flags).GetValue(frm), DevExpress.XtraBars.BarButtonItem).PerformClick()
+                CType(frm.GetType().GetProperty(button, Flags).GetValue(frm), DevExpress.XtraBars.BarButtonItem).PerformClick()
             End Using
             Assert.Greater(pago.Id, 0, String.Join(" | ", texts))
             Dim receipt As CLS_ComprobanteInfo
