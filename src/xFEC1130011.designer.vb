@@ -983,6 +983,8 @@ Partial Public Class xFEC1130011
         Me.gvComplementos = Me.DEB1300351Grid
         Me.GridView2 = Me.DEB1300351Grid
         Me.grd01_View = Me.DEB1300351Grid
+        Me.MGrid.Anchor = CType(System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
+        Me.MGrid.Size = New System.Drawing.Size(1032, 200)
         Me.ClientPanel.Controls.Add(Me.LayoutControlPagos)
         AddHandler Me.ImportarFacturasPPDButton.ItemClick, AddressOf Me.ImportarFacturasPPDButton_Click
         AddHandler Me.AgregaPagoBASSEButton.Click, AddressOf Me.GuardarBASSEButton_Click
