@@ -25,6 +25,26 @@ Public Class Pag4Tests
     End Sub
 
     ''' <summary>
+    ''' xFEC1130012 refuses the receipt while a related document of a series this eBook doesn't hold
+    ''' keeps a balance, and saves nothing.
+    ''' </summary>
+    <Test>
+    Public Sub DocumentWithBalanceFromAnotherEbookIsRefused()
+        Program.CargaConfiguracion()
+        Dim pago As New CLS_Pago With {.MonedaP = "MXN", .Monto = "50"}
+        pago.Documentos.Add(New CLS_DoctoRelacionado With {.IdDocumento = Guid.NewGuid().ToString(), .Serie = "X" & Guid.NewGuid().ToString("N").Substring(0, 8), .ImpSaldoAnt = "100", .ImpPagado = "50", .ImpSaldoInsoluto = "50"})
+        Dim operaciones As New List(Of CLS_OperacionInfo) From {New CLS_OperacionInfo With {.Serie = New CLS_SerieInfo With {.Rfc = "AAA010101AAA"}, .Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "PUBLICO EN GENERAL"}}}
+        Dim texts As New List(Of String)
+        Using frm As New xFEC1130012 With {.PagoInfoExtra = New List(Of String) From {""}, .InitialPag = pago, .OperacionList = operaciones, .Auto_OperacionList = operaciones}, boxes = Answer(texts)
+            frm.Show()
+            Application.DoEvents()
+            CType(frm.GetType().GetProperty("ReviewAndGenerateButtonItem", Flags).GetValue(frm), DevExpress.XtraBars.BarButtonItem).PerformClick()
+        End Using
+        Assert.IsTrue(texts.Any(Function(t) t.Contains("no se han generado en este ebook")), String.Join(" | ", texts))
+        Assert.AreEqual(0, pago.Id)
+    End Sub
+
+    ''' <summary>
     ''' xFEC1130011, the complement of imported PPD invoices: generating it stamps the receipt of its
     ''' payment and saves the payment linked to it.
     ''' </summary>
