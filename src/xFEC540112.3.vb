@@ -58,10 +58,11 @@ Partial Public Class xFEC540112
 
                     gGrid.ShowFindPanel()
                     ggridcheckmarksselection = New LORVAVEX.MINETRA.WinForms.Common.GridCheckMarksSelection(gGrid)
+                    gvEmisor = ggridcheckmarksselection
 
                     'Load General config
                     If gGeneralConfig Is Nothing Then
-                        gGeneralConfig = New CLS_GeneralConfigBAL().LoadGeneralConfiguracion
+                        gGeneralConfig = New LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.Facturak.CLS_GeneralConfigBAL().LoadGeneralConfiguracion
                     End If
 
                     SetRepositoryItemGridLookUpEdit4Empresas()
@@ -69,9 +70,9 @@ Partial Public Class xFEC540112
                     SetRepositoryItemCheckEditSend()
                     SetRepositoryItemCheckEditComPag()
 
-                    ' The year starts fixed. The month comes from today's date in Spanish and is
-                    ' title-cased, so month 3 shows as "Marzo".
-                    YearSpinEdit.Value = 2019
+                    ' The year and the month come from today's date; the month's name is in Spanish
+                    ' and title-cased, so month 3 shows as "Marzo".
+                    YearSpinEdit.Value = Year(Now)
                     Dim _DateTimeInfo As System.Globalization.DateTimeFormatInfo = (New System.Globalization.CultureInfo("es-ES", False)).DateTimeFormat
                     MonthComboBoxEdit.Text = Globalization.CultureInfo.CurrentCulture.TextInfo.ToTitleCase(
                         _DateTimeInfo.GetMonthName(Month(Now)))
@@ -82,6 +83,7 @@ Partial Public Class xFEC540112
                     Next
 
                     gclsInvoices = New CLS_Invoices
+                    gInvoiceFunctions = gclsInvoices
                     ' The layout restored here is saved again when the form closes.
                     gclsInvoices.RestoreDevexpressLayout(Me, gGrid)
 
@@ -109,7 +111,7 @@ Partial Public Class xFEC540112
     End Sub
 
 
-    Private Sub gView_RowStyle(sender As Object, e As DevExpress.XtraGrid.Views.Grid.RowStyleEventArgs)
+    Private Sub gView_RowStyle(sender As Object, e As DevExpress.XtraGrid.Views.Grid.RowStyleEventArgs) Handles gGrid.RowStyle
 
         Dim _View As DevExpress.XtraGrid.Views.Grid.GridView = CType(sender, DevExpress.XtraGrid.Views.Grid.GridView)
 
@@ -149,7 +151,7 @@ Partial Public Class xFEC540112
 
 #Region "Menú principal"
 
-    Private Sub ShowXMLBarButtonItem_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ShowXMLBarButtonItem_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles ShowXMLBarButtonItem.ItemClick
 
         ' This handler also uses the bEnableEvents guard, so a second click while the file is
         ' being generated is ignored.
@@ -172,7 +174,7 @@ Partial Public Class xFEC540112
 
     End Sub
 
-    Private Sub ShowPDFBarButtonItem_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ShowPDFBarButtonItem_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles ShowPDFBarButtonItem.ItemClick
 
         If bEnableEvents Then
             bEnableEvents = False
@@ -193,7 +195,7 @@ Partial Public Class xFEC540112
 
     End Sub
 
-    Private Sub ExportToExcelBarButtonItem_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ExportToExcelBarButtonItem_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles ExportToExcelBarButtonItem.ItemClick
 
         If bEnableEvents Then
             bEnableEvents = False
@@ -222,7 +224,7 @@ Partial Public Class xFEC540112
 
 #Region "Inicio de la proceso de importación"
 
-    Private Sub ShowInfoBarButtonItem_ItemClick(sender As System.Object, e As System.EventArgs)
+    Private Sub ShowInfoBarButtonItem_ItemClick(sender As System.Object, e As System.EventArgs) Handles SimpleButton3.Click
 
         If bEnableEvents Then
             bEnableEvents = False
@@ -258,7 +260,7 @@ Partial Public Class xFEC540112
                 End If
 
                 If gGeneralConfig Is Nothing Then
-                    gGeneralConfig = New CLS_GeneralConfigBAL().LoadGeneralConfiguracion
+                    gGeneralConfig = New LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.Facturak.CLS_GeneralConfigBAL().LoadGeneralConfiguracion
                 End If
 
                 Dim SINFEmpresaId As New CLS_ProjectInfo

@@ -1636,3 +1636,96 @@ CREATE TABLE EBOOK_SUBSETS (
 -- Contabilización automática (Procesos.CLS_ContabilizaBAL.ObtenInfoFACTURA): el libro
 -- ComprobantesEmitidos numera sus documentos con HDRId, el Id del comprobante.
 ALTER TABLE FACTURAK_COMPROBANTES ADD COLUMN HDRId integer GENERATED ALWAYS AS (Id) STORED;
+
+-- Asistente de series (xFEC790010): el libro FAC092506 son los datos de la empresa, que su primera
+-- página muestra (el renglón de EBOOK_COMPANIA cuyo Id es el número de documento de la empresa).
+INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES ('FAC092506', 'Datos de la empresa', 'EBOOK_COMPANIA');
+
+-- oper: el libro de operaciones de cada tipo de comprobante (FC210010 devuelve el Id del tipo como
+-- libro y la ventana principal captura en él con xEBC110014). El Id de cada tipo es el de su libro,
+-- cuyas tablas son las de las operaciones; las series sin libro guardan sus operaciones en el de su
+-- tipo. Cada serie sin libro recibe el suyo (las mismas tablas y plantilla), de modo que una operación
+-- copiada a ese libro (facturas y notas fijas) es de esa serie. HDRId es el número del documento (el
+-- Id de la operación) y OperacionId/FolioFactura se llenan al guardar, para que el libro pueda
+-- insertar y cambiar sus renglones.
+UPDATE EBOOK_BOOKS SET Id = nextval(pg_get_serial_sequence('ebook_books', 'id')) WHERE Id IN (SELECT Id FROM FACTURAK_TIPOSCOMPROBANTE);
+ALTER TABLE FACTURAK_TIPOSCOMPROBANTE ALTER COLUMN Id SET DEFAULT nextval(pg_get_serial_sequence('ebook_books', 'id'));
+CREATE FUNCTION FACTURAK_TIPOSCOMPROBANTE_LIBRO() RETURNS trigger LANGUAGE plpgsql AS $$
+BEGIN
+    INSERT INTO EBOOK_BOOKS (Id, Name, Description, HeaderTableName, DetailTableName, TemplateId)
+    VALUES (NEW.Id, 'OPERACIONES_' || NEW.Id, NEW.Descripcion, 'FACTURAK_OPERACIONES', 'FACTURAK_OPERACIONES_DETALLE', 210010)
+    ON CONFLICT DO NOTHING;
+    RETURN NEW;
+END $$;
+CREATE TRIGGER FACTURAK_TIPOSCOMPROBANTE_LIBRO AFTER INSERT ON FACTURAK_TIPOSCOMPROBANTE FOR EACH ROW EXECUTE FUNCTION FACTURAK_TIPOSCOMPROBANTE_LIBRO();
+INSERT INTO EBOOK_BOOKS (Id, Name, Description, HeaderTableName, DetailTableName, TemplateId)
+    SELECT Id, 'OPERACIONES_' || Id, Descripcion, 'FACTURAK_OPERACIONES', 'FACTURAK_OPERACIONES_DETALLE', 210010 FROM FACTURAK_TIPOSCOMPROBANTE;
+INSERT INTO EBOOK_TEMPLATE_FIELDS (TemplateId, FieldName, Description, Position) VALUES
+    (210010, 'FolioSerie', 'Serie', 1), (210010, 'ReceptorId', 'Cliente', 2), (210010, 'UsoCFDI', 'Uso del CFDI', 3),
+    (210010, 'FormaPago', 'Forma de pago', 4), (210010, 'MetodoPago', 'Método de pago', 5), (210010, 'Moneda', 'Moneda', 6),
+    (210010, 'NumeroOrden', 'Orden de compra', 7), (210010, 'Observaciones1', 'Observaciones', 8);
+CREATE FUNCTION FACTURAK_SERIES_LIBRO() RETURNS trigger LANGUAGE plpgsql AS $$
+BEGIN
+    IF NEW.BookId = 0 THEN
+        INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName, DetailTableName, TemplateId)
+        VALUES ('OPERACIONES_' || NEW.Serie, 'Operaciones de la serie ' || NEW.Serie, 'FACTURAK_OPERACIONES', 'FACTURAK_OPERACIONES_DETALLE', 210010)
+        ON CONFLICT (Name) DO UPDATE SET Description = EXCLUDED.Description RETURNING Id INTO NEW.BookId;
+    END IF;
+    RETURN NEW;
+END $$;
+CREATE TRIGGER FACTURAK_SERIES_LIBRO BEFORE INSERT OR UPDATE ON FACTURAK_SERIES FOR EACH ROW EXECUTE FUNCTION FACTURAK_SERIES_LIBRO();
+ALTER TABLE FACTURAK_OPERACIONES ALTER COLUMN OperacionId DROP EXPRESSION, ALTER COLUMN FolioFactura DROP EXPRESSION, ADD COLUMN HDRId integer;
+ALTER TABLE FACTURAK_OPERACIONES_DETALLE ADD COLUMN HDRId integer;
+CREATE FUNCTION FACTURAK_OPERACIONES_DOCUMENTO() RETURNS trigger LANGUAGE plpgsql AS $$
+DECLARE s FACTURAK_SERIES%ROWTYPE;
+BEGIN
+    IF TG_TABLE_NAME = 'facturak_operaciones' THEN
+        IF TG_OP = 'INSERT' AND NEW.FolioSerie IS NULL THEN
+            NEW.FolioSerie := (SELECT Serie FROM FACTURAK_SERIES WHERE BookId = NEW.BookId AND NEW.BookId > 0 ORDER BY Id LIMIT 1);
+        END IF;
+        IF TG_OP = 'INSERT' AND (NEW.BookId = 0 OR NEW.TipoComprobanteId = 0) THEN
+            SELECT * INTO s FROM FACTURAK_SERIES WHERE Serie = NEW.FolioSerie;
+            IF FOUND AND NEW.BookId = 0 THEN NEW.BookId := s.BookId; END IF;
+            IF FOUND AND NEW.TipoComprobanteId = 0 THEN NEW.TipoComprobanteId := s.OperationType; END IF;
+        END IF;
+        NEW.HDRId := NEW.Id; NEW.OperacionId := NEW.Id; NEW.FolioFactura := NEW.FolioNumber;
+    ELSIF COALESCE(NEW.HDRId, 0) > 0 THEN NEW.OperacionId := NEW.HDRId;
+    ELSE NEW.HDRId := NEW.OperacionId;
+    END IF;
+    RETURN NEW;
+END $$;
+CREATE TRIGGER FACTURAK_OPERACIONES_DOCUMENTO BEFORE INSERT OR UPDATE ON FACTURAK_OPERACIONES FOR EACH ROW EXECUTE FUNCTION FACTURAK_OPERACIONES_DOCUMENTO();
+CREATE TRIGGER FACTURAK_OPERACIONES_DOCUMENTO BEFORE INSERT OR UPDATE ON FACTURAK_OPERACIONES_DETALLE FOR EACH ROW EXECUTE FUNCTION FACTURAK_OPERACIONES_DOCUMENTO();
+-- Las facturas fijas (001-FACT-FIJ-PROC) y las notas fijas (FEC840111) se capturan con la plantilla
+-- de las operaciones, con su receptor y sus conceptos, y se copian así a los libros de las series.
+ALTER TABLE FACTURAK_FACFIJAS_PROC ADD COLUMN ReceptorId integer NOT NULL DEFAULT 0, ADD COLUMN UsoCFDI text,
+    ADD COLUMN FormaPago text, ADD COLUMN MetodoPago text, ADD COLUMN Moneda text;
+ALTER TABLE FACTURAK_FACFIJAS_NOTAS ADD COLUMN ReceptorId integer NOT NULL DEFAULT 0, ADD COLUMN UsoCFDI text,
+    ADD COLUMN FormaPago text, ADD COLUMN MetodoPago text, ADD COLUMN Moneda text;
+CREATE TABLE FACTURAK_FACFIJAS_PROC_DET (
+    DETId serial PRIMARY KEY, HDRId integer, ClaveProdServ text, ClaveUnidad text, Descripcion text,
+    Cantidad numeric(18,6) NOT NULL DEFAULT 0, ValorUnitario numeric(18,6) NOT NULL DEFAULT 0, Importe numeric(18,6) NOT NULL DEFAULT 0,
+    IvaPorciento numeric(18,6) NOT NULL DEFAULT 0, IvaImporte numeric(18,6) NOT NULL DEFAULT 0
+);
+CREATE TABLE FACTURAK_FACFIJAS_NOTAS_DET (LIKE FACTURAK_FACFIJAS_PROC_DET INCLUDING ALL);
+UPDATE EBOOK_BOOKS SET TemplateId = 210010, DetailTableName = HeaderTableName || '_DET' WHERE Name IN ('001-FACT-FIJ-PROC', 'FEC840111');
+INSERT INTO EBOOK_TEMPLATE_FIELDS (TemplateId, FieldName, Description, Position) VALUES
+    (210010, 'Folio', 'Folio', 9), (210010, 'Frecuencia', 'Frecuencia', 10), (210010, 'FechaGeneracion', 'Fecha de generación', 11),
+    (210010, 'DescripcionTipoComprobante', 'Tipo de comprobante', 12), (210010, 'RFC', 'RFC', 13), (210010, 'RazonSocial', 'Razón social', 14),
+    (210010, 'Descripcion', 'Descripción', 15), (210010, 'Cargo', 'Cargo', 16), (210010, 'Abono', 'Abono', 17),
+    (210010, 'FechaFacturacion', 'Fecha de facturación', 18), (210010, 'VigenciaInicio', 'Inicio de vigencia', 19),
+    (210010, 'Cargos', 'Cargos', 20), (210010, 'Observaciones', 'Observaciones', 21);
+
+
+-- docs3 (xFEC500110, Facturak.xFEC501010): cuentas contables de los productos (CLS_ProductoBAL.cxc_ObtenProductosSinCuenta,
+-- DorlaTix CLS_ContabilizaBAL.ValidaProductosSin2cuentas), el pedido de la prefactura de cada operación
+-- (CLS_OperacionBAL.UpdatePedidoPreFactura) y la ayuda asignada a cada campo de los libros de comercio exterior (cceUtils.VerifyHelpInField).
+ALTER TABLE EBOOK_PRODUCTOS ADD COLUMN CveCtaContable text NOT NULL DEFAULT '';
+ALTER TABLE EBOOK_PRODUCTOS ADD COLUMN CveCtaContableIva text NOT NULL DEFAULT '';
+ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN Pedido integer NOT NULL DEFAULT 0;
+CREATE TABLE EBOOK_FIELDHELPS (
+    BookName  text    NOT NULL,
+    FieldName text    NOT NULL,
+    HelpId    integer NOT NULL,
+    PRIMARY KEY (BookName, FieldName)
+);

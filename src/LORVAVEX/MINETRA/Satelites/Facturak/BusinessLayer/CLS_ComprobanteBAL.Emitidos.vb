@@ -19,18 +19,27 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 
         ''' <summary>
         ''' Columnas de la lista de emitidos, con los nombres que leen las acciones de la rejilla
-        ''' (CLS_Invoices): Id, BookId, Serie, EmailReceptor, EmailEnviados, EsCancelado...
+        ''' (CLS_Invoices): Id, BookId, Serie, EmailReceptor, EmailEnviados, EsCancelado...; el UUID también
+        ''' como IdDocumento, el documento relacionado que lee el complemento de pago (xFEC1130010).
+        ''' Las EMI_ las lee xFEC540112: el UUID, el estatus de cancelación, el tipo de relación de la
+        ''' operación y lo pagado (recibos de pago) y su saldo; y su cancelación el importe total, el saldo
+        ''' actual y el correo.
         ''' </summary>
         Private Const EmitidosSelect As String =
-            "SELECT c.Id, c.ComprobanteBookId AS BookId, c.FolioSeries AS Serie, c.FolioNumber AS Folio, c.UUID, " &
+            "SELECT c.Id, c.ComprobanteBookId AS BookId, c.FolioSeries AS Serie, c.FolioNumber AS Folio, c.UUID, c.UUID AS IdDocumento, " &
             "c.InvoiceDate AS Fecha, c.FechaTimbrado, c.Version, c.EmisorRFC, c.ReceptorRfc AS ReceptorRFC, c.ReceptorName AS ReceptorNombre, " &
             "c.Email AS EmailReceptor, CAST(c.IsSent AS integer) AS EmailEnviados, c.SubTotal, c.Iva, c.Total, c.Moneda, c.Paridad AS TipoCambio, " &
             "CAST(c.IsCancelled AS integer) AS EsCancelado, CAST(c.isCancelledSAT AS integer) AS EsCanceladoSAT, " &
             "CAST(c.IsCancelledInGuardata AS integer) AS Cancelado_Guardata, c.EstatusSAT AS StatusSAT, c.OperationId, c.OperationBookId, " &
             "c.Id AS ComprobanteId, c.ComprobanteBookId, c.OperationBookId AS Files, c.OperationId AS Semestre, " &
             "c.FolioSeries, c.ReceptorName AS RazonSocialReceptor, CAST(c.IsSent AS integer) AS wasSent, CAST(c.IsCancelled AS integer) AS wasCancelled, c.Id AS come_cdgo, " &
-            "CAST(EXISTS (SELECT 1 FROM FACTURAK_CLIENTES cl WHERE cl.Id = c.IDCliente AND cl.AddendaTypeCode <> '') AS integer) AS WithComplemento " &
-            "FROM FACTURAK_COMPROBANTES c " &
+            "CAST(EXISTS (SELECT 1 FROM FACTURAK_CLIENTES cl WHERE cl.Id = c.IDCliente AND cl.AddendaTypeCode <> '') AS integer) AS WithComplemento, " &
+            "c.UUID AS EMI_UUID, c.EstatusCancelacion AS EMI_STATUS, " &
+            "(SELECT o.TipoRelacionCFDIRelacionado FROM FACTURAK_OPERACIONES o WHERE o.Id = c.OperationId) AS EMI_CFDIRELS_CF_TIPORELACI_CAT, " &
+            "pg.Pagado AS EMI_DOCREL_IMPORTE_PAGADO, c.Total AS EMI_DOCREL_IMPORTE_SALDO_ANT, c.Total - pg.Pagado AS EMI_DOCREL_IMPORTE_SALDO_INS, " &
+            "c.Total AS ImporteTotal, c.Total - pg.Pagado AS SaldoActual, c.Email AS Correo " &
+            "FROM FACTURAK_COMPROBANTES c CROSS JOIN LATERAL (SELECT COALESCE(SUM(CASE WHEN TRIM(d.ImpPagado) ~ '^-?[0-9]+([.][0-9]+)?$' THEN CAST(TRIM(d.ImpPagado) AS numeric) END), 0) AS Pagado " &
+            "FROM FACTURAK_PAGOS_DOCTOS d WHERE UPPER(d.IdDocumento) = UPPER(c.UUID)) pg " &
             "WHERE EXTRACT(YEAR FROM c.InvoiceDate) = @Anio AND EXTRACT(MONTH FROM c.InvoiceDate) = @Mes"
 
         ''' <summary>
