@@ -89,6 +89,12 @@ Public Class Pag4Tests
             CollectionAssert.AreEquivalent(invoices.Select(Function(o) o.UUID),
                                            xml.Descendants().Where(Function(e) e.Name.LocalName = "DoctoRelacionado").Select(Function(e) CStr(e.Attribute("IdDocumento"))))
         Finally
+            ' the ledger reads balances by folio alone: this test's entries go, so other tests' folio 1 keeps its balance
+            Using cn As New NpgsqlConnection(LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString), cmd As New NpgsqlCommand("DELETE FROM EBOOK_POLIZAS_MOVIMIENTOS WHERE Serie = ANY(@p)", cn)
+                cmd.Parameters.AddWithValue("p", invoices.Select(Function(o) o.FolioSerie).ToArray())
+                cn.Open()
+                cmd.ExecuteNonQuery()
+            End Using
             GetType(PaymentTests).GetMethod("PaymentTeardown", Flags).Invoke(setup, Nothing)
         End Try
     End Sub
