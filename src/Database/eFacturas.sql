@@ -1729,3 +1729,8 @@ CREATE TABLE EBOOK_FIELDHELPS (
     HelpId    integer NOT NULL,
     PRIMARY KEY (BookName, FieldName)
 );
+-- clientimp: las opciones de la importación de prefacturas (xFEC670010, libros "Prefacturas OnQ" y
+-- "Prefacturas XML Navision" de un solo documento) son los renglones de configuración que leen las
+-- importaciones de xFEC500210; su número de documento (HDRId) es la llave del renglón.
+ALTER TABLE FACTURAK_HAMPTONONQ_CONFIG RENAME COLUMN Id TO HDRId;
+ALTER TABLE FACTURAK_XMLNAVISION_CONFIG RENAME COLUMN Id TO HDRId;
