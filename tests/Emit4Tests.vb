@@ -39,12 +39,18 @@ Public Class Emit4Tests
     End Function
 
     ''' <summary>Runs Action on the screen, shown, with its modal messages answered (Yes) and collected in Texts.</summary>
-    Private Shared Sub OnScreen(ByVal Texts As List(Of String), ByVal Action As Action(Of Form))
+    Private Shared Sub OnScreen(ByVal Texts As List(Of String), ByVal Action As Action(Of Form), Optional ByVal SaveAs As String = Nothing)
         Using frm = CType(Activator.CreateInstance(Program.BuscaPantalla("xFEC540112")), Form), answer As New Timer With {.Interval = 100}
             AddHandler answer.Tick, Sub()
                                         For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot frm AndAlso f.Modal).ToList()
                                             Texts.Add(If(CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(box)), box.Text))
-                                            box.DialogResult = DialogResult.Yes
+                                            Dim name = Descendants(box).OfType(Of ComboBox)().FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                                            If SaveAs IsNot Nothing AndAlso name IsNot Nothing AndAlso box.AcceptButton IsNot Nothing Then
+                                                name.Text = SaveAs
+                                                box.AcceptButton.PerformClick()
+                                            Else
+                                                box.DialogResult = DialogResult.Yes
+                                            End If
                                         Next
                                     End Sub
             answer.Start()
@@ -53,6 +59,15 @@ Public Class Emit4Tests
             Action(frm)
         End Using
     End Sub
+
+    Private Shared Iterator Function Descendants(ByVal Parent As Control) As IEnumerable(Of Control)
+        For Each c As Control In Parent.Controls
+            Yield c
+            For Each d In Descendants(c)
+                Yield d
+            Next
+        Next
+    End Function
 
     ''' <summary>Clicks Consultar for the current month and year and returns the listed table.</summary>
     Private Shared Function Consulta(ByVal frm As Form) As DataTable
@@ -159,6 +174,21 @@ Public Class Emit4Tests
                             Boton(frm, "ShowXMLBarButtonItem").PerformClick()
                             Assert.Contains("Vista Previa del Comprobante", texts)
                         End Sub)
+    End Sub
+
+    ''' <summary>Exportar a Excel writes the listed invoices to the workbook named in its save dialog.</summary>
+    <Test>
+    Public Sub ListedInvoicesAreExportedToExcel()
+        Dim info = StampedInvoice()
+        Dim libro = Path.Combine(Path.GetTempPath(), "emitidos-" & Guid.NewGuid().ToString("N") & ".xls")
+        Dim texts As New List(Of String)
+        OnScreen(texts, Sub(frm)
+                            Marca(frm, info)
+                            Boton(frm, "ExportToExcelBarButtonItem").PerformClick()
+                        End Sub, libro)
+        Assert.IsTrue(File.Exists(libro), String.Join("|", texts))
+        StringAssert.Contains(info.UUID, File.ReadAllText(libro))
+        File.Delete(libro)
     End Sub
 
 End Class
