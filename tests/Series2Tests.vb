@@ -53,7 +53,6 @@ Public Class Series2Tests
     <Test>
     Public Sub SeriesEnteredInTheWizardIsSavedWithItsFoliosAndOffered()
         Dim cn = LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString
-        If SqlHelper.ExecuteScalar("SELECT COUNT(*) FROM EBOOK_COMPANIA", cn) = 0 Then SqlHelper.ExecuteNonQuery("INSERT INTO EBOOK_COMPANIA (Rfc, RazonSocial) VALUES ('ASI010101AA1', 'Asistente')", cn)
         Dim version = SqlHelper.ExecuteScalar("SELECT CFDVersion FROM FACTURAK_GENERALCONFIG", cn)
         Dim name = "W" & Guid.NewGuid().ToString("N").Substring(0, 7).ToUpper()
         Dim texts As New List(Of String)

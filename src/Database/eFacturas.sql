@@ -1638,8 +1638,10 @@ CREATE TABLE EBOOK_SUBSETS (
 ALTER TABLE FACTURAK_COMPROBANTES ADD COLUMN HDRId integer GENERATED ALWAYS AS (Id) STORED;
 
 -- Asistente de series (xFEC790010): el libro FAC092506 son los datos de la empresa, que su primera
--- página muestra (el renglón de EBOOK_COMPANIA cuyo Id es el número de documento de la empresa).
+-- página muestra (el renglón de EBOOK_COMPANIA cuyo Id es el número de documento de la empresa; sin
+-- empresa registrada, un renglón en blanco, sin RFC todavía).
 INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES ('FAC092506', 'Datos de la empresa', 'EBOOK_COMPANIA');
+ALTER TABLE EBOOK_COMPANIA ALTER COLUMN Rfc DROP NOT NULL;
 
 -- oper: el libro de operaciones de cada tipo de comprobante (FC210010 devuelve el Id del tipo como
 -- libro y la ventana principal captura en él con xEBC110014). El Id de cada tipo es el de su libro,
