@@ -243,10 +243,9 @@ Partial Public Class xFEC1130010
             PagosList(i).Impuestos = PagoViejo.Impuestos
             PagosList(i).IsGenerated = PagoViejo.IsGenerated
             PagosList(i).MonedaP = PagoViejo.MonedaP
-            ' Monto is the only field combined instead of copied, and no line above touches it
-            ' before it is read. Example: 1500.5 + 250 gives "1750.5", formatted with the current
-            ' culture.
-            PagosList(i).Monto = CStr(CDbl(PagoActual.Monto) + CDbl(PagoViejo.Monto))
+            ' The new payment already holds the entry's earlier documents with what they pay, so its
+            ' Monto is the entry's whole amount, formatted with the current culture.
+            PagosList(i).Monto = CStr(CDbl(PagoViejo.Monto))
             PagosList(i).NomBancoOrdExt = PagoViejo.NomBancoOrdExt
             PagosList(i).NumOperacion = PagoViejo.NumOperacion
             PagosList(i).OperacionId = PagoViejo.OperacionId

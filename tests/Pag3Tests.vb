@@ -57,6 +57,33 @@ Public Class Pag3Tests
     End Sub
 
     ''' <summary>
+    ''' Adding an invoice to an entry that already pays another: the entry keeps both documents and its
+    ''' amount is what they pay together.
+    ''' </summary>
+    <Test>
+    Public Sub InvoiceAddedToAnEntryJoinsItsPayment()
+        Dim cert = Setup()
+        Try
+            Dim texts As New List(Of String)
+            Using form As New xFEC1130010(), boxes = Answer(texts)
+                Dim added = Invoice(True)
+                AddToNewEntry(form, {Invoice(True)})
+                Member(form, "GridViewDocRel").SelectRow(0, True)
+                Dim invoices As DataTable = Member(form, "GridControl2").DataSource
+                Member(form, "GridViewPago").SelectRow(invoices.Rows.IndexOf(invoices.Select("IdDocumento = '" & added & "'").Single()), True)
+                Member(form, "SimpleButton2").PerformClick()
+                Dim pagos As IList = Member(form, "PagosList")
+                Assert.AreEqual(1, pagos.Count, String.Join(" | ", texts))
+                Assert.AreEqual(2, pagos(0).Documentos.Count)
+                Assert.AreEqual(232D, CDec(pagos(0).Monto))
+                Assert.AreEqual(2, CType(Member(form, "DtDocRelacionados"), DataTable).Rows.Count)
+            End Using
+        Finally
+            Call New CLS_CertificadoBAL().Delete(cert)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Removing a payment entry: a later entry that pays the same invoice is rebased as if the removed
     ''' payment never happened (its instalment drops by one and its balances grow by the removed amount).
     ''' </summary>
