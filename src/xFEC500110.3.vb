@@ -103,10 +103,10 @@ Partial Public Class xFEC500110
 
                     For i = 0 To mGridSelection.SelectedCount - 1
 
-                        ' The ID and Folio cells must hold values. CInt or CStr on an empty cell
+                        ' The ID and Serie cells must hold values. CInt or CStr on an empty cell
                         ' throws and stops the remaining rows.
                         Dim IdOpe As Integer = CInt(TryCast(mGridSelection.GetSelectedRow(i), DataRowView)(TableIDName))
-                        Dim folio As String = CStr(TryCast(mGridSelection.GetSelectedRow(i), DataRowView)("Folio"))
+                        Dim folio As String = CStr(TryCast(mGridSelection.GetSelectedRow(i), DataRowView)("Serie"))
 
                         'Se valida que no se hayan eliminado previamente las series
                         'GUARDAMOS LA SERIE QUE ESTAMOS UTILIZANDO

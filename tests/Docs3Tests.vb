@@ -125,7 +125,43 @@ Public Class Docs3Tests
         Assert.IsFalse(texts.Any(Function(t) t.Contains("error")), String.Join("|", texts))
     End Sub
 
+    ''' <summary>
+    ''' Generating the marked operation from the screen (Generar Facturas) seals it, has the PAC
+    ''' stand-in stamp it and marks it generated, with the test certificate under tests/Data.
+    ''' </summary>
+    <Test>
+    Public Sub GeneratingTheMarkedOperationStampsIt()
+        Dim certificados As New CLS_CertificadoBAL()
+        Dim cert = certificados.ProcessCertificatePrivateFile(New CLS_CertificadoInfo With {.CetificateFile = Path.Combine(DataDir, "csd.cer"), .KeyFile = Path.Combine(DataDir, "csd.key"), .Password = "12345678a"})
+        certificados.Save(cert)
+        Try
+            Dim serie As New CLS_SerieInfo With {.Serie = "G" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper(), .BookId = 1, .OperationType = 1, .Rfc = "AAA010101AAA", .NextFolio = 7}
+            Call New CLS_SerieBAL().Save(serie, True)
+            Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "PUBLICO EN GENERAL"},
+                                                  .FormaPago = "01", .MetodoPago = "PUE", .Moneda = "MXN", .UsoCFDI = "S01"}
+            op.Detalle.Add(New CLS_OperacionDetalleInfo With {.ClaveProdServ = "84111506", .ClaveUnidad = "E48", .Descripcion = "Servicio",
+                                                              .Cantidad = 2, .ValorUnitario = 50, .Importe = 100, .IvaPorciento = 16, .IvaImporte = 16})
+            Call New CLS_OperacionBAL().Save(serie, op)
+            Execute("INSERT INTO EBOOK_CLIENTES (RFC, CveCtaContable) VALUES ('XAXX010101000', '1105')")
+            Dim texts As New List(Of String)
+            Using frm As New xFEC500110(), boxes = Answer(texts, DialogResult.OK)
+                frm.Show()
+                Application.DoEvents()
+                Mark(frm, op.Id)
+                CType(Control(frm, "NavBarItem1"), DevExpress.XtraBars.BarButtonItem).PerformClick()
+            End Using
+            Dim generada = New CLS_OperacionBAL().GetOperacion(New CLS_SerieBAL().GetSeriesBySerie(serie.Serie), op.Id)
+            Assert.IsTrue(generada.IsGenerated, String.Join("|", texts))
+            Assert.IsTrue(texts.Any(Function(t) t.Contains("Se generaron con éxito")), String.Join("|", texts))
+            StringAssert.Contains("TimbreFiscalDigital", New CLS_ComprobanteBAL().GetComprobanteByUUID(generada.UUID).CFDXML)
+        Finally
+            certificados.Delete(cert)
+        End Try
+    End Sub
+
 #Region "Ayudas"
+
+    Private Shared ReadOnly DataDir As String = Path.Combine(TestContext.CurrentContext.TestDirectory, "..", "..", "..", "Data")
 
     ''' <summary>Marks (or unmarks) the operation's row in the screen's pending grid.</summary>
     Private Shared Sub Mark(ByVal frm As xFEC500110, ByVal OperationId As Integer, Optional ByVal Marcar As Boolean = True)

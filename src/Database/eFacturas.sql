@@ -1723,6 +1723,15 @@ INSERT INTO EBOOK_TEMPLATE_FIELDS (TemplateId, FieldName, Description, Position)
 ALTER TABLE EBOOK_PRODUCTOS ADD COLUMN CveCtaContable text NOT NULL DEFAULT '';
 ALTER TABLE EBOOK_PRODUCTOS ADD COLUMN CveCtaContableIva text NOT NULL DEFAULT '';
 ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN Pedido integer NOT NULL DEFAULT 0;
+-- El libro 00000210: su documento 1 da el método y la forma de pago con que la generación de
+-- xFEC500110 decide si contabiliza las cuentas por cobrar de una factura PUE.
+CREATE TABLE FACTURAK_GENERACION_PAGO (
+    HDRId      serial PRIMARY KEY,
+    MetodoPago text   NOT NULL DEFAULT '',
+    FormaPago  text   NOT NULL DEFAULT ''
+);
+INSERT INTO FACTURAK_GENERACION_PAGO (MetodoPago, FormaPago) VALUES ('PPD', '99');
+INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES ('00000210', 'Método y forma de pago de la generación', 'FACTURAK_GENERACION_PAGO');
 CREATE TABLE EBOOK_FIELDHELPS (
     BookName  text    NOT NULL,
     FieldName text    NOT NULL,
