@@ -217,7 +217,7 @@ Partial Public Class xFEC540011
             ' and guardataProjectID stays 0.
             If Not gGeneralConfig Is Nothing AndAlso gGeneralConfig.Id > 0 Then
                 '// Inhabilita los CFDs 2.0
-                If gGeneralConfig.CFDVersion = CLS_GeneralConfigInfo.eCFDVersion.eCFDVersion_2_0 Then
+                If gGeneralConfig.CFDVersion = CoreFoundation.eBook.EntityObjects.Facturak.CLS_GeneralConfigInfo.eCFDVersion.eCFDVersion_2_0 Then
                     Me.PERMISO_CFDI_2_0.Visible = False
                     Me.PERMISO_CFDI_2_0_POR_LOTES.Visible = False
                     Me.PERMISO_CFDI_RETENCIONES_2_0.Visible = False
@@ -352,7 +352,7 @@ Partial Public Class xFEC540011
         ' finishes without an exception.
         Me.MustShowMessageForCancelled = False
         Me.startedCheckingFields = False
-        Dim configGeneral As CLS_GeneralConfigInfo
+        Dim configGeneral As CoreFoundation.eBook.EntityObjects.Facturak.CLS_GeneralConfigInfo
         configGeneral = CType(New LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.CLS_GeneralConfigBAL(), CoreFoundation.eBook.BusinessLayer.Facturak.CLS_GeneralConfigBAL).LoadGeneralConfiguracion
         ' Nothing is sent unless a project id is configured and automatic sending is on.
         If Not configGeneral Is Nothing AndAlso configGeneral.IdGuardataProject > 0 AndAlso configGeneral.IsAutomaticSending2Guardata Then
@@ -583,7 +583,7 @@ El total de comprobantes seleccionados fué de {c}.{cancellationResult}{vbCrLf}{
     End Sub
 
 #End Region
-    Private Sub btnConsultaEbook_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnConsultaEbook_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnConsultaEbook.ItemClick
         Dim bookInfo As CoreFoundation.eBook.EntityObjects.InternalBooks.CLS_SubsetInfo = (New CoreFoundation.eBook.BusinessLayer.InternalBooks.CLS_SubSet).GetSubSetConfiguration("Facturas Emitidas(Pagos)")
         ' When the "Facturas Emitidas(Pagos)" subset is not configured, the click does
         ' nothing.
