@@ -133,7 +133,7 @@ Partial Public Class xFEC1130012
             idTable += 1
         End If
         Dim drs As DataRow()
-        drs = DtDocRelacionados.Select(String.Format("FACTURA_ID = '{0}'", (ReceptorId)))
+        drs = DtDocRelacionados.Select(String.Format("{0} = '{1}'", COL_Pagos.ID, ReceptorId))
         If Not drs Is Nothing AndAlso drs.Length > 0 Then
             Dim itemu As Integer
             Dim repDoc As Boolean = False

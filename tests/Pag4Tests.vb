@@ -25,6 +25,20 @@ Public Class Pag4Tests
     End Sub
 
     ''' <summary>
+    ''' xFEC1130012 with a first payment of part of the balances: on opening it generates the next
+    ''' payment for what is left (through the payment dialog); the receipt carries both payments, the
+    ''' second one the second instalment that settles each invoice.
+    ''' </summary>
+    <Test>
+    Public Sub RemainingBalanceGetsTheNextPayment()
+        Dim xml = ReceiptIsStampedAndSaved(Function(pago, invoices) New xFEC1130012 With {.PagoInfoExtra = New List(Of String) From {"|#|#|#|#|#|#|"}, .InitialPag = pago, .OperacionList = invoices, .Auto_OperacionList = invoices},
+                                           "ReviewAndGenerateButtonItem", 50D)
+        Dim pagos = xml.Descendants().Where(Function(e) e.Name.LocalName = "Pago").ToList()
+        Assert.AreEqual(2, pagos.Count)
+        Assert.IsTrue(pagos(1).Elements().All(Function(d) CStr(d.Attribute("NumParcialidad")) = "2" AndAlso CDec(d.Attribute("ImpSaldoInsoluto")) = 0), pagos(1).ToString())
+    End Sub
+
+    ''' <summary>
     ''' xFEC1130012 refuses the receipt while a related document of a series this eBook doesn't hold
     ''' keeps a balance, and saves nothing.
     ''' </summary>
@@ -58,14 +72,25 @@ Public Class Pag4Tests
     ''' Opens the screen with the first payment of two stamped PPD invoices (as the issued-invoice list
     ''' opens it), clicks the button and checks the payment's stamped receipt.
     ''' </summary>
-    Private Shared Sub ReceiptIsStampedAndSaved(ByVal screen As Func(Of CLS_Pago, List(Of CLS_OperacionInfo), Form), ByVal button As String)
+    Private Shared Function ReceiptIsStampedAndSaved(ByVal screen As Func(Of CLS_Pago, List(Of CLS_OperacionInfo), Form), ByVal button As String, Optional ByVal pagado As Decimal = 116D) As XDocument
         Dim setup As New PaymentTests()
         Dim invoices = CType(GetType(PaymentTests).GetMethod("PaymentSetup", Flags).Invoke(setup, Nothing), List(Of CLS_OperacionInfo))
         Try
-            Dim pago As New CLS_Pago With {.FechaPago = Now.ToString("yyyy-MM-ddTHH:mm:ss"), .FormaDePagoP = "03", .MonedaP = "MXN", .Monto = "232", .RFC = "XAXX010101000"}
+            Dim pago As New CLS_Pago With {.FechaPago = Now.ToString("yyyy-MM-ddTHH:mm:ss"), .FormaDePagoP = "03", .MonedaP = "MXN", .Monto = CStr(2 * pagado), .RFC = "XAXX010101000"}
             For Each o In invoices
                 pago.Documentos.Add(New CLS_DoctoRelacionado With {.IdDocumento = o.UUID, .Serie = o.FolioSerie, .Folio = o.FolioNumber.ToString(), .MonedaDR = "MXN",
-                                                                   .MetodoDePagoDR = "PPD", .NumParcialidad = "1", .ImpSaldoAnt = "116", .ImpPagado = "116", .ImpSaldoInsoluto = "0"})
+                                                                   .MetodoDePagoDR = "PPD", .NumParcialidad = "1", .ImpSaldoAnt = "116", .ImpPagado = CStr(pagado), .ImpSaldoInsoluto = CStr(116D - pagado)})
+            Next
+            ' each invoice's receivable, as its CxC póliza posts it
+            For Each o In invoices
+                Using cn As New NpgsqlConnection(LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString),
+                      cmd As New NpgsqlCommand("INSERT INTO EBOOK_POLIZAS_MOVIMIENTOS (Poliza, Concepto, CveCta, Serie, Folio, Cargo, Abono) VALUES (@p, 'Factura', '105-001', @s, @f, 116, 0)", cn)
+                    cmd.Parameters.AddWithValue("p", o.cxcFolioPoliza)
+                    cmd.Parameters.AddWithValue("s", o.FolioSerie)
+                    cmd.Parameters.AddWithValue("f", CStr(o.FolioNumber))
+                    cn.Open()
+                    cmd.ExecuteNonQuery()
+                End Using
             Next
             Dim texts As New List(Of String)
             Using frm = screen(pago, invoices), boxes = Answer(texts)
@@ -74,6 +99,7 @@ Public Class Pag4Tests
                 CType(frm.GetType().GetProperty(button, Flags).GetValue(frm), DevExpress.XtraBars.BarButtonItem).PerformClick()
             End Using
             Assert.Greater(pago.Id, 0, String.Join(" | ", texts))
+            Assert.AreEqual(1, texts.Count, String.Join(" | ", texts)) ' only the closing message, no error on the way
             Dim receipt As CLS_ComprobanteInfo
             Using cn As New NpgsqlConnection(LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString),
                   cmd As New NpgsqlCommand("SELECT ComprobanteId, ComprobanteBookId FROM FACTURAK_PAGOS WHERE Id = @p", cn)
@@ -86,8 +112,9 @@ Public Class Pag4Tests
             End Using
             Dim xml = XDocument.Parse(receipt.CFDXML)
             Assert.IsTrue(xml.Descendants().Any(Function(e) e.Name.LocalName = "TimbreFiscalDigital"))
-            CollectionAssert.AreEquivalent(invoices.Select(Function(o) o.UUID),
-                                           xml.Descendants().Where(Function(e) e.Name.LocalName = "DoctoRelacionado").Select(Function(e) CStr(e.Attribute("IdDocumento"))))
+            CollectionAssert.AreEquivalent(invoices.Select(Function(o) o.UUID).Distinct(),
+                                           xml.Descendants().Where(Function(e) e.Name.LocalName = "DoctoRelacionado").Select(Function(e) CStr(e.Attribute("IdDocumento"))).Distinct())
+            Return xml
         Finally
             ' the ledger reads balances by folio alone: this test's entries go, so other tests' folio 1 keeps its balance
             Using cn As New NpgsqlConnection(LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString), cmd As New NpgsqlCommand("DELETE FROM EBOOK_POLIZAS_MOVIMIENTOS WHERE Serie = ANY(@p)", cn)
@@ -97,13 +124,19 @@ Public Class Pag4Tests
             End Using
             GetType(PaymentTests).GetMethod("PaymentTeardown", Flags).Invoke(setup, Nothing)
         End Try
-    End Sub
+    End Function
 
-    ''' <summary>Answers Yes to each message box, keeping its text.</summary>
+    ''' <summary>Answers Yes to each message box, keeping its text; the payment dialog pays each document its balance.</summary>
     Private Shared Function Answer(ByVal texts As List(Of String)) As Timer
         Dim t As New Timer With {.Interval = 100}
+        Dim answered As New List(Of Form)
         AddHandler t.Tick, Sub()
-                               For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible).ToList()
+                               For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal AndAlso f.Visible AndAlso Not answered.Contains(f)).ToList()
+                                   answered.Add(box)
+                                   If TypeOf box Is LORVAVEX.MINETRA.WinForms.eBookGeneralRibbonForm Then
+                                       GetType(PaymentTests).GetMethod("PayAll", BindingFlags.Static Or BindingFlags.NonPublic).Invoke(Nothing, {box, 0D, texts})
+                                       Continue For
+                                   End If
                                    texts.Add(String.Join(" ", box.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) f.GetValue(box))))
                                    box.DialogResult = DialogResult.Yes
                                Next
