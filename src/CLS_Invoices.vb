@@ -1644,7 +1644,7 @@ Public Class CLS_Invoices
                         'Este es el total y tb es muy importante para sacar el resultado
                         Dim ariComprobanteInfo As String = VComprobanteInfo.CFDXML.ToLower.Replace("cfdiversion=", "")
 
-                        Dim sTotal As String = ariComprobanteInfo.Substring(ariComprobanteInfo.IndexOf("total=") + 8, 50)
+                        Dim sTotal As String = ariComprobanteInfo.Substring(ariComprobanteInfo.IndexOf(" total=") + 8, 50)
                         Dim dTotal As Decimal = CDec(sTotal.Substring(0, sTotal.IndexOf("""")))
 
                         StatusSAT = VariasComprBAL.EstatusAnteSAT(VComprobanteInfo.EmisorRFC.ToString, VComprobanteInfo.ReceptorRfc.ToString, CDbl(dTotal), VComprobanteInfo.UUID)
@@ -1665,7 +1665,7 @@ Public Class CLS_Invoices
                         End If
 
 
-                        If ariCancelado = False Then
+                        If ariCancelado = True Then
                             ariCanceladosSAT += 1
                             If VComprobanteInfo.isCancelledSAT = False Then
                                 VComprobanteInfo.CancelledOnSAT = Date.Now
