@@ -159,6 +159,30 @@ Public Class Docs3Tests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The complement buttons open their screens for the marked operation: construction
+    ''' services, INE, foreign trade, education and the complement assignment.
+    ''' </summary>
+    <Test>
+    Public Sub ComplementButtonsOpenTheirScreensForTheMarkedOperation()
+        Dim serie As New CLS_SerieInfo With {.Serie = "C" & Guid.NewGuid().ToString("N").Substring(0, 8), .OperationType = 1, .LastFolio = 1000, .NextFolio = 1}
+        Call New CLS_SerieBAL().Save(serie, True)
+        Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "Complementos"}, .TotalImporte = 1}
+        Call New CLS_OperacionBAL().Save(New CLS_SerieBAL().GetSeriesBySerie(serie.Serie), op)
+        Dim texts As New List(Of String)
+        Using frm As New xFEC500110(), boxes = Answer(texts, DialogResult.OK)
+            frm.Show()
+            Application.DoEvents()
+            Mark(frm, op.Id)
+            For Each boton In {"ProcedeComplementoServiciosParciales", "ProcedeComplementoINE", "CrearComprobantePagos", "CrearComprobanteEducativos", "btnAsignarComplemento"}
+                CType(Control(frm, boton), DevExpress.XtraBars.BarButtonItem).PerformClick()
+            Next
+        End Using
+        For Each titulo In {"Tareas del Contrato", "Libro mayor", "Comercio Exterior", "F.2.1 Recepcion De Pagos", "Asignar complemento"}
+            Assert.IsTrue(texts.Any(Function(t) t.StartsWith(titulo & ":")), titulo & " | " & String.Join("|", texts))
+        Next
+    End Sub
+
 #Region "Ayudas"
 
     Private Shared ReadOnly DataDir As String = Path.Combine(TestContext.CurrentContext.TestDirectory, "..", "..", "..", "Data")
