@@ -208,6 +208,7 @@ Partial Public Class xFEC540011
         Me.PERMISO_ENVIO_A_GUARDATA = New DevExpress.XtraBars.BarButtonItem()
         Me.PERMISO_EXPORTAR_FACTURAS_A_GUARDATA = New DevExpress.XtraBars.BarButtonItem()
         Me.PERMISO_ENVIAR_A_GUARDATA = New DevExpress.XtraBars.BarButtonItem()
+        Me.RibbonPage1.Groups.Add(Me.RibbonPageGroupComprobantes)
         CType(Me.RibbonControl, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ClientPanel, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.ClientPanel.SuspendLayout()
@@ -1295,7 +1296,8 @@ Partial Public Class xFEC540011
         Me.PanelControl1.Controls.Add(Me.LabelControlMes)
         Me.PanelControl1.Controls.Add(Me.txtFolio)
         '
-        'RibbonPageGroupComprobantes: las acciones sobre los comprobantes marcados
+        'RibbonPageGroupComprobantes: las acciones sobre los comprobantes marcados, el primer grupo de la
+        'página (también el reenvío y la cancelación, que en Gestión quedan al final)
         '
         Me.btnShowData.Caption = "Ver XML"
         Me.btnShowData.Name = "btnShowData"
@@ -1317,9 +1319,10 @@ Partial Public Class xFEC540011
         Me.RibbonPageGroupComprobantes.ItemLinks.Add(Me.mnuExportPDF)
         Me.RibbonPageGroupComprobantes.ItemLinks.Add(Me.btnCreditNote)
         Me.RibbonPageGroupComprobantes.ItemLinks.Add(Me.cmdListaPagos)
+        Me.RibbonPageGroupComprobantes.ItemLinks.Add(Me.btnEnviarEmail)
+        Me.RibbonPageGroupComprobantes.ItemLinks.Add(Me.btnCancelarConfirmar)
         Me.RibbonPageGroupComprobantes.Name = "RibbonPageGroupComprobantes"
         Me.RibbonPageGroupComprobantes.Text = "Comprobantes"
-        Me.RibbonPage1.Groups.Add(Me.RibbonPageGroupComprobantes)
         '
         'Los mismos controles bajo los otros nombres que leen las piezas de la forma
         '

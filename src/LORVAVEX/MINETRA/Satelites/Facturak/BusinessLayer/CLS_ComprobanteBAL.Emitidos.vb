@@ -24,7 +24,8 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         ''' Las EMI_ las lee xFEC540112: el UUID, el estatus de cancelación, el tipo de relación de la
         ''' operación y lo pagado (recibos de pago) y su saldo; y su cancelación el importe total, el saldo
         ''' actual y el correo.
-        ''' AutoSend (tiene correo al que enviar el acuse de cancelación) lo lee la cancelación de xFEC540011.
+        ''' AutoSend (tiene correo al que enviar el acuse de cancelación) lo lee la cancelación de xFEC540011,
+        ''' y EstatusCancelacion su lista (el texto de cada estatus).
         ''' </summary>
         Private Const EmitidosSelect As String =
             "SELECT c.Id, c.ComprobanteBookId AS BookId, c.FolioSeries AS Serie, c.FolioNumber AS Folio, c.UUID, c.UUID AS IdDocumento, " &
@@ -38,7 +39,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             "c.UUID AS EMI_UUID, c.EstatusCancelacion AS EMI_STATUS, " &
             "(SELECT o.TipoRelacionCFDIRelacionado FROM FACTURAK_OPERACIONES o WHERE o.Id = c.OperationId) AS EMI_CFDIRELS_CF_TIPORELACI_CAT, " &
             "pg.Pagado AS EMI_DOCREL_IMPORTE_PAGADO, c.Total AS EMI_DOCREL_IMPORTE_SALDO_ANT, c.Total - pg.Pagado AS EMI_DOCREL_IMPORTE_SALDO_INS, " &
-            "c.Total AS ImporteTotal, c.Total - pg.Pagado AS SaldoActual, c.Email AS Correo, CAST(COALESCE(c.Email, '') <> '' AS integer) AS AutoSend " &
+            "c.Total AS ImporteTotal, c.Total - pg.Pagado AS SaldoActual, c.Email AS Correo, CAST(COALESCE(c.Email, '') <> '' AS integer) AS AutoSend, c.EstatusCancelacion " &
             "FROM FACTURAK_COMPROBANTES c CROSS JOIN LATERAL (SELECT COALESCE(SUM(CASE WHEN TRIM(d.ImpPagado) ~ '^-?[0-9]+([.][0-9]+)?$' THEN CAST(TRIM(d.ImpPagado) AS numeric) END), 0) AS Pagado " &
             "FROM FACTURAK_PAGOS_DOCTOS d WHERE UPPER(d.IdDocumento) = UPPER(c.UUID)) pg " &
             "WHERE EXTRACT(YEAR FROM c.InvoiceDate) = @Anio AND EXTRACT(MONTH FROM c.InvoiceDate) = @Mes"
