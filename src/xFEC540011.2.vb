@@ -209,6 +209,20 @@ Partial Public Class xFEC540011
         Me.PERMISO_EXPORTAR_FACTURAS_A_GUARDATA = New DevExpress.XtraBars.BarButtonItem()
         Me.PERMISO_ENVIAR_A_GUARDATA = New DevExpress.XtraBars.BarButtonItem()
         Me.RibbonPage1.Groups.Add(Me.RibbonPageGroupComprobantes)
+        Me.RibbonPageAcciones = New DevExpress.XtraBars.Ribbon.RibbonPage()
+        Me.RibbonPageGroupAcciones = New DevExpress.XtraBars.Ribbon.RibbonPageGroup()
+        Me.btnBuscarEnLista = New DevExpress.XtraBars.BarButtonItem()
+        Me.mnuAddAddenda = New DevExpress.XtraBars.BarButtonItem()
+        Me.mnuPrintPDF = New DevExpress.XtraBars.BarButtonItem()
+        Me.mnuExportWord = New DevExpress.XtraBars.BarButtonItem()
+        Me.mnuSendToFacturasFijas = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnVerAcuse = New DevExpress.XtraBars.BarButtonItem()
+        Me.mnuExportAcuse = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnActualizarEstatus = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnRefacturar = New DevExpress.XtraBars.BarButtonItem()
+        Me.cmdGeneraPago = New DevExpress.XtraBars.BarButtonItem()
+        Me.cmdGenerarMulti = New DevExpress.XtraBars.BarButtonItem()
+        Me.cmdPrint = New DevExpress.XtraBars.BarButtonItem()
         CType(Me.RibbonControl, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ClientPanel, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.ClientPanel.SuspendLayout()
@@ -1323,6 +1337,52 @@ Partial Public Class xFEC540011
         Me.RibbonPageGroupComprobantes.ItemLinks.Add(Me.btnCancelarConfirmar)
         Me.RibbonPageGroupComprobantes.Name = "RibbonPageGroupComprobantes"
         Me.RibbonPageGroupComprobantes.Text = "Comprobantes"
+        '
+        'RibbonPageAcciones: las demás acciones de la pantalla
+        '
+        Me.btnBuscarEnLista.Caption = "Buscar en la Lista"
+        Me.btnBuscarEnLista.Name = "btnBuscarEnLista"
+        Me.RibbonPageGroupAcciones.ItemLinks.Add(Me.btnBuscarEnLista)
+        Me.mnuAddAddenda.Caption = "Capturar Addenda"
+        Me.mnuAddAddenda.Name = "mnuAddAddenda"
+        Me.RibbonPageGroupAcciones.ItemLinks.Add(Me.mnuAddAddenda)
+        Me.mnuPrintPDF.Caption = "Imprimir PDF"
+        Me.mnuPrintPDF.Name = "mnuPrintPDF"
+        Me.RibbonPageGroupAcciones.ItemLinks.Add(Me.mnuPrintPDF)
+        Me.mnuExportWord.Caption = "Exportar Word"
+        Me.mnuExportWord.Name = "mnuExportWord"
+        Me.RibbonPageGroupAcciones.ItemLinks.Add(Me.mnuExportWord)
+        Me.mnuSendToFacturasFijas.Caption = "Enviar a Facturas Fijas"
+        Me.mnuSendToFacturasFijas.Name = "mnuSendToFacturasFijas"
+        Me.RibbonPageGroupAcciones.ItemLinks.Add(Me.mnuSendToFacturasFijas)
+        Me.btnVerAcuse.Caption = "Ver Acuse"
+        Me.btnVerAcuse.Name = "btnVerAcuse"
+        Me.RibbonPageGroupAcciones.ItemLinks.Add(Me.btnVerAcuse)
+        Me.mnuExportAcuse.Caption = "Exportar Acuse"
+        Me.mnuExportAcuse.Name = "mnuExportAcuse"
+        Me.RibbonPageGroupAcciones.ItemLinks.Add(Me.mnuExportAcuse)
+        Me.btnActualizarEstatus.Caption = "Actualizar Estatus SAT"
+        Me.btnActualizarEstatus.Name = "btnActualizarEstatus"
+        Me.RibbonPageGroupAcciones.ItemLinks.Add(Me.btnActualizarEstatus)
+        Me.btnRefacturar.Caption = "Refacturar Meses Anteriores"
+        Me.btnRefacturar.Name = "btnRefacturar"
+        Me.RibbonPageGroupAcciones.ItemLinks.Add(Me.btnRefacturar)
+        Me.cmdGeneraPago.Caption = "Generar Pago"
+        Me.cmdGeneraPago.Name = "cmdGeneraPago"
+        Me.RibbonPageGroupAcciones.ItemLinks.Add(Me.cmdGeneraPago)
+        Me.cmdGenerarMulti.Caption = "Pago Múltiple"
+        Me.cmdGenerarMulti.Name = "cmdGenerarMulti"
+        Me.RibbonPageGroupAcciones.ItemLinks.Add(Me.cmdGenerarMulti)
+        Me.cmdPrint.Caption = "Imprimir Lista"
+        Me.cmdPrint.Name = "cmdPrint"
+        Me.RibbonPageGroupAcciones.ItemLinks.Add(Me.cmdPrint)
+        Me.RibbonControl.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.btnBuscarEnLista, Me.mnuAddAddenda, Me.mnuPrintPDF, Me.mnuExportWord, Me.mnuSendToFacturasFijas, Me.btnVerAcuse, Me.mnuExportAcuse, Me.btnActualizarEstatus, Me.btnRefacturar, Me.cmdGeneraPago, Me.cmdGenerarMulti, Me.cmdPrint})
+        Me.RibbonPageGroupAcciones.Name = "RibbonPageGroupAcciones"
+        Me.RibbonPageGroupAcciones.Text = "Más acciones"
+        Me.RibbonPageAcciones.Groups.Add(Me.RibbonPageGroupAcciones)
+        Me.RibbonPageAcciones.Name = "RibbonPageAcciones"
+        Me.RibbonPageAcciones.Text = "Acciones"
+        Me.RibbonControl.Pages.Add(Me.RibbonPageAcciones)
         '
         'Los mismos controles bajo los otros nombres que leen las piezas de la forma
         '

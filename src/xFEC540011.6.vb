@@ -261,7 +261,7 @@ Partial Public Class xFEC540011
 
     End Sub
 
-    Private Sub grdCFD_Click(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub grdCFD_Click(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs) Handles btnBuscarEnLista.ItemClick
 
         Try
             Me.grvCFD.ShowFindPanel()
@@ -296,7 +296,7 @@ Partial Public Class xFEC540011
 
     End Sub
 
-    Private Sub mnuAddAddenda_Click(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub mnuAddAddenda_Click(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuAddAddenda.ItemClick
 
         If bEnableEvents Then
 
@@ -362,7 +362,7 @@ Partial Public Class xFEC540011
 
     End Sub
 
-    Private Sub mnuPrintPDF_Click(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub mnuPrintPDF_Click(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuPrintPDF.ItemClick
 
         If bEnableEvents Then
 
@@ -388,7 +388,7 @@ Partial Public Class xFEC540011
 
     End Sub
 
-    Private Sub mnuExportWord_Click(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub mnuExportWord_Click(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuExportWord.ItemClick
 
         If bEnableEvents Then
 
@@ -444,7 +444,7 @@ Partial Public Class xFEC540011
 
     End Sub
 
-    Private Sub mnuSendToFacturasFijas_Click(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub mnuSendToFacturasFijas_Click(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuSendToFacturasFijas.ItemClick
 
         If bEnableEvents Then
 
@@ -477,7 +477,7 @@ Partial Public Class xFEC540011
 
     End Sub
 
-    Private Sub PrintAcuse(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub PrintAcuse(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs) Handles btnVerAcuse.ItemClick
 
         If bEnableEvents Then
 
@@ -502,7 +502,7 @@ Partial Public Class xFEC540011
 
     End Sub
 
-    Private Sub mnuExportAcuse_Click(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub mnuExportAcuse_Click(e As Object, g As DevExpress.XtraBars.ItemClickEventArgs) Handles mnuExportAcuse.ItemClick
 
         If bEnableEvents Then
 
@@ -531,7 +531,7 @@ Partial Public Class xFEC540011
     ''' the tax authority with the stamped total. Local and Guardata status are then updated
     ''' from the answer.
     ''' </summary>
-    Private Sub ActualizarEstatus_FacturasCanceladas(ByVal e As Object, ByVal g As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub ActualizarEstatus_FacturasCanceladas(ByVal e As Object, ByVal g As DevExpress.XtraBars.ItemClickEventArgs) Handles btnActualizarEstatus.ItemClick
         Dim ComprobanteInfo = New CLS_ComprobanteInfo
         Dim CFDBAL = New Facturak.BusinessLayer.CLS_ComprobanteBAL
         Dim i As Integer

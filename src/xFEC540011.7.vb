@@ -31,7 +31,7 @@ Partial Public Class xFEC540011
 
 #Region "Refacturar para meses anteriores"
 
-    Private Sub pRefacturacionMesesAnteriores(ByVal sender As Object, ByVal e As ItemClickEventArgs)
+    Private Sub pRefacturacionMesesAnteriores(ByVal sender As Object, ByVal e As ItemClickEventArgs) Handles btnRefacturar.ItemClick
 
         ' bEnableEvents blocks re-entry while the process runs. Every exit, including each Exit
         ' Sub inside the Try, passes through Finally, which restores the flag, the cursor and the

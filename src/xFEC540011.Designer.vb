@@ -121,6 +121,20 @@ Partial Class xFEC540011
     Friend WithEvents mnuExportXML As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents mnuExportPDF As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents cmdListaPagos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageAcciones As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroupAcciones As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnBuscarEnLista As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuAddAddenda As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuPrintPDF As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuExportWord As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuSendToFacturasFijas As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnVerAcuse As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents mnuExportAcuse As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnActualizarEstatus As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnRefacturar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdGeneraPago As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdGenerarMulti As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdPrint As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnConsultaEbook As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnFacturasRecibidas As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents EXPORT_TO_DIGITALIZADOR As DevExpress.XtraBars.BarButtonItem

@@ -34,7 +34,7 @@ Partial Public Class xFEC540011
     Dim hia As GridCheckMarksSelection
 
 
-    Private Sub cmdGeneraPago_ItemClick(ByVal e As Object, ByVal g As ItemClickEventArgs)
+    Private Sub cmdGeneraPago_ItemClick(ByVal e As Object, ByVal g As ItemClickEventArgs) Handles cmdGeneraPago.ItemClick
 
         If bEnableEvents = True Then
             ' When ValidaSeleccion returns True, the selection goes to ProcesaSeleccion and none
@@ -269,12 +269,12 @@ Partial Public Class xFEC540011
         Return Result
     End Function
 
-    Private Sub cmdPrint_ItemClick(ByVal e As Object, ByVal g As ItemClickEventArgs)
+    Private Sub cmdPrint_ItemClick(ByVal e As Object, ByVal g As ItemClickEventArgs) Handles cmdPrint.ItemClick
         gvFacturas.ShowPrintPreview()
 
     End Sub
 
-    Private Sub cmdGenerarMulti_ItemClick(ByVal e As Object, ByVal g As ItemClickEventArgs)
+    Private Sub cmdGenerarMulti_ItemClick(ByVal e As Object, ByVal g As ItemClickEventArgs) Handles cmdGenerarMulti.ItemClick
 
         If bEnableEvents = True Then
             bEnableEvents = False
