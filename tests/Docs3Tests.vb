@@ -183,6 +183,33 @@ Public Class Docs3Tests
         Next
     End Sub
 
+    ''' <summary>
+    ''' The complement buttons of the pending invoices screen (Facturak.xFEC501010) open their
+    ''' screens for the marked operation; its credit-note button refuses an invoice series.
+    ''' </summary>
+    <Test>
+    Public Sub PendingInvoicesComplementButtonsOpenTheirScreens()
+        Dim serie As New CLS_SerieInfo With {.Serie = "F" & Guid.NewGuid().ToString("N").Substring(0, 8), .OperationType = 1, .LastFolio = 1000, .NextFolio = 1}
+        Call New CLS_SerieBAL().Save(serie, True)
+        Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "Complementos"}, .TotalImporte = 1}
+        Call New CLS_OperacionBAL().Save(New CLS_SerieBAL().GetSeriesBySerie(serie.Serie), op)
+        Dim texts As New List(Of String)
+        Using frm As New xFEC501010(), boxes = Answer(texts, DialogResult.OK)
+            frm.Show()
+            Application.DoEvents()
+            Dim view = CType(Control(frm, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
+            Dim seleccion = CType(frm.GetType().GetField("gridCheckMarksSelection", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm), LORVAVEX.MINETRA.WinForms.Common.GridCheckMarksSelection)
+            For Each boton In {"btnServParciales", "btnTDINE", "btnTDLeyendasFiscales", "btnNuevoCliente", "btnCRMBC", "btnNotaDeCredito"}
+                seleccion.SelectRow(Enumerable.Range(0, view.DataRowCount).Single(Function(i) CInt(CType(view.GetRow(i), DataRowView)("iOperationID")) = op.Id), True)
+                CType(Control(frm, boton), DevExpress.XtraBars.BarButtonItem).PerformClick()
+            Next
+        End Using
+        ' An invoice (Ingreso) series relates no credit notes.
+        For Each titulo In {"Tareas del Contrato:", "Libro mayor:", "F.2.1 Recepcion De Pagos:", "Comercio Exterior:", "Cuenta De Terceros:", "Emisión: El comprobante no puede relacionar Notas de Crédito"}
+            Assert.IsTrue(texts.Any(Function(t) t.StartsWith(titulo)), titulo & " | " & String.Join("|", texts))
+        Next
+    End Sub
+
 #Region "Ayudas"
 
     Private Shared ReadOnly DataDir As String = Path.Combine(TestContext.CurrentContext.TestDirectory, "..", "..", "..", "Data")
