@@ -210,6 +210,32 @@ Public Class Docs3Tests
         Next
     End Sub
 
+    ''' <summary>
+    ''' Without the postal-code help book, the foreign-trade button of the pending invoices screen
+    ''' first creates the foreign-trade help books and their helps, then opens the complement.
+    ''' </summary>
+    <Test>
+    Public Sub ForeignTradeCreatesTheMissingHelpBooks()
+        Execute("DELETE FROM EBOOK_BOOKS WHERE Name IN ('CCECODIGOSPOSTALES', 'CCEMONEDA')")
+        Dim serie As New CLS_SerieInfo With {.Serie = "E" & Guid.NewGuid().ToString("N").Substring(0, 8), .OperationType = 1, .LastFolio = 1000, .NextFolio = 1}
+        Call New CLS_SerieBAL().Save(serie, True)
+        Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "Exterior"}, .TotalImporte = 1}
+        Call New CLS_OperacionBAL().Save(New CLS_SerieBAL().GetSeriesBySerie(serie.Serie), op)
+        Dim texts As New List(Of String)
+        Using frm As New xFEC501010(), boxes = Answer(texts, DialogResult.OK)
+            frm.Show()
+            Application.DoEvents()
+            Dim view = CType(Control(frm, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
+            Dim seleccion = CType(frm.GetType().GetField("gridCheckMarksSelection", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm), LORVAVEX.MINETRA.WinForms.Common.GridCheckMarksSelection)
+            seleccion.SelectRow(Enumerable.Range(0, view.DataRowCount).Single(Function(i) CInt(CType(view.GetRow(i), DataRowView)("iOperationID")) = op.Id), True)
+            CType(Control(frm, "btnNuevoCliente"), DevExpress.XtraBars.BarButtonItem).PerformClick()
+        End Using
+        Assert.IsTrue(texts.Any(Function(t) t.StartsWith("Comercio Exterior:")), String.Join("|", texts))
+        Assert.IsTrue(New LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.DefaultBooks.BookDeAyudas.cceCodigosPostales().BookIsCreated())
+        Assert.AreEqual(1L, Execute("SELECT count(*) FROM EBOOK_BOOKS WHERE Name = 'CCEMONEDA'"))
+        Assert.AreEqual(Execute("SELECT Id FROM EBOOK_HELPS WHERE Description = 'CCEMONEDA'"), Execute("SELECT HelpId FROM EBOOK_FIELDHELPS WHERE BookName = 'COMERCIOEXTERIOR' AND FieldName = 'Moneda'"))
+    End Sub
+
 #Region "Ayudas"
 
     Private Shared ReadOnly DataDir As String = Path.Combine(TestContext.CurrentContext.TestDirectory, "..", "..", "..", "Data")
