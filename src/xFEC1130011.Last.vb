@@ -97,6 +97,15 @@ Partial Public Class xFEC1130011
         SucursalNoEditable(sender)
     End Sub
 
+    ''' <summary>
+    ''' Agregar pago: el renglón del pago nuevo y su pago (GuardarBASSEButton_Click lo quita si el pago
+    ''' no se genera).
+    ''' </summary>
+    Private Sub AgregaPagoBASSEButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+        AddRegistroComplemento()
+        GuardarBASSEButton_Click(sender, e)
+    End Sub
+
     ''' <summary>La descarga automática pasa a la generación del complemento.</summary>
     Private Sub AutoDescargarXML()
         ImportarFacturasPPDButton_Click(Me, Nothing)

@@ -987,7 +987,8 @@ Partial Public Class xFEC1130011
         Me.MGrid.Size = New System.Drawing.Size(1032, 200)
         Me.ClientPanel.Controls.Add(Me.LayoutControlPagos)
         AddHandler Me.ImportarFacturasPPDButton.ItemClick, AddressOf Me.ImportarFacturasPPDButton_Click
-        AddHandler Me.AgregaPagoBASSEButton.Click, AddressOf Me.GuardarBASSEButton_Click
+        AddHandler Me.AgregaPagoBASSEButton.Click, AddressOf Me.AgregaPagoBASSEButton_Click
+        AddHandler Me.PagoGridControl.Click, AddressOf Me.PagoGridControl_Click
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

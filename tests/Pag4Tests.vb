@@ -69,10 +69,23 @@ Public Class Pag4Tests
     End Sub
 
     ''' <summary>
+    ''' xFEC1130011 with a first payment of part of the balances: on opening it offers the payment of
+    ''' what is left; accepted, the receipt carries both payments, the second one settling each invoice.
+    ''' </summary>
+    <Test>
+    Public Sub ImportedInvoicesRemainingBalanceGetsTheNextPayment()
+        Dim xml = ReceiptIsStampedAndSaved(Function(pago, invoices) New xFEC1130011 With {.PagoInfoExtra = New List(Of String) From {","}, .InitialPag = pago, .OperacionList = invoices, .Auto_OperacionList = invoices},
+                                           "ImportarFacturasPPDButton", 50D, 2)
+        Dim pagos = xml.Descendants().Where(Function(e) e.Name.LocalName = "Pago").ToList()
+        Assert.AreEqual(2, pagos.Count)
+        Assert.IsTrue(pagos(1).Elements().All(Function(d) CStr(d.Attribute("NumParcialidad")) = "2" AndAlso CDec(d.Attribute("ImpSaldoInsoluto")) = 0), pagos(1).ToString())
+    End Sub
+
+    ''' <summary>
     ''' Opens the screen with the first payment of two stamped PPD invoices (as the issued-invoice list
     ''' opens it), clicks the button and checks the payment's stamped receipt.
     ''' </summary>
-    Private Shared Function ReceiptIsStampedAndSaved(ByVal screen As Func(Of CLS_Pago, List(Of CLS_OperacionInfo), Form), ByVal button As String, Optional ByVal pagado As Decimal = 116D) As XDocument
+    Private Shared Function ReceiptIsStampedAndSaved(ByVal screen As Func(Of CLS_Pago, List(Of CLS_OperacionInfo), Form), ByVal button As String, Optional ByVal pagado As Decimal = 116D, Optional ByVal mensajes As Integer = 1) As XDocument
         Dim setup As New PaymentTests()
         Dim invoices = CType(GetType(PaymentTests).GetMethod("PaymentSetup", Flags).Invoke(setup, Nothing), List(Of CLS_OperacionInfo))
         Try
@@ -99,7 +112,7 @@ Public Class Pag4Tests
                 CType(frm.GetType().GetProperty(button, Flags).GetValue(frm), DevExpress.XtraBars.BarButtonItem).PerformClick()
             End Using
             Assert.Greater(pago.Id, 0, String.Join(" | ", texts))
-            Assert.AreEqual(1, texts.Count, String.Join(" | ", texts)) ' only the closing message, no error on the way
+            Assert.AreEqual(mensajes, texts.Count, String.Join(" | ", texts)) ' the closing message (and the screen's questions), no error on the way
             Dim receipt As CLS_ComprobanteInfo
             Using cn As New NpgsqlConnection(LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString),
                   cmd As New NpgsqlCommand("SELECT ComprobanteId, ComprobanteBookId FROM FACTURAK_PAGOS WHERE Id = @p", cn)
