@@ -356,7 +356,7 @@ Partial Public Class xFEC500210
     ''' Evento para el impreso de RptReporteComprobantes
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub fqz(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub fqz(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnImprimir.ItemClick
 
         ' The path is relative, so the file is looked up in the process's current directory.
         If IO.File.Exists("eFacturas.rpt") Then

@@ -683,14 +683,14 @@ Partial Public Class xFEC500210
 
                     Dim obj
                     ' Every version other than CFDI 3.3 uses xFEC500211. obj is late bound, so
-                    ' OperacionInfo and ShowDialog are resolved at run time.
+                    ' OperationInfo and ShowDialog are resolved at run time.
                     If _GeneralConfig.CFDVersion <> CLS_GeneralConfigInfo.eCFDVersion.CFDI_v33 Then
                         obj = New xFEC500211
                     Else
                         obj = New xFEC500211_33
                     End If
 
-                    obj.OperacionInfo = _Operacion
+                    obj.OperationInfo = _Operacion
                     obj.ShowDialog()
 
                     GridSelMng.ClearSelection()

@@ -373,7 +373,13 @@ Partial Public Class xFEC500210
     Me.fqd.Id = 123
     Me.fqd.Name = "fqd"
     Me.fqd.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
+    Me.btnImprimir = New DevExpress.XtraBars.BarLargeButtonItem()
+    Me.btnImprimir.Caption = "Imprimir"
+    Me.btnImprimir.Id = 124
+    Me.btnImprimir.Name = "btnImprimir"
     Me.BarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.fpv, Me.fqk, Me.fql, Me.fqd})
+    Me.BarManager1.Items.Add(Me.btnImprimir)
+    Me.bar1.LinksPersistInfo.Add(New DevExpress.XtraBars.LinkPersistInfo(Me.btnImprimir))
     Me.bar1.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.fpv), New DevExpress.XtraBars.LinkPersistInfo(Me.fqk), New DevExpress.XtraBars.LinkPersistInfo(Me.fql), New DevExpress.XtraBars.LinkPersistInfo(Me.fqd)})
     Me.BarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.BarConsultar, Me.BarBuscar, Me.BarImportarXLS, Me.BarImportarXML, Me.BarTimbrarIO, Me.BarEliminar, Me.BarCancelarFactura, Me.BarCerrar, Me.btnEditar, Me.AbrirOperacion, Me.btnSeries, Me.btnEnvio, Me.btnLog, Me.btnXmlIn, Me.btnXsl, Me.btnCargarConfiguracionesIn, Me.BarButtonItemImportarPac, Me.BarButtonItemImportarLayout, Me.BarButtonItemCargasMasivas, Me.BarButtonItemVerInfoVersion, Me.colTax})
     Me.bar1.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(Me.BarConsultar), New DevExpress.XtraBars.LinkPersistInfo(Me.BarBuscar), New DevExpress.XtraBars.LinkPersistInfo(Me.BarImportarXLS), New DevExpress.XtraBars.LinkPersistInfo(Me.BarImportarXML), New DevExpress.XtraBars.LinkPersistInfo(Me.BarTimbrarIO), New DevExpress.XtraBars.LinkPersistInfo(Me.BarEliminar), New DevExpress.XtraBars.LinkPersistInfo(Me.BarCancelarFactura), New DevExpress.XtraBars.LinkPersistInfo(Me.BarCerrar), New DevExpress.XtraBars.LinkPersistInfo(Me.btnEditar), New DevExpress.XtraBars.LinkPersistInfo(Me.AbrirOperacion), New DevExpress.XtraBars.LinkPersistInfo(Me.btnSeries), New DevExpress.XtraBars.LinkPersistInfo(Me.btnEnvio), New DevExpress.XtraBars.LinkPersistInfo(Me.btnLog), New DevExpress.XtraBars.LinkPersistInfo(Me.btnXmlIn), New DevExpress.XtraBars.LinkPersistInfo(Me.btnXsl), New DevExpress.XtraBars.LinkPersistInfo(Me.btnCargarConfiguracionesIn), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemImportarPac), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemImportarLayout), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemCargasMasivas), New DevExpress.XtraBars.LinkPersistInfo(Me.BarButtonItemVerInfoVersion), New DevExpress.XtraBars.LinkPersistInfo(Me.colTax)})

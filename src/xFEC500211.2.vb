@@ -19,13 +19,13 @@ Partial Public Class xFEC500211
 
     Private Book_Document As CORE.eBook.BusinessLayer.CLS_Book_Document
 
-    Private Cliente_BAL As CLS_ClienteBAL
+    Private Cliente_BAL As New CLS_ClienteBAL
     Private dtClintes As DataTable
     Private HamptonOnQInfo As CLS_HamptonOnQInfo
     Private dIVA As Double
     Private dISH As Double
     Private InvaInfo As CLS_HamptonOnQInfo
-    Private Config_BAL As CLS_GeneralConfigBAL
+    Private Config_BAL As New CLS_GeneralConfigBAL
     Private GeneralConfigInfo As ED.Facturak.CLS_GeneralConfigInfo
     Private DescuentosCalculados As Double
     Private Titulo8 As String
@@ -93,6 +93,7 @@ Partial Public Class xFEC500211
             Book_Document = New CORE.eBook.BusinessLayer.CLS_Book_Document(eBookInfo)
 
             Book_Document.SetNumDocto(OperationInfo.Id)
+            olgc_Book_Document = Book_Document
 
             Me.BarGridLookUp_IVA.Text = String.Format(My.Resources.MESSSAGE_025, dIVA)
             Me.BarGridLookUp_Dec_neto.Text = String.Format(My.Resources.MESSSAGE_022, dISH)

@@ -29,7 +29,7 @@ Partial Public Class xFEC500211
     ''' lodging tax is 30.00.
     ''' </summary>
     Dim ieps As Double
-    Dim olgcb As BusinessLayer.CLS_GeneralConfigBAL
+    Dim olgcb As New BusinessLayer.CLS_GeneralConfigBAL
     Dim olgci As CoreFoundation.eBook.EntityObjects.Facturak.CLS_GeneralConfigInfo
     ''' <summary>
     ''' Subtracted from every invoice total below; it is never added back, so it must hold the

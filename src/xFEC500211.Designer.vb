@@ -1771,7 +1771,6 @@ Partial Class xFEC500211
     Friend WithEvents BarGridLookUp_Dec_neto As New DevExpress.XtraEditors.TextEdit
     Friend WithEvents BarGridLookUp_IVA As New DevExpress.XtraEditors.TextEdit
     Friend WithEvents BarSubItemImportar As New DevExpress.XtraBars.BarSubItem
-    Friend WithEvents CCedfec500221_04 As New DevExpress.XtraGrid.GridControl
     Friend WithEvents CExtraNumerico3 As New DevExpress.XtraEditors.TextEdit
     Friend WithEvents CTotalDespuesIEPS As New DevExpress.XtraEditors.TextEdit
     Friend WithEvents CTotalFlete As New DevExpress.XtraEditors.TextEdit
@@ -1800,6 +1799,7 @@ Partial Class xFEC500211
     Friend WithEvents CxRazonSocial As New DevExpress.XtraEditors.TextEdit
     Friend WithEvents CxUsuario As New DevExpress.XtraEditors.TextEdit
     Friend WithEvents DetailGridControl As New DevExpress.XtraGrid.GridControl
+    Friend WithEvents CCedfec500221_04 As DevExpress.XtraGrid.GridControl = DetailGridControl
     Friend WithEvents DetailGridView As New DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents RepositoryItemGridLookUpEdit_Forma_Pago As New DevExpress.XtraEditors.TextEdit
     Friend WithEvents RepositoryItemGridLookUpEdit_Moneda As New DevExpress.XtraEditors.TextEdit

@@ -21,7 +21,7 @@ Partial Public Class xFEC500211_33
     Friend WithEvents LayoutControlGroup9 As DevExpress.XtraLayout.LayoutControlGroup
     Friend WithEvents LayoutControlItem71 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents LayoutControlItem70 As DevExpress.XtraLayout.LayoutControlItem
-    Friend WithEvents txtFolio As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtFolio As New DevExpress.XtraEditors.TextEdit
     Friend WithEvents LayoutControlItem39 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents Panel24 As System.Windows.Forms.Panel
     Friend WithEvents txtComentariosEmisor1 As DevExpress.XtraEditors.TextEdit
@@ -34,7 +34,7 @@ Partial Public Class xFEC500211_33
     Friend WithEvents txtCertificadoSAT As DevExpress.XtraEditors.TextEdit
     Friend WithEvents LabelControl4 As DevExpress.XtraEditors.LabelControl
     Friend WithEvents txtNumCertificadoSAT As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents txtTotal As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtTotal As New DevExpress.XtraEditors.TextEdit
     Friend WithEvents LayoutControlItem28 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents LayoutControlItem18 As DevExpress.XtraLayout.LayoutControlItem
     Friend WithEvents deFechaInicio As DevExpress.XtraEditors.DateEdit

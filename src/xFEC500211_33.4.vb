@@ -23,7 +23,7 @@ Partial Public Class xFEC500211_33
     Private _BookDocument As CoreFoundation.eBook.BusinessLayer.CLS_Book_Document
     Private _ClienteBAL As New CLS_ClienteBAL
     Private dtClientes As DataTable
-    Private _ConfiHamptonOnQ As EntityObjects.CLS_HamptonOnQInfo
+    Private _ConfiHamptonOnQ As EntityObjects.CLS_HamptonOnQInfo = New BusinessLayer.Interfaces.CLS_HamptonOnQBAL().LoadGeneralConfiguracion()
     ''' <summary>
     ''' Tax rates are kept as percentages, as shown in the "Calcular IVA (n%)" caption. They
     ''' stay 0 unless import mode 2 or 3 loaded them.
@@ -91,6 +91,7 @@ Partial Public Class xFEC500211_33
 
                     'Se carga el documento del libro seleccionado
                     _BookDocument.SetNumDocto(OperationInfo.Id)
+                    _dtDocuments = _BookDocument
 
                     ' These captions show the rates loaded above, so they read 0% when neither
                     ' import mode matched.
@@ -217,7 +218,7 @@ Partial Public Class xFEC500211_33
         End If
     End Sub
 
-    Private Sub BarMButtonClose_ItemClick(sender As Object, e As ItemClickEventArgs)
+    Private Sub BarMButtonClose_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarMButtonClose.ItemClick
         Me.Close()
     End Sub
 
@@ -321,7 +322,7 @@ Partial Public Class xFEC500211_33
         Return fechaArmada
     End Function
 
-    Private Sub ToolStripMButtonSave_ItemClick(sender As Object, e As ItemClickEventArgs)
+    Private Sub ToolStripMButtonSave_ItemClick(sender As Object, e As ItemClickEventArgs) Handles ToolStripMButtonSave.ItemClick
         If bEnableEvents Then
             bEnableEvents = False
             Cursor = Cursors.WaitCursor
@@ -349,7 +350,7 @@ Partial Public Class xFEC500211_33
         End If
     End Sub
 
-    Private Sub ToolStripMButtonQuickPrint_ItemClick(sender As Object, e As ItemClickEventArgs)
+    Private Sub ToolStripMButtonQuickPrint_ItemClick(sender As Object, e As ItemClickEventArgs) Handles ToolStripMButtonQuickPrint.ItemClick
         Dim OperacionBAL As CLS_OperacionBAL
         Dim Serie As CLS_SerieInfo
         Dim TipoComprobante As CLS_TipoComprobanteInfo

@@ -9,10 +9,12 @@ Partial Public Class xFEC500211_33
     Private Const m_glsIDColTyperate As String = "TipoTasa"
 
     ''' <summary>
-    ''' Recalcula los importes de los conceptos (los de la rejilla gridConceptos).
+    ''' Recalcula los importes de los conceptos (los de la rejilla gridConceptos) y guarda el
+    ''' documento con ellos: guardar y la vista previa leen después la operación guardada.
     ''' </summary>
     Private Sub Cls_Recalcula()
         gfvDocumentosAburap_CellValueChanged(Me, Nothing)
+        LoadDocumento()
     End Sub
 
 End Class

@@ -127,7 +127,8 @@ Partial Public Class xFEC500211_33
     Friend WithEvents ClaveProd As New DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents ClaveProducto As New DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents CmbCURLIE As New DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents GridControlDet As New DevExpress.XtraGrid.GridControl
+    Friend WithEvents gbvConceptos As New DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridControlDet As New DevExpress.XtraGrid.GridControl With {.MainView = gbvConceptos}
     Friend WithEvents IdSat As New DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents NoIdentificacion As New DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents RepositorycbccCiudad_Ciudad As New DevExpress.XtraEditors.LookUpEdit
@@ -138,20 +139,19 @@ Partial Public Class xFEC500211_33
     Friend WithEvents UnidadSAT As New DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents cbccCliente_CteReceptor As New DevExpress.XtraEditors.LookUpEdit
     Friend WithEvents cbxUsoCFDI As New DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents cmbObservacion4 As New DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents cmbObservacion5 As New DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cmbObservacion4 As New DevExpress.XtraEditors.ComboBoxEdit With {.EditValue = String.Empty}
+    Friend WithEvents cmbObservacion5 As New DevExpress.XtraEditors.ComboBoxEdit With {.EditValue = String.Empty}
     Friend WithEvents deFechaFacturacion As New DevExpress.XtraEditors.DateEdit
     Friend WithEvents deFechaFinalCEfos As New DevExpress.XtraEditors.DateEdit
     Friend WithEvents deFechaInicialCEfos As New DevExpress.XtraEditors.DateEdit
-    Friend WithEvents gbvConceptos As New DevExpress.XtraGrid.Views.Grid.GridView
-    Friend WithEvents gridConceptos As New DevExpress.XtraGrid.GridControl
+    Friend WithEvents gridConceptos As DevExpress.XtraGrid.GridControl = GridControlDet
     Friend WithEvents m_ctlTextBox1 As New DevExpress.XtraEditors.TextEdit
     Friend WithEvents m_ctlTextBox15 As New DevExpress.XtraEditors.TextEdit
-    Friend WithEvents m_ctlTextBox16 As New DevExpress.XtraEditors.TextEdit
-    Friend WithEvents m_ctlTextBox17 As New DevExpress.XtraEditors.TextEdit
-    Friend WithEvents m_dgd2 As New DevExpress.XtraGrid.GridControl
-    Friend WithEvents m_txtAmount As New DevExpress.XtraEditors.TextEdit
-    Friend WithEvents m_txtImporteMonedaNacionalPD As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents m_ctlTextBox16 As New DevExpress.XtraEditors.TextEdit With {.EditValue = 0}
+    Friend WithEvents m_ctlTextBox17 As New DevExpress.XtraEditors.TextEdit With {.EditValue = 0}
+    Friend WithEvents m_dgd2 As DevExpress.XtraGrid.GridControl = GridControlDet
+    Friend WithEvents m_txtAmount As New DevExpress.XtraEditors.TextEdit With {.EditValue = 0}
+    Friend WithEvents m_txtImporteMonedaNacionalPD As New DevExpress.XtraEditors.TextEdit With {.EditValue = 0}
     Friend WithEvents m_txtImporteMonedaPD As New DevExpress.XtraEditors.TextEdit
     Friend WithEvents txtBanco As New DevExpress.XtraEditors.TextEdit
     Friend WithEvents txtCP As New DevExpress.XtraEditors.TextEdit
@@ -163,16 +163,16 @@ Partial Public Class xFEC500211_33
     Friend WithEvents txtComentarios As New DevExpress.XtraEditors.TextEdit
     Friend WithEvents txtCpostal As New DevExpress.XtraEditors.TextEdit
     Friend WithEvents txtCuentaPago As New DevExpress.XtraEditors.TextEdit
-    Friend WithEvents txtDesc As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtDesc As New DevExpress.XtraEditors.TextEdit With {.EditValue = 0}
     Friend WithEvents txtEmail As New DevExpress.XtraEditors.TextEdit
     Friend WithEvents txtEstado As New DevExpress.XtraEditors.TextEdit
     Friend WithEvents txtFacti As New DevExpress.XtraEditors.TextEdit
     Friend WithEvents txtForPago As New DevExpress.XtraEditors.TextEdit
     Friend WithEvents txtForma As New DevExpress.XtraEditors.TextEdit
     Friend WithEvents txtIdTributario As New DevExpress.XtraEditors.TextEdit
-    Friend WithEvents txtIh As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtIh As New DevExpress.XtraEditors.TextEdit With {.EditValue = 0}
     Friend WithEvents txtImporteN As New DevExpress.XtraEditors.TextEdit
-    Friend WithEvents txtImporteV As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtImporteV As New DevExpress.XtraEditors.TextEdit With {.EditValue = 0}
     Friend WithEvents txtImpuestos As New DevExpress.XtraEditors.TextEdit
     Friend WithEvents txtLocalidad As New DevExpress.XtraEditors.TextEdit
     Friend WithEvents txtMetodo As New DevExpress.XtraEditors.TextEdit
@@ -198,5 +198,9 @@ Partial Public Class xFEC500211_33
     Friend WithEvents txtSub As New DevExpress.XtraEditors.TextEdit
     Friend WithEvents txtTelefono As New DevExpress.XtraEditors.TextEdit
     Friend WithEvents txtUnidadMedida As New DevExpress.XtraEditors.TextEdit
-    Friend WithEvents txtValPartida As New DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtValPartida As New DevExpress.XtraEditors.TextEdit With {.EditValue = 0}
+    ' Botones de la barra de la edición: guardar, vista previa e imprimir, cerrar.
+    Friend WithEvents ToolStripMButtonSave As New DevExpress.XtraBars.BarLargeButtonItem With {.Caption = "Guardar", .Name = "ToolStripMButtonSave"}
+    Friend WithEvents ToolStripMButtonQuickPrint As New DevExpress.XtraBars.BarLargeButtonItem With {.Caption = "Imprimir", .Name = "ToolStripMButtonQuickPrint"}
+    Friend WithEvents BarMButtonClose As New DevExpress.XtraBars.BarLargeButtonItem With {.Caption = "Cerrar", .Name = "BarMButtonClose"}
 End Class

@@ -1729,3 +1729,61 @@ CREATE TABLE EBOOK_FIELDHELPS (
     HelpId    integer NOT NULL,
     PRIMARY KEY (BookName, FieldName)
 );
+
+-- editors (xFEC500210 → xFEC500211/xFEC500211_33): la edición de una operación lee y guarda el documento
+-- de su libro de operaciones con las columnas que nombra su código. Las que son otro nombre de un dato de
+-- la operación (FACTURAK_OPERACIONES_EDICION) siguen a ese dato y, guardadas con otro valor, lo cambian;
+-- las demás son propias de la edición. Los catálogos de la edición 3.3 (ConfigSet) son libros.
+ALTER TABLE FACTURAK_OPERACIONES
+    ADD COLUMN forma text, ADD COLUMN pago text, ADD COLUMN Cliente text, ADD COLUMN numcte integer NOT NULL DEFAULT 0,
+    ADD COLUMN Referencia text, ADD COLUMN monto numeric(18,6) NOT NULL DEFAULT 0, ADD COLUMN impuestos numeric(18,6) NOT NULL DEFAULT 0,
+    ADD COLUMN Iva numeric(18,6) NOT NULL DEFAULT 0, ADD COLUMN Total numeric(18,6) NOT NULL DEFAULT 0,
+    ADD COLUMN U&"Registro Federal\000Dde Contribuyentes" text, ADD COLUMN RazonSocial text, ADD COLUMN Metodo_Pago text,
+    ADD COLUMN TerminosPago text, ADD COLUMN Orden_De_Compra text,
+    ADD COLUMN IdFacturacion text, ADD COLUMN cpostal text, ADD COLUMN pais text, ADD COLUMN localidad text, ADD COLUMN municipio text,
+    ADD COLUMN colonia text, ADD COLUMN calle text, ADD COLUMN numext text, ADD COLUMN telefono text, ADD COLUMN estadoResul text,
+    ADD COLUMN fechaini text, ADD COLUMN fechafin text, ADD COLUMN curlie text NOT NULL DEFAULT '', ADD COLUMN forpago text NOT NULL DEFAULT '',
+    ADD COLUMN comentarios text, ADD COLUMN metrica text, ADD COLUMN Banco text NOT NULL DEFAULT '', ADD COLUMN Serie_Folio text,
+    ADD COLUMN Periodo text NOT NULL DEFAULT '', ADD COLUMN Ciudad text, ADD COLUMN NoEconomico text, ADD COLUMN Contrato text,
+    ADD COLUMN U&"Nombre\000DComercial" text, ADD COLUMN "Razón Social" text, ADD COLUMN "Cta.Pago" text, ADD COLUMN CodigoPostal text,
+    ADD COLUMN numeroExterior text, ADD COLUMN numeroInterior text, ADD COLUMN estado text, ADD COLUMN Observacion1 text,
+    ADD COLUMN Observacion2 text, ADD COLUMN Observacion3 text, ADD COLUMN Observacion4 text, ADD COLUMN Observacion5 text,
+    ADD COLUMN ISH numeric(18,6) NOT NULL DEFAULT 0, ADD COLUMN Descuento numeric(18,6) NOT NULL DEFAULT 0, ADD COLUMN "e-mail" text,
+    ADD COLUMN "ID TRIBUTARIO" text, ADD COLUMN Importe numeric(18,6) NOT NULL DEFAULT 0, ADD COLUMN Resultado numeric(18,6) NOT NULL DEFAULT 0,
+    ADD COLUMN "Importe sin Impuesto" numeric(18,6) NOT NULL DEFAULT 0, ADD COLUMN "Metodo de Pago" text, ADD COLUMN "USO DE CFDI" text,
+    ADD COLUMN Usuario text, ADD COLUMN "Fecha creacion" timestamp, ADD COLUMN Serie text;
+ALTER TABLE FACTURAK_OPERACIONES_DETALLE ADD COLUMN Precio numeric(18,6) NOT NULL DEFAULT 0,
+    ADD COLUMN "Aplica descuento" integer NOT NULL DEFAULT 0, ADD COLUMN TipoTasa integer NOT NULL DEFAULT 0;
+CREATE FUNCTION FACTURAK_OPERACIONES_EDICION() RETURNS trigger LANGUAGE plpgsql AS $$
+DECLARE n jsonb := to_jsonb(NEW); o jsonb; m record;
+BEGIN
+    IF TG_OP = 'UPDATE' THEN o := to_jsonb(OLD); END IF;
+    FOR m IN SELECT * FROM (VALUES ('forma', 'formapago', '""'), ('pago', 'metodopago', '""'), ('cliente', 'receptorrazonsocial', '""'),
+            ('numcte', 'receptorid', '0'), ('referencia', 'numerocontrol', 'null'), ('monto', 'subtotal', '0'), ('impuestos', 'totaliva', '0'),
+            ('iva', 'totaliva', '0'), ('total', 'totalimporte', '0'), (E'Registro Federal\rde Contribuyentes', 'rfc', 'null'),
+            ('razonsocial', 'receptorrazonsocial', 'null'), ('metodo_pago', 'metodopago', 'null'), ('terminospago', 'condicionespago', 'null'),
+            ('orden_de_compra', 'numeroorden', 'null'), ('precio', 'valorunitario', '0')) v(alias, dato, vacio)
+            WHERE n ? v.alias AND n ? v.dato LOOP
+        IF (o IS NOT NULL AND n -> m.alias IS DISTINCT FROM o -> m.alias) OR (o IS NULL AND n -> m.dato = 'null' AND n -> m.alias <> 'null') THEN
+            n := jsonb_set(n, ARRAY[m.dato], n -> m.alias);
+        END IF;
+    END LOOP;
+    FOR m IN SELECT * FROM (VALUES ('forma', 'formapago', '""'), ('pago', 'metodopago', '""'), ('cliente', 'receptorrazonsocial', '""'),
+            ('numcte', 'receptorid', '0'), ('referencia', 'numerocontrol', 'null'), ('monto', 'subtotal', '0'), ('impuestos', 'totaliva', '0'),
+            ('iva', 'totaliva', '0'), ('total', 'totalimporte', '0'), (E'Registro Federal\rde Contribuyentes', 'rfc', 'null'),
+            ('razonsocial', 'receptorrazonsocial', 'null'), ('metodo_pago', 'metodopago', 'null'), ('terminospago', 'condicionespago', 'null'),
+            ('orden_de_compra', 'numeroorden', 'null'), ('precio', 'valorunitario', '0')) v(alias, dato, vacio)
+            WHERE n ? v.alias AND n ? v.dato LOOP
+        n := jsonb_set(n, ARRAY[m.alias], CASE WHEN n -> m.dato = 'null' THEN m.vacio::jsonb ELSE n -> m.dato END);
+    END LOOP;
+    NEW := jsonb_populate_record(NEW, n);
+    RETURN NEW;
+END $$;
+CREATE TRIGGER FACTURAK_OPERACIONES_EDICION BEFORE INSERT OR UPDATE ON FACTURAK_OPERACIONES FOR EACH ROW EXECUTE FUNCTION FACTURAK_OPERACIONES_EDICION();
+CREATE TRIGGER FACTURAK_OPERACIONES_EDICION BEFORE INSERT OR UPDATE ON FACTURAK_OPERACIONES_DETALLE FOR EACH ROW EXECUTE FUNCTION FACTURAK_OPERACIONES_EDICION();
+CREATE TABLE EBOOK_PERIODOS (HDRId serial PRIMARY KEY, Clave text, Descripcion text);
+CREATE TABLE EBOOK_ESTADOS (HDRId serial PRIMARY KEY, Clave text, Descripcion text);
+CREATE TABLE EBOOK_CIUDADES (HDRId serial PRIMARY KEY, Clave text, Descripcion text, Estado text);
+INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES ('Clientes', 'Clientes', 'FACTURAK_CLIENTES'),
+    ('Periodos', 'Periodos', 'EBOOK_PERIODOS'), ('Estados', 'Estados', 'EBOOK_ESTADOS'), ('Ciudades', 'Ciudades', 'EBOOK_CIUDADES')
+    ON CONFLICT (Name) DO NOTHING;

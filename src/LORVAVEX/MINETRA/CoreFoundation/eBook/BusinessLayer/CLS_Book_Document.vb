@@ -141,9 +141,9 @@ Namespace Global.LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
                 ' Un renglón se cambia o borra por su llave, con los valores que tiene ahora.
                 Using cb As New NpgsqlCommandBuilder(da) With {.ConflictOption = ConflictOption.OverwriteChanges}
                     ' Copias de los comandos generados, para que el generador no los rehaga al guardar.
-                    da.InsertCommand = CType(cb.GetInsertCommand(True).Clone(), NpgsqlCommand)
-                    da.UpdateCommand = CType(cb.GetUpdateCommand(True).Clone(), NpgsqlCommand)
-                    da.DeleteCommand = CType(cb.GetDeleteCommand(True).Clone(), NpgsqlCommand)
+                    da.InsertCommand = CType(cb.GetInsertCommand().Clone(), NpgsqlCommand)
+                    da.UpdateCommand = CType(cb.GetUpdateCommand().Clone(), NpgsqlCommand)
+                    da.DeleteCommand = CType(cb.GetDeleteCommand().Clone(), NpgsqlCommand)
                 End Using
                 da.InsertCommand.CommandText &= " RETURNING *"
                 da.InsertCommand.UpdatedRowSource = UpdateRowSource.FirstReturnedRecord

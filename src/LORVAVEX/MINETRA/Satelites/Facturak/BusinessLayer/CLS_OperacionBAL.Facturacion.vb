@@ -20,7 +20,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             "SELECT o.Id AS iOperationID, o.Id AS Folio, o.Id AS DocumentNumber, o.Id, o.Id AS ""Id."", o.BookId, o.FolioSerie AS Serie, 0 AS Estado, 1 AS StatusInternal, 0 AS bGeneradoEnSatelite, " &
             "o.InvoiceDate AS FechaOperacion, o.ReceptorRfc AS RFC, o.ReceptorRazonSocial AS Cliente, o.NumeroOrden, " &
             "o.NumeroControl AS Referencia, o.Moneda, o.Subtotal, o.TotalIva, o.TotalImporte AS Total, " &
-            "CASE WHEN o.IsGenerated THEN 1 ELSE 0 END AS FacturaTerminado, o.Id AS OPERACIONID, o.Id AS Operacion, o.FolioSerie, o.ReceptorRfc AS CustomerRfc{0} " &
+            "CASE WHEN o.IsGenerated THEN 1 ELSE 0 END AS FacturaTerminado, o.Id AS OPERACIONID, o.Id AS Operacion, o.FolioSerie, o.ReceptorRfc AS CustomerRfc, o.Id AS NumeroOperacion{0} " &
             "FROM FACTURAK_OPERACIONES o LEFT JOIN FACTURAK_SERIES s ON s.Serie = o.FolioSerie " &
             "WHERE NOT o.IsGenerated AND NOT o.IsCancelled"
 

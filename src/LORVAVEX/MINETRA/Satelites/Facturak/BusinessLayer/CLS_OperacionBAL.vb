@@ -201,7 +201,8 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         End Function
 
         Private Shared Function Fill(Of T)(ByVal Entity As T, ByVal row As DataRow) As T
-            For Each prop As PropertyInfo In GetType(T).GetProperties().Where(Function(p) p.CanWrite)
+            ' Una columna no llena las propiedades que son objetos o listas (Serie, Impuestos...).
+            For Each prop As PropertyInfo In GetType(T).GetProperties().Where(Function(p) p.CanWrite AndAlso Not (p.PropertyType.IsClass AndAlso p.PropertyType IsNot GetType(String)))
                 Dim col As DataColumn = row.Table.Columns(prop.Name)
                 If col Is Nothing OrElse IsDBNull(row(col)) Then Continue For
                 prop.SetValue(Entity, Convert.ChangeType(row(col), prop.PropertyType))
