@@ -98,7 +98,70 @@ Public Class Docs3Tests
         Assert.AreEqual(String.Empty, dorlaTix.ValidaProductosSin2cuentas("NOEXISTE" & sin))
     End Sub
 
+    ''' <summary>
+    ''' The pending invoices screen (Facturak.xFEC501010) lists the pending operation of an
+    ''' invoice series; generating the marked one previews its invoice.
+    ''' </summary>
+    <Test>
+    Public Sub PendingInvoicesScreenListsTheOperationAndPreviewsIt()
+        Dim serie = New CLS_SerieBAL().GetSeriesBySerie(NewSerie(1))
+        Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "Vista"}, .TotalImporte = 116, .Moneda = "MXN", .Paridad = 1}
+        op.Detalle.Add(New CLS_OperacionDetalleInfo With {.Descripcion = "Servicio", .Cantidad = 1, .ValorUnitario = 100, .Importe = 100, .IvaImporte = 16})
+        Call New CLS_OperacionBAL().Save(serie, op)
+        Dim texts As New List(Of String)
+        Dim usuario = LORVAVEX.PROCNASA.GLOBAL.gUsuario, permisos = usuario.Permisos
+        usuario.Permisos = Enumerable.Repeat(True, 32).ToArray()
+        Using frm As New xFEC501010(), boxes = Answer(texts, DialogResult.OK)
+            frm.Show()
+            Application.DoEvents()
+            usuario.Permisos = permisos
+            Dim view = CType(Control(frm, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
+            Dim fila = Enumerable.Range(0, view.DataRowCount).Single(Function(i) CInt(CType(view.GetRow(i), DataRowView)("iOperationID")) = op.Id)
+            Dim seleccion = CType(frm.GetType().GetField("gridCheckMarksSelection", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm), LORVAVEX.MINETRA.WinForms.Common.GridCheckMarksSelection)
+            seleccion.SelectRow(fila, True)
+            CType(Control(frm, "btnGenerarComprobante"), DevExpress.XtraBars.BarButtonItem).PerformClick()
+        End Using
+        Assert.IsTrue(texts.Any(Function(t) t.StartsWith("XtraReportFactura")), String.Join("|", texts))
+        Assert.IsFalse(texts.Any(Function(t) t.Contains("error")), String.Join("|", texts))
+    End Sub
+
+    ''' <summary>
+    ''' Generating the marked operation from the screen (Generar Facturas) seals it, has the PAC
+    ''' stand-in stamp it and marks it generated, with the test certificate under tests/Data.
+    ''' </summary>
+    <Test>
+    Public Sub GeneratingTheMarkedOperationStampsIt()
+        Dim certificados As New CLS_CertificadoBAL()
+        Dim cert = certificados.ProcessCertificatePrivateFile(New CLS_CertificadoInfo With {.CetificateFile = Path.Combine(DataDir, "csd.cer"), .KeyFile = Path.Combine(DataDir, "csd.key"), .Password = "12345678a"})
+        certificados.Save(cert)
+        Try
+            Dim serie As New CLS_SerieInfo With {.Serie = "G" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper(), .BookId = 1, .OperationType = 1, .Rfc = "AAA010101AAA", .NextFolio = 7}
+            Call New CLS_SerieBAL().Save(serie, True)
+            Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "PUBLICO EN GENERAL"},
+                                                  .FormaPago = "01", .MetodoPago = "PUE", .Moneda = "MXN", .UsoCFDI = "S01"}
+            op.Detalle.Add(New CLS_OperacionDetalleInfo With {.ClaveProdServ = "84111506", .ClaveUnidad = "E48", .Descripcion = "Servicio",
+                                                              .Cantidad = 2, .ValorUnitario = 50, .Importe = 100, .IvaPorciento = 16, .IvaImporte = 16})
+            Call New CLS_OperacionBAL().Save(serie, op)
+            Execute("INSERT INTO EBOOK_CLIENTES (RFC, CveCtaContable) VALUES ('XAXX010101000', '1105')")
+            Dim texts As New List(Of String)
+            Using frm As New xFEC500110(), boxes = Answer(texts, DialogResult.OK)
+                frm.Show()
+                Application.DoEvents()
+                Mark(frm, op.Id)
+                CType(Control(frm, "NavBarItem1"), DevExpress.XtraBars.BarButtonItem).PerformClick()
+            End Using
+            Dim generada = New CLS_OperacionBAL().GetOperacion(New CLS_SerieBAL().GetSeriesBySerie(serie.Serie), op.Id)
+            Assert.IsTrue(generada.IsGenerated, String.Join("|", texts))
+            Assert.IsTrue(texts.Any(Function(t) t.Contains("Se generaron con éxito")), String.Join("|", texts))
+            StringAssert.Contains("TimbreFiscalDigital", New CLS_ComprobanteBAL().GetComprobanteByUUID(generada.UUID).CFDXML)
+        Finally
+            certificados.Delete(cert)
+        End Try
+    End Sub
+
 #Region "Ayudas"
+
+    Private Shared ReadOnly DataDir As String = Path.Combine(TestContext.CurrentContext.TestDirectory, "..", "..", "..", "Data")
 
     ''' <summary>Marks (or unmarks) the operation's row in the screen's pending grid.</summary>
     Private Shared Sub Mark(ByVal frm As xFEC500110, ByVal OperationId As Integer, Optional ByVal Marcar As Boolean = True)

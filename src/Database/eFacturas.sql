@@ -1638,8 +1638,10 @@ CREATE TABLE EBOOK_SUBSETS (
 ALTER TABLE FACTURAK_COMPROBANTES ADD COLUMN HDRId integer GENERATED ALWAYS AS (Id) STORED;
 
 -- Asistente de series (xFEC790010): el libro FAC092506 son los datos de la empresa, que su primera
--- página muestra (el renglón de EBOOK_COMPANIA cuyo Id es el número de documento de la empresa).
+-- página muestra (el renglón de EBOOK_COMPANIA cuyo Id es el número de documento de la empresa; sin
+-- empresa registrada, un renglón en blanco, sin RFC todavía).
 INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES ('FAC092506', 'Datos de la empresa', 'EBOOK_COMPANIA');
+ALTER TABLE EBOOK_COMPANIA ALTER COLUMN Rfc DROP NOT NULL;
 
 -- oper: el libro de operaciones de cada tipo de comprobante (FC210010 devuelve el Id del tipo como
 -- libro y la ventana principal captura en él con xEBC110014). El Id de cada tipo es el de su libro,
@@ -1723,12 +1725,22 @@ INSERT INTO EBOOK_TEMPLATE_FIELDS (TemplateId, FieldName, Description, Position)
 ALTER TABLE EBOOK_PRODUCTOS ADD COLUMN CveCtaContable text NOT NULL DEFAULT '';
 ALTER TABLE EBOOK_PRODUCTOS ADD COLUMN CveCtaContableIva text NOT NULL DEFAULT '';
 ALTER TABLE FACTURAK_OPERACIONES ADD COLUMN Pedido integer NOT NULL DEFAULT 0;
+-- El libro 00000210: su documento 1 da el método y la forma de pago con que la generación de
+-- xFEC500110 decide si contabiliza las cuentas por cobrar de una factura PUE.
+CREATE TABLE FACTURAK_GENERACION_PAGO (
+    HDRId      serial PRIMARY KEY,
+    MetodoPago text   NOT NULL DEFAULT '',
+    FormaPago  text   NOT NULL DEFAULT ''
+);
+INSERT INTO FACTURAK_GENERACION_PAGO (MetodoPago, FormaPago) VALUES ('PPD', '99');
+INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES ('00000210', 'Método y forma de pago de la generación', 'FACTURAK_GENERACION_PAGO');
 CREATE TABLE EBOOK_FIELDHELPS (
     BookName  text    NOT NULL,
     FieldName text    NOT NULL,
     HelpId    integer NOT NULL,
     PRIMARY KEY (BookName, FieldName)
 );
+<<<<<<< HEAD
 
 -- editors (xFEC500210 → xFEC500211/xFEC500211_33): la edición de una operación lee y guarda el documento
 -- de su libro de operaciones con las columnas que nombra su código. Las que son otro nombre de un dato de
@@ -1787,3 +1799,10 @@ CREATE TABLE EBOOK_CIUDADES (HDRId serial PRIMARY KEY, Clave text, Descripcion t
 INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES ('Clientes', 'Clientes', 'FACTURAK_CLIENTES'),
     ('Periodos', 'Periodos', 'EBOOK_PERIODOS'), ('Estados', 'Estados', 'EBOOK_ESTADOS'), ('Ciudades', 'Ciudades', 'EBOOK_CIUDADES')
     ON CONFLICT (Name) DO NOTHING;
+=======
+-- clientimp: las opciones de la importación de prefacturas (xFEC670010, libros "Prefacturas OnQ" y
+-- "Prefacturas XML Navision" de un solo documento) son los renglones de configuración que leen las
+-- importaciones de xFEC500210; su número de documento (HDRId) es la llave del renglón.
+ALTER TABLE FACTURAK_HAMPTONONQ_CONFIG RENAME COLUMN Id TO HDRId;
+ALTER TABLE FACTURAK_XMLNAVISION_CONFIG RENAME COLUMN Id TO HDRId;
+>>>>>>> main
