@@ -1740,7 +1740,6 @@ CREATE TABLE EBOOK_FIELDHELPS (
     HelpId    integer NOT NULL,
     PRIMARY KEY (BookName, FieldName)
 );
-<<<<<<< HEAD
 
 -- editors (xFEC500210 → xFEC500211/xFEC500211_33): la edición de una operación lee y guarda el documento
 -- de su libro de operaciones con las columnas que nombra su código. Las que son otro nombre de un dato de
@@ -1799,10 +1798,9 @@ CREATE TABLE EBOOK_CIUDADES (HDRId serial PRIMARY KEY, Clave text, Descripcion t
 INSERT INTO EBOOK_BOOKS (Name, Description, HeaderTableName) VALUES ('Clientes', 'Clientes', 'FACTURAK_CLIENTES'),
     ('Periodos', 'Periodos', 'EBOOK_PERIODOS'), ('Estados', 'Estados', 'EBOOK_ESTADOS'), ('Ciudades', 'Ciudades', 'EBOOK_CIUDADES')
     ON CONFLICT (Name) DO NOTHING;
-=======
+
 -- clientimp: las opciones de la importación de prefacturas (xFEC670010, libros "Prefacturas OnQ" y
 -- "Prefacturas XML Navision" de un solo documento) son los renglones de configuración que leen las
 -- importaciones de xFEC500210; su número de documento (HDRId) es la llave del renglón.
 ALTER TABLE FACTURAK_HAMPTONONQ_CONFIG RENAME COLUMN Id TO HDRId;
 ALTER TABLE FACTURAK_XMLNAVISION_CONFIG RENAME COLUMN Id TO HDRId;
->>>>>>> main
