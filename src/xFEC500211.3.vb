@@ -51,7 +51,9 @@ Partial Public Class xFEC500211
     ''' </summary>
     Private Sub ColumnHeader2_TextChanged(e As Object, g As CellValueChangedEventArgs) Handles Me.Activated
 
+        ' The grid is bound to the document's lines once the activation has loaded them; before that there is nothing to total.
         Dim dt As DataTable = CCedfec500221_04.DataSource
+        If dt Is Nothing Then Return
         Dim row As DataRow
         Dim sngTI As Double = 0
 

@@ -203,4 +203,41 @@ Partial Public Class xFEC500211_33
     Friend WithEvents ToolStripMButtonSave As New DevExpress.XtraBars.BarLargeButtonItem With {.Caption = "Guardar", .Name = "ToolStripMButtonSave"}
     Friend WithEvents ToolStripMButtonQuickPrint As New DevExpress.XtraBars.BarLargeButtonItem With {.Caption = "Imprimir", .Name = "ToolStripMButtonQuickPrint"}
     Friend WithEvents BarMButtonClose As New DevExpress.XtraBars.BarLargeButtonItem With {.Caption = "Cerrar", .Name = "BarMButtonClose"}
+    Private pnlEdicion As System.Windows.Forms.Panel
+    Private barManagerEdicion As DevExpress.XtraBars.BarManager
+
+    ''' <summary>
+    ''' Coloca en la forma, la primera vez que se activa, los controles de la edición que usa su
+    ''' código: la barra (guardar, imprimir, cerrar), los datos del encabezado y los conceptos.
+    ''' La interfaz que la activación arma queda detrás de ellos.
+    ''' </summary>
+    Private Sub CreaControlesEdicion() Handles Me.Activated
+        If pnlEdicion Is Nothing Then
+            pnlEdicion = New System.Windows.Forms.Panel With {.Name = "pnlEdicion", .Dock = DockStyle.Fill}
+            Dim datos As New System.Windows.Forms.TableLayoutPanel With {.Dock = DockStyle.Top, .ColumnCount = 4, .AutoSize = True}
+            Dim campos As New List(Of KeyValuePair(Of String, Control)) From {
+                New KeyValuePair(Of String, Control)("Serie", txtFolio), New KeyValuePair(Of String, Control)("Fecha", deFechaFacturacion),
+                New KeyValuePair(Of String, Control)("Cliente", cbccCliente_CteReceptor), New KeyValuePair(Of String, Control)("RFC", txtRFC),
+                New KeyValuePair(Of String, Control)("Forma de pago", txtForma), New KeyValuePair(Of String, Control)("Método de pago", txtMetodoPago),
+                New KeyValuePair(Of String, Control)("Cuenta de pago", txtCuentaPago), New KeyValuePair(Of String, Control)("Uso del CFDI", cbxUsoCFDI),
+                New KeyValuePair(Of String, Control)("Referencia", txtReferencia), New KeyValuePair(Of String, Control)("Observaciones", txtObservaciones),
+                New KeyValuePair(Of String, Control)("Subtotal", txtSub), New KeyValuePair(Of String, Control)("Descuento", txtDesc),
+                New KeyValuePair(Of String, Control)("ISH", txtIh), New KeyValuePair(Of String, Control)("Total", txtTotal)}
+            For Each campo In campos
+                datos.Controls.Add(New System.Windows.Forms.Label With {.Text = campo.Key, .AutoSize = True, .Anchor = AnchorStyles.Left})
+                campo.Value.Width = 220
+                datos.Controls.Add(campo.Value)
+            Next
+            GridControlDet.Dock = DockStyle.Fill
+            pnlEdicion.Controls.Add(GridControlDet)
+            pnlEdicion.Controls.Add(datos)
+            Me.Controls.Add(pnlEdicion)
+            barManagerEdicion = New DevExpress.XtraBars.BarManager() With {.Form = Me}
+            Dim barra As New DevExpress.XtraBars.Bar With {.BarName = "Edicion", .Text = "Edición"}
+            barra.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(ToolStripMButtonSave), New DevExpress.XtraBars.LinkPersistInfo(ToolStripMButtonQuickPrint), New DevExpress.XtraBars.LinkPersistInfo(BarMButtonClose)})
+            barManagerEdicion.Items.AddRange(New DevExpress.XtraBars.BarItem() {ToolStripMButtonSave, ToolStripMButtonQuickPrint, BarMButtonClose})
+            barManagerEdicion.Bars.Add(barra)
+        End If
+        pnlEdicion.BringToFront()
+    End Sub
 End Class

@@ -88,6 +88,8 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
                 For Each prop As PropertyInfo In props
                     Dim col As DataColumn = dt.Columns(prop.Name)
                     If col Is Nothing OrElse Not prop.CanWrite OrElse IsDBNull(row(col)) Then Continue For
+                    ' Una columna no llena las propiedades que son objetos o listas de otro tipo (Serie, Impuestos...).
+                    If prop.PropertyType.IsClass AndAlso prop.PropertyType IsNot GetType(String) AndAlso Not prop.PropertyType.IsAssignableFrom(col.DataType) Then Continue For
                     If prop.PropertyType.IsEnum Then
                         prop.SetValue(info, [Enum].ToObject(prop.PropertyType, row(col)))
                     ElseIf prop.PropertyType.IsAssignableFrom(col.DataType) Then
