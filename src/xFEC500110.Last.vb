@@ -1,5 +1,6 @@
-' Members of xFEC500110 that its other pieces call and none defines: the form's message texts and
-' column names, and the loading methods its Load handler calls.
+' Members of xFEC500110 that its other pieces call and none defines: the form's message texts,
+' captions and column names, the methods its Load handler and its generation call, and the creation
+' of the postal-code help book.
 Partial Public Class xFEC500110
 
 #Region " Messages "
