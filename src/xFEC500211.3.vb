@@ -29,7 +29,7 @@ Partial Public Class xFEC500211
     ''' lodging tax is 30.00.
     ''' </summary>
     Dim ieps As Double
-    Dim olgcb As BusinessLayer.CLS_GeneralConfigBAL
+    Dim olgcb As New BusinessLayer.CLS_GeneralConfigBAL
     Dim olgci As CoreFoundation.eBook.EntityObjects.Facturak.CLS_GeneralConfigInfo
     ''' <summary>
     ''' Subtracted from every invoice total below; it is never added back, so it must hold the
@@ -51,7 +51,9 @@ Partial Public Class xFEC500211
     ''' </summary>
     Private Sub ColumnHeader2_TextChanged(e As Object, g As CellValueChangedEventArgs) Handles Me.Activated
 
+        ' The grid is bound to the document's lines once the activation has loaded them; before that there is nothing to total.
         Dim dt As DataTable = CCedfec500221_04.DataSource
+        If dt Is Nothing Then Return
         Dim row As DataRow
         Dim sngTI As Double = 0
 
