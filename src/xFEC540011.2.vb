@@ -1376,6 +1376,10 @@ Partial Public Class xFEC540011
         Me.cmdPrint.Caption = "Imprimir Lista"
         Me.cmdPrint.Name = "cmdPrint"
         Me.RibbonPageGroupAcciones.ItemLinks.Add(Me.cmdPrint)
+        Me.btnConsultaEbook.Caption = "Consulta Ebook"
+        Me.btnConsultaEbook.Name = "btnConsultaEbook"
+        Me.RibbonPageGroupAcciones.ItemLinks.Add(Me.btnConsultaEbook)
+        Me.RibbonControl.Items.Add(Me.btnConsultaEbook)
         Me.RibbonControl.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.btnBuscarEnLista, Me.mnuAddAddenda, Me.mnuPrintPDF, Me.mnuExportWord, Me.mnuSendToFacturasFijas, Me.btnVerAcuse, Me.mnuExportAcuse, Me.btnActualizarEstatus, Me.btnRefacturar, Me.cmdGeneraPago, Me.cmdGenerarMulti, Me.cmdPrint})
         Me.RibbonPageGroupAcciones.Name = "RibbonPageGroupAcciones"
         Me.RibbonPageGroupAcciones.Text = "Más acciones"
