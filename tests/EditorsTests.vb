@@ -73,7 +73,8 @@ Public Class EditorsTests
                 CType(Member(frm, "fqn"), LORVAVEX.MINETRA.WinForms.Common.GridCheckMarksSelection).SelectRow(handle, True)
                 CType(Member(frm, "btnImprimir"), DevExpress.XtraBars.BarItem).PerformClick()
                 Assert.IsTrue(editado, String.Join("|", texts))
-                Assert.AreEqual(150D, CDec(view.GetDataRow(Enumerable.Range(0, view.DataRowCount).Single(Function(h) Convert.ToString(view.GetDataRow(h)("Serie")) = serie))("Subtotal")))
+                Dim fila = view.GetDataRow(Enumerable.Range(0, view.DataRowCount).Single(Function(h) Convert.ToString(view.GetDataRow(h)("Serie")) = serie))
+                Assert.AreEqual("150 150", String.Format("{0:0} {1:0}", fila("Subtotal"), fila("Total")))
 
                 Execute("UPDATE FACTURAK_GENERALCONFIG SET CFDVersion = 5")
                 CType(Member(frm, "fqn"), LORVAVEX.MINETRA.WinForms.Common.GridCheckMarksSelection).SelectRow(Enumerable.Range(0, view.DataRowCount).Single(Function(h) Convert.ToString(view.GetDataRow(h)("Serie")) = serie), True)
@@ -87,6 +88,35 @@ Public Class EditorsTests
         Assert.AreEqual("03 Servicio 3 150", op.FormaPago & " " & String.Join("|", op.Detalle.Select(Function(d) String.Format("{0} {1:0} {2:0}", d.Descripcion, d.Cantidad, d.Importe))), String.Join("|", texts))
         Assert.IsTrue(op.IsGenerated, String.Join("|", texts))
         StringAssert.Contains("Cantidad=""3", CStr(Execute("SELECT CFDXML FROM FACTURAK_COMPROBANTES WHERE FolioSeries = @p0", serie)))
+    End Sub
+
+    ''' <summary>
+    ''' The editors' other names of an operation's data follow it: a payment form saved through the
+    ''' business layer shows in the document's "forma"; a total and a unit price saved under the editor's
+    ''' names ("Total", "Precio") change the operation's TotalImporte and the line's ValorUnitario.
+    ''' </summary>
+    <Test>
+    Public Sub EditorColumnsFollowTheOperationBothWays()
+        Dim serie = "E" & Guid.NewGuid().ToString("N").Substring(0, 7).ToUpper()
+        Call New CLS_SerieBAL().Save(New CLS_SerieInfo With {.Serie = serie, .OperationType = 1, .Rfc = "AAA010101AAA", .NextFolio = 1, .LastFolio = 100}, True)
+        Dim info = New CLS_SerieBAL().GetSeriesBySerie(serie)
+        Dim libro = New CLS_Book().GetBook(info.BookId)
+        Dim doc As New CLS_Book_Document(libro)
+        doc.dtEnc.Rows.Add(Fill(doc.dtEnc.NewRow(), "FolioSerie:" & serie, "FormaPago:01", "MetodoPago:PUE"))
+        doc.dtDet.Rows.Add(Fill(doc.dtDet.NewRow(), "Descripcion:Servicio", "Cantidad:1", "ValorUnitario:50", "Importe:50"))
+        doc.Save()
+        Dim bal As New CLS_OperacionBAL()
+        Dim op = bal.GetOperacion(info, doc.HDRId)
+        op.FormaPago = "04"
+        bal.Save(info, op)
+        Dim edicion As New CLS_Book_Document(libro)
+        edicion.SetNumDocto(doc.HDRId)
+        Assert.AreEqual("04 PUE 50", String.Format("{0} {1} {2:0}", edicion.dtEnc.Rows(0)("forma"), edicion.dtEnc.Rows(0)("pago"), edicion.dtDet.Rows(0)("Precio")))
+        edicion.dtEnc.Rows(0)("Total") = 58
+        edicion.dtDet.Rows(0)("Precio") = 60
+        edicion.Save()
+        op = bal.GetOperacion(info, doc.HDRId)
+        Assert.AreEqual("58 60", String.Format("{0:0} {1:0}", op.TotalImporte, op.Detalle.Single().ValorUnitario))
     End Sub
 
 #Region "Helpers"
