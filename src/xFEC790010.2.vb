@@ -82,8 +82,8 @@ Partial Public Class xFEC790010
                 SetProgramMessage("Inicializando control de usuario")
                 Try
                     ' The order matters. Page captions are set first, then the document control,
-                    ' then the saved configuration. LoadCertificates comes last because it reads
-                    ' tables that the earlier steps fill.
+                    ' then the saved configuration. LoadCertificates comes last; it fills the
+                    ' certificate and folio tables it reads.
                     LoadControlsStep5()
                     InicializaContolUsuario()
                     InicializaDatosConfiguracion()
@@ -420,6 +420,8 @@ Partial Public Class xFEC790010
 
 
     Private Sub LoadCertificates()
+        Me.CatalogoTimbresGeneralConfig1.LoadCertificates()
+        Me.EmisorNominaLib1.InitData()
         ' With no stamping certificates, the provider page is shown so a certificate can be linked
         ' first.
         If Me.CatalogoTimbresGeneralConfig1.dt.Rows.Count <= 0 Then

@@ -42,7 +42,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
             "c.Total AS ImporteTotal, c.Total - pg.Pagado AS SaldoActual, c.Email AS Correo, CAST(COALESCE(c.Email, '') <> '' AS integer) AS AutoSend, " &
             "c.FolioNumber AS GeneralFolio, c.EmisorRFC AS GeneralRfcEmi, c.ReceptorName AS GeneralNomRec, c.InvoiceDate AS GeneralFecTra, " &
             "c.FechaTimbrado AS GeneralFecTim, c.CancelledOnSAT AS GeneralFecCan, c.EstatusSAT AS GeneralStaCfdi, c.SubTotal AS GeneralSubTot, " &
-            "c.Iva AS GeneralImpTra1, CAST(c.isCancelledSAT AS integer) AS EstadoCFDI, c.EstatusCancelacion " &
+            "c.Iva AS GeneralImpTra1, c.isCancelledSAT AS EstadoCFDI, c.EstatusCancelacion " &
             "FROM FACTURAK_COMPROBANTES c CROSS JOIN LATERAL (SELECT COALESCE(SUM(CASE WHEN TRIM(d.ImpPagado) ~ '^-?[0-9]+([.][0-9]+)?$' THEN CAST(TRIM(d.ImpPagado) AS numeric) END), 0) AS Pagado " &
             "FROM FACTURAK_PAGOS_DOCTOS d WHERE UPPER(d.IdDocumento) = UPPER(c.UUID)) pg " &
             "WHERE EXTRACT(YEAR FROM c.InvoiceDate) = @Anio AND EXTRACT(MONTH FROM c.InvoiceDate) = @Mes"
