@@ -293,16 +293,9 @@ Public Class ComplementTests
     Private Shared Sub Answer(ByVal Action As Action, ByVal ParamArray Steps() As Action(Of Form))
         Dim pending As New Queue(Of Action(Of Form))(Steps)
         Dim seen As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
-        Dim started = Date.Now
         Using timer As New Timer With {.Interval = 50}
             AddHandler timer.Tick, Sub()
                                        If pending.Count = 0 Then Return
-                                       ' A dialog the steps do not expect is closed after a while, so the test fails instead of waiting.
-                                       If (Date.Now - started).TotalSeconds > 20 Then
-                                           For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(m) m.Modal AndAlso Not seen.Contains(m)).ToList()
-                                               f.DialogResult = DialogResult.Cancel
-                                           Next
-                                       End If
                                        Dim top = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not seen.Contains(f))
                                        If top Is Nothing Then Return
                                        seen.Add(top)
