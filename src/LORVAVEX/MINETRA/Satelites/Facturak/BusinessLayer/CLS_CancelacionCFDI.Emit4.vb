@@ -1,6 +1,3 @@
-Imports LORVAVEX.MINETRA.CoreFoundation.Chk_Net.BusinessLayer
-Imports LORVAVEX.PROCNASA.DataAccess
-
 Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 
     ''' <summary>
@@ -26,9 +23,8 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
         Public Sub CancelarEnGuardata(ByVal UUID As String, ByVal IdGuardataProject As Integer, ByRef Cancelado As Boolean, ByRef Reversado As Boolean)
             Cancelado = False
             Reversado = False
-            Dim Proyecto = New CLS_Project().GetProjectFromSys(IdGuardataProject)
-            If Proyecto Is Nothing Then Throw New Exception(String.Format("No existe el proyecto {0} del archivo (Guardata).", IdGuardataProject))
-            Dim Conexion As String = SqlHelper.BuildSQLConnectionString(Proyecto.EbookServer, Proyecto.EbookUser, Proyecto.EbookPassword, Proyecto.EbookDatabase)
+            Dim Conexion As String = eFacturasWinForms.GetProjectConnectionString(IdGuardataProject)
+            If Conexion = String.Empty Then Throw New Exception(String.Format("No existe el proyecto {0} del archivo (Guardata).", IdGuardataProject))
             If Interface2Guardata Is Nothing Then Interface2Guardata = New eFacturasWinForms.CLS_Interface2Guardata
             Dim Registro = New Business.CLS_gMaestraBAL().GetEntityObjectsByUUID(UUID, Conexion)
             Dim Nuevos As Integer = 0
