@@ -1,4 +1,4 @@
-﻿' Stand-in for the DevExpress WinForms suite (DevExpress.XtraBars bar items), written from the program's callers.
+' Stand-in for the DevExpress WinForms suite (DevExpress.XtraBars bar items), written from the program's callers.
 ' Each bar item is shown as one Windows Forms tool strip item per link (on a bar, a ribbon group or a
 ' status bar); clicking a link raises ItemClick with the item.
 Imports System.ComponentModel

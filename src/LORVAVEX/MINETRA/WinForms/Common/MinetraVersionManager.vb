@@ -11,7 +11,7 @@ Namespace Global.LORVAVEX.MINETRA.WinForms.Common
         ''' <summary>Nombre y versión del programa en curso.</summary>
         Public Shared ReadOnly Property CurrentProdVersion As String
             Get
-                Return String.Format("{0} {1}", Application.ProductName, Application.ProductVersion)
+                Return Presentation.Utils.GetProgramTitle()
             End Get
         End Property
 

@@ -110,7 +110,9 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
             Return cfdi
         End Function
 
-        Private Shared Function ReadParte(ByVal e As XmlElement) As Parte
+        ''' <summary>El emisor o receptor del nodo dado; sin nodo, uno vacío.</summary>
+        Friend Shared Function ReadParte(ByVal e As XmlElement) As Parte
+            If e Is Nothing Then Return New Parte()
             Dim parte As New Parte With {.Rfc = Attr(e, "Rfc"), .Nombre = Attr(e, "Nombre")}
             For Each d As XmlElement In e.ChildNodes.OfType(Of XmlElement)()
                 Dim domicilio As New Domicilio With {.Calle = Attr(d, "calle"), .NoExterior = Attr(d, "noExterior"), .NoInterior = Attr(d, "noInterior"),
@@ -130,7 +132,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
             End Select
         End Function
 
-        Private Shared Function Number(ByVal Value As String) As Decimal
+        Friend Shared Function Number(ByVal Value As String) As Decimal
             Dim d As Decimal
             Decimal.TryParse(Value, NumberStyles.Number, CultureInfo.InvariantCulture, d)
             Return d

@@ -19,17 +19,17 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
             cfdi.Serie = Attr(root, "Serie")
             cfdi.Folio = Attr(root, "Folio")
             cfdi.Fecha = Attr(root, "Fecha")
-            cfdi.SubTotal = Importe(Attr(root, "SubTotal"))
-            cfdi.Total = Importe(Attr(root, "Total"))
-            cfdi.Emisor = Persona(Hijo(root, "Emisor"))
-            cfdi.Receptor = Persona(Hijo(root, "Receptor"))
+            cfdi.SubTotal = CLS_CFDIDocumento.Number(Attr(root, "SubTotal"))
+            cfdi.Total = CLS_CFDIDocumento.Number(Attr(root, "Total"))
+            cfdi.Emisor = CLS_CFDIDocumento.ReadParte(Hijo(root, "Emisor"))
+            cfdi.Receptor = CLS_CFDIDocumento.ReadParte(Hijo(root, "Receptor"))
             Dim nodo As XmlElement = Hijo(root, "Impuestos")
             If nodo IsNot Nothing Then
                 Dim traslados As New List(Of CLS_CFDIImpuesto)
                 Dim retenciones As New List(Of CLS_CFDIImpuesto)
                 For Each e As XmlElement In nodo.GetElementsByTagName("*").OfType(Of XmlElement)()
-                    If e.LocalName = "Traslado" Then traslados.Add(New CLS_CFDIImpuesto With {.Impuesto = Attr(e, "Impuesto"), .Importe = Importe(Attr(e, "Importe"))})
-                    If e.LocalName = "Retencion" Then retenciones.Add(New CLS_CFDIImpuesto With {.Impuesto = Attr(e, "Impuesto"), .Importe = Importe(Attr(e, "Importe"))})
+                    If e.LocalName = "Traslado" Then traslados.Add(New CLS_CFDIImpuesto With {.Impuesto = Attr(e, "Impuesto"), .Importe = CLS_CFDIDocumento.Number(Attr(e, "Importe"))})
+                    If e.LocalName = "Retencion" Then retenciones.Add(New CLS_CFDIImpuesto With {.Impuesto = Attr(e, "Impuesto"), .Importe = CLS_CFDIDocumento.Number(Attr(e, "Importe"))})
                 Next
                 cfdi.Impuestos.Traslados = traslados.ToArray()
                 cfdi.Impuestos.Retenciones = retenciones.ToArray()
@@ -57,27 +57,30 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
         Public Property Fecha As String
         Public Property SubTotal As Decimal
         Public Property Total As Decimal
-        Public Property Emisor As New CLS_CFDIPersona()
-        Public Property Receptor As New CLS_CFDIPersona()
+        Public Property Emisor As New CLS_CFDIDocumento.Parte()
+        Public Property Receptor As New CLS_CFDIDocumento.Parte()
 
         Private Shared Function Hijo(ByVal e As XmlElement, ByVal Name As String) As XmlElement
             Return e.ChildNodes.OfType(Of XmlElement)().FirstOrDefault(Function(x) x.LocalName = Name)
         End Function
 
-        Private Shared Function Persona(ByVal e As XmlElement) As CLS_CFDIPersona
-            If e Is Nothing Then Return New CLS_CFDIPersona()
-            Return New CLS_CFDIPersona With {.Rfc = Attr(e, "Rfc"), .Nombre = Attr(e, "Nombre")}
-        End Function
-
-        Private Shared Function Importe(ByVal Value As String) As Decimal
-            Dim d As Decimal
-            Decimal.TryParse(Value, Globalization.NumberStyles.Number, Globalization.CultureInfo.InvariantCulture, d)
-            Return d
-        End Function
-
         Private Shared Function Attr(ByVal e As XmlElement, ByVal ParamArray Names() As String) As String
             Dim a As XmlAttribute = e.Attributes.OfType(Of XmlAttribute)().FirstOrDefault(Function(x) Names.Contains(x.LocalName, StringComparer.OrdinalIgnoreCase))
             Return If(a Is Nothing, String.Empty, a.Value)
+        End Function
+
+    End Class
+
+    ''' <summary>La lectura de un comprobante de una versión (T), de su texto XML o de su archivo.</summary>
+    Public MustInherit Class CLS_CFDILectura(Of T As {CLS_CFDILectura, New})
+        Inherits CLS_CFDILectura
+
+        Public Shared Function Deserialize(ByVal Xml As String) As T
+            Return Leer(Of T)(FromXml(Xml))
+        End Function
+
+        Public Shared Function LoadFromFile(ByVal FileName As String) As T
+            Return Leer(Of T)(FromFile(FileName))
         End Function
 
     End Class
@@ -94,19 +97,13 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
         Public Property Importe As Decimal
     End Class
 
-    ''' <summary>Emisor o receptor del comprobante.</summary>
-    Public Class CLS_CFDIPersona
-        Public Property Rfc As String = String.Empty
-        Public Property Nombre As String = String.Empty
-    End Class
-
 End Namespace
 
 Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects.cfdv3_3
 
     ''' <summary>CFDI 3.3 (y posteriores, que usan los mismos nombres).</summary>
     Public Class Comprobante
-        Inherits CLS_CFDILectura
+        Inherits CLS_CFDILectura(Of Comprobante)
 
         Public ReadOnly Property FormaPago As String
             Get
@@ -120,14 +117,6 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects.cfdv3_3
             End Get
         End Property
 
-        Public Shared Function Deserialize(ByVal Xml As String) As Comprobante
-            Return Leer(Of Comprobante)(FromXml(Xml))
-        End Function
-
-        Public Shared Function LoadFromFile(ByVal FileName As String) As Comprobante
-            Return Leer(Of Comprobante)(FromFile(FileName))
-        End Function
-
     End Class
 
 End Namespace
@@ -136,7 +125,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects.cfdv3_2
 
     ''' <summary>CFDI 3.2.</summary>
     Public Class Comprobante
-        Inherits CLS_CFDILectura
+        Inherits CLS_CFDILectura(Of Comprobante)
 
         Public ReadOnly Property formaDePago As String
             Get
@@ -150,14 +139,6 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects.cfdv3_2
             End Get
         End Property
 
-        Public Shared Function Deserialize(ByVal Xml As String) As Comprobante
-            Return Leer(Of Comprobante)(FromXml(Xml))
-        End Function
-
-        Public Shared Function LoadFromFile(ByVal FileName As String) As Comprobante
-            Return Leer(Of Comprobante)(FromFile(FileName))
-        End Function
-
     End Class
 
 End Namespace
@@ -166,12 +147,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects.cfdv2
 
     ''' <summary>CFD 2.0.</summary>
     Public Class Comprobante
-        Inherits CLS_CFDILectura
-
-        Public Shared Function LoadFromFile(ByVal FileName As String) As Comprobante
-            Return Leer(Of Comprobante)(FromFile(FileName))
-        End Function
-
+        Inherits CLS_CFDILectura(Of Comprobante)
     End Class
 
 End Namespace
@@ -180,12 +156,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects.cfdv2_2
 
     ''' <summary>CFD 2.2.</summary>
     Public Class Comprobante
-        Inherits CLS_CFDILectura
-
-        Public Shared Function LoadFromFile(ByVal FileName As String) As Comprobante
-            Return Leer(Of Comprobante)(FromFile(FileName))
-        End Function
-
+        Inherits CLS_CFDILectura(Of Comprobante)
     End Class
 
 End Namespace
@@ -194,12 +165,7 @@ Namespace Global.LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects.cfdv3
 
     ''' <summary>CFDI 3.0.</summary>
     Public Class Comprobante
-        Inherits CLS_CFDILectura
-
-        Public Shared Function LoadFromFile(ByVal FileName As String) As Comprobante
-            Return Leer(Of Comprobante)(FromFile(FileName))
-        End Function
-
+        Inherits CLS_CFDILectura(Of Comprobante)
     End Class
 
 End Namespace
