@@ -321,8 +321,7 @@ Partial Public Class xFEC500210
 
     Private Sub btnSeries_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSeries.ItemClick
 
-        Dim form As Object = NuevaPantalla("xFEC540011")
-        If form Is Nothing Then Exit Sub
+        Dim form As New xFEC540011
         ' Inside a parent container the form opens as a non-modal MDI child of that parent, which
         ' must be a Form or CType throws; otherwise it opens as a modal dialog.
         If Not Me.Parent Is Nothing Then

@@ -73,17 +73,4 @@ Partial Public Class xFEC500210
         Me.selection = Me.fqn
     End Sub
 
-    ''' <summary>
-    ''' Crea la pantalla por su nombre de clase; si aún no está en el programa lo avisa y devuelve
-    ''' Nothing.
-    ''' </summary>
-    Private Function NuevaPantalla(ByVal strNombre As String) As Form
-        Dim tipo As Type = Program.BuscaPantalla(strNombre)
-        If tipo Is Nothing Then
-            MessageBox.Show(String.Format("La pantalla {0} aún no está disponible en este programa.", strNombre), Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Information)
-            Return Nothing
-        End If
-        Return CType(Activator.CreateInstance(tipo), Form)
-    End Function
-
 End Class

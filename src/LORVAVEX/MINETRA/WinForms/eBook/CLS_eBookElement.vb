@@ -16,12 +16,8 @@ Namespace Global.LORVAVEX.MINETRA.WinForms.eBook
             If info Is Nothing OrElse String.IsNullOrWhiteSpace(info.FormName) Then
                 Throw New Exception(String.Format("El subconjunto {0} no tiene pantalla configurada.", SubSetId))
             End If
-            Dim tipo As Type = Nothing
-            For Each ensamblado In AppDomain.CurrentDomain.GetAssemblies()
-                tipo = ensamblado.GetTypes().FirstOrDefault(Function(t) String.Equals(t.FullName, info.FormName, StringComparison.OrdinalIgnoreCase) OrElse String.Equals(t.Name, info.FormName, StringComparison.OrdinalIgnoreCase))
-                If tipo IsNot Nothing Then Exit For
-            Next
-            If tipo Is Nothing OrElse Not GetType(Form).IsAssignableFrom(tipo) Then
+            Dim tipo As Type = Global.LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms.Program.BuscaPantalla(info.FormName)
+            If tipo Is Nothing Then
                 Throw New Exception(String.Format("No existe la pantalla {0} del subconjunto {1}.", info.FormName, SubSetId))
             End If
             Dim pantalla As Form = CType(Activator.CreateInstance(tipo), Form)
