@@ -1,5 +1,4 @@
 Imports System.Reflection
-Imports Npgsql
 Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 Imports LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
 Imports LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms
@@ -32,35 +31,35 @@ Public Class ClientImpTests
         Directory.CreateDirectory(carpeta)
         File.Copy(Path.Combine(DataDir, "prefactura-io.txt"), Path.Combine(carpeta, "buena.txt"))
         File.WriteAllText(Path.Combine(carpeta, "mala.txt"), File.ReadAllText(Path.Combine(DataDir, "prefactura-io.txt")).Replace("|116.00", "|120.00").Replace("HAB123", "HAB999"))
-        Execute("DELETE FROM FACTURAK_HAMPTONONQ_CONFIG")
+        OperTests.Execute("DELETE FROM FACTURAK_HAMPTONONQ_CONFIG")
         Dim texts As New List(Of String)
         Dim listadas As New List(Of String)
         Try
             Using boxes = Answer(texts, {"DirectorioDeEntrada", carpeta, "Serie", serie}), config As New xFEC670010()
                 config.Show()
                 Application.DoEvents()
-                CType(Member(config, "ComboBox1"), DevExpress.XtraEditors.ComboBoxEdit).SelectedIndex = 2
-                CType(Member(config, "SimpleButton1"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                CType(OperTests.Member(config, "ComboBox1"), DevExpress.XtraEditors.ComboBoxEdit).SelectedIndex = 2
+                CType(OperTests.Member(config, "SimpleButton1"), DevExpress.XtraEditors.SimpleButton).PerformClick()
             End Using
             Using boxes = Answer(texts, {}), frm As New xFEC500210()
                 frm.Show()
                 Application.DoEvents()
-                CType(Member(frm, "BarTimbrarIO"), DevExpress.XtraBars.BarItem).PerformClick()
+                CType(OperTests.Member(frm, "BarTimbrarIO"), DevExpress.XtraBars.BarItem).PerformClick()
                 Application.DoEvents()
-                Dim view = CType(Member(frm, "GridViewOperations"), DevExpress.XtraGrid.Views.Grid.GridView)
+                Dim view = CType(OperTests.Member(frm, "GridViewOperations"), DevExpress.XtraGrid.Views.Grid.GridView)
                 For h As Integer = 0 To view.DataRowCount - 1
                     If CStr(view.GetDataRow(h)("Serie")) = serie Then listadas.Add(CStr(view.GetDataRow(h)("Cliente")))
                 Next
             End Using
         Finally
-            Execute("DELETE FROM FACTURAK_HAMPTONONQ_CONFIG")
+            OperTests.Execute("DELETE FROM FACTURAK_HAMPTONONQ_CONFIG")
         End Try
         CollectionAssert.Contains(texts, "Archivos Importados 1")
         Assert.AreEqual(1, listadas.Count, String.Join("|", texts))
-        Dim id = CInt(Execute("SELECT Id FROM FACTURAK_OPERACIONES WHERE FolioSerie = @p0 AND NumeroControl = 'HAB123'", serie))
+        Dim id = CInt(OperTests.Execute("SELECT Id FROM FACTURAK_OPERACIONES WHERE FolioSerie = @p0 AND NumeroControl = 'HAB123'", serie))
         Dim op = New CLS_OperacionBAL().GetOperacion(New CLS_SerieBAL().GetSeriesBySerie(serie), id)
         Assert.AreEqual("116.00 16.00 Hospedaje 100.00", String.Format("{0:0.00} {1:0.00} {2} {3:0.00}", op.TotalImporte, op.TotalIva, op.Detalle.Single().Descripcion, op.Detalle.Single().Importe))
-        Assert.AreEqual(0L, Execute("SELECT COUNT(*) FROM FACTURAK_OPERACIONES WHERE FolioSerie = @p0 AND NumeroControl = 'HAB999'", serie))
+        Assert.AreEqual(0L, OperTests.Execute("SELECT COUNT(*) FROM FACTURAK_OPERACIONES WHERE FolioSerie = @p0 AND NumeroControl = 'HAB999'", serie))
         Assert.IsTrue(File.Exists(Path.Combine(carpeta, "Timbrar", "buena.txt")))
         Assert.IsTrue(File.Exists(Path.Combine(carpeta, "Rechazadas", "mala.txt")))
     End Sub
@@ -94,36 +93,13 @@ Public Class ClientImpTests
                                            For i As Integer = 0 To controles.Count - 1
                                                controles(i).txtField.EditValue = Campos(2 * i + 1)
                                            Next
-                                           CType(Member(doc, "SaveBarButtonItem"), DevExpress.XtraBars.BarItem).PerformClick()
+                                           CType(OperTests.Member(doc, "SaveBarButtonItem"), DevExpress.XtraBars.BarItem).PerformClick()
                                        End If
                                    End If
                                Next
                            End Sub
         t.Start()
         Return t
-    End Function
-
-    Private Shared Function Execute(ByVal SQL As String, ByVal ParamArray Parameters() As Object) As Object
-        Using cn As New NpgsqlConnection(LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString), cmd As New NpgsqlCommand(SQL, cn)
-            For i As Integer = 0 To Parameters.Length - 1
-                cmd.Parameters.AddWithValue("p" & i, If(Parameters(i), DBNull.Value))
-            Next
-            cn.Open()
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
-
-    Private Shared Function Member(ByVal form As Object, ByVal name As String) As Object
-        Dim t As Type = form.GetType()
-        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
-        While t IsNot Nothing
-            Dim p = t.GetProperty(name, flags Or BindingFlags.DeclaredOnly)
-            If p IsNot Nothing Then Return p.GetValue(form)
-            Dim f = t.GetField(name, flags Or BindingFlags.DeclaredOnly)
-            If f IsNot Nothing Then Return f.GetValue(form)
-            t = t.BaseType
-        End While
-        Return Nothing
     End Function
 
 #End Region

@@ -12,17 +12,12 @@ Imports LORVAVEX.MINETRA.WinForms.Common
 <TestFixture>
 Public Class Conc3Tests
 
-    Private Shared ReadOnly DataDir As String = Path.Combine(TestContext.CurrentContext.TestDirectory, "..", "..", "..", "Data")
     Private Shared ReadOnly MailDir As String = Path.Combine(If(Environment.GetEnvironmentVariable("EFACTURAS_MAIL"), "/tmp/efacturas/mail"), "new")
     Private cert As CLS_CertificadoInfo
 
     <OneTimeSetUp>
     Public Sub Connect()
-        Program.CargaConfiguracion()
-        Program.IniciaSesion(String.Empty)
-        Dim bal As New CLS_CertificadoBAL()
-        cert = bal.ProcessCertificatePrivateFile(New CLS_CertificadoInfo With {.CetificateFile = Path.Combine(DataDir, "csd.cer"), .KeyFile = Path.Combine(DataDir, "csd.key"), .Password = "12345678a"})
-        bal.Save(cert)
+        cert = OperTests.SaveCertificate()
     End Sub
 
     <OneTimeTearDown>

@@ -3,7 +3,6 @@ Imports LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.DefaultBooks
 Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 Imports LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
 Imports LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms
-Imports Npgsql
 
 ''' <summary>
 ''' The fiscal documents screen (xFEC500110) that the main window opens, and the rules its
@@ -27,21 +26,21 @@ Public Class Docs3Tests
         Dim serie = New CLS_SerieBAL().GetSeriesBySerie(NewSerie(1))
         Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "Documentos"}, .TotalImporte = 232}
         Call New CLS_OperacionBAL().Save(serie, op)
-        Dim cert = Execute("INSERT INTO FACTURAK_CERTIFICADOS (SerialNumber, ValidFrom, ValidTo) VALUES ('docs3', now() - interval '1 day', now() + interval '1 year') RETURNING Id")
+        Dim cert = MainWindowTests.Execute("INSERT INTO FACTURAK_CERTIFICADOS (SerialNumber, ValidFrom, ValidTo) VALUES ('docs3', now() - interval '1 day', now() + interval '1 year') RETURNING Id")
         Try
             Dim texts As New List(Of String)
-            Using frm As Form = CType(Activator.CreateInstance(Program.BuscaPantalla(Program.PantallaPrincipal)), Form), boxes = Answer(texts, DialogResult.OK)
+            Using frm As Form = CType(Activator.CreateInstance(Program.BuscaPantalla(Program.PantallaPrincipal)), Form), boxes = MainWindowTests.Answer(texts, DialogResult.OK)
                 frm.WindowState = FormWindowState.Normal
                 frm.Show()
                 Application.DoEvents()
                 Dim docs = frm.MdiChildren.OfType(Of xFEC500110)().Single()
-                Dim rows = CType(CType(Control(docs, "gOperacionesPendientes"), DevExpress.XtraGrid.GridControl).DataSource, DataView).Cast(Of DataRowView)()
+                Dim rows = CType(CType(MainWindowTests.Control(docs, "gOperacionesPendientes"), DevExpress.XtraGrid.GridControl).DataSource, DataView).Cast(Of DataRowView)()
                 Dim mine = rows.Where(Function(r) CStr(r("Serie")) = serie.Serie).ToList()
                 CollectionAssert.AreEqual({op.Id}, mine.Select(Function(r) CInt(r("iOperationID"))).ToArray(), String.Join("|", texts))
                 Assert.AreEqual(232D, mine(0)("Total"))
             End Using
         Finally
-            Execute("DELETE FROM FACTURAK_CERTIFICADOS WHERE Id = @id", "id", cert)
+            MainWindowTests.Execute("DELETE FROM FACTURAK_CERTIFICADOS WHERE Id = @id", "id", cert)
         End Try
     End Sub
 
@@ -61,11 +60,11 @@ Public Class Docs3Tests
         Dim usuario = LORVAVEX.PROCNASA.GLOBAL.gUsuario, permisos = usuario.Permisos
         ' The button follows the user's credit-note permission.
         usuario.Permisos = Enumerable.Repeat(True, 32).ToArray()
-        Using frm As New xFEC500110(), boxes = Answer(texts, DialogResult.OK)
+        Using frm As New xFEC500110(), boxes = MainWindowTests.Answer(texts, DialogResult.OK)
             frm.Show()
             Application.DoEvents()
             usuario.Permisos = permisos
-            Dim boton = CType(Control(frm, "btnNotaCredito"), DevExpress.XtraBars.BarButtonItem)
+            Dim boton = CType(MainWindowTests.Control(frm, "btnNotaCredito"), DevExpress.XtraBars.BarButtonItem)
             boton.PerformClick()
             Assert.IsTrue(texts.Any(Function(t) t.Contains("No hay comprobantes seleccionados")), String.Join("|", texts))
             texts.Clear()
@@ -87,8 +86,8 @@ Public Class Docs3Tests
     <Test>
     Public Sub ProductsWithoutAccountsAreListedWithTheAccountsTheyLack()
         Dim sin = "P" & Guid.NewGuid().ToString("N").Substring(0, 8), con = "P" & Guid.NewGuid().ToString("N").Substring(0, 8)
-        Execute("INSERT INTO EBOOK_PRODUCTOS (Code, CveCtaContableIva) VALUES (@c, '2100')", "c", sin)
-        Execute("INSERT INTO EBOOK_PRODUCTOS (Code, CveCtaContable, CveCtaContableIva) VALUES (@c, '4100', '2100')", "c", con)
+        MainWindowTests.Execute("INSERT INTO EBOOK_PRODUCTOS (Code, CveCtaContableIva) VALUES (@c, '2100')", "c", sin)
+        MainWindowTests.Execute("INSERT INTO EBOOK_PRODUCTOS (Code, CveCtaContable, CveCtaContableIva) VALUES (@c, '4100', '2100')", "c", con)
         Dim lista = CLS_ProductoBAL.cxc_ObtenProductosSinCuenta()
         Assert.AreEqual(1, lista.Select("Identificacion = '" & sin & "'").Length)
         Assert.AreEqual(0, lista.Select("Identificacion = '" & con & "'").Length)
@@ -111,15 +110,15 @@ Public Class Docs3Tests
         Dim texts As New List(Of String)
         Dim usuario = LORVAVEX.PROCNASA.GLOBAL.gUsuario, permisos = usuario.Permisos
         usuario.Permisos = Enumerable.Repeat(True, 32).ToArray()
-        Using frm As New xFEC501010(), boxes = Answer(texts, DialogResult.OK)
+        Using frm As New xFEC501010(), boxes = MainWindowTests.Answer(texts, DialogResult.OK)
             frm.Show()
             Application.DoEvents()
             usuario.Permisos = permisos
-            Dim view = CType(Control(frm, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
+            Dim view = CType(MainWindowTests.Control(frm, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
             Dim fila = Enumerable.Range(0, view.DataRowCount).Single(Function(i) CInt(CType(view.GetRow(i), DataRowView)("iOperationID")) = op.Id)
             Dim seleccion = CType(frm.GetType().GetField("gridCheckMarksSelection", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm), LORVAVEX.MINETRA.WinForms.Common.GridCheckMarksSelection)
             seleccion.SelectRow(fila, True)
-            CType(Control(frm, "btnGenerarComprobante"), DevExpress.XtraBars.BarButtonItem).PerformClick()
+            CType(MainWindowTests.Control(frm, "btnGenerarComprobante"), DevExpress.XtraBars.BarButtonItem).PerformClick()
         End Using
         Assert.IsTrue(texts.Any(Function(t) t.StartsWith("XtraReportFactura")), String.Join("|", texts))
         Assert.IsFalse(texts.Any(Function(t) t.Contains("error")), String.Join("|", texts))
@@ -142,13 +141,13 @@ Public Class Docs3Tests
             op.Detalle.Add(New CLS_OperacionDetalleInfo With {.ClaveProdServ = "84111506", .ClaveUnidad = "E48", .Descripcion = "Servicio",
                                                               .Cantidad = 2, .ValorUnitario = 50, .Importe = 100, .IvaPorciento = 16, .IvaImporte = 16})
             Call New CLS_OperacionBAL().Save(serie, op)
-            Execute("INSERT INTO EBOOK_CLIENTES (RFC, CveCtaContable) VALUES ('XAXX010101000', '1105')")
+            MainWindowTests.Execute("INSERT INTO EBOOK_CLIENTES (RFC, CveCtaContable) VALUES ('XAXX010101000', '1105')")
             Dim texts As New List(Of String)
-            Using frm As New xFEC500110(), boxes = Answer(texts, DialogResult.OK)
+            Using frm As New xFEC500110(), boxes = MainWindowTests.Answer(texts, DialogResult.OK)
                 frm.Show()
                 Application.DoEvents()
                 Mark(frm, op.Id)
-                CType(Control(frm, "NavBarItem1"), DevExpress.XtraBars.BarButtonItem).PerformClick()
+                CType(MainWindowTests.Control(frm, "NavBarItem1"), DevExpress.XtraBars.BarButtonItem).PerformClick()
             End Using
             Dim generada = New CLS_OperacionBAL().GetOperacion(New CLS_SerieBAL().GetSeriesBySerie(serie.Serie), op.Id)
             Assert.IsTrue(generada.IsGenerated, String.Join("|", texts))
@@ -170,12 +169,12 @@ Public Class Docs3Tests
         Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "Complementos"}, .TotalImporte = 1}
         Call New CLS_OperacionBAL().Save(New CLS_SerieBAL().GetSeriesBySerie(serie.Serie), op)
         Dim texts As New List(Of String)
-        Using frm As New xFEC500110(), boxes = Answer(texts, DialogResult.OK)
+        Using frm As New xFEC500110(), boxes = MainWindowTests.Answer(texts, DialogResult.OK)
             frm.Show()
             Application.DoEvents()
             Mark(frm, op.Id)
             For Each boton In {"ProcedeComplementoServiciosParciales", "ProcedeComplementoINE", "CrearComprobantePagos", "CrearComprobanteEducativos", "btnAsignarComplemento"}
-                CType(Control(frm, boton), DevExpress.XtraBars.BarButtonItem).PerformClick()
+                CType(MainWindowTests.Control(frm, boton), DevExpress.XtraBars.BarButtonItem).PerformClick()
             Next
         End Using
         For Each titulo In {"Tareas del Contrato", "Libro mayor", "Comercio Exterior", "F.2.1 Recepcion De Pagos", "Asignar complemento"}
@@ -194,14 +193,14 @@ Public Class Docs3Tests
         Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "Complementos"}, .TotalImporte = 1}
         Call New CLS_OperacionBAL().Save(New CLS_SerieBAL().GetSeriesBySerie(serie.Serie), op)
         Dim texts As New List(Of String)
-        Using frm As New xFEC501010(), boxes = Answer(texts, DialogResult.OK)
+        Using frm As New xFEC501010(), boxes = MainWindowTests.Answer(texts, DialogResult.OK)
             frm.Show()
             Application.DoEvents()
-            Dim view = CType(Control(frm, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
+            Dim view = CType(MainWindowTests.Control(frm, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
             Dim seleccion = CType(frm.GetType().GetField("gridCheckMarksSelection", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm), LORVAVEX.MINETRA.WinForms.Common.GridCheckMarksSelection)
             For Each boton In {"btnServParciales", "btnTDINE", "btnTDLeyendasFiscales", "btnNuevoCliente", "btnCRMBC", "btnNotaDeCredito"}
                 seleccion.SelectRow(Enumerable.Range(0, view.DataRowCount).Single(Function(i) CInt(CType(view.GetRow(i), DataRowView)("iOperationID")) = op.Id), True)
-                CType(Control(frm, boton), DevExpress.XtraBars.BarButtonItem).PerformClick()
+                CType(MainWindowTests.Control(frm, boton), DevExpress.XtraBars.BarButtonItem).PerformClick()
             Next
         End Using
         ' An invoice (Ingreso) series relates no credit notes.
@@ -216,24 +215,24 @@ Public Class Docs3Tests
     ''' </summary>
     <Test>
     Public Sub ForeignTradeCreatesTheMissingHelpBooks()
-        Execute("DELETE FROM EBOOK_BOOKS WHERE Name IN ('CCECODIGOSPOSTALES', 'CCEMONEDA')")
+        MainWindowTests.Execute("DELETE FROM EBOOK_BOOKS WHERE Name IN ('CCECODIGOSPOSTALES', 'CCEMONEDA')")
         Dim serie As New CLS_SerieInfo With {.Serie = "E" & Guid.NewGuid().ToString("N").Substring(0, 8), .OperationType = 1, .LastFolio = 1000, .NextFolio = 1}
         Call New CLS_SerieBAL().Save(serie, True)
         Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "Exterior"}, .TotalImporte = 1}
         Call New CLS_OperacionBAL().Save(New CLS_SerieBAL().GetSeriesBySerie(serie.Serie), op)
         Dim texts As New List(Of String)
-        Using frm As New xFEC501010(), boxes = Answer(texts, DialogResult.OK)
+        Using frm As New xFEC501010(), boxes = MainWindowTests.Answer(texts, DialogResult.OK)
             frm.Show()
             Application.DoEvents()
-            Dim view = CType(Control(frm, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
+            Dim view = CType(MainWindowTests.Control(frm, "GridView1"), DevExpress.XtraGrid.Views.Grid.GridView)
             Dim seleccion = CType(frm.GetType().GetField("gridCheckMarksSelection", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm), LORVAVEX.MINETRA.WinForms.Common.GridCheckMarksSelection)
             seleccion.SelectRow(Enumerable.Range(0, view.DataRowCount).Single(Function(i) CInt(CType(view.GetRow(i), DataRowView)("iOperationID")) = op.Id), True)
-            CType(Control(frm, "btnNuevoCliente"), DevExpress.XtraBars.BarButtonItem).PerformClick()
+            CType(MainWindowTests.Control(frm, "btnNuevoCliente"), DevExpress.XtraBars.BarButtonItem).PerformClick()
         End Using
         Assert.IsTrue(texts.Any(Function(t) t.StartsWith("Comercio Exterior:")), String.Join("|", texts))
         Assert.IsTrue(New LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer.DefaultBooks.BookDeAyudas.cceCodigosPostales().BookIsCreated())
-        Assert.AreEqual(1L, Execute("SELECT count(*) FROM EBOOK_BOOKS WHERE Name = 'CCEMONEDA'"))
-        Assert.AreEqual(Execute("SELECT Id FROM EBOOK_HELPS WHERE Description = 'CCEMONEDA'"), Execute("SELECT HelpId FROM EBOOK_FIELDHELPS WHERE BookName = 'COMERCIOEXTERIOR' AND FieldName = 'Moneda'"))
+        Assert.AreEqual(1L, MainWindowTests.Execute("SELECT count(*) FROM EBOOK_BOOKS WHERE Name = 'CCEMONEDA'"))
+        Assert.AreEqual(MainWindowTests.Execute("SELECT Id FROM EBOOK_HELPS WHERE Description = 'CCEMONEDA'"), MainWindowTests.Execute("SELECT HelpId FROM EBOOK_FIELDHELPS WHERE BookName = 'COMERCIOEXTERIOR' AND FieldName = 'Moneda'"))
     End Sub
 
 #Region "Ayudas"
@@ -242,7 +241,7 @@ Public Class Docs3Tests
 
     ''' <summary>Marks (or unmarks) the operation's row in the screen's pending grid.</summary>
     Private Shared Sub Mark(ByVal frm As xFEC500110, ByVal OperationId As Integer, Optional ByVal Marcar As Boolean = True)
-        Dim view = CType(Control(frm, "grdView"), DevExpress.XtraGrid.Views.Grid.GridView)
+        Dim view = CType(MainWindowTests.Control(frm, "grdView"), DevExpress.XtraGrid.Views.Grid.GridView)
         Dim seleccion = CType(frm.GetType().GetField("M_GRD", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(frm), LORVAVEX.MINETRA.WinForms.Common.GridCheckMarksSelection)
         For i = 0 To view.DataRowCount - 1
             If CInt(CType(view.GetRow(i), DataRowView)("iOperationID")) = OperationId Then seleccion.SelectRow(i, Marcar)
@@ -253,33 +252,6 @@ Public Class Docs3Tests
         Dim serie As New CLS_SerieInfo With {.Serie = "D" & Guid.NewGuid().ToString("N").Substring(0, 8), .OperationType = Tipo, .BookId = 100 + Tipo, .FirstFolio = 1, .LastFolio = 1000, .NextFolio = 1}
         Call New CLS_SerieBAL().Save(serie, True)
         Return serie.Serie
-    End Function
-
-    ''' <summary>Answers every modal box (message or dialog) with the given result and keeps its text.</summary>
-    Private Shared Function Answer(ByVal Texts As List(Of String), ByVal Result As DialogResult) As Timer
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
-                                   Texts.Add(box.Text & ": " & String.Join(" ", box.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) f.GetValue(box))))
-                                   box.DialogResult = Result
-                               Next
-                           End Sub
-        t.Start()
-        Return t
-    End Function
-
-    Private Shared Function Execute(ByVal SQL As String, ByVal ParamArray Parameters() As Object) As Object
-        Using cn As New NpgsqlConnection(LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString), cmd As New NpgsqlCommand(SQL, cn)
-            For i = 0 To Parameters.Length - 2 Step 2
-                cmd.Parameters.AddWithValue(CStr(Parameters(i)), Parameters(i + 1))
-            Next
-            cn.Open()
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
-
-    Private Shared Function Control(ByVal form As Form, ByVal name As String) As Object
-        Return form.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(form)
     End Function
 
 #End Region

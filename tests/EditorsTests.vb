@@ -1,5 +1,4 @@
 Imports System.Reflection
-Imports Npgsql
 Imports LORVAVEX.MINETRA.CoreFoundation.eBook.BusinessLayer
 Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 Imports LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
@@ -12,16 +11,11 @@ Imports LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms
 <TestFixture>
 Public Class EditorsTests
 
-    Private Shared ReadOnly DataDir As String = Path.Combine(TestContext.CurrentContext.TestDirectory, "..", "..", "..", "Data")
     Private cert As CLS_CertificadoInfo
 
     <OneTimeSetUp>
     Public Sub Connect()
-        Program.CargaConfiguracion()
-        Program.IniciaSesion(String.Empty)
-        Dim bal As New CLS_CertificadoBAL()
-        cert = bal.ProcessCertificatePrivateFile(New CLS_CertificadoInfo With {.CetificateFile = Path.Combine(DataDir, "csd.cer"), .KeyFile = Path.Combine(DataDir, "csd.key"), .Password = "12345678a"})
-        bal.Save(cert)
+        cert = OperTests.SaveCertificate()
     End Sub
 
     <OneTimeTearDown>
@@ -39,16 +33,16 @@ Public Class EditorsTests
         Dim serie = "E" & Guid.NewGuid().ToString("N").Substring(0, 7).ToUpper()
         Call New CLS_SerieBAL().Save(New CLS_SerieInfo With {.Serie = serie, .OperationType = 1, .Rfc = "AAA010101AAA", .NextFolio = 1, .LastFolio = 100}, True)
         Dim info = New CLS_SerieBAL().GetSeriesBySerie(serie)
-        Dim cliente = CInt(Execute("INSERT INTO FACTURAK_CLIENTES (Rfc, RazonSocial, Municipio, Estado, CodigoPostal) VALUES ('EDI010101AAA', 'Cliente Edición', 'Centro', 'Tabasco', '86000') RETURNING Id"))
+        Dim cliente = CInt(OperTests.Execute("INSERT INTO FACTURAK_CLIENTES (Rfc, RazonSocial, Municipio, Estado, CodigoPostal) VALUES ('EDI010101AAA', 'Cliente Edición', 'Centro', 'Tabasco', '86000') RETURNING Id"))
         Dim doc As New CLS_Book_Document(New CLS_Book().GetBook(info.BookId))
-        doc.dtEnc.Rows.Add(Fill(doc.dtEnc.NewRow(), "FolioSerie:" & serie, "ReceptorId:" & cliente, "UsoCFDI:G03", "FormaPago:01", "MetodoPago:PUE", "Moneda:MXN"))
-        doc.dtDet.Rows.Add(Fill(doc.dtDet.NewRow(), "ClaveProdServ:84111506", "ClaveUnidad:E48", "Descripcion:Servicio", "Cantidad:2", "ValorUnitario:50", "Importe:100", "IvaPorciento:16", "IvaImporte:16"))
+        doc.dtEnc.Rows.Add(OperTests.Fill(doc.dtEnc.NewRow(), "FolioSerie:" & serie, "ReceptorId:" & cliente, "UsoCFDI:G03", "FormaPago:01", "MetodoPago:PUE", "Moneda:MXN"))
+        doc.dtDet.Rows.Add(OperTests.Fill(doc.dtDet.NewRow(), "ClaveProdServ:84111506", "ClaveUnidad:E48", "Descripcion:Servicio", "Cantidad:2", "ValorUnitario:50", "Importe:100", "IvaPorciento:16", "IvaImporte:16"))
         doc.Save()
         Dim id = doc.HDRId
 
         Dim texts As New List(Of String)
         Dim editado As Boolean = False
-        Execute("UPDATE FACTURAK_GENERALCONFIG SET CFDVersion = 4")
+        OperTests.Execute("UPDATE FACTURAK_GENERALCONFIG SET CFDVersion = 4")
         Try
             Using frm As New xFEC500210(), t As New Timer With {.Interval = 100}
                 AddHandler t.Tick, Sub()
@@ -57,37 +51,37 @@ Public Class EditorsTests
                                            If editor Is Nothing AndAlso box.Modal Then
                                                texts.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(box)))
                                                box.DialogResult = DialogResult.OK
-                                           ElseIf editor IsNot Nothing AndAlso Not editado AndAlso CType(Member(editor, "GridControlDet"), DevExpress.XtraGrid.GridControl).DataSource IsNot Nothing Then
+                                           ElseIf editor IsNot Nothing AndAlso Not editado AndAlso CType(OperTests.Member(editor, "GridControlDet"), DevExpress.XtraGrid.GridControl).DataSource IsNot Nothing Then
                                                editado = True
-                                               CType(Member(editor, "txtForma"), DevExpress.XtraEditors.TextEdit).Text = "03"
-                                               CType(CType(Member(editor, "GridControlDet"), DevExpress.XtraGrid.GridControl).DataSource, DataTable).Rows(0)("Cantidad") = 3
-                                               editor.BeginInvoke(New Action(AddressOf CType(Member(editor, "ToolStripMButtonSave"), DevExpress.XtraBars.BarItem).PerformClick))
+                                               CType(OperTests.Member(editor, "txtForma"), DevExpress.XtraEditors.TextEdit).Text = "03"
+                                               CType(CType(OperTests.Member(editor, "GridControlDet"), DevExpress.XtraGrid.GridControl).DataSource, DataTable).Rows(0)("Cantidad") = 3
+                                               editor.BeginInvoke(New Action(AddressOf CType(OperTests.Member(editor, "ToolStripMButtonSave"), DevExpress.XtraBars.BarItem).PerformClick))
                                            End If
                                        Next
                                    End Sub
                 t.Start()
                 frm.Show()
                 Application.DoEvents()
-                Dim view = CType(Member(frm, "GridViewOperations"), DevExpress.XtraGrid.Views.Grid.GridView)
+                Dim view = CType(OperTests.Member(frm, "GridViewOperations"), DevExpress.XtraGrid.Views.Grid.GridView)
                 Dim handle = Enumerable.Range(0, view.DataRowCount).Single(Function(h) Convert.ToString(view.GetDataRow(h)("Serie")) = serie)
-                CType(Member(frm, "fqn"), LORVAVEX.MINETRA.WinForms.Common.GridCheckMarksSelection).SelectRow(handle, True)
-                CType(Member(frm, "btnImprimir"), DevExpress.XtraBars.BarItem).PerformClick()
+                CType(OperTests.Member(frm, "fqn"), LORVAVEX.MINETRA.WinForms.Common.GridCheckMarksSelection).SelectRow(handle, True)
+                CType(OperTests.Member(frm, "btnImprimir"), DevExpress.XtraBars.BarItem).PerformClick()
                 Assert.IsTrue(editado, String.Join("|", texts))
                 Dim fila = view.GetDataRow(Enumerable.Range(0, view.DataRowCount).Single(Function(h) Convert.ToString(view.GetDataRow(h)("Serie")) = serie))
                 Assert.AreEqual("150 150", String.Format("{0:0} {1:0}", fila("Subtotal"), fila("Total")))
 
-                Execute("UPDATE FACTURAK_GENERALCONFIG SET CFDVersion = 5")
-                CType(Member(frm, "fqn"), LORVAVEX.MINETRA.WinForms.Common.GridCheckMarksSelection).SelectRow(Enumerable.Range(0, view.DataRowCount).Single(Function(h) Convert.ToString(view.GetDataRow(h)("Serie")) = serie), True)
-                CType(Member(frm, "fqk"), DevExpress.XtraBars.BarItem).PerformClick()
+                OperTests.Execute("UPDATE FACTURAK_GENERALCONFIG SET CFDVersion = 5")
+                CType(OperTests.Member(frm, "fqn"), LORVAVEX.MINETRA.WinForms.Common.GridCheckMarksSelection).SelectRow(Enumerable.Range(0, view.DataRowCount).Single(Function(h) Convert.ToString(view.GetDataRow(h)("Serie")) = serie), True)
+                CType(OperTests.Member(frm, "fqk"), DevExpress.XtraBars.BarItem).PerformClick()
             End Using
         Finally
-            Execute("UPDATE FACTURAK_GENERALCONFIG SET CFDVersion = 5")
+            OperTests.Execute("UPDATE FACTURAK_GENERALCONFIG SET CFDVersion = 5")
         End Try
         Assert.AreEqual("Los cambios se guardaron exitosamente.", texts.FirstOrDefault())
         Dim op = New CLS_OperacionBAL().GetOperacion(info, id)
         Assert.AreEqual("03 Servicio 3 150", op.FormaPago & " " & String.Join("|", op.Detalle.Select(Function(d) String.Format("{0} {1:0} {2:0}", d.Descripcion, d.Cantidad, d.Importe))), String.Join("|", texts))
         Assert.IsTrue(op.IsGenerated, String.Join("|", texts))
-        StringAssert.Contains("Cantidad=""3", CStr(Execute("SELECT CFDXML FROM FACTURAK_COMPROBANTES WHERE FolioSeries = @p0", serie)))
+        StringAssert.Contains("Cantidad=""3", CStr(OperTests.Execute("SELECT CFDXML FROM FACTURAK_COMPROBANTES WHERE FolioSeries = @p0", serie)))
     End Sub
 
     ''' <summary>
@@ -102,8 +96,8 @@ Public Class EditorsTests
         Dim info = New CLS_SerieBAL().GetSeriesBySerie(serie)
         Dim libro = New CLS_Book().GetBook(info.BookId)
         Dim doc As New CLS_Book_Document(libro)
-        doc.dtEnc.Rows.Add(Fill(doc.dtEnc.NewRow(), "FolioSerie:" & serie, "FormaPago:01", "MetodoPago:PUE"))
-        doc.dtDet.Rows.Add(Fill(doc.dtDet.NewRow(), "Descripcion:Servicio", "Cantidad:1", "ValorUnitario:50", "Importe:50"))
+        doc.dtEnc.Rows.Add(OperTests.Fill(doc.dtEnc.NewRow(), "FolioSerie:" & serie, "FormaPago:01", "MetodoPago:PUE"))
+        doc.dtDet.Rows.Add(OperTests.Fill(doc.dtDet.NewRow(), "Descripcion:Servicio", "Cantidad:1", "ValorUnitario:50", "Importe:50"))
         doc.Save()
         Dim bal As New CLS_OperacionBAL()
         Dim op = bal.GetOperacion(info, doc.HDRId)
@@ -118,39 +112,5 @@ Public Class EditorsTests
         op = bal.GetOperacion(info, doc.HDRId)
         Assert.AreEqual("58 60", String.Format("{0:0} {1:0}", op.TotalImporte, op.Detalle.Single().ValorUnitario))
     End Sub
-
-#Region "Helpers"
-
-    Private Shared Function Fill(ByVal Row As DataRow, ByVal ParamArray Values() As String) As DataRow
-        For Each pair In Values
-            Row(pair.Split(":"c)(0)) = pair.Split(":"c)(1)
-        Next
-        Return Row
-    End Function
-
-    Private Shared Function Execute(ByVal SQL As String, ByVal ParamArray Parameters() As Object) As Object
-        Using cn As New NpgsqlConnection(LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString), cmd As New NpgsqlCommand(SQL, cn)
-            For i As Integer = 0 To Parameters.Length - 1
-                cmd.Parameters.AddWithValue("p" & i, If(Parameters(i), DBNull.Value))
-            Next
-            cn.Open()
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
-
-    Private Shared Function Member(ByVal form As Object, ByVal name As String) As Object
-        Dim t As Type = form.GetType()
-        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
-        While t IsNot Nothing
-            Dim p = t.GetProperty(name, flags Or BindingFlags.DeclaredOnly)
-            If p IsNot Nothing Then Return p.GetValue(form)
-            Dim f = t.GetField(name, flags Or BindingFlags.DeclaredOnly)
-            If f IsNot Nothing Then Return f.GetValue(form)
-            t = t.BaseType
-        End While
-        Return Nothing
-    End Function
-
-#End Region
 
 End Class

@@ -58,7 +58,7 @@ Public Class IssuedTests
     End Function
 
     ''' <summary>Runs the action answering each message box it opens with Result; returns their texts.</summary>
-    Private Shared Function Answering(ByVal Action As Action, Optional ByVal Result As DialogResult = DialogResult.Yes) As List(Of String)
+    Friend Shared Function Answering(ByVal Action As Action, Optional ByVal Result As DialogResult = DialogResult.Yes) As List(Of String)
         Dim texts As New List(Of String)
         Using answer As New Timer With {.Interval = 100}
             AddHandler answer.Tick, Sub()

@@ -215,7 +215,7 @@ Public Class MainWindowTests
     End Function
 
     ''' <summary>Answers every modal box (message) with the given result and keeps its text.</summary>
-    Private Shared Function Answer(ByVal Texts As List(Of String), ByVal Result As DialogResult) As Timer
+    Friend Shared Function Answer(ByVal Texts As List(Of String), ByVal Result As DialogResult) As Timer
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
@@ -227,7 +227,7 @@ Public Class MainWindowTests
         Return t
     End Function
 
-    Private Shared Function Execute(ByVal SQL As String, ByVal ParamArray Parameters() As Object) As Object
+    Friend Shared Function Execute(ByVal SQL As String, ByVal ParamArray Parameters() As Object) As Object
         Using cn As New NpgsqlConnection(LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString), cmd As New NpgsqlCommand(SQL, cn)
             For i = 0 To Parameters.Length - 2 Step 2
                 cmd.Parameters.AddWithValue(CStr(Parameters(i)), Parameters(i + 1))
@@ -237,7 +237,7 @@ Public Class MainWindowTests
         End Using
     End Function
 
-    Private Shared Function Control(ByVal form As Form, ByVal name As String) As Object
+    Friend Shared Function Control(ByVal form As Form, ByVal name As String) As Object
         Return form.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(form)
     End Function
 

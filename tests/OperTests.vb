@@ -16,11 +16,7 @@ Public Class OperTests
 
     <OneTimeSetUp>
     Public Sub Connect()
-        Program.CargaConfiguracion()
-        Program.IniciaSesion(String.Empty)
-        Dim bal As New CLS_CertificadoBAL()
-        cert = bal.ProcessCertificatePrivateFile(New CLS_CertificadoInfo With {.CetificateFile = Path.Combine(DataDir, "csd.cer"), .KeyFile = Path.Combine(DataDir, "csd.key"), .Password = "12345678a"})
-        bal.Save(cert)
+        cert = SaveCertificate()
     End Sub
 
     <OneTimeTearDown>
@@ -142,7 +138,17 @@ Public Class OperTests
 
 #Region "Helpers"
 
-    Private Shared Function Fill(ByVal Row As DataRow, ByVal ParamArray Values() As String) As DataRow
+    ''' <summary>Starts the session and saves the test certificate (Data/csd.cer, csd.key); returns it.</summary>
+    Friend Shared Function SaveCertificate() As CLS_CertificadoInfo
+        Program.CargaConfiguracion()
+        Program.IniciaSesion(String.Empty)
+        Dim bal As New CLS_CertificadoBAL()
+        Dim cert = bal.ProcessCertificatePrivateFile(New CLS_CertificadoInfo With {.CetificateFile = Path.Combine(DataDir, "csd.cer"), .KeyFile = Path.Combine(DataDir, "csd.key"), .Password = "12345678a"})
+        bal.Save(cert)
+        Return cert
+    End Function
+
+    Friend Shared Function Fill(ByVal Row As DataRow, ByVal ParamArray Values() As String) As DataRow
         For Each pair In Values
             Row(pair.Split(":"c)(0)) = pair.Split(":"c)(1)
         Next
@@ -184,7 +190,7 @@ Public Class OperTests
         Return t
     End Function
 
-    Private Shared Function Execute(ByVal SQL As String, ByVal ParamArray Parameters() As Object) As Object
+    Friend Shared Function Execute(ByVal SQL As String, ByVal ParamArray Parameters() As Object) As Object
         Using cn As New NpgsqlConnection(LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString), cmd As New NpgsqlCommand(SQL, cn)
             For i As Integer = 0 To Parameters.Length - 1
                 cmd.Parameters.AddWithValue("p" & i, If(Parameters(i), DBNull.Value))
@@ -194,7 +200,7 @@ Public Class OperTests
         End Using
     End Function
 
-    Private Shared Function Member(ByVal form As Object, ByVal name As String) As Object
+    Friend Shared Function Member(ByVal form As Object, ByVal name As String) As Object
         Dim t As Type = form.GetType()
         Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
         While t IsNot Nothing

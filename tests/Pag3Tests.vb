@@ -3,7 +3,6 @@ Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer
 Imports LORVAVEX.MINETRA.Satelites.Facturak.BusinessLayer.Procesos
 Imports LORVAVEX.MINETRA.Satelites.Facturak.EntityObjects
 Imports LORVAVEX.MINETRA.Satelites.Facturak.eFacturasWinForms
-Imports Npgsql
 
 <TestFixture>
 Public Class Pag3Tests
@@ -29,7 +28,7 @@ Public Class Pag3Tests
                 Member(form, "bsiFacturar").PerformClick()
             End Using
 
-            Dim receipt = New CLS_ComprobanteBAL().GetComprobanteByUUID(CStr(Scalar("SELECT c.UUID FROM FACTURAK_PAGOS p JOIN FACTURAK_PAGOS_DOCTOS d ON d.OperacionId = p.Id JOIN FACTURAK_COMPROBANTES c ON c.Id = p.ComprobanteId WHERE d.IdDocumento = @p AND p.IsGenerated", uuids(0))))
+            Dim receipt = New CLS_ComprobanteBAL().GetComprobanteByUUID(CStr(PaymentTests.Scalar("SELECT c.UUID FROM FACTURAK_PAGOS p JOIN FACTURAK_PAGOS_DOCTOS d ON d.OperacionId = p.Id JOIN FACTURAK_COMPROBANTES c ON c.Id = p.ComprobanteId WHERE d.IdDocumento = @p AND p.IsGenerated", uuids(0))))
             Dim docs = XDocument.Parse(receipt.CFDXML).Descendants().Where(Function(e) e.Name.LocalName = "DoctoRelacionado")
             CollectionAssert.AreEquivalent(uuids, docs.Select(Function(e) CStr(e.Attribute("IdDocumento"))), String.Join(" | ", texts))
         Finally
@@ -143,13 +142,13 @@ Public Class Pag3Tests
         Dim certBAL As New CLS_CertificadoBAL()
         Dim cert = certBAL.ProcessCertificatePrivateFile(New CLS_CertificadoInfo With {.CetificateFile = Path.Combine(DataDir, "csd.cer"), .KeyFile = Path.Combine(DataDir, "csd.key"), .Password = "12345678a"})
         certBAL.Save(cert)
-        Scalar("INSERT INTO SINF_GENERALCONFIG (CveCtaMayorClientes) SELECT @p WHERE NOT EXISTS (SELECT 1 FROM SINF_GENERALCONFIG)", "105")
-        Scalar("INSERT INTO EBOOK_CLIENTES (RFC, NombreComercial, CveCtaContable) SELECT @p, 'PUBLICO EN GENERAL', '105-001' WHERE NOT EXISTS (SELECT 1 FROM EBOOK_CLIENTES WHERE RFC = @p)", "XAXX010101000")
-        If CLng(Scalar("SELECT COUNT(*) FROM FACTURAK_SERIES s JOIN FACTURAK_TIPOSCOMPROBANTE t ON t.Id = s.OperationType WHERE t.TipoCfd = @p", 4)) = 0 Then
-            Dim tipo = CInt(Scalar("INSERT INTO FACTURAK_TIPOSCOMPROBANTE (Descripcion, TipoCfd, TipoOperacion) VALUES ('Pago', @p, 4) RETURNING Id", 4))
+        PaymentTests.Scalar("INSERT INTO SINF_GENERALCONFIG (CveCtaMayorClientes) SELECT @p WHERE NOT EXISTS (SELECT 1 FROM SINF_GENERALCONFIG)", "105")
+        PaymentTests.Scalar("INSERT INTO EBOOK_CLIENTES (RFC, NombreComercial, CveCtaContable) SELECT @p, 'PUBLICO EN GENERAL', '105-001' WHERE NOT EXISTS (SELECT 1 FROM EBOOK_CLIENTES WHERE RFC = @p)", "XAXX010101000")
+        If CLng(PaymentTests.Scalar("SELECT COUNT(*) FROM FACTURAK_SERIES s JOIN FACTURAK_TIPOSCOMPROBANTE t ON t.Id = s.OperationType WHERE t.TipoCfd = @p", 4)) = 0 Then
+            Dim tipo = CInt(PaymentTests.Scalar("INSERT INTO FACTURAK_TIPOSCOMPROBANTE (Descripcion, TipoCfd, TipoOperacion) VALUES ('Pago', @p, 4) RETURNING Id", 4))
             Call New CLS_SerieBAL().Save(New CLS_SerieInfo With {.Serie = "P" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper(), .BookId = 1, .Rfc = "AAA010101AAA", .NextFolio = 1, .OperationType = tipo}, True)
         End If
-        factura = CInt(Scalar("INSERT INTO FACTURAK_TIPOSCOMPROBANTE (Descripcion, TipoCfd) VALUES ('Factura', @p) RETURNING Id", 1))
+        factura = CInt(PaymentTests.Scalar("INSERT INTO FACTURAK_TIPOSCOMPROBANTE (Descripcion, TipoCfd) VALUES ('Factura', @p) RETURNING Id", 1))
         Return cert
     End Function
 
@@ -157,7 +156,7 @@ Public Class Pag3Tests
     Private Shared Function Invoice(ByVal Post As Boolean) As String
         Dim serie As New CLS_SerieInfo With {.Serie = "I" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper(), .BookId = 1, .Rfc = "AAA010101AAA", .NextFolio = 1, .OperationType = factura}
         Call New CLS_SerieBAL().Save(serie, True)
-        Dim sucursal = CInt(Scalar("INSERT INTO FACTURAK_SUCURSALES (Nombre, Rfc, CodigoPostal) VALUES ('Matriz', 'AAA010101AAA', '06000') RETURNING Id", 0))
+        Dim sucursal = CInt(PaymentTests.Scalar("INSERT INTO FACTURAK_SUCURSALES (Nombre, Rfc, CodigoPostal) VALUES ('Matriz', 'AAA010101AAA', '06000') RETURNING Id", 0))
         Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "PUBLICO EN GENERAL"},
                                               .ExpedidoEn = New CLS_SucursalBAL().GetSucursal(sucursal),
                                               .FormaPago = "99", .MetodoPago = "PPD", .Moneda = "MXN", .UsoCFDI = "S01",
@@ -209,14 +208,6 @@ Public Class Pag3Tests
                            End Sub
         t.Start()
         Return t
-    End Function
-
-    Private Shared Function Scalar(ByVal SQL As String, ByVal p As Object) As Object
-        Using cn As New NpgsqlConnection(LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString), cmd As New NpgsqlCommand(SQL, cn)
-            cmd.Parameters.AddWithValue("p", p)
-            cn.Open()
-            Return cmd.ExecuteScalar()
-        End Using
     End Function
 
     Private Shared Function Member(ByVal form As Form, ByVal name As String) As Object

@@ -265,7 +265,7 @@ Public Class PaymentTests
         Return t
     End Function
 
-    Private Shared Function Scalar(ByVal SQL As String, ByVal p As Object) As Object
+    Friend Shared Function Scalar(ByVal SQL As String, ByVal p As Object) As Object
         Using cn As New NpgsqlConnection(LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString), cmd As New NpgsqlCommand(SQL, cn)
             cmd.Parameters.AddWithValue("p", p)
             cn.Open()

@@ -52,22 +52,6 @@ Public Class ReportsTests
         Return bal.CreateCfdWithLorvavexLibrary2(bal.GetOperacion(serie, bal.Save(serie, op)))
     End Function
 
-    ''' <summary>Runs the action answering each message box it opens with Result; returns their texts.</summary>
-    Private Shared Function Answering(ByVal Action As Action, Optional ByVal Result As DialogResult = DialogResult.Yes) As List(Of String)
-        Dim texts As New List(Of String)
-        Using answer As New Timer With {.Interval = 100}
-            AddHandler answer.Tick, Sub()
-                                        For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
-                                            texts.Add(If(CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(box)), box.Text))
-                                            box.DialogResult = Result
-                                        Next
-                                    End Sub
-            answer.Start()
-            Action()
-        End Using
-        Return texts
-    End Function
-
     Private Shared Function Find(Of T As Class)(ByVal Form As Form, ByVal Name As String) As T
         Return TryCast(Form.Controls.Find(Name, True)(0), T)
     End Function
@@ -105,7 +89,7 @@ Public Class ReportsTests
             Dim row = CType(marks.GetSelectedRow(0), DataRowView)
             row("Email") = address
 
-            Dim texts = Answering(Sub() Member(Of DevExpress.XtraBars.BarItem)(form, "ebbButton2").PerformClick())
+            Dim texts = IssuedTests.Answering(Sub() Member(Of DevExpress.XtraBars.BarItem)(form, "ebbButton2").PerformClick())
 
             Assert.Contains("Envío(s) realizado(s) exitosamente.", texts, String.Join("|", texts))
             Assert.AreEqual(1, row("EnvioEmail"))
@@ -125,12 +109,12 @@ Public Class ReportsTests
     Public Sub MainWindowOpensThePendingAndCancelledLists()
         StampedInvoice()
         Using main As New xFEC800010()
-            Answering(Sub()
-                          main.Show()
-                          Application.DoEvents()
-                      End Sub, DialogResult.OK)
+            IssuedTests.Answering(Sub()
+                                      main.Show()
+                                      Application.DoEvents()
+                                  End Sub, DialogResult.OK)
             For Each pair In {({"MuestraSeguridad", GetType(xFEC510010)}), ({"MuestraSeries", GetType(xFEC550010)})}
-                Answering(Sub() main.GetType().GetMethod(CStr(pair(0)), BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main, Nothing), DialogResult.OK)
+                IssuedTests.Answering(Sub() main.GetType().GetMethod(CStr(pair(0)), BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(main, Nothing), DialogResult.OK)
                 Assert.IsTrue(main.MdiChildren.Any(Function(f) f.GetType() Is CType(pair(1), Type)), CStr(pair(0)))
             Next
         End Using
@@ -156,7 +140,7 @@ Public Class ReportsTests
             Application.DoEvents()
             Assert.AreEqual(2, Mark(form, "checkSelection", "GridView1", Function(r) ids.Contains(CInt(r("Id")))).SelectedCount)
 
-            Dim texts = Answering(Sub() Member(Of DevExpress.XtraBars.BarItem)(form, "CancelarBarButtonItem").PerformClick())
+            Dim texts = IssuedTests.Answering(Sub() Member(Of DevExpress.XtraBars.BarItem)(form, "CancelarBarButtonItem").PerformClick())
 
             Assert.IsFalse(texts.Any(Function(m) m.StartsWith("Hubo un fallo")), String.Join("|", texts))
             Assert.IsFalse(CType(Find(Of DevExpress.XtraGrid.GridControl)(form, "GridControl1").DataSource, DataView).Cast(Of DataRowView).Any(Function(r) ids.Contains(CInt(r("Id")))))
@@ -248,17 +232,17 @@ Public Class ReportsTests
             "'AAA010101AAA', 'EMISOR', '601', 'XAXX010101000', 'RECEPTOR', '06000', 1, 1, 2026, 1000, 1000, 100) RETURNING Id", LORVAVEX.PROCNASA.GLOBAL.CONFIG.SystemConnectionString))
         Dim retenciones As New CLS_InvoicesRetencion()
 
-        Dim texts = Answering(Sub() retenciones.Commit(id), DialogResult.OK)
+        Dim texts = IssuedTests.Answering(Sub() retenciones.Commit(id), DialogResult.OK)
         Assert.AreEqual(1, texts.Count, String.Join("|", texts))
         StringAssert.StartsWith("Se ha creado el XML del CFDI", texts(0))
         Dim r = New CLS_RetencionesBAL().GetRetencion(id).Retenciones
         StringAssert.Contains("retenciones:Complemento", r.CFDXML)
         Assert.AreEqual("Vigente", New CLS_ComprobanteBAL().EstatusAnteSAT(r.RfcE, r.RfcR, 1000, r.UUID))
 
-        texts = Answering(Sub() retenciones.ViewXML(id.ToString()), DialogResult.OK)
+        texts = IssuedTests.Answering(Sub() retenciones.ViewXML(id.ToString()), DialogResult.OK)
         CollectionAssert.AreEqual({"Vista Previa del Comprobante"}, texts)
 
-        texts = Answering(Sub() retenciones.CancelarRetencion(id.ToString()), DialogResult.OK)
+        texts = IssuedTests.Answering(Sub() retenciones.CancelarRetencion(id.ToString()), DialogResult.OK)
         StringAssert.StartsWith("La Operación de Cancelación Fiscal ha concluido correctamente", texts.Single())
         Assert.AreEqual("Cancelado", New CLS_ComprobanteBAL().EstatusAnteSAT(r.RfcE, r.RfcR, 1000, r.UUID))
         Assert.IsTrue(New CLS_RetencionesBAL().GetRetencion(id).Retenciones.IsCancelledSAT)

@@ -27,7 +27,7 @@ Public Class Series2Tests
         Dim name = "Regla " & Guid.NewGuid().ToString("N")
         Dim texts As New List(Of String)
         Dim rule As CLS_RuleInfo
-        Using frm As New xFEC830010(), boxes = Answer(texts, DialogResult.OK)
+        Using frm As New xFEC830010(), boxes = MainWindowTests.Answer(texts, DialogResult.OK)
             frm.Show()
             Application.DoEvents()
             CType(Control(frm, "NameTextEdit"), DevExpress.XtraEditors.TextEdit).Text = name
@@ -58,7 +58,7 @@ Public Class Series2Tests
         Dim texts As New List(Of String)
         SqlHelper.ExecuteNonQuery("UPDATE FACTURAK_GENERALCONFIG SET CFDVersion = 4", cn)
         Try
-            Using frm As New xFEC790010(), boxes = Answer(texts, DialogResult.No)
+            Using frm As New xFEC790010(), boxes = MainWindowTests.Answer(texts, DialogResult.No)
                 frm.Show()
                 Application.DoEvents()
                 Dim wizard = CType(Control(frm, "xWzard"), DevExpress.XtraWizard.WizardControl)
@@ -78,7 +78,7 @@ Public Class Series2Tests
         Dim serie = New CLS_SerieBAL().GetSeriesBySerie(name)
         Assert.IsNotNull(serie, String.Join("|", texts))
         Assert.AreEqual({2L, 101L, 600L, 101L}, {serie.OperationType, serie.Folios.Single().FirstFolio, serie.Folios.Single().LastFolio, serie.NextFolio})
-        Using frm As New FC210010(), boxes = Answer(texts, DialogResult.OK)
+        Using frm As New FC210010(), boxes = MainWindowTests.Answer(texts, DialogResult.OK)
             frm.Show()
             frm.Activate()
             Dim combo = CType(Control(frm, "cboSerie"), ComboBox)
@@ -101,7 +101,7 @@ Public Class Series2Tests
     Public Sub SeriesKeyWithAnInvertedFolioRangeIsRefused()
         Dim name = "R" & Guid.NewGuid().ToString("N").Substring(0, 7).ToUpper()
         Dim texts As New List(Of String)
-        Using frm As New xFEC240410(), boxes = Answer(texts, DialogResult.OK)
+        Using frm As New xFEC240410(), boxes = MainWindowTests.Answer(texts, DialogResult.OK)
             frm.Show()
             Application.DoEvents()
             Dim values As New Dictionary(Of String, String) From {{"txtRfc", "EKU9003173C9"}, {"txtSerie", name}, {"txtClaveAprobacion", "1"}, {"spnAnyAprobacion", "2010"},
@@ -116,19 +116,6 @@ Public Class Series2Tests
     End Sub
 
 #Region "Helpers"
-
-    ''' <summary>Answers every modal box with the given result and keeps its text.</summary>
-    Private Shared Function Answer(ByVal Texts As List(Of String), ByVal Result As DialogResult) As Timer
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
-                                   Texts.Add(box.Text & ": " & String.Join(" ", box.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) f.GetValue(box))))
-                                   box.DialogResult = Result
-                               Next
-                           End Sub
-        t.Start()
-        Return t
-    End Function
 
     Private Shared Function Control(ByVal form As Object, ByVal name As String) As Object
         Return form.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(form)

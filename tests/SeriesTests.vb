@@ -74,13 +74,13 @@ Public Class SeriesTests
         Dim name = "S" & Guid.NewGuid().ToString("N").Substring(0, 7).ToUpper()
         Dim texts As New List(Of String)
         For i = 1 To 2
-            Using frm As New xFEC240112(), boxes = Answer(texts, DialogResult.OK)
+            Using frm As New xFEC240112(), boxes = MainWindowTests.Answer(texts, DialogResult.OK)
                 frm.Show()
                 Application.DoEvents()
-                CType(Control(frm, "TextEdit2"), DevExpress.XtraEditors.TextEdit).Text = name
-                CType(Control(frm, "LookUpEdit1"), DevExpress.XtraEditors.LookUpEdit).EditValue = 2
-                CType(Control(frm, "SpinEdit2"), DevExpress.XtraEditors.SpinEdit).Value = 5
-                CType(Control(frm, "btnAgregar"), DevExpress.XtraBars.BarButtonItem).PerformClick()
+                CType(MainWindowTests.Control(frm, "TextEdit2"), DevExpress.XtraEditors.TextEdit).Text = name
+                CType(MainWindowTests.Control(frm, "LookUpEdit1"), DevExpress.XtraEditors.LookUpEdit).EditValue = 2
+                CType(MainWindowTests.Control(frm, "SpinEdit2"), DevExpress.XtraEditors.SpinEdit).Value = 5
+                CType(MainWindowTests.Control(frm, "btnAgregar"), DevExpress.XtraBars.BarButtonItem).PerformClick()
             End Using
         Next
         Assert.IsTrue(texts.Any(Function(t) t.Contains("La serie fué guardada correctamente")), String.Join("|", texts))
@@ -89,19 +89,19 @@ Public Class SeriesTests
         Assert.IsNotNull(serie, String.Join("|", texts))
         Assert.AreEqual(2, serie.OperationType)
         Assert.AreEqual(5, serie.NextFolio)
-        Using frm As New FC210010(), boxes = Answer(texts, DialogResult.OK)
+        Using frm As New FC210010(), boxes = MainWindowTests.Answer(texts, DialogResult.OK)
             frm.Show()
             Application.DoEvents()
             ' FC210010 loads its lists when activated.
             frm.Activate()
             Dim until = Now.AddSeconds(5)
-            While CType(Control(frm, "cboSerie"), ComboBox).DataSource Is Nothing AndAlso Now < until
+            While CType(MainWindowTests.Control(frm, "cboSerie"), ComboBox).DataSource Is Nothing AndAlso Now < until
                 Application.DoEvents()
                 Threading.Thread.Sleep(50)
             End While
-            CType(Control(frm, "cboOperacion"), ComboBox).SelectedValue = 2
-            Assert.IsNotNull(CType(Control(frm, "cboSerie"), ComboBox).DataSource, String.Join("|", texts))
-            Dim offered = CType(CType(Control(frm, "cboSerie"), ComboBox).DataSource, DataTable).DefaultView
+            CType(MainWindowTests.Control(frm, "cboOperacion"), ComboBox).SelectedValue = 2
+            Assert.IsNotNull(CType(MainWindowTests.Control(frm, "cboSerie"), ComboBox).DataSource, String.Join("|", texts))
+            Dim offered = CType(CType(MainWindowTests.Control(frm, "cboSerie"), ComboBox).DataSource, DataTable).DefaultView
             CollectionAssert.Contains(offered.Cast(Of DataRowView).Select(Function(r) r("Serie")).ToArray(), name)
         End Using
     End Sub
@@ -115,19 +115,19 @@ Public Class SeriesTests
     Public Sub SeriesKeyFileLoadsInTheWizardWithItsFolioRange()
         Dim name = "K" & Guid.NewGuid().ToString("N").Substring(0, 7).ToUpper()
         Dim texts As New List(Of String)
-        Using frm As New xFEC240410(), boxes = Answer(texts, DialogResult.OK)
+        Using frm As New xFEC240410(), boxes = MainWindowTests.Answer(texts, DialogResult.OK)
             frm.Show()
             Application.DoEvents()
             Dim values As New Dictionary(Of String, String) From {{"txtRfc", "EKU9003173C9"}, {"txtSerie", name}, {"txtClaveAprobacion", "12345"}, {"spnAnyAprobacion", "2010"},
                                                                   {"spnFolioInicial", "1"}, {"spnFolioFinal", "500"}, {"txtVersion", "2.0"}, {"txtDisplayCadenaEstado", "Activo"}}
             For Each pair In values
-                CType(Control(frm, pair.Key), DevExpress.XtraEditors.TextEdit).Text = pair.Value
+                CType(MainWindowTests.Control(frm, pair.Key), DevExpress.XtraEditors.TextEdit).Text = pair.Value
             Next
-            CType(Control(frm, "cmdProcesar"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+            CType(MainWindowTests.Control(frm, "cmdProcesar"), DevExpress.XtraEditors.SimpleButton).PerformClick()
         End Using
         Dim file = Path.Combine(Application.StartupPath, "TempFiles", "EKU9003173C9_" & name & "_1_500.xml")
         Assert.IsTrue(IO.File.Exists(file), String.Join("|", texts))
-        Using frm As New xFEC240210(), boxes = Answer(texts, DialogResult.Yes)
+        Using frm As New xFEC240210(), boxes = MainWindowTests.Answer(texts, DialogResult.Yes)
             frm.Show()
             Application.DoEvents()
             Assert.IsTrue(CBool(Invoke(frm, "WizardPage1Form_LoadData", file)))
@@ -153,11 +153,11 @@ Public Class SeriesTests
         Dim texts As New List(Of String)
         For Each content In {New Byte() {1, 2, 3}, New Byte() {4, 5}}
             IO.File.WriteAllBytes(xls, content)
-            Using frm As New xFEC710111(template), boxes = Answer(texts, DialogResult.Yes)
+            Using frm As New xFEC710111(template), boxes = MainWindowTests.Answer(texts, DialogResult.Yes)
                 frm.Show()
                 Application.DoEvents()
-                CType(Control(frm, "TxtUbicacion"), DevExpress.XtraEditors.ButtonEdit).Text = xls
-                CType(Control(frm, "btnCargar"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                CType(MainWindowTests.Control(frm, "TxtUbicacion"), DevExpress.XtraEditors.ButtonEdit).Text = xls
+                CType(MainWindowTests.Control(frm, "btnCargar"), DevExpress.XtraEditors.SimpleButton).PerformClick()
             End Using
         Next
         Assert.AreEqual(1, texts.Where(Function(t) t.Contains("La Plantilla ya existe")).Count(), String.Join("|", texts))
@@ -177,12 +177,12 @@ Public Class SeriesTests
         Dim formato = New CLS_PrintTemplateBAL().Save(New CLS_PrintTemplateInfo With {.Descripcion = "Regla " & Guid.NewGuid().ToString("N")})
         Dim before = New CLS_PrintRuleBAL().GetPrintRulesTable().Rows.Count
         Dim texts As New List(Of String)
-        Using frm As New xFEC830010(), boxes = Answer(texts, DialogResult.OK)
+        Using frm As New xFEC830010(), boxes = MainWindowTests.Answer(texts, DialogResult.OK)
             frm.Show()
             Application.DoEvents()
-            Dim formatos = CType(CType(Control(frm, "TemplateNameLookUpEdit"), DevExpress.XtraEditors.LookUpEdit).Properties.DataSource, DataTable)
+            Dim formatos = CType(CType(MainWindowTests.Control(frm, "TemplateNameLookUpEdit"), DevExpress.XtraEditors.LookUpEdit).Properties.DataSource, DataTable)
             Assert.AreEqual(1, formatos.Select("TemplateId = " & formato).Length)
-            CType(Control(frm, "BarButton_Save"), DevExpress.XtraBars.BarButtonItem).PerformClick()
+            CType(MainWindowTests.Control(frm, "BarButton_Save"), DevExpress.XtraBars.BarButtonItem).PerformClick()
         End Using
         Assert.IsTrue(texts.Any(Function(x) x.Contains("El nombre de la regla dentro del sistema es requerido")), String.Join("|", texts))
         Assert.AreEqual(before, New CLS_PrintRuleBAL().GetPrintRulesTable().Rows.Count)
@@ -200,11 +200,11 @@ Public Class SeriesTests
         Dim texts As New List(Of String)
         For Each content In {"{\rtf1 uno}", "{\rtf1 dos}"}
             IO.File.WriteAllText(rtf, content)
-            Using frm As New xFEC530110(New CLS_TipoComprobanteBAL().GetTipoComprobante(id)), boxes = Answer(texts, DialogResult.Yes)
+            Using frm As New xFEC530110(New CLS_TipoComprobanteBAL().GetTipoComprobante(id)), boxes = MainWindowTests.Answer(texts, DialogResult.Yes)
                 frm.Show()
                 Application.DoEvents()
-                CType(Control(frm, "edtReporteRTF"), DevExpress.XtraEditors.ButtonEdit).Text = rtf
-                CType(Control(frm, "btnObtenerNvoArch"), DevExpress.XtraEditors.SimpleButton).PerformClick()
+                CType(MainWindowTests.Control(frm, "edtReporteRTF"), DevExpress.XtraEditors.ButtonEdit).Text = rtf
+                CType(MainWindowTests.Control(frm, "btnObtenerNvoArch"), DevExpress.XtraEditors.SimpleButton).PerformClick()
             End Using
         Next
         Assert.AreEqual(1, texts.Where(Function(t) t.Contains("Ya existe un archivo RTF")).Count(), String.Join("|", texts))
@@ -215,23 +215,6 @@ Public Class SeriesTests
     End Sub
 
 #Region "Helpers"
-
-    ''' <summary>Answers every modal box with the given result and keeps its text.</summary>
-    Private Shared Function Answer(ByVal Texts As List(Of String), ByVal Result As DialogResult) As Timer
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
-                                   Texts.Add(box.Text & ": " & String.Join(" ", box.GetType().GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) f.GetValue(box))))
-                                   box.DialogResult = Result
-                               Next
-                           End Sub
-        t.Start()
-        Return t
-    End Function
-
-    Private Shared Function Control(ByVal form As Form, ByVal name As String) As Object
-        Return form.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(form)
-    End Function
 
     Private Shared Function Invoke(ByVal form As Form, ByVal name As String, ByVal ParamArray args() As Object) As Object
         Return form.GetType().GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, args)
