@@ -27,18 +27,6 @@ Public Class Conc3Tests
 
 #Region "Helpers"
 
-    ''' <summary>An invoice of 100.00 plus 16% VAT in a series of its own, stamped by the program.</summary>
-    Private Shared Function StampedInvoice() As CLS_ComprobanteInfo
-        Dim serie As New CLS_SerieInfo With {.Serie = "K" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper(), .BookId = 1, .Rfc = "AAA010101AAA", .NextFolio = 1}
-        Call New CLS_SerieBAL().Save(serie, True)
-        Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "PUBLICO EN GENERAL"},
-                                              .FormaPago = "01", .MetodoPago = "PUE", .Moneda = "MXN", .UsoCFDI = "S01"}
-        op.Detalle.Add(New CLS_OperacionDetalleInfo With {.ClaveProdServ = "84111506", .ClaveUnidad = "E48", .Descripcion = "Servicio",
-                                                          .Cantidad = 1, .ValorUnitario = 100, .Importe = 100, .IvaPorciento = 16, .IvaImporte = 16})
-        Dim bal As New CLS_OperacionBAL()
-        Return bal.CreateCfdWithLorvavexLibrary2(bal.GetOperacion(serie, bal.Save(serie, op)))
-    End Function
-
     ''' <summary>A control or member of the form by its name (WithEvents fields stand as properties).</summary>
     Private Shared Function Member(Of T)(ByVal frm As Object, ByVal name As String) As T
         Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public
@@ -97,7 +85,7 @@ Public Class Conc3Tests
     ''' </summary>
     <Test>
     Public Sub MainWindowOpensTheScreenAndItListsTheMonthsInvoice()
-        Dim info = StampedInvoice()
+        Dim info = IssuedTests.StampedInvoice()
         Dim listed As DataRow = Nothing
         Dim texts = OnScreen(Nothing, Sub(frm)
                                           Dim table = CType(Member(Of DevExpress.XtraGrid.GridControl)(frm, "grdCFD").DataSource, DataTable)
@@ -113,7 +101,7 @@ Public Class Conc3Tests
     ''' </summary>
     <Test>
     Public Sub MarkedInvoiceIsPreviewedAndExported()
-        Dim info = StampedInvoice()
+        Dim info = IssuedTests.StampedInvoice()
         Dim folder = Path.Combine(Path.GetTempPath(), "conc3-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
         Try
@@ -141,7 +129,7 @@ Public Class Conc3Tests
     <Test>
     Public Sub MarkedInvoiceIsResentByMail()
         Dim address = String.Format("conc3-{0}@example.test", Guid.NewGuid().ToString("N"))
-        Dim info = StampedInvoice()
+        Dim info = IssuedTests.StampedInvoice()
         Dim texts = OnScreen(info, Sub(frm)
                                        CType(Member(Of GridCheckMarksSelection)(frm, "check").GetSelectedRow(0), DataRowView)("EmailReceptor") = address
                                        Click(frm, "btnEnviarEmail")
@@ -159,7 +147,7 @@ Public Class Conc3Tests
     ''' </summary>
     <Test>
     Public Sub MarkedInvoiceIsCancelledOnce()
-        Dim info = StampedInvoice()
+        Dim info = IssuedTests.StampedInvoice()
         Dim texts = OnScreen(info, Sub(frm) Click(frm, "btnCancelarConfirmar"))
         Dim read = New CLS_ComprobanteBAL().GetComprobanteByUUID(info.UUID)
         Assert.IsTrue(read.IsCancelled, String.Join("|", texts))

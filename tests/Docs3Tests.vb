@@ -23,7 +23,7 @@ Public Class Docs3Tests
     ''' </summary>
     <Test>
     Public Sub MainWindowOpensTheFiscalDocumentsListingThePendingOperation()
-        Dim serie = New CLS_SerieBAL().GetSeriesBySerie(NewSerie(1))
+        Dim serie = New CLS_SerieBAL().GetSeriesBySerie(MainWindowTests.NewSerie(1))
         Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "Documentos"}, .TotalImporte = 232}
         Call New CLS_OperacionBAL().Save(serie, op)
         Dim cert = MainWindowTests.Execute("INSERT INTO FACTURAK_CERTIFICADOS (SerialNumber, ValidFrom, ValidTo) VALUES ('docs3', now() - interval '1 day', now() + interval '1 year') RETURNING Id")
@@ -50,8 +50,8 @@ Public Class Docs3Tests
     ''' </summary>
     <Test>
     Public Sub CreditNoteButtonOpensTheCreditNoteScreenForTheMarkedOperation()
-        Dim factura = New CLS_SerieBAL().GetSeriesBySerie(NewSerie(1))
-        Dim nota = New CLS_SerieBAL().GetSeriesBySerie(NewSerie(2))
+        Dim factura = New CLS_SerieBAL().GetSeriesBySerie(MainWindowTests.NewSerie(1))
+        Dim nota = New CLS_SerieBAL().GetSeriesBySerie(MainWindowTests.NewSerie(2))
         Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "Nota"}, .TotalImporte = 10}
         Call New CLS_OperacionBAL().Save(factura, op)
         Dim opNota As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "Nota"}, .TotalImporte = 10}
@@ -103,7 +103,7 @@ Public Class Docs3Tests
     ''' </summary>
     <Test>
     Public Sub PendingInvoicesScreenListsTheOperationAndPreviewsIt()
-        Dim serie = New CLS_SerieBAL().GetSeriesBySerie(NewSerie(1))
+        Dim serie = New CLS_SerieBAL().GetSeriesBySerie(MainWindowTests.NewSerie(1))
         Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "Vista"}, .TotalImporte = 116, .Moneda = "MXN", .Paridad = 1}
         op.Detalle.Add(New CLS_OperacionDetalleInfo With {.Descripcion = "Servicio", .Cantidad = 1, .ValorUnitario = 100, .Importe = 100, .IvaImporte = 16})
         Call New CLS_OperacionBAL().Save(serie, op)
@@ -247,12 +247,6 @@ Public Class Docs3Tests
             If CInt(CType(view.GetRow(i), DataRowView)("iOperationID")) = OperationId Then seleccion.SelectRow(i, Marcar)
         Next
     End Sub
-
-    Private Shared Function NewSerie(ByVal Tipo As Integer) As String
-        Dim serie As New CLS_SerieInfo With {.Serie = "D" & Guid.NewGuid().ToString("N").Substring(0, 8), .OperationType = Tipo, .BookId = 100 + Tipo, .FirstFolio = 1, .LastFolio = 1000, .NextFolio = 1}
-        Call New CLS_SerieBAL().Save(serie, True)
-        Return serie.Serie
-    End Function
 
 #End Region
 

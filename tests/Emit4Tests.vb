@@ -27,17 +27,6 @@ Public Class Emit4Tests
         Call New CLS_CertificadoBAL().Delete(cert)
     End Sub
 
-    Private Shared Function StampedInvoice() As CLS_ComprobanteInfo
-        Dim serie As New CLS_SerieInfo With {.Serie = "F" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper(), .BookId = 1, .Rfc = "AAA010101AAA", .NextFolio = 1}
-        Call New CLS_SerieBAL().Save(serie, True)
-        Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "PUBLICO EN GENERAL"},
-                                              .FormaPago = "01", .MetodoPago = "PUE", .Moneda = "MXN", .UsoCFDI = "S01"}
-        op.Detalle.Add(New CLS_OperacionDetalleInfo With {.ClaveProdServ = "84111506", .ClaveUnidad = "E48", .Descripcion = "Servicio",
-                                                          .Cantidad = 1, .ValorUnitario = 100, .Importe = 100, .IvaPorciento = 16, .IvaImporte = 16})
-        Dim bal As New CLS_OperacionBAL()
-        Return bal.CreateCfdWithLorvavexLibrary2(bal.GetOperacion(serie, bal.Save(serie, op)))
-    End Function
-
     ''' <summary>Runs Action on the screen, shown, with its modal messages answered (Yes) and collected in Texts.</summary>
     Private Shared Sub OnScreen(ByVal Texts As List(Of String), ByVal Action As Action(Of Form), Optional ByVal SaveAs As String = Nothing)
         Using frm = CType(Activator.CreateInstance(Program.BuscaPantalla("xFEC540112")), Form), answer As New Timer With {.Interval = 100}
@@ -89,7 +78,7 @@ Public Class Emit4Tests
 
     <Test>
     Public Sub ScreenListsTheMonthsStampedInvoice()
-        Dim info = StampedInvoice()
+        Dim info = IssuedTests.StampedInvoice()
         Dim texts As New List(Of String)
         OnScreen(texts, Sub(frm)
                             Dim listed = Consulta(frm)
@@ -105,7 +94,7 @@ Public Class Emit4Tests
     ''' </summary>
     <Test>
     Public Sub MarkedInvoiceIsValidatedAgainstTheSat()
-        Dim info = StampedInvoice()
+        Dim info = IssuedTests.StampedInvoice()
         Dim bal As New CLS_ComprobanteBAL()
         Dim texts As New List(Of String)
         OnScreen(texts, Sub(frm)
@@ -139,7 +128,7 @@ Public Class Emit4Tests
     ''' </summary>
     <Test>
     Public Sub MarkedInvoiceIsCancelled()
-        Dim info = StampedInvoice()
+        Dim info = IssuedTests.StampedInvoice()
         Dim texts As New List(Of String)
         OnScreen(texts, Sub(frm)
                             Dim cancelar = Boton(frm, "btnCancelarFactura")
@@ -164,7 +153,7 @@ Public Class Emit4Tests
     <Test>
     Public Sub MarkedInvoiceIsShownAsXmlAndPdf()
         Program.CargaConfiguracion()
-        Dim info = StampedInvoice()
+        Dim info = IssuedTests.StampedInvoice()
         Dim texts As New List(Of String)
         OnScreen(texts, Sub(frm)
                             Marca(frm, info)
@@ -179,7 +168,7 @@ Public Class Emit4Tests
     ''' <summary>Exportar a Excel writes the listed invoices to the workbook named in its save dialog.</summary>
     <Test>
     Public Sub ListedInvoicesAreExportedToExcel()
-        Dim info = StampedInvoice()
+        Dim info = IssuedTests.StampedInvoice()
         Dim libro = Path.Combine(Path.GetTempPath(), "emitidos-" & Guid.NewGuid().ToString("N") & ".xls")
         Dim texts As New List(Of String)
         OnScreen(texts, Sub(frm)

@@ -31,7 +31,7 @@ Public Class IssuedTests
     End Sub
 
     ''' <summary>An operation of 100.00 plus 16% VAT in a series of its own, stamped by the program.</summary>
-    Private Shared Function StampedInvoice() As CLS_ComprobanteInfo
+    Friend Shared Function StampedInvoice() As CLS_ComprobanteInfo
         Dim serie As New CLS_SerieInfo With {.Serie = "I" & Guid.NewGuid().ToString("N").Substring(0, 8).ToUpper(), .BookId = 1, .Rfc = "AAA010101AAA", .NextFolio = 1}
         Call New CLS_SerieBAL().Save(serie, True)
         Dim op As New CLS_OperacionInfo With {.Receptor = New CLS_ClienteInfo With {.Rfc = "XAXX010101000", .RazonSocial = "PUBLICO EN GENERAL"},

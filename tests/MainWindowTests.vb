@@ -208,7 +208,7 @@ Public Class MainWindowTests
         Return cfd
     End Function
 
-    Private Shared Function NewSerie(ByVal Tipo As Integer) As String
+    Friend Shared Function NewSerie(ByVal Tipo As Integer) As String
         Dim serie As New CLS_SerieInfo With {.Serie = "M" & Guid.NewGuid().ToString("N").Substring(0, 8), .OperationType = Tipo, .BookId = 100 + Tipo, .FirstFolio = 1, .LastFolio = 1000, .NextFolio = 1}
         Call New CLS_SerieBAL().Save(serie, True)
         Return serie.Serie
